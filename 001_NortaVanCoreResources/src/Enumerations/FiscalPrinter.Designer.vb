@@ -1,0 +1,118 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace Enumerations
+    
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "17.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Public Class FiscalPrinter
+        
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+        
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+        
+        <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
+        Friend Sub New()
+            MyBase.New
+        End Sub
+        
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("NortaVan.Core.Resources.FiscalPrinter", GetType(FiscalPrinter).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Public Shared ReadOnly Property AlgoboxTypeA() As String
+            Get
+                Return ResourceManager.GetString("AlgoboxTypeA", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property AlgoboxTypeB() As String
+            Get
+                Return ResourceManager.GetString("AlgoboxTypeB", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Casio() As String
+            Get
+                Return ResourceManager.GetString("Casio", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property DCR() As String
+            Get
+                Return ResourceManager.GetString("DCR", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property MyData() As String
+            Get
+                Return ResourceManager.GetString("MyData", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Primer() As String
+            Get
+                Return ResourceManager.GetString("Primer", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Proline() As String
+            Get
+                Return ResourceManager.GetString("Proline", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property SBox() As String
+            Get
+                Return ResourceManager.GetString("SBox", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Simply() As String
+            Get
+                Return ResourceManager.GetString("Simply", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property timologi_online() As String
+            Get
+                Return ResourceManager.GetString("timologi_online", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Unknown() As String
+            Get
+                Return ResourceManager.GetString("Unknown", resourceCulture)
+            End Get
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,36 @@
+Public Class Assignment
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' A Nothing source makes every GetMemberValue call throw inside the Try, so all properties
+    ''' keep their defaults.
+    ''' </summary>
+    Public Sub New(ByVal o As Object)
+        Dim bol As Boolean = True
+
+        Dim type As Type = Me.GetType()
+        Dim obj As DevExpress.Xpo.XPCustomObject = CType(o, DevExpress.Xpo.XPCustomObject)
+
+        For Each props As System.Reflection.PropertyInfo In type.GetProperties
+            Try
+                Dim property1 As System.Reflection.PropertyInfo = type.GetProperty(props.Name)
+                Dim assembly As System.Reflection.Assembly = type.Assembly
+                Select Case props.PropertyType.FullName.StartsWith("NortaVan.Data.Tables")
+                    Case False
+                        ' Needs a member of the same name whose value SetValue accepts for the
+                        ' property type.
+                        property1.SetValue(Me, obj.GetMemberValue(props.Name), Nothing)
+                    Case bol
+                        property1.SetValue(Me, obj.GetMemberValue("OID"), Nothing)
+                End Select
+            Catch ex As Exception
+
+            End Try
+        Next
+        obj = Nothing
+
+    End Sub
+
+End Class

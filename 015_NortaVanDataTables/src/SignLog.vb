@@ -1,0 +1,48 @@
+Imports NortaVan.Core.General
+Imports DevExpress.Xpo
+
+
+''' <summary>
+''' Holds one log record copied from an XPO object by property name.
+''' </summary>
+Public Class SignLog
+
+
+  Public Sub New()
+
+  End Sub
+
+  ''' <summary>
+  ''' Copies each public property by name from an XPO object; a property whose read or set fails
+  ''' keeps its default.
+  ''' </summary>
+  Public Sub New(o As Object)
+
+    Dim bl2 As Boolean = True
+
+    Dim t As Type = Me.GetType()
+    Dim obj As XPCustomObject = CType(o, XPCustomObject)
+
+    Dim af() As Reflection.PropertyInfo = t.GetProperties()
+    For Each pp As Reflection.PropertyInfo In af
+      Try
+        Dim f As Reflection.PropertyInfo = t.GetProperty(pp.Name)
+        Dim p As Reflection.Assembly = t.Assembly
+        Select Case pp.PropertyType.FullName.StartsWith("NortaVan.Data.Tables")
+          Case False
+            f.SetValue(Me, obj.GetMemberValue(pp.Name))
+          ' bl2 is always True, so properties typed under NortaVan.Data.Tables get the source's
+          ' OID.
+          Case bl2
+            f.SetValue(Me, obj.GetMemberValue("OID"))
+        End Select
+      Catch ex As Exception
+       
+      End Try
+    Next
+    obj = Nothing
+
+
+  End Sub
+
+End Class

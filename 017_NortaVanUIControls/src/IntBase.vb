@@ -1,0 +1,13 @@
+Imports System.Runtime.Serialization
+''' <summary>
+''' Like GuidBase but keyed by a Long OID, without Counter, and instantiable.
+''' </summary>
+<DataContract()>
+Public Class IntBase
+    <DataMember()>
+    Public Property OID As Long
+    <DataMember()>
+    Public Property Created As Date
+    <DataMember()>
+    Public Property Updated As Date
+End Class

@@ -1,0 +1,122 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+'''<summary>
+'''  A strongly-typed resource class, for looking up localized strings, etc.
+'''</summary>
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "17.0.0.0"),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+ Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+Public Class SyncStatus
+    
+    Private Shared resourceMan As Global.System.Resources.ResourceManager
+    
+    Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+    
+    <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
+    Friend Sub New()
+        MyBase.New
+    End Sub
+    
+    '''<summary>
+    '''  Returns the cached ResourceManager instance used by this class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+        Get
+            If Object.ReferenceEquals(resourceMan, Nothing) Then
+                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("NortaVan.Win.dbMigration.SyncStatus", GetType(SyncStatus).Assembly)
+                resourceMan = temp
+            End If
+            Return resourceMan
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Overrides the current thread's CurrentUICulture property for all
+    '''  resource lookups using this strongly typed resource class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+        Get
+            Return resourceCulture
+        End Get
+        Set
+            resourceCulture = value
+        End Set
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property _Error() As String
+        Get
+            Return ResourceManager.GetString("_Error", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property Complete() As String
+        Get
+            Return ResourceManager.GetString("Complete", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property Delete() As String
+        Get
+            Return ResourceManager.GetString("Delete", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property Export() As String
+        Get
+            Return ResourceManager.GetString("Export", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property Ignore() As String
+        Get
+            Return ResourceManager.GetString("Ignore", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property Import() As String
+        Get
+            Return ResourceManager.GetString("Import", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property Save() As String
+        Get
+            Return ResourceManager.GetString("Save", resourceCulture)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized string.
+    '''</summary>
+    Public Shared ReadOnly Property StandBy() As String
+        Get
+            Return ResourceManager.GetString("StandBy", resourceCulture)
+        End Get
+    End Property
+End Class
+End Namespace

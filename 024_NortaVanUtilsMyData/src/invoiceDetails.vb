@@ -1,0 +1,6 @@
+''' <summary>
+''' Has no members, so XmlSerializer writes it as an empty element.
+''' </summary>
+Public Class invoiceDetails
+
+End Class
