@@ -24,7 +24,7 @@ Public Class Helper
 
     ''' <summary>
     ''' Statuses 0 and 2 share one rate, status 3 has its own, and other statuses give 0. Country 1
-    ''' returns 19 whatever the status or date. Any other country returns 0, the Decimal default.
+    ''' returns 0.19 whatever the status or date. Any other country returns 0, the Decimal default.
     ''' </summary>
     Public Shared Function Vat(ByVal Country As Short, ByVal TaxStatus As Short, ByVal Day As Date) As Decimal
 
@@ -58,7 +58,7 @@ Public Class Helper
                 End Select
 
             Case 1
-                Vat = 19
+                Vat = 0.19D
 
             Case Else
 
