@@ -146,7 +146,7 @@ Public Class IndexTileContainer
           _Value = .Value
         End With
       Else
-        _Target = CalendarTarget.None
+        _Target = CalendarTarget.Unknown
         _Value = Nothing
       End If
 

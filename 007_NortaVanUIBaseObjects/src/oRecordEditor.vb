@@ -478,7 +478,7 @@ Public Class oRecordEditor
 
             Case FieldRole.Guid, FieldRole.Tel,
                 FieldRole.Int32, FieldRole.Int64,
-                FieldRole.Currency, FieldRole.Perctentage, FieldRole.DisabledText
+                FieldRole.Currency, FieldRole.Percentage, FieldRole.DisabledText
                 ctrl = New oTextEdit(Infos, Field)
 
             Case FieldRole.Explorer, FieldRole.Folder, FieldRole.File, FieldRole.String, FieldRole.Executable, FieldRole.Url

@@ -4,6 +4,12 @@ Imports RestSharp
 Public Class Helper
 
     ''' <summary>
+    ''' Addresses of the login and of the tracker calls; a setting may point them at another server.
+    ''' </summary>
+    Public Shared Property AuthServer As String = "https://api.navixy.com"
+    Public Shared Property ApiServer As String = "https://api.eu.navixy.com"
+
+    ''' <summary>
     ''' Returns the session key. Returns Nothing when the service refuses or anything throws,
     ''' because every exception is swallowed.
     ''' </summary>
@@ -13,7 +19,7 @@ Public Class Helper
             ' Login and password are escaped so that an ampersand or equals sign in them cannot
             ' split the query. This call uses api.navixy.com, and the others use
             ' api.eu.navixy.com.
-            Dim Url As String = "https://api.navixy.com/v2/user/auth?login=" & Uri.EscapeDataString(UserName) & "&password=" & Uri.EscapeDataString(Password)
+            Dim Url As String = AuthServer & "/v2/user/auth?login=" & Uri.EscapeDataString(UserName) & "&password=" & Uri.EscapeDataString(Password)
             Dim client = New RestClient(Url)
             Dim request As New RestRequest(Url, Method.Get)
             Dim response = client.Execute(request)
@@ -34,7 +40,7 @@ Public Class Helper
     Public Shared Function List(val_hash As String) As Navixy.response_data
         List = Nothing
         Try
-            Dim Url As String = "https://api.eu.navixy.com/v2/tracker/list?hash=" & Uri.EscapeDataString(val_hash)
+            Dim Url As String = ApiServer & "/v2/tracker/list?hash=" & Uri.EscapeDataString(val_hash)
             Dim client = New RestClient(Url)
             Dim request As New RestRequest(Url, Method.Get)
             Dim response = client.Execute(request)
@@ -54,9 +60,8 @@ Public Class Helper
     ''' also ends in Nothing.
     ''' </summary>
     Public Shared Async Function State(val_hash As String, val_tracker As Integer) As Task(Of Navixy.response_state)
-        State = Nothing
         Try
-            Dim Url As String = String.Format("https://api.eu.navixy.com/v2/tracker/get_state?hash={0}&tracker_id={1}", Uri.EscapeDataString(val_hash), val_tracker)
+            Dim Url As String = String.Format("{2}/v2/tracker/get_state?hash={0}&tracker_id={1}", Uri.EscapeDataString(val_hash), val_tracker, ApiServer)
             Dim client = New RestClient(Url)
             Dim request As New RestRequest(Url, Method.Get)
             Dim response = Await client.ExecuteAsync(request)
@@ -64,7 +69,7 @@ Public Class Helper
             If _splitContent(0) = "{""success"":false" Then
                 Exit Function
             End If
-            State = JsonConvert.DeserializeObject(Of Navixy.response_state)(response.Content)
+            Return JsonConvert.DeserializeObject(Of Navixy.response_state)(response.Content)
         Catch exep As Exception
 
         End Try
@@ -75,10 +80,9 @@ Public Class Helper
     ''' as [12%2C34].
     ''' </summary>
     Public Shared Async Function States(val_hash As String, val_tracker As String) As Task(Of Navixy.response_states)
-        States = Nothing
         Try
             'https://api.eu.navixy.com/v2/tracker/get_states?hash=[HASH]&trackers=[[TRACKER_ID]]&list_blocked=true&allow_not_exist=true"
-            Dim Url As String = String.Format("https://api.eu.navixy.com/v2/tracker/get_states?hash={0}&trackers=[{1}]&list_blocked=true&allow_not_exist=true", Uri.EscapeDataString(val_hash), Uri.EscapeDataString(val_tracker))
+            Dim Url As String = String.Format("{2}/v2/tracker/get_states?hash={0}&trackers=[{1}]&list_blocked=true&allow_not_exist=true", Uri.EscapeDataString(val_hash), Uri.EscapeDataString(val_tracker), ApiServer)
             Dim client = New RestClient(Url)
             Dim request As New RestRequest(Url, Method.Get)
             Dim response = Await client.ExecuteAsync(request)
@@ -89,7 +93,7 @@ Public Class Helper
                 If _splitContent(0) = "{""success"":false" Then
                     Exit Function
                 End If
-                States = JsonConvert.DeserializeObject(Of Navixy.response_states)(response.Content)
+                Return JsonConvert.DeserializeObject(Of Navixy.response_states)(response.Content)
             Else
                 Exit Function
             End If

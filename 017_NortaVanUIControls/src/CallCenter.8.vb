@@ -76,7 +76,7 @@ Partial Public Class CallCenter
                         ' If parsing fails, intCode keeps the zero value of SystemCodes.
                         [Enum].TryParse(e.Data.Substring(0, 12), intCode)
                         Select Case intCode
-                            Case SystemCodes.NewReceipt
+                            Case SystemCodes.New_Receipt
                                 If Document.Control.InvokeRequired Then
                                     Me.Document.Control.Invoke(
                                         Sub()

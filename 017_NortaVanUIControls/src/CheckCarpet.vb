@@ -306,7 +306,7 @@ Public Class CheckCarpet
     Private ReadOnly Property UpdatedManualy As Boolean
         Get
             If Not Equals(Carpet, Nothing) Then
-                Return Carpet.UpdatedFrom = Core.General.UpdatedFrom.Manual AndAlso
+                Return Carpet.UpdatedFrom = Core.General.UpdatedFrom.Manualy AndAlso
                     (Carpet.Width > 0 Or Carpet.Length > 0)
             Else
                 Return False

@@ -44,7 +44,7 @@ Partial Public Class InvoiceHelper
                     End Select
                     ' An invoice type mapped to _undocumented has no tax authority code, so the
                     ' document setup must be fixed first.
-                    If trueInvoice.TYPE.MyDataCode = NortaVan.Core.General.MyData.invoiceType._undocumented Then errorList.Add(New InvoiceValidationException("Ελέγξτε την παραμετροποίηση του παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
+                    If trueInvoice.TYPE.MyDataCode = NortaVan.Core.General.MyData.invoiceType.inv_0_0 Then errorList.Add(New InvoiceValidationException("Ελέγξτε την παραμετροποίηση του παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
                     ' A document counts as already transmitted only when both UID and TaxMark are
                     ' non-blank after trimming. A UID without a TaxMark, or the reverse, does not
                     ' block it.
@@ -64,14 +64,14 @@ Partial Public Class InvoiceHelper
                     ' When the shipping purpose exists, its persistent class name is passed as the
                     ' first argument. When it is missing, that argument is Nothing, and the
                     ' message is the same either way.
-                    If Equals(trueInvoice.ShippingPurpose, Nothing) OrElse trueInvoice.ShippingPurpose.MyDataCode = NortaVan.Core.General.MyData.movePurpose._undocumented Then errorList.Add(New InvoiceValidationException(If(trueInvoice.ShippingPurpose Is Nothing, Nothing, trueInvoice.ShippingPurpose.ClassInfo.FullName), "Δεν έχετε επιλέξει έγκυρο σκοπό διακίνησης", InvErrorGroup.MyData, TraceEventType.Error))
+                    If Equals(trueInvoice.ShippingPurpose, Nothing) OrElse trueInvoice.ShippingPurpose.MyDataCode = NortaVan.Core.General.MyData.movePurpose.movePurpose_0 Then errorList.Add(New InvoiceValidationException(If(trueInvoice.ShippingPurpose Is Nothing, Nothing, trueInvoice.ShippingPurpose.ClassInfo.FullName), "Δεν έχετε επιλέξει έγκυρο σκοπό διακίνησης", InvErrorGroup.MyData, TraceEventType.Error))
                     If Equals(trueInvoice.ShippingMethod, Nothing) OrElse Equals(trueInvoice.ShippingMethod.OID, Guid.Empty) Then errorList.Add(New InvoiceValidationException(If(trueInvoice.ShippingMethod Is Nothing, Nothing, trueInvoice.ShippingMethod.ClassInfo.FullName), "Παρακαλώ επιλέξτε τρόπο αποστολής", InvErrorGroup.MyData, TraceEventType.Error))
                     ' Equals is Object.Equals here, so an empty plate string is not Nothing and
                     ' passes the check. Only a missing truck or a Nothing plate is reported.
                     If Equals(trueInvoice.Truck, Nothing) OrElse Equals(trueInvoice.Truck.Plate, Nothing) Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο όχημα", InvErrorGroup.MyData, TraceEventType.Error))
                     ' Any number of payments with an unmapped method gives one error, which
                     ' carries the class name of the first such payment.
-                    If trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod._undocumented).Count > 0 Then errorList.Add(New InvoiceValidationException(trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod._undocumented).FirstOrDefault.ClassInfo.FullName, "Δεν έχετε επιλέξει έγκυρο τρόπο πληρωμής", InvErrorGroup.MyData, TraceEventType.Error))
+                    If trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_0).Count > 0 Then errorList.Add(New InvoiceValidationException(trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_0).FirstOrDefault.ClassInfo.FullName, "Δεν έχετε επιλέξει έγκυρο τρόπο πληρωμής", InvErrorGroup.MyData, TraceEventType.Error))
                     ' For deliveries, zero-value lines are checked even on delivery notes. The
                     ' company flag MyDataSkipNull suppresses the error. The Sale case uses a
                     ' different rule, and Receipt has no zero-value check.
@@ -106,7 +106,7 @@ Partial Public Class InvoiceHelper
                         Case InvoiceType.WholeSale
                             iClassCode = trueInvoice.SaleItems.Select(Function(x) x.Item.incomeClassificationCode).Distinct.ToList
                     End Select
-                    If trueInvoice.TYPE.MyDataCode = NortaVan.Core.General.MyData.invoiceType._undocumented Then errorList.Add(New InvoiceValidationException("Ελέγξτε την παραμετροποίηση του παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
+                    If trueInvoice.TYPE.MyDataCode = NortaVan.Core.General.MyData.invoiceType.inv_0_0 Then errorList.Add(New InvoiceValidationException("Ελέγξτε την παραμετροποίηση του παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
                     If Not Equals(trueInvoice.UID, Nothing) AndAlso trueInvoice.UID.Trim.Length > 0 AndAlso Not Equals(trueInvoice.TaxMark, Nothing) AndAlso trueInvoice.TaxMark.Trim.Length > 0 Then errorList.Add(New InvoiceValidationException("Το παραστατικό έχει ήδη διαβιβαστεί", InvErrorGroup.MyData, TraceEventType.Error))
                     Select Case InvoiceHelper.InvType(trueInvoice.TYPE.MyDataCode)
                         Case InvoiceType.Unknown
@@ -118,9 +118,9 @@ Partial Public Class InvoiceHelper
                     End Select
                     ' Unlike Delivery and Receipt, Sale passes no class name with its errors and
                     ' has no shipping method check.
-                    If Equals(trueInvoice.ShippingPurpose, Nothing) OrElse trueInvoice.ShippingPurpose.MyDataCode = NortaVan.Core.General.MyData.movePurpose._undocumented Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο σκοπό διακίνησης", InvErrorGroup.MyData, TraceEventType.Error))
+                    If Equals(trueInvoice.ShippingPurpose, Nothing) OrElse trueInvoice.ShippingPurpose.MyDataCode = NortaVan.Core.General.MyData.movePurpose.movePurpose_0 Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο σκοπό διακίνησης", InvErrorGroup.MyData, TraceEventType.Error))
                     If Equals(trueInvoice.Truck, Nothing) OrElse Equals(trueInvoice.Truck.Plate, Nothing) Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο όχημα", InvErrorGroup.MyData, TraceEventType.Error))
-                    If trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod._undocumented).Count > 0 Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο τρόπο πληρωμής", InvErrorGroup.MyData, TraceEventType.Error))
+                    If trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_0).Count > 0 Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο τρόπο πληρωμής", InvErrorGroup.MyData, TraceEventType.Error))
                     If IsDeliveryNote(trueInvoice.TYPE.MyDataCode) = False Then
                         ' Unlike the Delivery case, this check runs only when the document is not
                         ' a delivery note and ignores MyDataSkipNull. It is also filed under Lines
@@ -148,7 +148,7 @@ Partial Public Class InvoiceHelper
                         Case InvoiceType.WholeSale
                             iClassCode = trueInvoice.Incomings.SelectMany(Function(x) x.Carpet.CarpetDetails.Select(Function(y) y.Service.incomeClassificationCode).Distinct).Distinct.ToList
                     End Select
-                    If trueInvoice.TYPE.MyDataCode = NortaVan.Core.General.MyData.invoiceType._undocumented Then errorList.Add(New InvoiceValidationException("Ελέγξτε την παραμετροποίηση του παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
+                    If trueInvoice.TYPE.MyDataCode = NortaVan.Core.General.MyData.invoiceType.inv_0_0 Then errorList.Add(New InvoiceValidationException("Ελέγξτε την παραμετροποίηση του παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
                     If Not Equals(trueInvoice.UID, Nothing) AndAlso trueInvoice.UID.Trim.Length > 0 AndAlso Not Equals(trueInvoice.TaxMark, Nothing) AndAlso trueInvoice.TaxMark.Trim.Length > 0 Then errorList.Add(New InvoiceValidationException("Το παραστατικό έχει ήδη διαβιβαστεί", InvErrorGroup.MyData, TraceEventType.Error))
                     Select Case InvoiceHelper.InvType(trueInvoice.TYPE.MyDataCode)
                         Case InvoiceType.Unknown
@@ -158,10 +158,10 @@ Partial Public Class InvoiceHelper
                                 If Equals(trueInvoice.ACCEPTER.Vat, Nothing) OrElse Not NortaVan.Utils.MyData.TaxisTools.CheckAFM(trueInvoice.ACCEPTER.Vat.Trim) Then errorList.Add(New InvoiceValidationException("Ο πελάτης δεν έχει έγκυρο ΑΦΜ", InvErrorGroup.MyData, TraceEventType.Error))
                             End If
                     End Select
-                    If Equals(trueInvoice.ShippingPurpose, Nothing) OrElse trueInvoice.ShippingPurpose.MyDataCode = NortaVan.Core.General.MyData.movePurpose._undocumented Then errorList.Add(New InvoiceValidationException(If(trueInvoice.ShippingPurpose Is Nothing, Nothing, trueInvoice.ShippingPurpose.ClassInfo.FullName), "Δεν έχετε επιλέξει έγκυρο σκοπό διακίνησης", InvErrorGroup.MyData, TraceEventType.Error))
+                    If Equals(trueInvoice.ShippingPurpose, Nothing) OrElse trueInvoice.ShippingPurpose.MyDataCode = NortaVan.Core.General.MyData.movePurpose.movePurpose_0 Then errorList.Add(New InvoiceValidationException(If(trueInvoice.ShippingPurpose Is Nothing, Nothing, trueInvoice.ShippingPurpose.ClassInfo.FullName), "Δεν έχετε επιλέξει έγκυρο σκοπό διακίνησης", InvErrorGroup.MyData, TraceEventType.Error))
                     If Equals(trueInvoice.ShippingMethod, Nothing) OrElse Equals(trueInvoice.ShippingMethod.OID, Guid.Empty) Then errorList.Add(New InvoiceValidationException(If(trueInvoice.ShippingMethod Is Nothing, Nothing, trueInvoice.ShippingMethod.ClassInfo.FullName), "Παρακαλώ επιλέξτε τρόπο αποστολής", InvErrorGroup.MyData, TraceEventType.Error))
                     If Equals(trueInvoice.Truck, Nothing) OrElse Equals(trueInvoice.Truck.Plate, Nothing) Then errorList.Add(New InvoiceValidationException("Δεν έχετε επιλέξει έγκυρο όχημα", InvErrorGroup.MyData, TraceEventType.Error))
-                    If trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod._undocumented).Count > 0 Then errorList.Add(New InvoiceValidationException(trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod._undocumented).FirstOrDefault.ClassInfo.FullName, "Δεν έχετε επιλέξει έγκυρο τρόπο πληρωμής", InvErrorGroup.MyData, TraceEventType.Error))
+                    If trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_0).Count > 0 Then errorList.Add(New InvoiceValidationException(trueInvoice.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_0).FirstOrDefault.ClassInfo.FullName, "Δεν έχετε επιλέξει έγκυρο τρόπο πληρωμής", InvErrorGroup.MyData, TraceEventType.Error))
                     If IsDeliveryNote(trueInvoice.TYPE.MyDataCode) = False Then
                         If MyDataSettings.CompareIncomeClassification(trueInvoice.TYPE.MyDataCode, iClass) Then errorList.Add(New InvoiceValidationException("Υπάρχουν είδη χωρίς κατηγορία my data ή τα είδη δεν είναι συμβατά με τον τύπο παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))
                         If MyDataSettings.CompareIncomeClassificationCodes(trueInvoice.TYPE.MyDataCode, iClassCode) Then errorList.Add(New InvoiceValidationException("Υπάρχουν είδη χωρίς κωδικό Ε3 my data ή τα είδη δεν είναι συμβατά με τον τύπο παραστατικού", InvErrorGroup.MyData, TraceEventType.Error))

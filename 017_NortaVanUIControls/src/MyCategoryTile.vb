@@ -110,7 +110,7 @@ Public Class MyCategoryTile : Inherits BaseItemsWizardTile
                                               Select Case lotObj.MainServiceUnit = Core.General.Units.UnitType
                                                   Case True
                                                       Select Case lotObj.CategoryType
-                                                          Case Core.General.CategoryTypes.Lambador : BestUnit = Core.General.Units.Τεμ
+                                                          Case Core.General.CategoryTypes.Lambador : BestUnit = Core.General.Units.Piece
                                                           Case Core.General.CategoryTypes.DryCleaning, Core.General.CategoryTypes.Tannery : BestUnit = Core.General.Units.Κομ
                                                       End Select
                                                   Case False : BestUnit = lotObj.MainServiceUnit

@@ -90,11 +90,11 @@ Public Class ScanHelper
     ''' <exception cref="System.InvalidCastException">Σε περίπτωση αποτυχίας της μετατροπής του κωδικού barcode σε Short.</exception>
     Protected Friend Shared Function CodeSource(ByVal barcode As String) As BarCodeSource
         Dim value As Boolean = True
-        Dim result As BarCodeSource = BarCodeSource.Items
+        Dim result As BarCodeSource = BarCodeSource.Item
         Dim code As Boolean = IsSystemCode(barcode)
 
         If code = False Then
-            Return BarCodeSource.Items
+            Return BarCodeSource.Item
         ElseIf code = value Then
             ' Example: "2901..." gives CShort("2901") = 2901. If BarCodeSource defines 2901, that
             ' member is returned. Otherwise result stays Items.

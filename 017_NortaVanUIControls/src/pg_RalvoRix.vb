@@ -152,11 +152,11 @@ Public Class pg_RalvoRix
                     ConnStr = SQLiteConnectionProvider.GetConnectionString(OpenFile.FileName)
 
                 Case "mdb"
-                    DbType = dbFormat.MSAccess
+                    DbType = dbFormat.Access
                     ConnStr = AccessConnectionProvider.GetConnectionString(OpenFile.FileName)
 
                 Case "accdb"
-                    DbType = dbFormat.MSAccess
+                    DbType = dbFormat.Access
                     ConnStr = AccessConnectionProvider.GetConnectionStringACE(OpenFile.FileName)
 
                 Case "csv"

@@ -153,7 +153,7 @@ Partial Public Class pg_UltraMobile
                                                                            Dim CarpetRecord = DirectCast(Grid.GetRow(row), CheckUltraCarpet)
                                                                            UltraList.Add(CarpetRecord.UltraCarpet)
                                                                        Next
-                                                                       Dim DbF As dbFormat = dbFormat.Access_2003
+                                                                       Dim DbF As dbFormat = dbFormat.Access
                                                                        Dim ConnStr As String = DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(FName)
                                                                        ' A fresh dictionary keeps this temporary data
                                                                        ' layer's metadata apart from the application's main
@@ -318,7 +318,7 @@ Partial Public Class pg_UltraMobile
     ''' </summary>
     Private Function DimsInCM(ByVal Unit As InputUnit, ByVal Value As Decimal) As Int16
         Select Case Unit
-            Case InputUnit.CM
+            Case InputUnit.Centimeters
                 Return Convert.ToInt16(Value)
             Case InputUnit.Meters
                 Return Convert.ToInt16(Value / 100)

@@ -247,7 +247,7 @@ Start:
                                         newscannedcarpet.InputMethod = ScanningMethod
                                         ' The file's lengths and widths are stored as millimetres
                                         ' with no conversion.
-                                        newscannedcarpet.InputUnit = InputUnit.Millimeter
+                                        newscannedcarpet.InputUnit = InputUnit.Millimeters
                                         newscannedcarpet.Packed = record.TimeStamp
                                         newscannedcarpet.MainService = service
                                         ' The top border, the other three borders and
@@ -275,7 +275,7 @@ Start:
                                             With scannedcarpet
                                                 .Length = CInt(record.mhkos)
                                                 .Width = CInt(record.platos)
-                                                .InputUnit = InputUnit.Millimeter
+                                                .InputUnit = InputUnit.Millimeters
                                                 .Categorie = categ
                                                 .MainService = service
                                                 .TopBorderService = uow.GetObjectByKey(Of Service)(Guid.Empty)

@@ -291,7 +291,7 @@ Partial Public Class pg_UltraMobile
                     .Width = CDec(siore.platos),
                     .Created = siore.dates.AddHours(siore.time.Hour).AddMinutes(siore.time.Minute).AddSeconds(siore.time.Second),
                     .InputMethod = sInputMethod,
-                    .InputUnit = InputUnit.cm,
+                    .InputUnit = InputUnit.Centimeters,
                     .Packed = siore.dates.AddHours(siore.time.Hour).AddMinutes(siore.time.Minute).AddSeconds(siore.time.Second),
                     .MainService = myService,
                     .TopBorderService = mainService,
@@ -334,7 +334,7 @@ Partial Public Class pg_UltraMobile
                     .Length = CDec(siore.mikos)
                     .Width = CDec(siore.platos)
                     .InputMethod = sInputMethod
-                    .InputUnit = InputUnit.cm
+                    .InputUnit = InputUnit.Centimeters
                     .Packed = siore.dates.AddHours(siore.time.Hour).AddMinutes(siore.time.Minute).AddSeconds(siore.time.Second)
 
                     .MainService = myService

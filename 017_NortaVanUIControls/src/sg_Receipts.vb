@@ -496,7 +496,7 @@ Public Class sg_Receipts
                 "Δεν βρέθηκε το αρχείο εκτύπωσης",
                 MessageBoxButtons.OK,
                 MessageBoxIcon.Exclamation)
-            ElseIf Doc.TYPE.FiscalCode <> DocumentFiscalCodes.None _
+            ElseIf Doc.TYPE.FiscalCode <> DocumentFiscalCodes.Unknown _
             AndAlso CType(Data.PersistentObjects.dbHelper.Defaults.CurrentDevice, Model.Device).FiscalPrinter.FiscalPrinterType = FiscalPrinter.NoFiscalPrinter Then
                 UiHelper.ShowMessageBox(Text,
                 "Δεν έχει οριστεί φορολογικός μηχανισμός",
@@ -596,7 +596,7 @@ Public Class sg_Receipts
 
         ' Non-fiscal types get a copy caption looked up by the enum name, for example the original
         ' copy. Fiscal types get the eline value instead. RelatedValue is set in both cases.
-        If CType(Data, Invoice).TYPE.FiscalCode = DocumentFiscalCodes.None Then
+        If CType(Data, Invoice).TYPE.FiscalCode = DocumentFiscalCodes.Unknown Then
             Dim resource As String = "NortaVan.Core.Resources.DocumentCopies"
             Dim rmngr As ResourceManager = Nothing
             ' If the resource manager cannot be created, CopyValue keeps whatever default the

@@ -133,7 +133,7 @@ Public Class tc_RalvoRix
         If ofd.ShowDialog = DialogResult.OK Then
             Select Case ofd.FileName.Split(".")(1)
                 Case "db3"
-                    DbFormat = Core.General.dbFormat.sqlLite
+                    DbFormat = Core.General.dbFormat.Sqlite
                     ConnStr = DevExpress.Xpo.DB.SQLiteConnectionProvider.GetConnectionString(ofd.FileName)
 
                 Case "mdb"
@@ -150,7 +150,7 @@ Public Class tc_RalvoRix
                         UiHelper.ShowMessageBox("Μετατροπή αρχείου", "Η μετατροπή του αρχείου απέτυχε !", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
-                    DbFormat = Core.General.dbFormat.sqlLite
+                    DbFormat = Core.General.dbFormat.Sqlite
                     ConnStr = DevExpress.Xpo.DB.SQLiteConnectionProvider.GetConnectionString(NewFile)
                 Case Else
                     Exit Sub

@@ -62,7 +62,7 @@ Partial Public Class uc_BulkPrint
 
         ' Documents with an undefined fiscal code get a copy label. All others get the eline text
         ' instead.
-        If Delivery.TYPE.FiscalCode = DocumentFiscalCodes.Undefined Then
+        If Delivery.TYPE.FiscalCode = DocumentFiscalCodes.Unknown Then
             Dim sResourceLocator As String = "NortaVan.Core.Resources.DocumentCopies"
             Dim oResourceManager As Resources.ResourceManager = Nothing
             Try

@@ -237,17 +237,17 @@ Public Class uc_SendSms
             ' values such as "1,3".
             For Each strPhone In DirectCast(message.Campain, Model.RouteCampain).Template.Phones.Split({","}, StringSplitOptions.RemoveEmptyEntries)
                 Select Case CType(strPhone, Phones)
-                    Case Phones.Home
+                    Case Phones.HomePhone
                         AddPhone(_phones, message.Customer.HomePhone)
-                    Case Phones.Work
+                    Case Phones.WorkPhone
                         AddPhone(_phones, message.Customer.WorkPhone)
-                    Case Phones.Mobile
+                    Case Phones.MobilePhone
                         AddPhone(_phones, message.Customer.MobilePhone)
-                    Case Phones.Other
+                    Case Phones.OtherPhone
                         AddPhone(_phones, message.Customer.OtherPhone)
-                    Case Phones.Extra1
+                    Case Phones.ExtraPhone1
                         AddPhone(_phones, message.Customer.ExtraPhone1)
-                    Case Phones.Extra2
+                    Case Phones.ExtraPhone2
                         AddPhone(_phones, message.Customer.ExtraPhone2)
 
                 End Select
@@ -255,17 +255,17 @@ Public Class uc_SendSms
         ElseIf TypeOf message.Campain Is Model.SmsCampain Then
             For Each strPhone In DirectCast(message.Campain, Model.SmsCampain).Phones.Split({","}, StringSplitOptions.RemoveEmptyEntries)
                 Select Case CType(strPhone, Phones)
-                    Case Phones.Home
+                    Case Phones.HomePhone
                         AddPhone(_phones, message.Customer.HomePhone)
-                    Case Phones.Work
+                    Case Phones.WorkPhone
                         AddPhone(_phones, message.Customer.WorkPhone)
-                    Case Phones.Mobile
+                    Case Phones.MobilePhone
                         AddPhone(_phones, message.Customer.MobilePhone)
-                    Case Phones.Other
+                    Case Phones.OtherPhone
                         AddPhone(_phones, message.Customer.OtherPhone)
-                    Case Phones.Extra1
+                    Case Phones.ExtraPhone1
                         AddPhone(_phones, message.Customer.ExtraPhone1)
-                    Case Phones.Extra2
+                    Case Phones.ExtraPhone2
                         AddPhone(_phones, message.Customer.ExtraPhone2)
 
                 End Select

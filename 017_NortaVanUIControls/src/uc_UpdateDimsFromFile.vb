@@ -214,7 +214,7 @@ Public Class uc_UpdateDimsFromFile
                                         ' culture whose decimal separator is the comma.
                                         Decimal.TryParse(currectFieldVal.Replace(".", ","), Length)
 
-                                    Case PlcField.length_cm
+                                    Case PlcField.Length_Centimeters
                                         Dim LenghtPart As Short = 0
                                         Short.TryParse(currectFieldVal, LenghtPart)
                                         Length += LenghtPart
@@ -233,7 +233,7 @@ Public Class uc_UpdateDimsFromFile
                                     Case PlcField.width_dd
                                         Decimal.TryParse(currectFieldVal.Replace(".", ","), Width)
 
-                                    Case PlcField.width_cm
+                                    Case PlcField.Width_Centimeters
                                         Dim WidthPart As Short = 0
                                         Short.TryParse(currectFieldVal, WidthPart)
                                         Width += WidthPart
@@ -255,7 +255,7 @@ Public Class uc_UpdateDimsFromFile
 
                                     Case PlcField.Category
                                         Category = currectFieldVal
-                                    Case PlcField.none
+                                    Case PlcField.Unknown
                                         ' A none field holds only the length. Width is fixed to 1,
                                         ' so after scaling it becomes 100. An empty value stops
                                         ' reading the row.

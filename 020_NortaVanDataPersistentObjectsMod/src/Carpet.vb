@@ -197,7 +197,7 @@ Public Class Carpet
             SetPropertyValue(Of Boolean)("Finalized", fFinalized, value)
         End Set
     End Property
-    <SizeAttribute(-1), oColumnRole(FieldRole.Remarks)>
+    <SizeAttribute(-1), oColumnRole(FieldRole.Remark)>
     Public Property Remark1() As String
         Get
             Return fRemark1
@@ -206,7 +206,7 @@ Public Class Carpet
             SetPropertyValue(Of String)("Remark1", fRemark1, value)
         End Set
     End Property
-    <SizeAttribute(-1), oColumnRole(FieldRole.Remarks)>
+    <SizeAttribute(-1), oColumnRole(FieldRole.Remark)>
     Public Property Remark2() As String
         Get
             Return fRemark2

@@ -8,7 +8,7 @@ Imports NortaVan.Core.General
 ''' only linked.
 ''' </summary>
 <Persistent("Contracts")>
-<oTableCategorie(TableCategorie.Document, True)>
+<oTableCategorie(TableCategorie.Documents, True)>
 Public Class Contract
 	Inherits GuidBase
 	''' <summary>
@@ -56,7 +56,7 @@ Public Class Contract
 	End Property
 
 	Private fRemarks As String
-	<Size(-1), oColumnRole(FieldRole.Remarks)> Public Property Remarks As String
+	<Size(-1), oColumnRole(FieldRole.Remark)> Public Property Remarks As String
 		Get
 			Return fRemarks
 		End Get

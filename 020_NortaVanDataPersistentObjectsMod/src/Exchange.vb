@@ -172,7 +172,7 @@ Public Class Exchange
         End Set
     End Property
 
-    <Size(-1), oColumnRole(FieldRole.Remarks)> _
+    <Size(-1), oColumnRole(FieldRole.Remark)> _
     Public Property DocumentText As String
         Get
             Return fDocumentText

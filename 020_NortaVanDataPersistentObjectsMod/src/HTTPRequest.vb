@@ -1,7 +1,7 @@
 Imports DevExpress.Xpo
 Imports NortaVan.Core.General
 
-<Persistent("HttpRequests"), oTableCategorie(TableCategorie.Log, True, False), oEntryMethod(EntryMethod.Timed)> _
+<Persistent("HttpRequests"), oTableCategorie(TableCategorie.Logs, True, False), oEntryMethod(EntryMethod.Timed)> _
 Public Class HttpRequest
     Inherits Log
 #Region "Declarations"
@@ -45,7 +45,7 @@ Public Class HttpRequest
             SetPropertyValue(Of String)("Request", fRequest, value)
         End Set
     End Property
-    <Size(-1), oColumnRole(FieldRole.Remarks)> _
+    <Size(-1), oColumnRole(FieldRole.Remark)> _
     Public Property Result As String
         Get
             Return fResult

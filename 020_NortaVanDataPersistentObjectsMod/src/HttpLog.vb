@@ -1,7 +1,7 @@
 Imports DevExpress.Xpo
 Imports NortaVan.Core.General
 
-<Persistent("HttpLogs"), oTableCategorie(TableCategorie.Log, True, False), oEntryMethod(EntryMethod.Timed)> _
+<Persistent("HttpLogs"), oTableCategorie(TableCategorie.Logs, True, False), oEntryMethod(EntryMethod.Timed)> _
 Public Class HttpLog
     Inherits Log
 
@@ -23,7 +23,7 @@ Public Class HttpLog
             SetPropertyValue(Of String)("Request", fRequest, value)
         End Set
     End Property
-    <Size(-1), oColumnRole(FieldRole.Remarks)> _
+    <Size(-1), oColumnRole(FieldRole.Remark)> _
     Public Property Message As String
         Get
             Return fMessage

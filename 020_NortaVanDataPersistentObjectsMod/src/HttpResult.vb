@@ -1,7 +1,7 @@
 Imports DevExpress.Xpo
 Imports NortaVan.Core.General
 
-<Persistent("HttpResults"), oTableCategorie(TableCategorie.Log, True, False), oEntryMethod(EntryMethod.Timed)> _
+<Persistent("HttpResults"), oTableCategorie(TableCategorie.Logs, True, False), oEntryMethod(EntryMethod.Timed)> _
 Public Class HttpResult
     Inherits Log
 #Region "Declarations"
@@ -22,7 +22,7 @@ Public Class HttpResult
             SetPropertyValue(Of String)("Request", fRequest, value)
         End Set
     End Property
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Result As String
         Get
             Return fResult

@@ -37,7 +37,7 @@ Public Class InterTransItem
         End Set
     End Property
 
-    <Size(-1), oColumnRole(FieldRole.Remarks)> _
+    <Size(-1), oColumnRole(FieldRole.Remark)> _
     Public Property Remarks As String
         Get
             Return fRemarks

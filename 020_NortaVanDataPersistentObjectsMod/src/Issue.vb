@@ -67,7 +67,7 @@ Public Class Issue
     End Property
 
     Private fDescription As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Description As String
         Get
             Return fDescription
@@ -78,7 +78,7 @@ Public Class Issue
     End Property
 
     Private fRemarks As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Remarks As String
         Get
             Return fRemarks
@@ -252,7 +252,7 @@ Public Class IssueTask
         End Set
     End Property
     Private fDescription As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Description As String
         Get
             Return fDescription

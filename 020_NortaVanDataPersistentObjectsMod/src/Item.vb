@@ -56,7 +56,7 @@ Public Class Item
     End Property
 
     Private fTerms As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Terms As String
         Get
             Return fTerms
@@ -193,7 +193,7 @@ Public Class Item
         End Set
     End Property
     Private fRemarks As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Remarks As String
         Get
             Return fRemarks

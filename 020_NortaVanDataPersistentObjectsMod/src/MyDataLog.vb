@@ -29,7 +29,7 @@ Public Class MyDataLog
     End Property
 
     Private fRequest As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Request As String
         Get
             Return fRequest
@@ -43,7 +43,7 @@ Public Class MyDataLog
     ''' <summary>
     ''' Size(-1) gives an unlimited text column, so long responses are stored whole.
     ''' </summary>
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Response As String
         Get
             Return fResponse
@@ -137,7 +137,7 @@ Public Class MyDataLogIncomes
     End Property
 
     Private fRequest As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Request As String
         Get
             Return fRequest
@@ -188,7 +188,7 @@ Public Class MyDataLogTransmittedDocs
     End Property
 
     Private fRequest As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Request As String
         Get
             Return fRequest

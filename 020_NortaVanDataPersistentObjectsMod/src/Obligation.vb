@@ -20,7 +20,7 @@ Public Class Obligation
     End Property
 
     Private fDescription As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Description As String
         Get
             Return fDescription

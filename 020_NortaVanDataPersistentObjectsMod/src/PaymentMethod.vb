@@ -9,7 +9,7 @@ Public Class PaymentMethod
     Inherits Auxiliary
 
     Private fTerms As String
-    <Size(-1), oColumnRole(FieldRole.Remarks)>
+    <Size(-1), oColumnRole(FieldRole.Remark)>
     Public Property Terms As String
         Get
             Return fTerms

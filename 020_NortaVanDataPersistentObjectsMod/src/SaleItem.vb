@@ -234,25 +234,25 @@ Public Class SaleItem
             Select Case Unit
                 Case Units.NONE
                     Return "---"
-                Case Units.Μέτρο
+                Case Units.Meter
                     Return "Μέτρο"
                 Case Units.Τετραγωνικό
                     Return "τ.μ"
-                Case Units.Τετρ_Μέτρο
+                Case Units.SquareMeter
                     Return "m²"
-                Case Units.Κιλό
+                Case Units.Kilogram
                     Return "Κιλό"
-                Case Units.Τεμάχιο
+                Case Units.Piece
                     Return "Τμχ"
-                Case Units.Λίτρο
+                Case Units.Liter
                     Return "Λίτρο"
-                Case Units.Κυβικό_Μέτρο
+                Case Units.CubicMeter
                     Return "m³"
-                Case Units.Ετος
+                Case Units.Year
                     Return "Ετος"
-                Case Units.Μήνας
+                Case Units.Month
                     Return "Μήνας"
-                Case Units.Ημέρα
+                Case Units.Day
                     Return "Ημέρα"
                 ' Any Units value without its own case, including a newly added member, shows
                 ' "!!!".

@@ -260,7 +260,7 @@ Public Class Task
         MyBase.New(session)
     End Sub
     Public Sub New(ByVal session As Session, Carpet As Carpet, Service As Service,
-                   Optional Unit As Units = Units.NotSet, Optional Quantity As Decimal = 0, Optional Price As Decimal = 0)
+                   Optional Unit As Units = Units.None, Optional Quantity As Decimal = 0, Optional Price As Decimal = 0)
         MyBase.New(session)
         ' Values are assigned only for new objects, not while the session is filling the object
         ' from storage.

@@ -313,7 +313,7 @@ Public Class OrbitSchema
                         .ENABLED = True,
                         .COLOR = "16777215"
                         }
-                    category.CategoryType = CategoryTypes.Carpets
+                    category.CategoryType = CategoryTypes.Carpet
                     ' Categories reference the Guid.Empty collaborator, and every allowed or
                     ' default list is set to Guid.Empty as text.
                     category.Collaborator = TargetSession.GetObjectByKey(GetType(Collaborator), Guid.Empty)
@@ -919,7 +919,7 @@ Public Class OrbitSchema
                         outgoingreceipt.VSign = TransSign.Undefined
                         outgoingreceipt.AgreedPrice = 0
                         outgoingreceipt.ADVANCE = 0
-                        outgoingreceipt.BSign = BalanceColumn.Undefined
+                        outgoingreceipt.BSign = BalanceColumn.Unknown
                         outgoingreceipt.Parent = TargetSession.GetObjectByKey(GetType(Invoice), Guid.Empty)
                         outgoingreceipt.TaxStatus = TaxStatuses.All
                         oReceipt = outgoingreceipt
@@ -968,7 +968,7 @@ Public Class OrbitSchema
                                 Case 2
                                     length = 1
                                     width = CDec(Row.GetMemberValue("OrdKgr"))
-                                    unit = Units.Kilo
+                                    unit = Units.Kilogram
                                     items = CDec(Row.GetMemberValue("OrdKgr"))
                                 Case 3
                                     length = CDec(Row.GetMemberValue("OrdMikos"))

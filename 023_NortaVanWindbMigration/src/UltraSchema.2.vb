@@ -952,7 +952,7 @@ Partial Public Class UltraSchema
                     Dim directionRow = (From v In GetTable(SourceSession, "VPCT", Nothing)
                                   Where v.GetMemberValue("VPCT_ID") = Row.GetMemberValue("VPCH_TYPE")).FirstOrDefault
 
-                    Dim vpch_Status = CallState.NotSet
+                    Dim vpch_Status = CallState.Unknown
                     Dim vpch_Type = CallDirection.NotSet
                     If (icclState IsNot Nothing) Then
                         vpch_Status = icclState.GetMemberValue("VPCS_ID")

@@ -39,7 +39,7 @@ Public Class ConnectionHelper
                     ElseIf String.IsNullOrEmpty(dbHelper.Defaults.CurrentProfile.Password) Then
                         _result = AccessConnectionProvider.GetConnectionStringACE(dbHelper.Defaults.CurrentProfile.Database, Nothing)
                     End If
-                Case dbFormat.MSSqlExpress
+                Case dbFormat.SqlServer
                     Try
                         Select Case dbHelper.Defaults.CurrentProfile.Security
                             Case False
@@ -71,7 +71,7 @@ Public Class ConnectionHelper
                         Case _b
                             _result = SQLiteConnectionProvider.GetConnectionString(dbHelper.Defaults.CurrentProfile.Database)
                     End Select
-                Case dbFormat.MSSqlLocalDb
+                Case dbFormat.LocalDB
                     Dim _MSSqlLocalDBApi = New MSSqlLocalDBApi()
                     ' Reading ConnectionString has a side effect for LocalDB: if the named
                     ' instance does not exist yet, it is created here on every read until it does.
@@ -215,7 +215,7 @@ Public Class ConnectionHelper
                                                                                                                                              .Password = Nothing}
                         _result = _AccessConnectionParameters
                     End If
-                Case dbFormat.MSSqlExpress
+                Case dbFormat.SqlServer
 
 
                     Select Case dbHelper.Defaults.CurrentProfile.Security
@@ -233,7 +233,7 @@ Public Class ConnectionHelper
                             _result = _AccessConnectionParameters
                     End Select
                 ' LocalDB has no DataAccess parameters here; callers must handle Nothing.
-                Case dbFormat.MSSqlLocalDb
+                Case dbFormat.LocalDB
                     _result = Nothing
                 Case dbFormat.SQLite
                     Select Case dbHelper.Defaults.CurrentProfile.Security

@@ -52,7 +52,7 @@ Partial Public Class dbHelper
               .DESCRIPTION = "Αγνωστη",
               .COLOR = System.Drawing.Color.Transparent.ToArgb(),
               .ENABLED = True,
-              .Type = TransactionCategory.Items
+              .Type = TransactionCategory.Item
               }
             Dim dbDefaults = New BaseObjects.Model.Defaults(s) With {.Table = "ItemCategories", .Value = Guid.Empty}
             s.CommitChanges()

@@ -103,6 +103,12 @@ Public Enum ImportAction As Short
     Auxiliary
     Enumeration
     Check
+    CheckCross
+    DateTime
+    Enumaration
+    NotVisible
+    ReadFromColumn
+    Relationship
 End Enum
 ''' <summary>
 ''' Flags is set but members count 0, 1, 2, 3, so Excel has the same bits as RalvoRix Or Access.
@@ -140,6 +146,16 @@ Public Enum PlcField As Short
     Length_Millimeters
     Width_Millimeters
     SquareMeters
+    Created
+    Date_dd_MM_yy_HH_mm_dd_m_yy
+    Ignore
+    Packed
+    length_dd
+    length_ft
+    length_in
+    width_dd
+    width_ft
+    width_in
 End Enum
 
 Public Enum SettingsShortcuts As Short
@@ -161,6 +177,8 @@ Public Enum AssignmentType As Short
     Βillpayment
     CollectingOutstanding
     Other = 99
+    CalendarEvent
+    Task
 End Enum
 <System.Flags>
 Public Enum NoteType As Short
@@ -170,6 +188,8 @@ Public Enum NoteType As Short
     Discount
     CallResult
     Other = 99
+    CallCustomer
+    Internal
 End Enum
 Public Enum TransSign As Short
     ''' <summary>
@@ -179,11 +199,15 @@ Public Enum TransSign As Short
     Negative = -1
     Neutral
     Positive
+    NORMAL
+    Undefined
+    zero
 End Enum
 Public Enum TransactionCategory As Short
     Income = 1
     Unknown = 0
     Expense = -1
+    Item = 2
 End Enum
 <System.Flags>
 Public Enum LicenseStatus
@@ -197,6 +221,10 @@ Public Enum LicenseStatus
     Locked
     Expiring
 
+    ClockFiled
+    None
+    SoftExpired
+    Valid
 End Enum
 Public Enum FireEvent As Short
     None
@@ -205,6 +233,22 @@ Public Enum FireEvent As Short
     OnValidating
     OnValidated
     All
+    After_Insert
+    After_Update
+    Before_Insert
+    Before_Update
+    Delete
+    Insert
+    OnChanged
+    OnChanging
+    OnLoading
+    OnSaving
+    [Select]
+    Update
+    onCreate
+    onDelete
+    onEdit
+    onSave
 End Enum
 Public Enum UpdateMode As Integer
     Allways
@@ -214,6 +258,7 @@ End Enum
 Public Enum TitleOfCourtesy As Integer
     Mr
     Ms
+    NotSet
 End Enum
 Public Enum OptimizeBy As Integer
     None
@@ -237,6 +282,8 @@ Public Enum DocumentCopies As Short
     CopyForTheAccountant
     CopyForTheCustomer
     CopyForTheCarrier
+    Original
+    Prwto
 End Enum
 Public Enum DocumentFiscalCodes As Short
     Unknown
@@ -256,6 +303,7 @@ End Enum
 Public Enum PersonGender As Integer
     Male
     Female
+    NotSet
 End Enum
 Public Enum TableTypes As Integer
     Unknown
@@ -265,6 +313,8 @@ Public Enum Tracking As Short
     Unknown
     Phone
     FleetSimple
+    Navixy
+    Sigfox
 End Enum
 Public Enum CallCenterView As Short
     Map
@@ -282,6 +332,7 @@ Public Enum CallDirection As Short
     ''' </summary>
     Incoming
     Outgoing
+    NotSet
 End Enum
 <System.Flags>
 Public Enum CallState As Short
@@ -295,6 +346,8 @@ Public Enum ExtAccApp As Short
     Unknown
     UnionEsEx
 
+    APP
+    Syngrisis
 End Enum
 Public Enum AppointmentStatus As Integer
     Pending
@@ -315,6 +368,11 @@ Public Enum RoundTripOptions As Short
     true_any_last
     true_any_any
     false_first_last
+    Any_Any
+    Any_Last
+    First_Any
+    Stars
+    Time
 End Enum
 Public Enum IssueStatus As Integer
     Unknown
@@ -341,6 +399,8 @@ Public Enum Currencies As Integer
     Euro
     Dollar
     Pound
+    EUR
+    None
 End Enum
 Public Enum Priorities As Integer
     Unknown
@@ -348,6 +408,8 @@ Public Enum Priorities As Integer
     Medium
     High
 
+    Normal
+    Urgent
 End Enum
 Public Enum ServiceTypes As Short
     Unknown
@@ -355,6 +417,48 @@ Public Enum ServiceTypes As Short
     Body
     Border
     Extra
+    Addition
+    Annex
+    Carpet
+    CarpetCleaning
+    CarpetExtra
+    CarpetTask
+    Carpets
+    Cleaning
+    Clone
+    Collections
+    Cover
+    Curtains
+    DryCleaning
+    FixedService
+    Garnish
+    ItemRepair
+    Laundering
+    M2
+    Main
+    MainService
+    Mending
+    Movements
+    OnSite
+    Other
+    Piece
+    PileCleaning
+    Preparation
+    Reject
+    Repair
+    Repair_A
+    Repair_B
+    Secondary
+    ServiceLine
+    Special
+    Stains
+    Storage
+    UnitPerBag
+    UnitPerCarpet
+    UnitPerCategory
+    UnitSpecific
+    Wash
+    XtraCharges
 End Enum
 Public Enum CarpetStates As Short
     ''' <summary>
@@ -374,6 +478,31 @@ Public Enum CarpetStates As Short
     Invoiced
     Locked
 
+    AcceptedFromCustomer
+    Closed
+    ErrorCarpet
+    INCOMING
+    Invoicing
+    Mounted
+    None
+    NotSet
+    Packing
+    Processing
+    ReadyReturn
+    Recieved
+    RentalCycleHasEnded
+    Returned
+    Scheduling
+    Sended
+    secured
+    stamped
+    testing
+    Αδιευκρίνιστο
+    ΕλέγχεταιΓιαΕπίσκευη
+    Ελέγχθηκε
+    ΕπισκευάστηκεΕνωρίς
+    ΕτοιμοΠαράδοσης
+    Καθαρίζεται
 End Enum
 <System.Flags>
 Public Enum iCarpetState As Short
@@ -398,6 +527,22 @@ Public Enum iCarpetState As Short
     ''' </summary>
     UpdateAll
 
+    [Default]
+    Finalized
+    Inconsistent
+    InvalidData
+    InvalidSafeKeeping
+    IsEqual
+    Missing
+    NoMatch
+    NoState
+    NotEqual
+    NotEqualAndNotEmpty
+    NotEqualModifiedShelf
+    NotEqualModifiedUnits
+    PlcLocked
+    Valid
+    Validated
 End Enum
 Public Enum ServiceStates As Short
     Canceled = -1
@@ -427,6 +572,12 @@ Public Enum BarCodeSource As Short
     Currencies
     Remarks
     System = 2999
+    Collect
+    Confirmation
+    CustomerConfirm
+    Dispatch
+    Exchange
+    Other
 End Enum
 Public Enum QueryTarget As Short
     Unknown
@@ -437,6 +588,7 @@ Public Enum QueryTarget As Short
     SingleMessage
     BulkMessage
     Reports
+    CustomerAddress
 End Enum
 <System.Flags>
 Public Enum SmsProvider As Short
@@ -449,11 +601,21 @@ Public Enum SmsProvider As Short
     YourSms
     SmsApi
     Yuboto
+    AUEB
+    BOSS
+    Eurosms
+    Mozeo
+    Omni
+    SEVEN
+    Smart
+    Smsonline
+    Waffi
 End Enum
 <System.Flags>
 Public Enum SmsChannel As Short
     sms
     viber
+    ViberTransactional
 End Enum
 <System.Flags>
 Public Enum SmsSender As Short
@@ -462,6 +624,9 @@ Public Enum SmsSender As Short
     Branch
     Collaborator
     Advertisement
+    Eteria
+    NONE
+    System
 End Enum
 
 <System.Flags>
@@ -501,6 +666,11 @@ Public Enum SmsMsgStatus As Short
     Failed
     Rejected
 
+    Sending
+    Transfered
+    Waiting
+    Δεν_ερευνήθηκε
+    Εστάλη
 End Enum
 Public Enum Buttons As Integer
     Refresh
@@ -550,6 +720,74 @@ Public Enum Buttons As Integer
     Pause
     Lock
     Unlock
+    AddCarpets
+    AddItem
+    Advance
+    Assign_Driver
+    CalculateButton
+    Categorize
+    Change
+    Check
+    Clear
+    Commit
+    CopyPrices
+    CopyRows
+    Create
+    Create_Route
+    CustomFunction
+    Customer
+    CustomerPayments
+    Customer_Create
+    Customer_Edit
+    Customer_Geocode
+    Customer_Note
+    Designer
+    EditQuery
+    EditSeperate
+    EmptyShelf
+    EpilogiPoligonwn
+    [Exit]
+    Expand
+    Filter
+    Filters
+    FindPolygons
+    Insert
+    Kleise
+    Lookups
+    Merge
+    MyData
+    [New]
+    NewLicense
+    NextRow
+    OpenFile
+    Photo
+    Pos
+    Post
+    PrintAttachment
+    PrintDocument
+    PrintLable
+    PrintLicense
+    PrintPreview
+    ProcessDeliveries
+    Reload
+    Remove
+    RemoveCarpets
+    Report
+    Reset_Shelf
+    Revert
+    SaveAndSend
+    Search
+    Search_Carpets
+    SendFax
+    SendInvoiceToMyData
+    SendMail
+    SendMessages
+    SendMyData
+    ShelfBox
+    ShowHide
+    Shrink
+    SizeAdd
+    openSeperate
 End Enum
 <System.Flags>
 Public Enum LicenseTypes As Integer
@@ -569,6 +807,44 @@ Public Enum EntryMethod As Short
     Link
     PasswordLocked
 
+    Assign
+    AutoIncrement
+    AutoSystem
+    Automatic
+    Automation
+    Automatisch
+    Browse
+    ByCode
+    ByUI
+    Calculated
+    ChildRecord
+    Combinatory
+    Copy
+    Detail
+    [Enum]
+    Executable
+    ExternalFull
+    FastEntrian
+    FixedInList
+    Form
+    HiddenRecord
+    Immediately
+    InsertFrom
+    Item
+    LockUpdate
+    Manual
+    MasterViewEdit
+    Popup
+    [ReadOnly]
+    ReadWrite
+    Reference
+    Selection
+    StaticListOnly
+    Tab
+    TableGrid
+    TableRecord
+    Timed
+    VisibleOnly
 End Enum
 <System.Flags>
 Public Enum Phones As Short
@@ -590,6 +866,13 @@ Public Enum FiscalPrinter As Short
     Simply = 93
     MyData = 99
 
+    CenSlide
+    Freedom
+    Issue
+    No
+    NoFiscalPrinter
+    fp_MyData_Simply
+    tormosv2
 End Enum
 Public Enum UpdatePriority As Short
     [Error] = -1
@@ -609,6 +892,15 @@ Public Enum UpdatedFrom As Short
     CalculateKeeping
     Delivery
     dbMigration
+    GVA
+    ImportCommand
+    Incoming
+    Plc
+    Production
+    Scanned
+    System
+    Update
+    Xml
 End Enum
 <System.Flags>
 Public Enum FeatureType As Integer
@@ -633,11 +925,13 @@ Public Enum ShelfType As Short
     ReadyToGo
     Delivery
     Archived = 99
+    Quantity
 End Enum
 Public Enum PriceListType As Short
     Constant
     Progressive
     Graduated
+    Fixed
 End Enum
 Public Enum CategoryTypes As Integer
     Unknown
@@ -647,6 +941,14 @@ Public Enum CategoryTypes As Integer
     Accessories
     Bedclothes
     Etc = 99
+    Category_MainPart
+    Cathegory_MainMachine
+    Cathegory_MainMechanical
+    DryCleaning
+    Lambador
+    MaterialAndLabor
+    Normal
+    Tannery
 End Enum
 Public Enum Categories As Short
     ''' <summary>
@@ -703,6 +1005,18 @@ Public Enum Feature As Short
     WorkSheets
     WordPad
 
+    Administration
+    CLIENT_MOBILE
+    CLIENT_MOBILE_MANAGER
+    CLIENT_MOBILE_SERVICE
+    CLIENT_ORBIT
+    CLIENT_SIORES
+    CarpetCleaning
+    FACTORY_CONTROLER
+    Invoicing
+    Placement
+    RalvoRix
+    SERVICES_SMS
 End Enum
 <System.ComponentModel.Browsable(True)>
 Public Enum Apps As Short
@@ -723,6 +1037,14 @@ Public Enum Apps As Short
     ''' would take 99, the value of Custom.
     ''' </summary>
     Custom = 99
+    Cleaning
+    DeliveryManager
+    Management
+    NotInitialized
+    Pickup
+    Receipt
+    Workflow
+    Χωρίς
 End Enum
 
 ''' <summary>
@@ -741,6 +1063,10 @@ Public Enum AppGroups As Short
     ''' </summary>
     Configuration = 7
     Stats = 6
+    Call_Center = 8
+    Drivers
+    Erga
+    Εφαρμογής
 End Enum
 
 Public Enum Countries As Short
@@ -750,11 +1076,13 @@ Public Enum Countries As Short
     ''' Germany is set to 3, leaving 2 unassigned.
     ''' </summary>
     Germany = 3
+    Romania
 End Enum
 <System.Flags>
 Public Enum PhoneAccountType As Short
     Voip
 
+    Familly
 End Enum
 <System.Flags>
 Public Enum VoipRights As Short
@@ -784,6 +1112,8 @@ Public Enum dbFormat As Integer
     SqlServer
     Sqlite
     LocalDB
+    None
+    Unknown
 End Enum
 
 Public Enum dbSchema As Short
@@ -807,6 +1137,8 @@ Public Enum BalanceColumn As Integer
     Unknown = 0
     Debit = 1
 
+    DiaphoresSyn
+    SyolikesAxies
 End Enum
 Public Interface iScheduledTask
     ReadOnly Property Type As SheduledTask
@@ -917,6 +1249,260 @@ Public Enum FieldRole As Integer
     FileExtension
     Criteria
 
+    ACTIVE
+    AddressForTrace
+    Adresses
+    Amount
+    ApiKey
+    Area
+    Array
+    Articlecode
+    Attachment
+    Attachments
+    Audit
+    AuditColumn
+    Auxiliary
+    AuxiliaryMore1
+    BarCode
+    Barcode2d
+    BarcodeQR
+    Binary
+    BitArray
+    Bitmap
+    [Boolean]
+    BooleanComboBox
+    Browse
+    CalculatedValue
+    Caption
+    CashBox
+    CategorizedField
+    CategorizedFields
+    CellRate
+    CheckComboBoxEdit
+    Checkbox
+    CheckedComboBox
+    CheckedList
+    Children
+    Classification
+    CodeBox
+    CodeEditor
+    Collection
+    CollectionProperty
+    ColorPicker
+    Columns
+    ComboBox
+    ComboBoxEdit
+    Comments
+    ComputerLabel
+    Coordinate
+    Couplet
+    CreditTargetsList
+    CriteriaString
+    Currency
+    Customer
+    DATE_RECALL
+    Dashboard
+    DataBaseColumnName
+    DataConnection
+    Descriptor
+    Details
+    DeviceNumber
+    Digits
+    Directory
+    Disabled
+    DisabledSwitch
+    DisabledText
+    Discount
+    DiscountPercent
+    DiscountRate
+    DisplayMember
+    Distance
+    Document
+    DropDown
+    Duration
+    EDITOR
+    EditAuxiliary
+    EditAuxiliaryList
+    Editable
+    EditableImageComboBox
+    Email
+    Empty
+    Enable
+    Entity
+    [Enum]
+    Executable
+    Explorer
+    ExportedFileRole
+    File
+    FileDialogButton
+    Filter
+    Finder
+    FiscalYear
+    Flags
+    Folder
+    FolderDialogButton
+    FolderPath
+    FontName
+    FullDescription
+    FullName
+    Geo
+    Geocoding
+    Geopoly
+    GoogleMapLatitude
+    Grid
+    GroupCaption
+    Guid
+    IP4Address
+    Image
+    ImageBox
+    ImageComboBox
+    ImageComboBoxEdit
+    Important
+    InfosHTML
+    Int32
+    Int64
+    [Integer]
+    Invoice
+    IsAuxiliaryLoad
+    IsAuxiliaryOption1
+    IsAuxiliaryOption2
+    IsDateTime
+    IsTime
+    JavaScriptBox
+    KeyColumn
+    KeyLookUpEdit
+    Layout
+    Link
+    LocalIPAddress
+    Location
+    LocationPolygon
+    Log
+    Logo
+    LookUp
+    LookUpEdit
+    MapInfoId
+    MapInfoLocation
+    MapLocation
+    MashUp
+    MasterTable
+    Measure
+    MemoAux
+    Minutes
+    MonthDate
+    MultiLine
+    MultipleKeyLookUpEdit
+    NONE
+    Name
+    No
+    NonEditableMemo
+    Non_Editable
+    Non_Editableview
+    Note
+    Notes
+    Number
+    Numeric
+    OIDList
+    ObjectClass
+    OpenFileField
+    OpenFolder
+    OpenImageFile
+    OpenLayoutFile
+    OpenReportFile
+    OpenUriRole
+    OpenVoiceFileRole
+    PHONE
+    PICTURE
+    POSITION
+    Path
+    Pattern
+    Payments
+    PercentDecimal
+    Percentage
+    Photo
+    Pieces
+    Price
+    PriceDecimal
+    ProductName
+    Properties
+    RATING
+    Ratings
+    RawData
+    RelationEditor
+    RemAmount
+    RichMemo
+    RingTone
+    Route
+    ST_CMP_FLTR
+    SaveReportFile
+    SaveUriRole
+    Scale
+    Search
+    SearchArea
+    SearchBox
+    SecureFilePath
+    [Select]
+    SpinEdit
+    Status
+    [String]
+    Style
+    SubForm
+    Summary
+    System
+    TableName
+    TaggedLookUp
+    TargetFolder
+    Tel
+    Telephone
+    Telephone1
+    Text
+    TextBox
+    TimeOnly
+    Timer
+    Toggle
+    Total
+    Track
+    Trackbar
+    Twitter
+    Type
+    URL
+    UpdateTime
+    Updated
+    ValueEdit
+    Voice
+    Volume
+    WebPage
+    XML
+    XmlCode
+    YesNo
+    YesNoEmpty
+    Zip
+    aLayout
+    aReport
+    boolFinalized
+    dLatLng
+    dNumber
+    eXCode
+    pCustomer
+    pQuery
+    pYear
+    samplebutton
+    sys
+    vAddress
+    vCode
+    vColor
+    vHtmlBody
+    vImage
+    vPrice
+    vQuantity
+    vSmsBody
+    vTable
+    vTime
+    ΑΡΧΕΙΟ_ΔΕΔΟΜΕΝΩΝ
+    ΔΙΕΥΘΥΝΣΗ_TCP_IP
+    ΕΚΤΥΠΩΤΕΣ
+    ΟΝΟΜΑ_XPOBJECT_TYPE
+    ΧΡΟΝΙΑ_ΜΑΚΡΙΝΑ
+    GoogleMapLongitude
 End Enum
 
 Public Enum LogMode As Short
@@ -924,6 +1510,11 @@ Public Enum LogMode As Short
     moderate
     detailed
 
+    Full
+    KeepIdentical
+    None
+    Trace
+    TraceAndAudit
 End Enum
 Public Enum Units As Short
     None
@@ -938,6 +1529,22 @@ Public Enum Units As Short
     Month
     Day
 
+    AllUnits
+    Area
+    CarpetCharge
+    Cm
+    Hours
+    Item
+    ItemCount
+    Length
+    OneOfAKind
+    Part
+    Square
+    Times
+    UnitType
+    Volume
+    Κομ
+    Τετραγωνικό
 End Enum
 <System.Flags>
 Public Enum MapTilerTilesKind As Integer
@@ -978,6 +1585,8 @@ End Enum
 Public Enum DayTileSchema As Short
     Horizontal
     Vertical
+    AppointmentsPerStatus
+    ApppointmentsPerType
 End Enum
 Public Enum Services As Short
     Unknown
@@ -1049,6 +1658,7 @@ Public Enum SystemCodes As Long
     days_05 = 299900002005
     days_06 = 299900002006
     days_07 = 299900002007
+    NewOrder
 End Enum
 Public Enum ypahes As Short
     ''' <summary>
@@ -1080,12 +1690,27 @@ Public Enum TaxStatuses As Integer
     Exemption
     Normal
     Redused
+    Active
+    All
+    Customer
+    Employee
+    OutOfTerritory
+    VatInvoice
+    Withheld
+    ΕΕ
+    ΕΛΛΑΣ
+    ΕΝΔΟ
+    ΕΞΩΤΕΡΙΚΟ
 End Enum
 Public Enum TaxScales As Integer
     Zero
     VeryLow
     Low
     Normal
+    A
+    Charges_Z_23_PostProcessing
+    ΕΔΩ
+    ΕΛΛΑΣ
 End Enum
 <System.Flags>
 Public Enum VaxStatus As Integer
@@ -1124,6 +1749,69 @@ Public Enum TableCategorie As Integer
     Logs
     Etc
     Layouts
+    Accounting
+    Accounts
+    Alerts
+    Ancillary
+    AppTasks
+    AssignmentTypes
+    Auxiliar
+    Auxiliary
+    Banks
+    Branches
+    CRM
+    Cad
+    Categorie
+    Categories
+    Cities
+    Configuration
+    Construct
+    Credit
+    Customer
+    Customers
+    Definition
+    Delivery
+    Device
+    DocuTypes
+    DueDate
+    Financial
+    FlowSheets
+    HourGroups
+    IssuesTypes
+    Item
+    LocalTables
+    Logs2
+    MailAccountLogs
+    Municipalities
+    NoteTemplates
+    PaymentMethods
+    Permanenties
+    PersoneelsBeheer
+    PickingList
+    Prices
+    Pricing
+    ProductsAndServices
+    ProductsAndServicesGroups
+    Qualities
+    Queries
+    RecentItems
+    Root
+    Sales
+    SecondaryEntry
+    SecondaryOptEntry
+    Settings
+    Shelf
+    Supplies
+    Tabela
+    TableBase
+    Tracking
+    Transactional
+    Truck
+    User
+    VAT
+    Version
+    View
+    eMailAccounts
 End Enum
 
 <System.Flags>
@@ -1132,6 +1820,10 @@ Public Enum InputUnit As Short
     Meters
     Centimeters
     Millimeters
+    FEET
+    Fractions
+    INCHES
+    Packed
 End Enum
 
 Public Enum UserRole As Short
@@ -1145,6 +1837,26 @@ Public Enum UserRole As Short
     ''' </summary>
     Accountant = 70
     Developer = 99
+    Administration
+    Administrator
+    DeliveryExtern
+    Dev
+    Distribution
+    Executor
+    God
+    Manager
+    Master
+    [Operator]
+    Ordinary
+    QuaneviaViewer
+    SA
+    Salesman
+    Simple
+    SuperAdmin
+    SuperUser
+    Supervisor
+    Warehouse
+    collaborator
 End Enum
 
 <System.Flags>
@@ -1156,4 +1868,15 @@ Public Enum InputMethod As Short
     Mobile
     UltraMess
     Delivery
+    CSV
+    File
+    Sorter
+    UltraMobile
+    siore
+End Enum
+
+Public Enum oTileType As Short
+    Empty
+    Item
+    More
 End Enum

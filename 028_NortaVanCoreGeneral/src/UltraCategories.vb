@@ -31,4 +31,5 @@ Public Enum UltraCategories As Short
     category_24 = 24
     category_25 = 25
     category_26 = 26
+    Other
 End Enum

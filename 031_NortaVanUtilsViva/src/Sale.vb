@@ -97,6 +97,15 @@ Public Class Sale
     Property customer As customer
 End Class
 ''' <summary>
+''' Customer account information sent with a sale.
+''' </summary>
+Public Class customer
+    Property fullName As String
+    Property phone As String
+    Property countryCode As String
+    Property requestLang As String
+End Class
+''' <summary>
 ''' Filter body for a search request.
 ''' </summary>
 Public Class search

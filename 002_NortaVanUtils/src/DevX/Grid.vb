@@ -29,6 +29,22 @@ Public Class Grid
 
     Protected Shared _Svg As SvgImageCollection
 
+    ''' <summary>
+    ''' Prepares a view whose Tag names its layout file: the column-header menu for its layouts,
+    ''' then the saved layout. A view with no Tag takes "{Name}\{view name}.xml", or
+    ''' "{view name}.xml" when Name is empty.
+    ''' </summary>
+    Public Shared Sub Initialize(View As BaseView, Name As String)
+        Dim GridView As GridView = CType(View, GridView)
+        If GridView.Tag Is Nothing Then
+            GridView.Tag = If(String.IsNullOrEmpty(Name), String.Format("{0}.xml", GridView.Name), String.Format("{0}\{1}.xml", Name, GridView.Name))
+        End If
+        ' Removed first, so a view initialized twice still shows one menu.
+        RemoveHandler GridView.PopupMenuShowing, AddressOf View_PopupMenuShowing
+        AddHandler GridView.PopupMenuShowing, AddressOf View_PopupMenuShowing
+        DownloadAndRestore(GridView)
+    End Sub
+
     Public Shared Sub DownloadAndRestore(View As GridView)
         Try
             ' A local layout file always wins. The server copy is fetched only when no local file
@@ -265,7 +281,15 @@ Public Class Grid
     End Sub
 
     Private Shared Sub InitializeGridCaptions(ByVal View As GridView)
-
+        ' Only XPO collections describe their members; a column that already has a caption keeps it.
+        If Not TypeOf View.DataSource Is XPCollection Then Exit Sub
+        Dim ClassInfo As XPClassInfo = CType(View.DataSource, XPCollection).ObjectClassInfo
+        For Each clm As GridColumn In View.Columns
+            Dim Member As XPMemberInfo = ClassInfo.FindMember(clm.FieldName)
+            If String.IsNullOrEmpty(clm.Caption) AndAlso Member IsNot Nothing Then
+                clm.Caption = GetColumnCaption(Member)
+            End If
+        Next
     End Sub
     Private Shared Function LayoutPath(View As GridView) As String
         ' The view's Tag doubles as the layout file name. A name starting with "idx"
@@ -392,17 +416,26 @@ Public Class Grid
     Public Shared Sub CreateBoundColumn(View As GridView, Field As XPMemberInfo, Optional Caption As String = Nothing)
         Dim clm As New GridColumn()
         With clm
+            .FieldName = Field.Name
+            .Caption = If(Caption, GetColumnCaption(Field))
+            .Visible = True
         End With
+        View.Columns.Add(clm)
     End Sub
     Public Shared Sub CreateBoundColumn(View As GridView, Field As String, Optional Caption As String = Nothing)
         Dim clm As New GridColumn()
         With clm
+            .FieldName = Field
+            .Caption = If(Caption, Field)
+            .Visible = True
         End With
+        View.Columns.Add(clm)
     End Sub
 
     Private Shared Function GetColumnCaption(Field As XPMemberInfo) As String
-        Dim txt As String = ""
-
+        ' The member's display name, or its name when it has none.
+        Dim txt As String = Field.DisplayName
+        If String.IsNullOrEmpty(txt) Then txt = Field.Name
         Return txt
     End Function
 

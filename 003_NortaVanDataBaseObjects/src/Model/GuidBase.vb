@@ -288,9 +288,9 @@ Namespace Model
 			Case "Session", "oSession", "oUnitOfWork"
 
 				If Me.Session.IsNewObject(Me) Then
-					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Inserted)
+					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Insert)
 				Else
-					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Modified)
+					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Update)
 				End If
 
 
@@ -299,9 +299,9 @@ Namespace Model
 				' In a nested unit of work, an object with no counterpart in the parent session is
 				' logged as an insert.
 				If Equals(DirectCast(Me.Session, NestedUnitOfWork).GetParentObject(Of GuidBase)(Me), Nothing) Then
-					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Inserted)
+					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Insert)
 				Else
-					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Modified)
+					If KeepFullLog = LogMode.Full Or KeepFullLog = LogMode.KeepIdentical Then Me.UpdateAudit(Core.General.Action.Update)
 				End If
 
 		End Select

@@ -11,4 +11,8 @@ Public Class response_data_list
     Public Property tag_bindings As List(Of String)
     Public Property clone As String
 End Class
+
+Public Class response_data_list_source
+    Public Property id As Integer
+End Class
 End Namespace

@@ -637,7 +637,7 @@ Friend Module Helper
                                         ' The exemption is copied only when one is set. It must be
                                         ' in place before VAT is computed, because GetVatPercent
                                         ' reads it.
-                                        If y.vatExemptionCategory <> vatExemptionCategory.None Then
+                                        If y.vatExemptionCategory <> vatExemptionCategory.ve_0 Then
                                             .vatExemptionCategory = y.vatExemptionCategory
                                         End If
 
@@ -690,7 +690,7 @@ Friend Module Helper
                                             ' from rounding each item.
                                             .netValue = gr.Net - Math.Round(gr.Net * iscale, 2)
                                             .vatCategory = GetVatCategory(x.ACCEPTER.TaxStatus, gr.Scale, gr.Excemption)
-                                            If gr.Excemption <> vatExemptionCategory.None Then
+                                            If gr.Excemption <> vatExemptionCategory.ve_0 Then
                                                 .vatExemptionCategory = gr.Excemption
                                             End If
 

@@ -247,7 +247,7 @@ Namespace Simply
                                     ' discount, with rounding after each step. For example, net
                                     ' 100 with 10% then 5% gives 90.00, then 85.50.
                                     .Total = Math.Round(Math.Round(task.NetValue * ((100 - _Outgoing.DiscountRate) / 100), 2) * (100 - i.DiscountRate) / 100, 2)
-                                    If _Outgoing.VatExemption <> vatExemptionCategory.None Then
+                                    If _Outgoing.VatExemption <> vatExemptionCategory.ve_0 Then
                                         .ReasonForTaxExp = _Outgoing.VatExemption
                                     End If
                                     ' ReasonForTaxExp must be set before this call, because the
@@ -301,7 +301,7 @@ Namespace Simply
                                     ' the values are. The document discount is then applied on the
                                     ' rounded result.
                                     .Total = Math.Round(Math.Round(alist.Sum(Function(s) s.NetAmount) * ((100 - alist.Average(Function(a) a.Discount)) / 100), 2) * (100 - i.DiscountRate) / 100, 2)
-                                    If _service.Exemption <> vatExemptionCategory.None Then
+                                    If _service.Exemption <> vatExemptionCategory.ve_0 Then
                                         .ReasonForTaxExp = _service.Exemption
                                     End If
 

@@ -110,7 +110,7 @@ Partial Public Module Helper
 
                                     ' An exemption reason is set only for lines that carry one.
                                     ' Lines with noVAT pass an unset reason to GetVatPercent.
-                                    If o.VatExemption <> NortaVan.Core.General.MyData.vatExemptionCategory.noVAT Then
+                                    If o.VatExemption <> NortaVan.Core.General.MyData.vatExemptionCategory.ve_0 Then
                                         .ReasonForTaxExp = o.VatExemption
                                     End If
 
@@ -145,7 +145,7 @@ Partial Public Module Helper
                                 .Quantity = t.Quantity
                                 .MeasurementUnit = MyData.Tools.GetUnit(t.Unit)
                                 .Total = t.NetValue - Math.Round(t.NetValue * cpa_Discount, 2)
-                                If t.vatExemptionCategory <> NortaVan.Core.General.MyData.vatExemptionCategory.noVAT Then
+                                If t.vatExemptionCategory <> NortaVan.Core.General.MyData.vatExemptionCategory.ve_0 Then
                                     .ReasonForTaxExp = t.vatExemptionCategory
                                 End If
                                 Dim taxPerc = MyData.Tools.GetVatPercent(t.Item.TaxScale, .ReasonForTaxExp)

@@ -10,6 +10,8 @@ Public Enum InvErrorGroup As Short
     Printer
     Company
     Payment = 8
+    General
+    Lines
 End Enum
 Public Enum InvErrorNum As Short
     Unknown

@@ -17,5 +17,6 @@ Public Enum incomeClassification
     ''' </summary>
     category1_95 = 11
     category3 = 12
+    E1_829_Loipes_paroxes_
 End Enum
 End Namespace

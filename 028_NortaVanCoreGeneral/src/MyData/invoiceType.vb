@@ -63,5 +63,11 @@ Public Enum invoiceType
     inv_17_6 = 46
 
 
+    E3_210_Engrisi_Apodiksis_ = 54
+    E3_220_2_Actionable_Retail_Sales_Note
+    E3_782_011_TimologioActTrans_Dlvr_Note_Under_Delegat
+    Wholesale_expense_invoice_without_suction_or_payment
+    spr_retail_sales_receipt
+    Εισαγωγές
 End Enum
 End Namespace

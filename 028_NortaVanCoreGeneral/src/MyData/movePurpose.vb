@@ -26,5 +26,6 @@ Public Enum movePurpose
     movePurpose_18 = 18
     movePurpose_19 = 19
 
+    other
 End Enum
 End Namespace

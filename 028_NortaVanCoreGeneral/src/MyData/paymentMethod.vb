@@ -13,5 +13,11 @@ Public Enum paymentMethod
     paymentMethod_6 = 6
     paymentMethod_7 = 7
     paymentMethod_8 = 8
+    CRCARD
+    Credit_Card
+    Other
+    PayPoint_card
+    noPaymentType
+    pos
 End Enum
 End Namespace

@@ -9,7 +9,7 @@ Imports DevExpress.XtraBars.Docking2010
 Imports DevExpress.XtraBars.Docking2010.Customization
 
 Namespace Helpers.Indexes
-    <oIndexHelperInfosAttribute(GetType(NortaVan.Data.PersistentObjects.Model.Price))>
+    <oIndexHelperInfos(GetType(NortaVan.Data.PersistentObjects.Model.Price))>
     Public Class Price
         Inherits NortaVan.UI.BaseObjects.IndexHelper
 
@@ -57,7 +57,7 @@ Namespace Helpers.Indexes
         End Sub
     End Class
 
-    <oIndexHelperInfosAttribute(GetType(NortaVan.Data.PersistentObjects.Model.Receipt))>
+    <oIndexHelperInfos(GetType(NortaVan.Data.PersistentObjects.Model.Receipt))>
     Public Class Receipt
         Inherits NortaVan.UI.BaseObjects.IndexHelper
 

@@ -299,7 +299,7 @@ Namespace Helpers.Indexes
 
     End Sub
     Private Function canShowExportAction() As Boolean
-        Return CType(CurrentDevice, Device).Branch.Company.exGaccApp <> Core.General.ExtAccApp.None
+        Return CType(CurrentDevice, Device).Branch.Company.exGaccApp <> Core.General.ExtAccApp.Unknown
     End Function
     Public Async Sub InitCollection(ByVal Seazon As Int16)
         Dim _index As oIndex = DirectCast(DirectCast(DirectCast(Page, DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page).Document, DevExpress.XtraBars.Docking2010.Views.BaseDocument).Control, oIndex)

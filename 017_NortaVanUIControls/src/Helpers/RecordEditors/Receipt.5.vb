@@ -89,7 +89,7 @@ Namespace Helpers.RecordEditors
                                     Select Case aTask.Unit
                                         Case Units.ItemCount
                                             e.Value = 0.0D
-                                        Case Units.Days
+                                        Case Units.Day
                                             If aTask.Quantity <> 0.0D Then
                                                 e.Value = aTask.Quantity
                                             Else
@@ -118,7 +118,7 @@ Namespace Helpers.RecordEditors
                                 e.Value = (From o In CType(e.Row, Incoming).Carpet.CarpetDetails Where Not (Object.Equals(o.Service, Nothing)) AndAlso o.Service.ServiceType = ServiceTypes.Movements Select o.Unit).FirstOrDefault
                             Else
                                 ' Without a carpet the unit column falls back to Days.
-                                If object.Equals(CType(e.Row, Incoming).Carpet, Nothing) Then e.Value = Units.Days
+                                If object.Equals(CType(e.Row, Incoming).Carpet, Nothing) Then e.Value = Units.Day
                             End If
 
                         Case "CleaningPrice"

@@ -321,11 +321,11 @@ Namespace Helpers.RecordEditors
                         Case NortaVan.Core.General.ServiceTypes.UnitPerCategory
                             priceUnit = currentTask.Carpet.Categorie.MainServiceUnit
                         Case NortaVan.Core.General.ServiceTypes.UnitSpecific
-                            priceUnit = NortaVan.Core.General.Units.Square_Meter
+                            priceUnit = NortaVan.Core.General.Units.SquareMeter
                         Case NortaVan.Core.General.ServiceTypes.UnitPerCarpet
                             priceUnit = NortaVan.Core.General.Units.Piece
                         Case NortaVan.Core.General.ServiceTypes.UnitPerBag
-                            priceUnit = NortaVan.Core.General.Units.Square_Meter
+                            priceUnit = NortaVan.Core.General.Units.SquareMeter
                     End Select
                 End If
 

@@ -76,7 +76,7 @@ Public Class Calculations
     End Function
 
     Private Function ServiceUnit(ByVal Service As Service) As Units
-        Return Units.Pieces
+        Return Units.Piece
     End Function
 
     Private Function ServiceValue(ByVal Service As Service) As Decimal

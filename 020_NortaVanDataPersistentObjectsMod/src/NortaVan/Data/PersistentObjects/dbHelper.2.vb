@@ -81,7 +81,7 @@ Partial Public Class dbHelper
                                 result = DB
                         End Select
 
-                    Case dbFormat.[MSSql]
+                    Case dbFormat.SqlServer
                         ' Security True selects Windows authentication, and user name and password
                         ' are then not sent. They are only used with SQL Server authentication.
                         Select Case Defaults.CurrentProfile.Security
@@ -104,7 +104,7 @@ Partial Public Class dbHelper
                     Case dbFormat.None
                         result = Nothing
 
-                    Case dbFormat.SQLlite
+                    Case dbFormat.Sqlite
                         ' For SQLite the Security flag, not the password's presence, decides
                         ' whether the password is passed.
                         Select Case Defaults.CurrentProfile.Security

@@ -28,7 +28,7 @@ Namespace Global.NortaVan.Data.PersistentObjects
                             ConnectionString = DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionStringACE(Profile.Database, Nothing)
 
                     End Select
-                Case dbFormat.MSSQL
+                Case dbFormat.SqlServer
 
                     Select Case Profile.Security
                         Case False
@@ -42,7 +42,7 @@ Namespace Global.NortaVan.Data.PersistentObjects
                     ' server.
                     ConnectionString = String.Format("{0};Application Name={1};", ConnectionString, Application.ProductName)
 
-                Case dbFormat.SQLLocalDB
+                Case dbFormat.LocalDB
                     Dim localDBApi As MSSqlLocalDBApi = New MSSqlLocalDBApi()
                     ' The LocalDB instance is created on first use, before the database file is
                     ' attached to it.
@@ -464,7 +464,7 @@ Namespace Global.NortaVan.Data.PersistentObjects
                                 Case True
                                     Result = DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionStringACE(Defaults.CurrentProfile.Database, Nothing)
                             End Select
-                        Case dbFormat.MSSQL
+                        Case dbFormat.SqlServer
                             Try
                                 Select Case Defaults.CurrentProfile.Security
                                     Case False
@@ -480,7 +480,7 @@ Namespace Global.NortaVan.Data.PersistentObjects
                             Catch ex As Exception
 
                             End Try
-                        Case dbFormat.SQLLocalDB
+                        Case dbFormat.LocalDB
                             Dim localDBApi As MSSqlLocalDBApi = New MSSqlLocalDBApi()
                             If Not localDBApi.GetInstances().Contains(Defaults.CurrentProfile.ServerName) Then
                                 localDBApi.CreateInstance("11.0", Defaults.CurrentProfile.ServerName)

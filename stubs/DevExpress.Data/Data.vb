@@ -1,0 +1,88 @@
+' Stand-in for DevExpress.Data core: the enums and event arguments NortaVan's grids and columns name.
+Namespace DevExpress.Data
+
+    Public Enum UnboundColumnType
+        Bound
+        [Integer]
+        [Decimal]
+        [DateTime]
+        [String]
+        [Boolean]
+        [Object]
+    End Enum
+
+    Public Enum ColumnSortOrder
+        None
+        Ascending
+        Descending
+    End Enum
+
+    Public Enum SummaryItemType
+        Sum
+        Min
+        Max
+        Count
+        Average
+        Custom
+        None
+    End Enum
+
+    Public Enum CustomSummaryProcess
+        Start
+        Calculate
+        Finalize
+    End Enum
+
+    Public Enum AsyncDownloadPolicy
+        SuppressAll
+    End Enum
+
+    Public Class CustomSummaryEventArgs
+        Inherits EventArgs
+        Public Property SummaryProcess As CustomSummaryProcess
+        Public Property TotalValue As Object
+        Public Property FieldValue As Object
+        Public Property RowHandle As Integer
+        Public Property Item As Object
+        Public Property IsTotalSummary As Boolean
+    End Class
+
+    Public Class RowDeletedEventArgs
+        Inherits EventArgs
+        Public Sub New(rowHandle As Integer, row As Object)
+            Me.RowHandle = rowHandle
+            Me.Row = row
+        End Sub
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Row As Object
+    End Class
+
+    Public Class SelectionChangedEventArgs
+        Inherits EventArgs
+        Public Sub New()
+        End Sub
+        Public Sub New(action As System.ComponentModel.CollectionChangeAction, controllerRow As Integer)
+            Me.Action = action
+            Me.ControllerRow = controllerRow
+        End Sub
+        Public ReadOnly Property Action As System.ComponentModel.CollectionChangeAction
+        Public ReadOnly Property ControllerRow As Integer
+    End Class
+
+    Public Class SubstituteFilterEventArgs
+        Inherits EventArgs
+        Public Sub New(filter As DevExpress.Data.Filtering.CriteriaOperator)
+            Me.Filter = filter
+        End Sub
+        Public Property Filter As DevExpress.Data.Filtering.CriteriaOperator
+    End Class
+
+End Namespace
+
+Namespace DevExpress.Data.Utils
+    Public Enum EasingMode
+        EaseIn
+        EaseOut
+        EaseInOut
+    End Enum
+End Namespace
