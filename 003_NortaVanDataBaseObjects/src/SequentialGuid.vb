@@ -2,7 +2,42 @@ Imports System
 Imports System.Runtime.InteropServices
 
 Public Class SequentialGuid
-    Public Declare Function UuidCreateSequential Lib "rpcrt4.dll" (ByRef id As Guid) As Integer
+    Private Shared ReadOnly _lock As New Object
+    Private Shared _lastTicks As Long
+    Private Shared ReadOnly _clockSeq As Integer = New Random().Next(&H4000)
+    Private Shared _node As Byte()
+
+    ''' <summary>
+    ''' Managed version-1 UUID in place of rpcrt4's UuidCreateSequential (no such DLL here): 100-ns
+    ''' ticks since 15 Oct 1582, clock sequence and the first network card's address, the first
+    ''' three fields little-endian as Windows returns them. Returns 0 (RPC_S_OK).
+    ''' </summary>
+    Public Shared Function UuidCreateSequential(ByRef id As Guid) As Integer
+        Dim ticks As Long
+        SyncLock _lock
+            ticks = DateTime.UtcNow.Ticks - New DateTime(1582, 10, 15, 0, 0, 0, DateTimeKind.Utc).Ticks
+            ' Two calls within one tick still give increasing values.
+            If ticks <= _lastTicks Then ticks = _lastTicks + 1
+            _lastTicks = ticks
+            If _node Is Nothing Then
+                _node = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces().Select(Function(n) n.GetPhysicalAddress().GetAddressBytes()).FirstOrDefault(Function(a) a.Length = 6 AndAlso a.Any(Function(x) x <> 0))
+                If _node Is Nothing Then
+                    _node = New Byte(5) {}
+                    Call New Random().NextBytes(_node)
+                    _node(0) = _node(0) Or CByte(1)
+                End If
+            End If
+        End SyncLock
+        Dim b(15) As Byte
+        BitConverter.GetBytes(CUInt(ticks And &HFFFFFFFFL)).CopyTo(b, 0)
+        BitConverter.GetBytes(CUShort((ticks >> 32) And &HFFFF)).CopyTo(b, 4)
+        BitConverter.GetBytes(CUShort(((ticks >> 48) And &HFFF) Or &H1000)).CopyTo(b, 6)
+        b(8) = CByte(((_clockSeq >> 8) And &H3F) Or &H80)
+        b(9) = CByte(_clockSeq And &HFF)
+        Array.Copy(_node, 0, b, 10, 6)
+        id = New Guid(b)
+        Return 0
+    End Function
 
     Public Shared Function CreateSequentialGUID() As Guid
         Dim id As Guid

@@ -15,11 +15,11 @@ Public Class oUnitOfWork
         MyBase.New()
     End Sub
 
-    Public Sub New(ByVal Datalayer As DevExpress.Xpo.DB.IDataLayer)
+    Public Sub New(ByVal Datalayer As DevExpress.Xpo.IDataLayer)
         MyBase.New(Datalayer)
     End Sub
 
-    Public Sub New(ByVal DataLayer As DevExpress.Xpo.DB.IDataLayer, ByVal log As Core.General.LogMode, ByVal User As String, ByVal ApplyDefaults As Boolean, ByVal ImportMode As Boolean, Optional ByVal LockingOptions As LockingOption = LockingOption.None, Optional ByVal OptimisticLockingReadBehavior As OptimisticLockingReadBehavior = DevExpress.Xpo.OptimisticLockingReadBehavior.Default)
+    Public Sub New(ByVal DataLayer As DevExpress.Xpo.IDataLayer, ByVal log As Core.General.LogMode, ByVal User As String, ByVal ApplyDefaults As Boolean, ByVal ImportMode As Boolean, Optional ByVal LockingOptions As LockingOption = LockingOption.None, Optional ByVal OptimisticLockingReadBehavior As OptimisticLockingReadBehavior = DevExpress.Xpo.OptimisticLockingReadBehavior.Default)
         MyBase.New(DataLayer)
         MyBase.LockingOption = LockingOptions
         MyBase.OptimisticLockingReadBehavior = OptimisticLockingReadBehavior

@@ -5,7 +5,7 @@ Imports NortaVan.Core.General
 ''' <summary>
 ''' Links a database column name to a register string; each row is stored in table PlcFields.
 ''' </summary>
-<Persistent("PlcFields"), oTableCategorie(TableCategorie.RecentItems, False, False)>
+<Persistent("PlcFields"), oTableCategorie(Core.General.TableCategorie.RecentItems, False, False)>
 Public Class PlcField
     Inherits Auxiliary
 

@@ -11,7 +11,7 @@ Imports NortaVan.Core.Resources
 ''' carry NoForeignKey, so the database neither blocks nor cascades deletion of the rows they
 ''' point to.
 ''' </summary>
-<PersistentAttribute("Regions"), oTableCategorie(TableCategorie.Configuration, False, False)>
+<PersistentAttribute("Regions"), oTableCategorie(Core.General.TableCategorie.Configuration, False, False)>
 Public Class Region
 	Inherits Auxiliary
 
@@ -277,7 +277,7 @@ End Class
 ''' Persisted to the Routes table. Besides its stored settings, a route exposes the appointments
 ''' and the campaign of the single day chosen through AppDay.
 ''' </summary>
-<PersistentAttribute("Routes"), oTableCategorie(TableCategorie.Delivery, False, False)>
+<PersistentAttribute("Routes"), oTableCategorie(Core.General.TableCategorie.Delivery, False, False)>
 Public Class Route
 	Inherits Auxiliary
 

@@ -107,6 +107,7 @@ Public Class Account
             Me.Timer = New System.Windows.Forms.Timer
             Me.Timer.Enabled = True
             Me.Timer.Interval = CheckEvery * 60 * 1000
+            AddHandler Me.Timer.Tick, AddressOf Timer_Tick
         End If
     End Sub
 

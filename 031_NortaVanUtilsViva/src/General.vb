@@ -37,6 +37,7 @@ Public Class General
             Dim oResp As HttpWebResponse = Await request.GetResponseAsync
             Dim sr = New StreamReader(oResp.GetResponseStream())
             Dim JSON = sr.ReadToEnd
+            oResp.Close()
             res = JsonSerializer.Deserialize(Of AccessToken)(JSON, New JsonSerializerOptions With {.WriteIndented = True})
         Catch ex As WebException
             ' ex.Response is Nothing when no HTTP response arrived, so only the exception
@@ -46,6 +47,7 @@ Public Class General
                 res = New AccessToken With {.access_token = String.Format("Error : {0}", ex.Message)}
             Else
                 res = New AccessToken With {.access_token = String.Format("Error : {0} {1}", errorResponse.StatusCode, errorResponse.ResponseUri.ToString)}
+                errorResponse.Close()
             End If
         Catch ex As Exception
             res = New AccessToken With {.access_token = String.Format("Error : {0}", ex.Message, ex.Message)}
@@ -71,6 +73,7 @@ Public Class General
             Dim oResp As HttpWebResponse = Await request.GetResponseAsync
             Dim sr = New StreamReader(oResp.GetResponseStream())
             Dim JSON = sr.ReadToEnd
+            oResp.Close()
             res = JsonSerializer.Deserialize(Of SaleResult)(JSON, New JsonSerializerOptions With {.WriteIndented = True})
         Catch ex As WebException
             Dim errorResponse = DirectCast(ex.Response, HttpWebResponse)
@@ -78,6 +81,7 @@ Public Class General
                 res = New SaleResult With {.message = String.Format("Error : {0}", ex.Message)}
             Else
                 res = New SaleResult With {.message = String.Format("Error : {0} {1}", errorResponse.StatusCode, errorResponse.ResponseUri.ToString)}
+                errorResponse.Close()
             End If
         Catch ex As Exception
             res = New SaleResult With {.message = String.Format("Error : {0}", ex.Message, ex.Message)}

@@ -101,12 +101,12 @@ Namespace DevExpress.Xpo
     Public NotInheritable Class ColumnDefaultValueAttribute
         Inherits Attribute
         Public Sub New(value As Object)
-            Me.Value = value
+            Me.DefaultValue = value
         End Sub
         Public Sub New(year As Integer, month As Integer, day As Integer, hour As Integer, minute As Integer, second As Integer, millisecond As Integer)
-            Me.Value = New DateTime(year, month, day, hour, minute, second, millisecond)
+            Me.DefaultValue = New DateTime(year, month, day, hour, minute, second, millisecond)
         End Sub
-        Public ReadOnly Property Value As Object
+        Public ReadOnly Property DefaultValue As Object
     End Class
 
     ''' <summary>The SQL default of the column, given in the server's own syntax, e.g. "((0))" or "(newid())".</summary>

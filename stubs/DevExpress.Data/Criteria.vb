@@ -842,7 +842,7 @@ Namespace DevExpress.Data.Filtering
             End If
             If c = "^"c OrElse Char.IsLetter(c) OrElse c = "_"c Then
                 Dim name = ReadPath()
-                If Peek("(") Then Return ParseFunction(name)
+                If Peek("(") Then Return If(name.Contains("."), ParsePathTail(name), ParseFunction(name))
                 Select Case name.ToLowerInvariant()
                     Case "true" : Return New OperandValue(True)
                     Case "false" : Return New OperandValue(False)

@@ -86,3 +86,36 @@ Namespace DevExpress.Data.Utils
         EaseInOut
     End Enum
 End Namespace
+
+Namespace DevExpress.Data.Helpers
+    ''' <summary>A grid data source whose rows are dictionaries of column values.</summary>
+    Public Class ListIDictionary
+        Inherits System.Collections.ObjectModel.Collection(Of IDictionary)
+        Public Sub New()
+        End Sub
+        Public Sub New(rows As IList(Of IDictionary))
+            MyBase.New(rows)
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.Data.Mask
+    ''' <summary>The kinds of input masks an editor's MaskSettings name; the editors apply them.</summary>
+    Public MustInherit Class MaskManager
+    End Class
+    Public Class DateTimeMaskManager
+        Inherits MaskManager
+    End Class
+    Public Class TimeOnlyMaskManager
+        Inherits DateTimeMaskManager
+    End Class
+    Public Class NumericMaskManager
+        Inherits MaskManager
+    End Class
+    Public Class RegExpMaskManager
+        Inherits MaskManager
+    End Class
+    Public Class RegularMaskManager
+        Inherits MaskManager
+    End Class
+End Namespace

@@ -503,7 +503,7 @@ Namespace DevExpress.Xpo.Helpers
         Public Sub New(classInfo As XPClassInfo)
             _classInfo = classInfo
         End Sub
-        Public Function GetPropertyValue(source As Object, propertyPath As DevExpress.Data.Filtering.Helpers.EvaluatorProperty) As Object
+        Public Overridable Function GetPropertyValue(source As Object, propertyPath As DevExpress.Data.Filtering.Helpers.EvaluatorProperty) As Object
             Dim obj = TryCast(source, PersistentBase)
             Return DevExpress.Data.Filtering.Helpers.CriteriaEvaluator.ReadPath(source, propertyPath.PropertyPath, If(obj Is Nothing, Nothing, obj.Session))
         End Function

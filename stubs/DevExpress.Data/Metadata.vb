@@ -36,7 +36,7 @@ Namespace DevExpress.Xpo.Metadata
         End Function
 
         Public Function FindAttributeInfo(attributeTypeName As String) As Attribute
-            Return Attributes.FirstOrDefault(Function(a) a.GetType().Name = attributeTypeName OrElse a.GetType().FullName = attributeTypeName)
+            Return Attributes.FirstOrDefault(Function(a) a.GetType().Name = attributeTypeName OrElse a.GetType().FullName = attributeTypeName OrElse a.GetType().Name = attributeTypeName & "Attribute")
         End Function
 
         Public Function GetAttributeInfo(attributeType As Type) As Attribute
@@ -47,6 +47,16 @@ Namespace DevExpress.Xpo.Metadata
 
         Public Function HasAttribute(attributeType As Type) As Boolean
             Return FindAttributeInfo(attributeType) IsNot Nothing
+        End Function
+
+        Public Function HasAttribute(attributeTypeName As String) As Boolean
+            Return FindAttributeInfo(attributeTypeName) IsNot Nothing
+        End Function
+
+        Public Function GetAttributeInfo(attributeTypeName As String) As Attribute
+            Dim result = FindAttributeInfo(attributeTypeName)
+            If result Is Nothing Then Throw New InvalidOperationException("Attribute " & attributeTypeName & " is not set on " & ToString())
+            Return result
         End Function
 
         Friend Function Attr(Of T As Attribute)() As T
@@ -229,6 +239,8 @@ Namespace DevExpress.Xpo.Metadata
         End Function
 
         Protected Overrides Sub OnAttributesChanged()
+            ' locking and deletion attributes decide the service members
+            _members = Nothing
             _table = Nothing
         End Sub
 
@@ -400,8 +412,8 @@ Namespace DevExpress.Xpo.Metadata
                     list.AddRange(ReflectionPropertyInfo.Collect(Me))
                 End If
                 If Not IsStandInBase Then
-                    If OptimisticLocking Then list.Add(New XPServiceMemberInfo(Me, XPServiceMemberInfo.LockFieldName, GetType(Integer)))
-                    If DeferredDeletion Then list.Add(New XPServiceMemberInfo(Me, XPServiceMemberInfo.GCRecordName, GetType(Integer)))
+                    If OptimisticLocking Then list.Add(New Helpers.OptimisticLockField(Me))
+                    If DeferredDeletion Then list.Add(New Helpers.GCRecordField(Me))
                 End If
                 _members = list
             End SyncLock
@@ -656,7 +668,7 @@ Namespace DevExpress.Xpo.Metadata
                 Dim a = Attr(Of ColumnDbDefaultValueAttribute)()
                 If a IsNot Nothing Then Return a.Value
                 Dim d = Attr(Of ColumnDefaultValueAttribute)()
-                If d IsNot Nothing Then Return DevExpress.Xpo.DB.Helpers.SqliteStore.Literal(d.Value)
+                If d IsNot Nothing Then Return DevExpress.Xpo.DB.Helpers.SqliteStore.Literal(d.DefaultValue)
                 Return Nothing
             End Get
         End Property
@@ -830,11 +842,11 @@ Namespace DevExpress.Xpo.Metadata
     End Class
 
     ''' <summary>The service columns: OptimisticLockField and GCRecord.</summary>
-    Friend Class XPServiceMemberInfo
+    Public MustInherit Class XPServiceMemberInfo
         Inherits XPCustomMemberInfo
         Public Const LockFieldName As String = "OptimisticLockField"
         Public Const GCRecordName As String = "GCRecord"
-        Public Sub New(owner As XPClassInfo, name As String, memberType As Type)
+        Friend Sub New(owner As XPClassInfo, name As String)
             MyBase.New(owner, name, GetType(Integer?), Nothing)
         End Sub
         Friend Overrides ReadOnly Property IsService As Boolean
@@ -895,4 +907,22 @@ Namespace DevExpress.Xpo.Metadata
         End Function
     End Class
 
+End Namespace
+
+Namespace DevExpress.Xpo.Metadata.Helpers
+    ''' <summary>The OptimisticLockField column: a counter raised on every update.</summary>
+    Public Class OptimisticLockField
+        Inherits XPServiceMemberInfo
+        Friend Sub New(owner As XPClassInfo)
+            MyBase.New(owner, LockFieldName)
+        End Sub
+    End Class
+
+    ''' <summary>The GCRecord column: set when an object with deferred deletion is deleted.</summary>
+    Public Class GCRecordField
+        Inherits XPServiceMemberInfo
+        Friend Sub New(owner As XPClassInfo)
+            MyBase.New(owner, GCRecordName)
+        End Sub
+    End Class
 End Namespace

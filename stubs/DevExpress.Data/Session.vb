@@ -601,10 +601,10 @@ Namespace DevExpress.Xpo
         End Function
 
         Friend Function Select_(classInfo As XPClassInfo, criteria As CriteriaOperator, sorting As IEnumerable(Of SortProperty), top As Integer, Optional skip As Integer = 0) As List(Of Object)
-            Dim all As IEnumerable(Of PersistentBase) = LoadAll(classInfo)
+            Dim all As List(Of PersistentBase) = LoadAll(classInfo)
             ' objects created in this session but not yet saved belong to the class too
-            Dim pending = _new.Where(Function(o) o.ClassInfo.IsAssignableTo(classInfo) AndAlso Not _deleted.Contains(o)).ToList()
-            If pending.Count > 0 Then all = all.Concat(pending.Where(Function(o) Not all.Contains(o)))
+            Dim loaded As New HashSet(Of PersistentBase)(all)
+            all.AddRange(_new.Where(Function(o) o.ClassInfo.IsAssignableTo(classInfo) AndAlso Not _deleted.Contains(o) AndAlso Not loaded.Contains(o)).ToList())
             Dim evaluator As New CriteriaEvaluator(Me)
             Dim list = all.Where(Function(o) criteria Is Nothing OrElse evaluator.Fit(o, criteria)).Cast(Of Object)().ToList()
             list = SortObjects(list, sorting, evaluator)

@@ -121,12 +121,12 @@ Namespace DevExpress.Xpo.DB
     End Class
 
     Public Class DBPrimaryKey
+        Inherits DBTableMultiColumnGadget
         Public Sub New()
         End Sub
         Public Sub New(columns As IEnumerable(Of String))
-            Me.Columns.AddRange(columns)
+            Me.Columns.AddRange(columns.ToArray())
         End Sub
-        Public ReadOnly Property Columns As New List(Of String)
     End Class
 
     Public Class DBTable
@@ -150,12 +150,12 @@ Namespace DevExpress.Xpo.DB
         End Function
     End Class
 
-    ''' <summary>A helper the schema code names; it only groups columns of one table.</summary>
+    ''' <summary>A named group of columns of one table (the primary key is one).</summary>
     Public Class DBTableMultiColumnGadget
         Public Sub New()
         End Sub
         Public Property Name As String
-        Public ReadOnly Property Columns As New List(Of String)
+        Public ReadOnly Property Columns As New Specialized.StringCollection()
     End Class
 
     Public Class SelectStatementResultRow
@@ -460,7 +460,6 @@ Namespace DevExpress.Xpo.DB.Helpers
             Dim full = Path.GetFullPath(filePath)
             SyncLock Stores
                 If Not _functionsRegistered Then
-                    SqliteFunction.RegisterFunction(GetType(IsNullFunction))
                     SqliteFunction.RegisterFunction(GetType(GetDateFunction))
                     SqliteFunction.RegisterFunction(GetType(NewIdFunction))
                     SqliteFunction.RegisterFunction(GetType(LenFunction))
@@ -720,11 +719,13 @@ Namespace DevExpress.Xpo.DB.Helpers
             End SyncLock
         End Sub
 
-        ''' <summary>T-SQL the code sends, written for SQLite: dbo. prefixes and N'' strings; isnull, getdate, newid and len are functions.</summary>
+        ''' <summary>T-SQL the code sends, written for SQLite: dbo. prefixes, N'' strings and isnull; getdate, newid and len are functions.</summary>
         Public Shared Function FromTSql(sql As String) As String
             If sql Is Nothing Then Return Nothing
             Dim result = Text.RegularExpressions.Regex.Replace(sql, "\b(dbo|\[dbo\])\.", "", Text.RegularExpressions.RegexOptions.IgnoreCase)
             result = Text.RegularExpressions.Regex.Replace(result, "(?<![A-Za-z0-9_'])N'", "'")
+            ' isnull is an operator word in SQLite, so the function is written ifnull there
+            result = Text.RegularExpressions.Regex.Replace(result, "\bisnull\s*\(", "ifnull(", Text.RegularExpressions.RegexOptions.IgnoreCase)
             Return result
         End Function
 
@@ -814,14 +815,6 @@ Namespace DevExpress.Xpo.DB.Helpers
                 Throw New InvalidCastException("Cannot convert '" & Convert.ToString(value, inv) & "' to " & t.Name & ".", ex)
             End Try
             Return value
-        End Function
-    End Class
-
-    <SqliteFunction(Name:="isnull", Arguments:=2, FuncType:=FunctionType.Scalar)>
-    Public Class IsNullFunction
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args As Object()) As Object
-            Return If(args(0) Is Nothing OrElse TypeOf args(0) Is DBNull, args(1), args(0))
         End Function
     End Class
 

@@ -83,14 +83,11 @@ Namespace DevExpress.XtraGrid
 
     ''' One button of the embedded navigator.
     Public Class NavigatorButton
+        Inherits DevExpress.XtraEditors.NavigatorButtonBase
         Public Sub New(buttonType As DevExpress.XtraEditors.NavigatorButtonType)
-            Me.ButtonType = buttonType
+            MyBase.New(buttonType)
         End Sub
-        Public ReadOnly Property ButtonType As DevExpress.XtraEditors.NavigatorButtonType
-        Public Property Visible As Boolean = True
-        Public Property Enabled As Boolean = True
         Public Property ImageIndex As Integer = -1
-        Public Property Hint As String = ""
     End Class
 
     Public Class NavigatorButtons
@@ -142,7 +139,7 @@ Namespace DevExpress.XtraGrid
 
         ''' Raises ButtonClick; unless a handler marks it handled, the button moves the focus or adds or removes the focused row.
         Public Sub PerformClick(button As NavigatorButton)
-            Dim e As New DevExpress.XtraEditors.NavigatorButtonClickEventArgs(button.ButtonType)
+            Dim e As New DevExpress.XtraEditors.NavigatorButtonClickEventArgs(button)
             RaiseEvent ButtonClick(Me, e)
             If e.Handled Then Return
             Dim view = _owner.FocusedView

@@ -48,7 +48,7 @@ Public MustInherit Class LocalService
     End Sub
 
     Public Shared Sub ReplySoapFault(context As HttpListenerContext, text As String)
-        Dim fault As New XElement(Soap + "Fault", New XElement("faultcode", "soap:Server"), New XElement("faultstring", text))
+        Dim fault As New XElement(Soap + "Fault", New XElement("faultcode", "soap:Server"), New XElement("faultstring", text), New XElement("detail"))
         Dim envelope As New XElement(Soap + "Envelope", New XAttribute(XNamespace.Xmlns + "soap", Soap.NamespaceName), New XElement(Soap + "Body", fault))
         Reply(context, 500, "text/xml", envelope.ToString(SaveOptions.DisableFormatting))
     End Sub

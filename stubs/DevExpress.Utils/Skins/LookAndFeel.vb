@@ -236,6 +236,42 @@ Namespace DevExpress.Skins
 
 End Namespace
 
+Namespace DevExpress.Skins
+
+    Public NotInheritable Class DXSkinColorHelper
+        ''' The colour a skin colour stands for in the given look and feel (plain colours here).
+        Public Shared Function GetDXSkinColor(color As Color, lookAndFeel As LookAndFeel.UserLookAndFeel) As Color
+            Return color
+        End Function
+    End Class
+
+End Namespace
+
+Namespace DevExpress.Utils.Colors
+
+    Public NotInheritable Class ColorCreator
+        ''' A colour by value ("#RRGGBB", a colour name) or by skin colour name ("@Name", given a plain system colour).
+        Public Shared Function Create(value As String) As Color
+            If String.IsNullOrEmpty(value) Then Return Color.Empty
+            If value.StartsWith("@") Then
+                Select Case value.Substring(1).ToLowerInvariant()
+                    Case "highlight", "highlightalternate", "primary" : Return SystemColors.Highlight
+                    Case "highlighttext" : Return SystemColors.HighlightText
+                    Case "window" : Return SystemColors.Window
+                    Case "windowtext", "controltext" : Return SystemColors.WindowText
+                    Case "disabledtext" : Return SystemColors.GrayText
+                    Case "critical", "red" : Return Color.Firebrick
+                    Case "warning" : Return Color.DarkOrange
+                    Case "success", "green" : Return Color.SeaGreen
+                    Case Else : Return SystemColors.Control
+                End Select
+            End If
+            Return ColorTranslator.FromHtml(value)
+        End Function
+    End Class
+
+End Namespace
+
 Namespace DevExpress.UserSkins
 
     Public NotInheritable Class BonusSkins

@@ -24,6 +24,7 @@ Namespace DevExpress.Utils
     Public Enum ContextItemPanel
         [Default]
         Center
+        Text
         Top
         Bottom
         Left

@@ -19,7 +19,7 @@ Namespace DevExpress.Utils.Svg
             End Using
         End Sub
 
-        Public Shared ReadOnly Property DefaultStyle As SvgStyle = New SvgStyle()
+        Public Property DefaultStyle As SvgStyle
 
         Public Shared Function FromStream(stream As Stream) As SvgImage
             Return New SvgImage(stream)
@@ -56,7 +56,18 @@ Namespace DevExpress.Utils.Svg
         End Function
     End Class
 
+    ''' Style values (fill, stroke…) of an SVG image, kept by name.
     Public Class SvgStyle
+        Private ReadOnly _values As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+
+        Public Sub SetValue(name As String, value As String)
+            _values(name) = value
+        End Sub
+
+        Public Function GetValue(name As String) As String
+            Dim v As String = Nothing
+            Return If(_values.TryGetValue(name, v), v, Nothing)
+        End Function
     End Class
 
     Public Class SvgPalette

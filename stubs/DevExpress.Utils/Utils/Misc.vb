@@ -226,9 +226,16 @@ Namespace DevExpress.Utils.Animation
         Inherits System.Collections.ObjectModel.Collection(Of Transition)
     End Class
 
-    Public Class Transitions
-        Inherits TransitionCollection
-    End Class
+    Public Enum Transitions
+        Fade
+        Push
+        Cover
+        SlideFade
+        Dissolve
+        Shape
+        Clock
+        Comb
+    End Enum
 
     ''' Runs a transition as a plain suspend/resume of the control's drawing.
     Public Class TransitionManager

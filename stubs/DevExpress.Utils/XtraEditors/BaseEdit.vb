@@ -120,6 +120,7 @@ Namespace DevExpress.XtraEditors
                 UpdateInnerControl()
             End If
             OnEditValueChanged()
+            OnTextChanged(EventArgs.Empty)
         End Sub
 
         Protected Overridable Sub OnEditValueChanged()
@@ -184,6 +185,13 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public ReadOnly Property IsEditorActive As Boolean
+            Get
+                Return ContainsFocus
+            End Get
+        End Property
+
+        ''' True while the editor or its inner control has the focus.
+        Public Shadows ReadOnly Property Focused As Boolean
             Get
                 Return ContainsFocus
             End Get
@@ -299,7 +307,6 @@ Namespace DevExpress.XtraEditors
         Private Sub OnBoxTextChanged(sender As Object, e As EventArgs)
             If IsUpdating OrElse Box.ReadOnly Then Return
             SetEditValue(ParseEditText(Box.Text), True)
-            OnTextChanged(EventArgs.Empty)
         End Sub
 
         ''' Turns what the user typed into EditValue.

@@ -44,7 +44,24 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel(Me)
 
-        Protected Overridable Sub OnLookAndFeelChanged(sender As Object, e As EventArgs)
+        ''' Called when the control's or the default look and feel changes while the control has a window.
+        Protected Overridable Sub OnLookAndFeelChanged()
+        End Sub
+
+        Private Sub LookAndFeelStyleChanged(sender As Object, e As EventArgs)
+            OnLookAndFeelChanged()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            AddHandler LookAndFeel.StyleChanged, AddressOf LookAndFeelStyleChanged
+            AddHandler DevExpress.LookAndFeel.UserLookAndFeel.Default.StyleChanged, AddressOf LookAndFeelStyleChanged
+        End Sub
+
+        Protected Overrides Sub OnHandleDestroyed(e As EventArgs)
+            RemoveHandler LookAndFeel.StyleChanged, AddressOf LookAndFeelStyleChanged
+            RemoveHandler DevExpress.LookAndFeel.UserLookAndFeel.Default.StyleChanged, AddressOf LookAndFeelStyleChanged
+            MyBase.OnHandleDestroyed(e)
         End Sub
     End Class
 

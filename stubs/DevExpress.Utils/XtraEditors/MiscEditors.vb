@@ -66,6 +66,10 @@ Namespace DevExpress.XtraEditors
         Public Sub New(button As NavigatorButtonBase)
             Me.Button = button
         End Sub
+
+        Public Sub New(buttonType As NavigatorButtonType)
+            Me.New(New NavigatorButtonBase(buttonType))
+        End Sub
         Public ReadOnly Property Button As NavigatorButtonBase
         Public Property Handled As Boolean
     End Class
@@ -79,10 +83,11 @@ Namespace DevExpress.XtraEditors
         Public Property PredefinedName As String = ""
     End Class
 
-    Public Class WaitAnimationOptions
-        Public Property Indicator As Object
-        Public Property ShowAnimation As Boolean = True
-    End Class
+    Public Enum WaitAnimationOptions
+        [Default]
+        Indicator
+        Panel
+    End Enum
 
     Public Enum StepProgressBarShadowDrawMode
         [Default]

@@ -130,6 +130,15 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Overrides Function ToString() As String
             Return Caption
         End Function
+
+        ''' <summary>True when left is this very action (as the action of a navigation button's Tag is compared).</summary>
+        Public Shared Operator =(left As Object, right As ContentContainerActionBase) As Boolean
+            Return left Is right
+        End Operator
+
+        Public Shared Operator <>(left As Object, right As ContentContainerActionBase) As Boolean
+            Return left IsNot right
+        End Operator
     End Class
 
     ''' <summary>An action that runs execute when canExecute allows.</summary>
@@ -202,7 +211,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         End Sub
 
         ''' <summary>Closes the form that holds the view.</summary>
-        Public Shared ReadOnly [Exit] As IContentContainerAction = New BuiltInAction("Exit", DocumentManagerStringId.CommandExit,
+        Public Shared ReadOnly [Exit] As ContentContainerActionBase = New BuiltInAction("Exit", DocumentManagerStringId.CommandExit,
             Function(c) True,
             Sub(c)
                 Dim bc = TryCast(c, BaseContentContainer)
@@ -216,10 +225,10 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Private Sub New()
         End Sub
 
-        Public Shared ReadOnly Flip As IContentContainerAction = New BuiltInAction("Flip", DocumentManagerStringId.CommandFlip,
+        Public Shared ReadOnly Flip As ContentContainerActionBase = New BuiltInAction("Flip", DocumentManagerStringId.CommandFlip,
             Function(c) TypeOf c Is SplitGroup, Sub(c) CType(c, SplitGroup).Flip())
 
-        Public Shared ReadOnly Rotate As IContentContainerAction = New BuiltInAction("Rotate", DocumentManagerStringId.CommandRotate,
+        Public Shared ReadOnly Rotate As ContentContainerActionBase = New BuiltInAction("Rotate", DocumentManagerStringId.CommandRotate,
             Function(c) TypeOf c Is SplitGroup, Sub(c) CType(c, SplitGroup).Rotate())
     End Class
 

@@ -289,6 +289,8 @@ Namespace DevExpress.XtraBars.Docking2010
         Public Property UseButtonBackgroundImages As Boolean
         Public Property ButtonBackgroundImages As Object
 
+        Public ReadOnly Property AppearanceButton As New DevExpress.Utils.StateAppearances
+
         ''' <summary>The image collection that buttons with an ImageIndex take their image from.</summary>
         Public Property Images As Object
 

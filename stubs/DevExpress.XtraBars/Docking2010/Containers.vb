@@ -65,7 +65,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
         Protected Overrides Sub OnItemAdded(item As IContentContainer)
             Dim bc = TryCast(item, BaseContentContainer)
-            If bc IsNot Nothing AndAlso View IsNot Nothing Then bc.View = View
+            If bc IsNot Nothing AndAlso View IsNot Nothing Then bc.OwnerView = View
         End Sub
     End Class
 
@@ -153,18 +153,21 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         End Property
 
         ''' <summary>The view that shows the container (set when it is added to the view's ContentContainers).</summary>
-        Public Property View As WindowsUIView
+        Friend Property OwnerView As WindowsUIView
             Get
                 Return _View
             End Get
-            Friend Set(value As WindowsUIView)
+            Set(value As WindowsUIView)
                 _View = value
             End Set
         End Property
 
+        ''' <summary>The manager of the view that shows the container; before that, the manager that shares the container's component container.</summary>
         Public ReadOnly Property Manager As DocumentManager
             Get
-                Return If(_View Is Nothing, Nothing, _View.Manager)
+                If _View IsNot Nothing AndAlso _View.Manager IsNot Nothing Then Return _View.Manager
+                If Container IsNot Nothing Then Return Container.Components.OfType(Of DocumentManager)().FirstOrDefault()
+                Return Nothing
             End Get
         End Property
 
@@ -213,6 +216,10 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             RaiseEvent ActualActionsChanged(Me, EventArgs.Empty)
         End Sub
 
+        ''' <summary>What the container itself does for a header button after its ButtonClick handlers (nothing here).</summary>
+        Protected Overridable Sub OnButtonClick(sender As Object, e As ButtonEventArgs)
+        End Sub
+
         ''' <summary>Runs a press of one of the header buttons.</summary>
         Friend Sub PressButton(button As WindowsUIButton)
             Dim before = button.Checked
@@ -248,6 +255,14 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Inherits BaseDocument
 
         Private ReadOnly _ActionImageOptions As New DevExpress.XtraBars.Docking2010.WindowsUIButtonImageOptions
+        Private ReadOnly _DocumentContainerActions As New ContentContainerActionCollection
+
+        ''' <summary>Actions shown in the action bar while the document is the active one of its container.</summary>
+        Public ReadOnly Property DocumentContainerActions As ContentContainerActionCollection
+            Get
+                Return _DocumentContainerActions
+            End Get
+        End Property
 
         Public Sub New()
         End Sub
@@ -363,6 +378,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             _Selected = document
             OnSelectionChanged(old, document)
             Return True
+        End Function
+
+        ''' <summary>Selects the document (selected True) or leaves the selection as it is.</summary>
+        Public Function SetSelected(document As Document, selected As Boolean) As Boolean
+            Return selected AndAlso SetSelected(document)
         End Function
 
         Friend Overridable Sub OnSelectionChanged(old As Document, document As Document)

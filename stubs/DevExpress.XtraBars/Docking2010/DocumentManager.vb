@@ -10,7 +10,7 @@ Namespace DevExpress.XtraBars.Docking2010
         Implements ISupportInitialize
 
         Private _ContainerControl As ContainerControl
-        Private _View As Views.BaseView
+        Private _View As Views.WindowsUI.WindowsUIView
         Private ReadOnly _ViewCollection As New Views.BaseViewCollection()
         Private _Initializing As Boolean
 
@@ -25,6 +25,18 @@ Namespace DevExpress.XtraBars.Docking2010
 
         ''' <summary>The image collection of the documents' and buttons' image indexes.</summary>
         Public Property Images As Object
+
+        ''' <summary>The form that holds ContainerControl.</summary>
+        Public ReadOnly Property MdiParent As Form
+            Get
+                Return If(_ContainerControl Is Nothing, Nothing, If(TryCast(_ContainerControl, Form), _ContainerControl.FindForm()))
+            End Get
+        End Property
+
+        ''' <summary>Redraws the view's container.</summary>
+        Public Sub Update()
+            If _ContainerControl IsNot Nothing Then _ContainerControl.Refresh()
+        End Sub
 
         Public ReadOnly Property ViewCollection As Views.BaseViewCollection
             Get
@@ -44,11 +56,12 @@ Namespace DevExpress.XtraBars.Docking2010
             End Set
         End Property
 
-        Public Property View As Views.BaseView
+        ''' <summary>The view shown in ContainerControl (the project uses the WindowsUIView alone).</summary>
+        Public Property View As Views.WindowsUI.WindowsUIView
             Get
                 Return _View
             End Get
-            Set(value As Views.BaseView)
+            Set(value As Views.WindowsUI.WindowsUIView)
                 If _View Is value Then Return
                 If _View IsNot Nothing Then _View.DetachHost()
                 _View = value
@@ -369,7 +382,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views
         End Function
 
         ''' <summary>Adds a document that shows control.</summary>
-        Public Function AddDocument(control As Control) As BaseDocument
+        Friend Function AddDocumentCore(control As Control) As BaseDocument
             Dim doc = CreateDocument(control)
             doc.Control = control
             doc.FixedControl = control IsNot Nothing
@@ -383,14 +396,14 @@ Namespace DevExpress.XtraBars.Docking2010.Views
         End Function
 
         ''' <summary>Adds a document that shows control under caption.</summary>
-        Public Function AddDocument(control As Control, caption As String) As BaseDocument
-            Dim doc = AddDocument(control)
+        Friend Function AddDocumentCore(control As Control, caption As String) As BaseDocument
+            Dim doc = AddDocumentCore(control)
             If caption IsNot Nothing Then doc.Caption = caption
             Return doc
         End Function
 
         ''' <summary>Adds a document whose control QueryControl gives when it is first shown.</summary>
-        Public Function AddDocument(caption As String, controlName As String) As BaseDocument
+        Friend Function AddDocumentCore(caption As String, controlName As String) As BaseDocument
             Dim doc = CreateDocument(Nothing)
             doc.Caption = caption
             doc.ControlName = controlName

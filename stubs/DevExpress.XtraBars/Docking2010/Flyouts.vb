@@ -236,14 +236,20 @@ Namespace DevExpress.XtraBars.Docking2010.Customization
             layout.RowStyles.Add(New RowStyle(SizeType.Percent, 100))
             layout.RowStyles.Add(New RowStyle(SizeType.AutoSize))
             Dim width = 600
+            Dim height = 100
             If _Action IsNot Nothing AndAlso Not String.IsNullOrEmpty(_Action.Caption) Then
-                layout.Controls.Add(New Label With {.Text = _Action.Caption, .AutoSize = True, .Font = New Font(Font.FontFamily, 16, FontStyle.Bold), .ForeColor = fore}, 0, 0)
+                Dim caption As New Label With {.Text = _Action.Caption, .AutoSize = True, .Font = New Font(Font.FontFamily, 16, FontStyle.Bold), .ForeColor = fore}
+                layout.Controls.Add(caption, 0, 0)
+                height += caption.PreferredHeight
                 Text = _Action.Caption
             End If
             If _Action IsNot Nothing AndAlso Not String.IsNullOrEmpty(_Action.Description) Then
-                layout.Controls.Add(New Label With {.Text = _Action.Description, .AutoSize = True, .MaximumSize = New Size(900, 0), .Font = New Font(Font.FontFamily, 11), .ForeColor = fore, .Margin = New Padding(0, 8, 0, 8)}, 0, 1)
+                Dim description As New Label With {.Text = _Action.Description, .AutoSize = True, .MaximumSize = New Size(900, 0), .Font = New Font(Font.FontFamily, 11), .ForeColor = fore, .Margin = New Padding(0, 8, 0, 8)}
+                layout.Controls.Add(description, 0, 1)
+                Dim pref = description.GetPreferredSize(New Size(900, 0))
+                height += pref.Height + 16
+                width = Math.Max(width, Math.Min(900, pref.Width) + 48)
             End If
-            Dim height = 140
             If HeaderButtons IsNot Nothing AndAlso HeaderButtons.Count > 0 Then
                 Dim top As New FlowLayoutPanel With {.AutoSize = True, .Dock = DockStyle.Top, .FlowDirection = FlowDirection.LeftToRight}
                 DevExpress.XtraBars.Docking2010.ButtonsRenderer.Fill(top.Controls, HeaderButtons, HeaderButtonPressed, Nothing)

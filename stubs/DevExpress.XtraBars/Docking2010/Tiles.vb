@@ -74,11 +74,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Property Document As Document
 
         ''' <summary>The container the tile was added to.</summary>
-        Public Property Container As TileContainer
+        Friend Property Owner As TileContainer
             Get
                 Return _Owner
             End Get
-            Friend Set(value As TileContainer)
+            Set(value As TileContainer)
                 _Owner = value
             End Set
         End Property
@@ -193,12 +193,12 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         End Property
 
         Protected Overrides Sub OnItemAdded(item As BaseTile)
-            If item IsNot Nothing Then item.Container = _Owner
+            If item IsNot Nothing Then item.Owner = _Owner
             _Owner.RefreshIfActive()
         End Sub
 
         Protected Overrides Sub OnItemRemoved(item As BaseTile)
-            If item IsNot Nothing AndAlso item.Container Is _Owner Then item.Container = Nothing
+            If item IsNot Nothing AndAlso item.Owner Is _Owner Then item.Owner = Nothing
             _Owner.RefreshIfActive()
         End Sub
     End Class
@@ -218,6 +218,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Property ItemCheckMode As TileItemCheckMode
         Public Property ItemPadding As Padding
         Public Property IndentBetweenGroups As Integer = 20
+        Public Property LargeItemWidth As Integer
         Public Property IndentBetweenItems As Integer = 8
         Public Property Padding As Padding
         Public Property ShowGroupText As DevExpress.Utils.DefaultBoolean
@@ -230,6 +231,10 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                 Return If(ColumnCount > 0, ColumnCount, 0)
             End Get
         End Property
+    End Class
+
+    Public Class TileContainerInfo
+        Public ReadOnly Property TileControl As New TileControl
     End Class
 
     ''' <summary>A screen of tiles, grouped by Tile.Group; clicking a tile activates its ActivationTarget or Document.</summary>
@@ -275,6 +280,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
         Public ReadOnly Property AppearanceItem As New TileItemAppearances
 
+        ''' <summary>What the container knows of how it is drawn: the tiles are plain buttons, so its TileControl holds no items.</summary>
+        Public ReadOnly Property Info As New TileContainerInfo
+
         ''' <summary>The place of the container among its parent's screens.</summary>
         Public Property Position As Integer
 
@@ -309,12 +317,12 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             Dim e As New TileClickEventArgs(tile)
             tile.RaiseClick(e)
             RaiseEvent Click(Me, e)
-            If e.Handled OrElse View Is Nothing Then Return
+            If e.Handled OrElse OwnerView Is Nothing Then Return
             If tile.ActivationTarget IsNot Nothing Then
                 If tile.ActivationTarget.Parent Is Nothing AndAlso tile.ActivationTarget IsNot Me Then tile.ActivationTarget.Parent = Me
-                View.ActivateContainer(tile.ActivationTarget)
+                OwnerView.ActivateContainer(tile.ActivationTarget)
             ElseIf tile.Document IsNot Nothing Then
-                View.ActivateDocument(tile.Document, Me)
+                OwnerView.ActivateDocument(tile.Document, Me)
             End If
         End Sub
 

@@ -224,17 +224,31 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             End Get
         End Property
 
-        Public ReadOnly Property ActiveContentContainer As IContentContainer
+        Public ReadOnly Property ActiveContentContainer As BaseContentContainer
             Get
-                Return _Active
+                Return TryCast(_Active, BaseContentContainer)
             End Get
         End Property
 
-        Public ReadOnly Property ActiveFlyoutContainer As IContentContainer
+        Public ReadOnly Property ActiveFlyoutContainer As BaseContentContainer
             Get
-                Return _ActiveFlyout
+                Return TryCast(_ActiveFlyout, BaseContentContainer)
             End Get
         End Property
+
+        Private _UpdateCount As Integer
+
+        ''' <summary>Holds back the redrawing of the active screen until EndUpdate.</summary>
+        Public Sub BeginUpdate()
+            _UpdateCount += 1
+            If _Content IsNot Nothing Then _Content.SuspendLayout()
+        End Sub
+
+        Public Sub EndUpdate()
+            If _UpdateCount = 0 Then Return
+            _UpdateCount -= 1
+            If _Content IsNot Nothing Then _Content.ResumeLayout()
+        End Sub
 
         Public ReadOnly Property ActiveDocument As Document
             Get
@@ -322,16 +336,19 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             Return New Document()
         End Function
 
-        Public Shadows Function AddDocument(control As Control) As Document
-            Return CType(MyBase.AddDocument(control), Document)
+        ''' <summary>Adds a document that shows control.</summary>
+        Public Function AddDocument(control As Control) As Document
+            Return CType(AddDocumentCore(control), Document)
         End Function
 
-        Public Shadows Function AddDocument(control As Control, caption As String) As Document
-            Return CType(MyBase.AddDocument(control, caption), Document)
+        ''' <summary>Adds a document that shows control under caption.</summary>
+        Public Function AddDocument(control As Control, caption As String) As Document
+            Return CType(AddDocumentCore(control, caption), Document)
         End Function
 
-        Public Shadows Function AddDocument(caption As String, controlName As String) As Document
-            Return CType(MyBase.AddDocument(caption, controlName), Document)
+        ''' <summary>Adds a document whose control QueryControl gives, by controlName, when it is first shown.</summary>
+        Public Function AddDocument(caption As String, controlName As String) As Document
+            Return CType(AddDocumentCore(caption, controlName), Document)
         End Function
 
 #Region "Host"
@@ -418,7 +435,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             End If
             If Not _ContentContainers.Contains(container) Then _ContentContainers.Add(container)
             Dim bc = TryCast(container, BaseContentContainer)
-            If bc IsNot Nothing Then bc.View = Me
+            If bc IsNot Nothing Then bc.OwnerView = Me
             _Started = True
             If container Is _Active Then
                 RefreshContent()
@@ -535,6 +552,8 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             Dim bc = TryCast(_Active, BaseContentContainer)
             If bc IsNot Nothing Then list.AddRange(bc.OwnActions())
             If bc IsNot Nothing Then list.AddRange(bc.Actions)
+            Dim doc = If(bc Is Nothing, Nothing, bc.ActiveDocument())
+            If doc IsNot Nothing Then list.AddRange(doc.DocumentContainerActions)
             list.AddRange(_ContentContainerActions)
             Dim e As New ContentContainerActionCustomizationEventArgs(_Active, list)
             If bc IsNot Nothing Then bc.RaiseActionCustomization(e)
@@ -597,7 +616,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             Dim fl = TryCast(flyout, Flyout)
             If fl Is Nothing Then Return DialogResult.None
             If Not _ContentContainers.Contains(fl) Then _ContentContainers.Add(fl)
-            fl.View = Me
+            fl.OwnerView = Me
             Dim source = fl.Action
             Dim action As New FlyoutAction With {.Caption = If(source Is Nothing, fl.Caption, source.Caption),
                                                   .Description = If(source Is Nothing, fl.Subtitle, source.Description),

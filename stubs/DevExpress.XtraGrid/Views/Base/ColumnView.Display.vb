@@ -1,6 +1,7 @@
 ' Stand-in for the XtraGrid view painting: a plain DataGridView shows the view's rows and passes the user's acts back.
 Imports System.Windows.Forms
 Imports DevExpress.Data
+Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Grid
@@ -156,6 +157,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Sub FillRow(rowHandle As Integer)
             Dim row = _grid.Rows(rowHandle)
             Dim si = GetDataSourceRowIndex(rowHandle)
+            ApplyFormatRules(row, si)
             For Each cell As DataGridViewCell In row.Cells
                 Dim col = CType(_grid.Columns(cell.ColumnIndex).Tag, GridColumn)
                 Dim value = GetListSourceRowCellValue(si, col)
@@ -164,6 +166,44 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Else
                     cell.Value = GetDisplayText(col, si, value)
                 End If
+            Next
+        End Sub
+
+        ''' Gives the row, or the cells of the rule's column, the appearance of each format rule whose expression holds.
+        Private Sub ApplyFormatRules(row As DataGridViewRow, listSourceRowIndex As Integer)
+            row.DefaultCellStyle = Nothing
+            For Each cell As DataGridViewCell In row.Cells
+                cell.Style = Nothing
+            Next
+            Dim rules As New List(Of Tuple(Of String, DevExpress.Utils.AppearanceObject, Boolean, GridColumn, Boolean))
+            For Each r In FormatRules.Where(Function(x) x.Enabled)
+                Dim rule = TryCast(r.Rule, DevExpress.XtraEditors.FormatConditionRuleExpression)
+                If rule IsNot Nothing Then rules.Add(Tuple.Create(rule.Expression, rule.Appearance, r.ApplyToRow, If(r.ColumnApplyTo, r.Column), r.StopIfTrue))
+            Next
+            For Each c In FormatConditions.Where(Function(x) x.Condition = FormatConditionEnum.Expression)
+                rules.Add(Tuple.Create(c.Expression, CType(c.Appearance, DevExpress.Utils.AppearanceObject), c.ApplyToRow, c.Column, False))
+            Next
+            For Each rule In rules
+                If String.IsNullOrEmpty(rule.Item1) Then Continue For
+                Dim holds As Boolean
+                Try
+                    holds = CriteriaEvaluation.IsTrue(Evaluate(CriteriaOperator.Parse(rule.Item1), listSourceRowIndex))
+                Catch ex As Exception
+                    holds = False
+                End Try
+                If Not holds Then Continue For
+                Dim style As New DataGridViewCellStyle()
+                If rule.Item2.Options.UseForeColor OrElse Not rule.Item2.ForeColor.IsEmpty Then style.ForeColor = rule.Item2.ForeColor
+                If rule.Item2.Options.UseBackColor OrElse Not rule.Item2.BackColor.IsEmpty Then style.BackColor = rule.Item2.BackColor
+                If rule.Item2.Options.UseFont Then style.Font = rule.Item2.Font
+                If rule.Item3 OrElse rule.Item4 Is Nothing Then
+                    row.DefaultCellStyle = style
+                Else
+                    For Each cell As DataGridViewCell In row.Cells
+                        If _grid.Columns(cell.ColumnIndex).Tag Is rule.Item4 Then cell.Style = style
+                    Next
+                End If
+                If rule.Item5 Then Exit For
             Next
         End Sub
 

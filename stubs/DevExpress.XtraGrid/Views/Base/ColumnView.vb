@@ -137,7 +137,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property AllowMruItems As Boolean = True
         Public Property AlwaysVisible As Boolean
         Public Property FindDelay As Integer = 1000
-        Public Property FindMode As Object
+        Public Property FindMode As DevExpress.XtraEditors.FindMode
         Public Property SearchInPreview As Boolean
         Public Property ShowClearButton As Boolean = True
         Public Property ShowCloseButton As Boolean = True
@@ -177,7 +177,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     Public Class ColumnViewOptionsView
         Public Property ShowFilterPanelMode As ShowFilterPanelMode = ShowFilterPanelMode.Default
-        Public Property FilterCriteriaDisplayStyle As Object
+        Public Property FilterCriteriaDisplayStyle As DevExpress.XtraEditors.FilterCriteriaDisplayStyle
         Public Property WaitAnimationOptions As Object
     End Class
 
@@ -584,8 +584,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ''' Whether a data source item meets the criteria, its fields read as the columns read them.
         Private Function Fits(criteria As CriteriaOperator, listSourceRowIndex As Integer) As Boolean
-            Dim result = Evaluate(criteria, listSourceRowIndex)
-            Return TypeOf result Is Boolean AndAlso CBool(result)
+            Return CriteriaEvaluation.IsTrue(Evaluate(criteria, listSourceRowIndex))
         End Function
 
         Private Function Evaluate(criteria As CriteriaOperator, listSourceRowIndex As Integer) As Object

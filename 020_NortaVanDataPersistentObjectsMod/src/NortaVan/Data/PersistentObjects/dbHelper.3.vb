@@ -70,7 +70,7 @@ Partial Public Class dbHelper
                         ' This is a login account with the administrator role, not a plain lookup
                         ' record. Its Enabled and OnFirstLogon flags decide how the account starts
                         ' out.
-                        Dim q As User = New User(uow) With {.OID = Guid.Empty, .Counter = 0, .Name = "Admin", .Password = "CHANGE_ME_PASSWORD", .Enabled = True, .OnFirstLogon = False, .eMail = "admin@company.example", .Role = UserRole.Administrator}
+                        Dim q As User = New User(uow) With {.OID = Guid.Empty, .Counter = 0, .Name = "Admin", .Password = "CHANGE_ME_PASSWORD", .Enabled = True, .OnFirstLogon = False, .eMail = "admin@company.example", .Role = Core.General.UserRole.Administrator}
                         Dim defe As NortaVan.Data.BaseObjects.Model.Defaults = New NortaVan.Data.BaseObjects.Model.Defaults(uow) With {.Table = "Users", .Value = Guid.Empty}
                         uow.CommitChanges()
                     End If
@@ -190,8 +190,8 @@ Partial Public Class dbHelper
                     End If
 
                     'Default FiscalPrinter
-                    If Equals(uow.GetObjectByKey(Of FiscalPrinter)(Guid.Empty), Nothing) Then
-                        Dim q As FiscalPrinter = New FiscalPrinter(uow) With {.OID = Guid.Empty, .Counter = 0, .CODE = "000", .DESCRIPTION = "Αγνωστος", .COLOR = Drawing.Color.Transparent.ToArgb, .ENABLED = True, .FiscalPrinterType = 0}
+                    If Equals(uow.GetObjectByKey(Of Model.FiscalPrinter)(Guid.Empty), Nothing) Then
+                        Dim q As Model.FiscalPrinter = New Model.FiscalPrinter(uow) With {.OID = Guid.Empty, .Counter = 0, .CODE = "000", .DESCRIPTION = "Αγνωστος", .COLOR = Drawing.Color.Transparent.ToArgb, .ENABLED = True, .FiscalPrinterType = 0}
                         Dim defe As NortaVan.Data.BaseObjects.Model.Defaults = New NortaVan.Data.BaseObjects.Model.Defaults(uow) With {.Table = "FiscalPrinters", .Value = Guid.Empty}
                         uow.CommitChanges()
                     End If
@@ -360,11 +360,11 @@ Partial Public Class dbHelper
                     End If
 
                     'Default AssignmentType
-                    If Equals(uow.GetObjectByKey(Of AssignmentType)(Guid.Empty), Nothing) Then
+                    If Equals(uow.GetObjectByKey(Of Model.AssignmentType)(Guid.Empty), Nothing) Then
                         ' The Type value is fully qualified because the model type being created
                         ' also has the name AssignmentType. Without the qualifier, the name would
                         ' resolve to the class and not to the enum in Core.General.
-                        Dim q As AssignmentType = New AssignmentType(uow) With {.OID = Guid.Empty, .Counter = 0, .DESCRIPTION = "Αγνωστο", .COLOR = Drawing.Color.Transparent.ToArgb, .ENABLED = True, .SORT = 0, .Type = Core.General.AssignmentType.CalendarEvent, .ICON = Nothing}
+                        Dim q As Model.AssignmentType = New Model.AssignmentType(uow) With {.OID = Guid.Empty, .Counter = 0, .DESCRIPTION = "Αγνωστο", .COLOR = Drawing.Color.Transparent.ToArgb, .ENABLED = True, .SORT = 0, .Type = Core.General.AssignmentType.CalendarEvent, .ICON = Nothing}
                         Dim defe As NortaVan.Data.BaseObjects.Model.Defaults = New NortaVan.Data.BaseObjects.Model.Defaults(uow) With {.Table = "AssigmentTypes", .Value = Guid.Empty}
                         uow.CommitChanges()
                     End If

@@ -69,13 +69,13 @@ Namespace Global.NortaVan.Data.PersistentObjects
 
                 ' Only collaborators get an extra condition; the other roles add nothing.
                 Select Case Defaults.CurrentUser.Role
-                    Case UserRole.admin
+                    Case Core.General.UserRole.admin
 
-                    Case UserRole.accountant, UserRole.operator, UserRole.SuperAdmin
+                    Case Core.General.UserRole.accountant, Core.General.UserRole.operator, Core.General.UserRole.SuperAdmin
 
-                    Case UserRole.manager
+                    Case Core.General.UserRole.manager
 
-                    Case UserRole.collaborator
+                    Case Core.General.UserRole.collaborator
                         Dim cityfield As XPMemberInfo = CustomerField(info)
                         If Not Equals(cityfield, Nothing) Then
                             If Defaults.CurrentUser.UserBranches.Count > 0 Then
