@@ -57,4 +57,13 @@ Public Class AppDocs
     End Property
 #End Region
 
+#Region "PreOrders"
+    <Association("PreOrderReferencesAppDocs"), Aggregated>
+    Public ReadOnly Property PreOrders As XPCollection(Of PreOrder)
+        Get
+            Return GetCollection(Of PreOrder)(NameOf(PreOrders))
+        End Get
+    End Property
+#End Region
+
 End Class

@@ -57,6 +57,27 @@ Public Class Categorie
         End Set
     End Property
 
+    ' The category and its sizes as the mobile application knows them (CheckForDefaults seeds them).
+    Private fMobileID As UltraCategories
+    Public Property MobileID As UltraCategories
+        Get
+            Return fMobileID
+        End Get
+        Set(value As UltraCategories)
+            SetPropertyValue("MobileID", fMobileID, value)
+        End Set
+    End Property
+
+    Private fMobileSizes As String
+    Public Property MobileSizes As String
+        Get
+            Return fMobileSizes
+        End Get
+        Set(value As String)
+            SetPropertyValue("MobileSizes", fMobileSizes, value)
+        End Set
+    End Property
+
     <oColumnRole(FieldRole.AuxiliaryMore1)>
     Public Property MIN_HEIGTH As Decimal
         Get

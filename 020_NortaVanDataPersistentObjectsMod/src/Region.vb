@@ -598,7 +598,7 @@ Public Class Route
 			' Unlike the appointment filter, this comparison uses the full date-time value.
 			' FirstOrDefault gives Nothing when the day has no campaign. With several matches
 			' it returns whichever row comes first, since the query has no ordering.
-			_Campain = (From c In New XPQuery(Of RouteCampain)(Me.Session) Where c.DoDate = _AppDay And c.Route = Me).FirstOrDefault
+			_Campain = (From c In New XPQuery(Of RouteCampain)(Me.Session) Where c.DoDate = _AppDay And c.Route Is Me).FirstOrDefault
 		End Set
 	End Property
 

@@ -147,6 +147,17 @@ Public Class Roll
         End Set
     End Property
 
+    ' A closed roll gives no more free label numbers (dbHelper.Tools.FreeNums).
+    Private fIsClosed As Boolean
+    Public Property IsClosed As Boolean
+        Get
+            Return fIsClosed
+        End Get
+        Set(value As Boolean)
+            SetPropertyValue("IsClosed", fIsClosed, value)
+        End Set
+    End Property
+
 #End Region 'Properties
 
 #Region "Constructor"

@@ -299,6 +299,37 @@ Public Class Service
 	End Property
 
 
+	' Which kinds of work the service stands for (CheckForDefaults seeds them, the carpet screens filter on them).
+	Private fCleaning As Boolean
+	Public Property Cleaning As Boolean
+		Get
+			Return fCleaning
+		End Get
+		Set(value As Boolean)
+			SetPropertyValue("Cleaning", fCleaning, value)
+		End Set
+	End Property
+
+	Private fKeeping As Boolean
+	Public Property Keeping As Boolean
+		Get
+			Return fKeeping
+		End Get
+		Set(value As Boolean)
+			SetPropertyValue("Keeping", fKeeping, value)
+		End Set
+	End Property
+
+	Private fRepairing As Boolean
+	Public Property Repairing As Boolean
+		Get
+			Return fRepairing
+		End Get
+		Set(value As Boolean)
+			SetPropertyValue("Repairing", fRepairing, value)
+		End Set
+	End Property
+
 	Public Sub New(ByVal session As Session)
 		MyBase.New(session)
 	End Sub

@@ -331,7 +331,7 @@ Partial Public Class dbHelper
   End Function
 #End Region
 
-  Public Shared Function GetXtraInfos(Type As xtraInfosType, Key As String, Year As Short, Values As Boolean) As List(Of xtraInfo)
+  Public Shared Function GetXtraInfos(Type As PersistentObjects.dbHelper.xtraInfosType, Key As String, Year As Short, Values As Boolean) As List(Of xtraInfo)
     Dim lst As New List(Of xtraInfo)
     Dim iValues As Short = CShort(IIf(Values, 1, 0))
     Dim Params As String = Nothing

@@ -171,6 +171,8 @@ Namespace DevExpress.Xpo
                     Return New AccessConnectionProvider(SqliteStore.Open(file, autoCreateOption), autoCreateOption)
                 Case SQLiteConnectionProvider.XpoProviderTypeString
                     Return New SQLiteConnectionProvider(SqliteStore.Open(file, autoCreateOption), autoCreateOption)
+                Case ConnectionStrings.XmlDataSetProvider
+                    Return New ConnectionProviderSql(SqliteStore.OpenXml(file, autoCreateOption), autoCreateOption)
             End Select
             Throw New DevExpress.Xpo.Exceptions.CannotFindAppropriateConnectionProviderException(connectionString)
         End Function

@@ -408,6 +408,8 @@ Namespace DevExpress.Xpo.DB.Helpers
             Return Nothing
         End Function
 
+        Public Const XmlDataSetProvider As String = "XmlDataSet"
+
         Public Shared Function ProviderOf(connectionString As String) As String
             Dim parts = Parse(connectionString)
             Dim provider = Value(parts, "XpoProvider")
@@ -431,10 +433,16 @@ Namespace DevExpress.Xpo.DB.Helpers
                     Directory.CreateDirectory(folder)
                     Return Path.Combine(folder, database.Trim("["c, "]"c) & ".sqlite")
                 Case AccessConnectionProvider.XpoProviderTypeString
-                    Return Path.ChangeExtension(Value(parts, "Data Source"), ".sqlite")
+                    Return LocalPath(Path.ChangeExtension(LocalPath(Value(parts, "Data Source")), ".sqlite"))
                 Case Else
-                    Return Value(parts, "Data Source", "DataSource", "Uri")
+                    Return LocalPath(Value(parts, "Data Source", "DataSource", "Uri"))
             End Select
+        End Function
+
+        ''' <summary>Windows paths the code writes ("dir\file") as this system's paths.</summary>
+        Public Shared Function LocalPath(filePath As String) As String
+            If filePath Is Nothing OrElse Path.DirectorySeparatorChar = "\"c Then Return filePath
+            Return filePath.Replace("\"c, Path.DirectorySeparatorChar)
         End Function
     End Class
 
@@ -455,8 +463,62 @@ Namespace DevExpress.Xpo.DB.Helpers
             _connection.Open()
         End Sub
 
+        ''' <summary>The XML file of an XmlDataSet store: its tables live in memory and are written back after each commit.</summary>
+        Public Property XmlFile As String
+
+        ''' <summary>A store kept as an XML DataSet file (XpoProvider=XmlDataSet): read into memory, written on commit.</summary>
+        Public Shared Function OpenXml(xmlFilePath As String, autoCreateOption As AutoCreateOption) As SqliteStore
+            Dim full = Path.GetFullPath(xmlFilePath)
+            SyncLock Stores
+                Dim store As SqliteStore = Nothing
+                If Stores.TryGetValue("xml:" & full, store) Then Return store
+                If Not File.Exists(full) AndAlso autoCreateOption <> AutoCreateOption.DatabaseAndSchema Then
+                    Throw New DevExpress.Xpo.DB.Exceptions.UnableToOpenDatabaseException("Data Source=" & full, New FileNotFoundException("The XML file does not exist.", full))
+                End If
+                store = New SqliteStore(":memory:") With {.XmlFile = full}
+                If File.Exists(full) Then store.LoadXml()
+                Stores("xml:" & full) = store
+                Return store
+            End SyncLock
+        End Function
+
+        Private Sub LoadXml()
+            Dim data As New DataSet()
+            data.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            For Each t As DataTable In data.Tables
+                Dim table As New DBTable(t.TableName)
+                For Each c As DataColumn In t.Columns
+                    table.Columns.Add(New DBColumn(c.ColumnName, False, DBColumn.GetColumnType(c.DataType), 0, False))
+                Next
+                EnsureTable(table, AutoCreateOption.DatabaseAndSchema)
+                For Each r As DataRow In t.Rows
+                    Dim names = t.Columns.Cast(Of DataColumn)().Select(Function(c) Quote(c.ColumnName))
+                    Execute("INSERT INTO " & Quote(t.TableName) & " (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", Enumerable.Range(0, t.Columns.Count).Select(Function(i) "@p" & i.ToString(CultureInfo.InvariantCulture))) & ")", r.ItemArray.Select(Function(v) If(TypeOf v Is DBNull, Nothing, v)).ToList())
+                Next
+            Next
+        End Sub
+
+        Private Sub SaveXml()
+            Dim data As New DataSet("XpoDataSet")
+            For Each name In TableNames(False)
+                Dim result = Query("SELECT * FROM " & Quote(name), Nothing)
+                Dim t = data.Tables.Add(name)
+                For i = 0 To result.Names.Length - 1
+                    Dim column = i
+                    Dim sample = result.Rows.Select(Function(r) r(column)).FirstOrDefault(Function(v) v IsNot Nothing)
+                    t.Columns.Add(result.Names(i), If(sample Is Nothing, GetType(String), sample.GetType()))
+                Next
+                For Each r In result.Rows
+                    t.Rows.Add(r.Select(Function(v) If(v, CObj(DBNull.Value))).ToArray())
+                Next
+            Next
+            Dim dir = Path.GetDirectoryName(XmlFile)
+            If Not String.IsNullOrEmpty(dir) Then Directory.CreateDirectory(dir)
+            data.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
+        End Sub
+
         Public Shared Function Open(filePath As String, autoCreateOption As AutoCreateOption) As SqliteStore
-            If String.IsNullOrEmpty(filePath) Then Throw New UnableToOpenDatabaseExceptionProxy("(no file)")
+            If String.IsNullOrEmpty(filePath) Then Throw New DevExpress.Xpo.DB.Exceptions.UnableToOpenDatabaseException("(no file)", Nothing)
             Dim full = Path.GetFullPath(filePath)
             SyncLock Stores
                 If Not _functionsRegistered Then
@@ -481,23 +543,6 @@ Namespace DevExpress.Xpo.DB.Helpers
                 Return store
             End SyncLock
         End Function
-
-        ''' <summary>Closes every open file (a test or a backup may need the file free).</summary>
-        Public Shared Sub CloseAll()
-            SyncLock Stores
-                For Each s In Stores.Values
-                    s._connection.Close()
-                Next
-                Stores.Clear()
-            End SyncLock
-        End Sub
-
-        Private Class UnableToOpenDatabaseExceptionProxy
-            Inherits DevExpress.Xpo.DB.Exceptions.UnableToOpenDatabaseException
-            Public Sub New(cs As String)
-                MyBase.New(cs, Nothing)
-            End Sub
-        End Class
 
         Public ReadOnly Property Connection As SqliteConnection
             Get
@@ -709,6 +754,7 @@ Namespace DevExpress.Xpo.DB.Helpers
             SyncLock SyncRoot
                 If _transaction IsNot Nothing Then _transaction.Commit()
                 _transaction = Nothing
+                If XmlFile IsNot Nothing Then SaveXml()
             End SyncLock
         End Sub
 

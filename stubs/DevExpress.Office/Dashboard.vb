@@ -222,7 +222,7 @@ Namespace DevExpress.DashboardWin
         Sql = 1
         Olap = 2
         Excel = 4
-        Object = 8
+        [Object] = 8
         All = 15
     End Enum
 
@@ -407,7 +407,7 @@ Namespace DevExpress.DashboardWin
     Public Class DashboardDesigner
         Inherits DashboardViewer
 
-        Private ReadOnly _services As New ServiceContainer()
+        Private ReadOnly _services As New System.ComponentModel.Design.ServiceContainer()
 
         Public Sub New()
             Dim bar As New ToolStrip With {.Dock = DockStyle.Top}
@@ -420,7 +420,7 @@ Namespace DevExpress.DashboardWin
         Public ReadOnly Property CustomDataConnections As New List(Of DevExpress.DataAccess.DataConnection)
         Public Property Ribbon As DevExpress.XtraBars.Ribbon.RibbonControl
 
-        Public ReadOnly Property ServiceContainer As IServiceContainer
+        Public ReadOnly Property ServiceContainer As System.ComponentModel.Design.IServiceContainer
             Get
                 Return _services
             End Get

@@ -174,7 +174,7 @@ Namespace DevExpress.XtraRichEdit.API.Native
         Friend Const ParagraphMark As Char = ChrW(10)
         Friend Const CellMark As Char = ChrW(7)
 
-        Private _text As New Text.StringBuilder()
+        Private _text As New System.Text.StringBuilder()
         Private ReadOnly _positions As New List(Of WeakReference(Of DocumentPosition))
 
         Public Sub New()
@@ -207,7 +207,7 @@ Namespace DevExpress.XtraRichEdit.API.Native
         End Property
 
         Public Function CreatePosition(offset As Integer) As DocumentPosition
-            Return Track(Math.Max(0, Math.Min(offset, _text.Length)))
+            Return Track(System.Math.Max(0, System.Math.Min(offset, _text.Length)))
         End Function
 
         Public Function CreateRange(start As DocumentPosition, length As Integer) As DocumentRange
@@ -215,13 +215,13 @@ Namespace DevExpress.XtraRichEdit.API.Native
         End Function
 
         Public Function CreateRange(start As Integer, length As Integer) As DocumentRange
-            Return New DocumentRange(Track(start), Track(start + Math.Max(0, length)))
+            Return New DocumentRange(Track(start), Track(start + System.Math.Max(0, length)))
         End Function
 
         ''' <summary>The range's text with paragraph marks as line breaks and cell marks left out.</summary>
         Public Function GetText(range As DocumentRange) As String
-            Dim start = Math.Max(0, Math.Min(range.Start.Offset, _text.Length))
-            Dim length = Math.Max(0, Math.Min(range.End.Offset, _text.Length) - start)
+            Dim start = System.Math.Max(0, System.Math.Min(range.Start.Offset, _text.Length))
+            Dim length = System.Math.Max(0, System.Math.Min(range.End.Offset, _text.Length) - start)
             Return _text.ToString(start, length).Replace(CellMark.ToString(), "").Replace(ParagraphMark.ToString(), vbCrLf)
         End Function
 
@@ -318,7 +318,7 @@ Namespace DevExpress.XtraRichEdit.API.Native
                     End If
                 End Using
             Else
-                Using r As New StreamReader(stream, Text.Encoding.UTF8, True, 4096, True)
+                Using r As New StreamReader(stream, System.Text.Encoding.UTF8, True, 4096, True)
                     _text.Append(r.ReadToEnd().Replace(vbCrLf, ParagraphMark.ToString()))
                 End Using
             End If
@@ -326,7 +326,7 @@ Namespace DevExpress.XtraRichEdit.API.Native
         End Sub
 
         Private Shared Function ParagraphText(p As W.Paragraph) As String
-            Dim sb As New Text.StringBuilder()
+            Dim sb As New System.Text.StringBuilder()
             For Each e In p.Descendants()
                 If TypeOf e Is W.Text Then
                     sb.Append(CType(e, W.Text).Text)
@@ -358,12 +358,12 @@ Namespace DevExpress.XtraRichEdit.API.Native
                         Dim at = 0
                         Dim text = _text.ToString()
                         For Each t In Tables.List.OrderBy(Function(x) x.Range.Start.Offset)
-                            AppendParagraphs(body, text.Substring(at, Math.Max(0, t.Range.Start.Offset - at)))
+                            AppendParagraphs(body, text.Substring(at, System.Math.Max(0, t.Range.Start.Offset - at)))
                             Dim table As New W.Table()
                             For Each r In t.Rows
                                 Dim row As New W.TableRow()
                                 For Each c In r.Cells
-                                    Dim cellText = text.Substring(c.Range.Start.Offset, Math.Max(0, c.Range.Length - 1))
+                                    Dim cellText = text.Substring(c.Range.Start.Offset, System.Math.Max(0, c.Range.Length - 1))
                                     row.Append(New W.TableCell(New W.Paragraph(New W.Run(New W.Text(cellText) With {.Space = SpaceProcessingModeValues.Preserve}))))
                                 Next
                                 table.Append(row)
@@ -371,7 +371,7 @@ Namespace DevExpress.XtraRichEdit.API.Native
                             body.Append(table)
                             at = t.Range.End.Offset
                         Next
-                        AppendParagraphs(body, text.Substring(Math.Min(at, text.Length)))
+                        AppendParagraphs(body, text.Substring(System.Math.Min(at, text.Length)))
                         main.Document = New W.Document(body)
                         main.Document.Save()
                     End Using
@@ -379,7 +379,7 @@ Namespace DevExpress.XtraRichEdit.API.Native
                     ms.CopyTo(stream)
                 End Using
             Else
-                Dim w As New StreamWriter(stream, New Text.UTF8Encoding(False))
+                Dim w As New StreamWriter(stream, New System.Text.UTF8Encoding(False))
                 w.Write(GetText(Range))
                 w.Flush()
             End If

@@ -295,7 +295,7 @@ Namespace DevExpress.Spreadsheet
 
         ''' <summary>"B3" to column 1, row 2.</summary>
         Friend Shared Function ParseReference(reference As String) As Point
-            Dim m = Text.RegularExpressions.Regex.Match(reference.Trim().Replace("$", ""), "^([A-Za-z]+)(\d+)$")
+            Dim m = System.Text.RegularExpressions.Regex.Match(reference.Trim().Replace("$", ""), "^([A-Za-z]+)(\d+)$")
             If Not m.Success Then Throw New ArgumentException("Not a cell reference: " & reference)
             Return New Point(ColumnFromLetters(m.Groups(1).Value), Integer.Parse(m.Groups(2).Value) - 1)
         End Function
@@ -397,7 +397,7 @@ Namespace DevExpress.Spreadsheet
         End Sub
 
         Public Sub EndUpdate()
-            _updates = Math.Max(0, _updates - 1)
+            _updates = System.Math.Max(0, _updates - 1)
             OnChanged()
         End Sub
 
@@ -443,7 +443,7 @@ Namespace DevExpress.Spreadsheet
 
         Private Sub ReadCsv(stream As Stream)
             Dim sheet = Worksheets.Add()
-            Using r As New StreamReader(stream, Text.Encoding.UTF8, True, 4096, True)
+            Using r As New StreamReader(stream, System.Text.Encoding.UTF8, True, 4096, True)
                 Dim row = 0
                 Do
                     Dim line = r.ReadLine()
@@ -466,7 +466,7 @@ Namespace DevExpress.Spreadsheet
         Private Sub ReadXlsx(stream As Stream)
             Using doc = SpreadsheetDocument.Open(stream, False)
                 Dim wbPart = doc.WorkbookPart
-                Dim shared = wbPart.SharedStringTablePart?.SharedStringTable?.Elements(Of S.SharedStringItem)().Select(Function(i) i.InnerText).ToList()
+                Dim sharedStrings = wbPart.SharedStringTablePart?.SharedStringTable?.Elements(Of S.SharedStringItem)().Select(Function(i) i.InnerText).ToList()
                 For Each sh In wbPart.Workbook.Sheets.Elements(Of S.Sheet)()
                     Dim sheet = Worksheets.Add(sh.Name?.Value)
                     Dim part = TryCast(wbPart.GetPartById(sh.Id.Value), WorksheetPart)
@@ -479,7 +479,7 @@ Namespace DevExpress.Spreadsheet
                         Dim value As Object = Nothing
                         If c.DataType IsNot Nothing AndAlso c.DataType.Value = S.CellValues.SharedString Then
                             Dim i As Integer
-                            If shared IsNot Nothing AndAlso Integer.TryParse(raw, i) AndAlso i < shared.Count Then value = shared(i)
+                            If sharedStrings IsNot Nothing AndAlso Integer.TryParse(raw, i) AndAlso i < sharedStrings.Count Then value = sharedStrings(i)
                         ElseIf c.DataType IsNot Nothing AndAlso c.DataType.Value = S.CellValues.InlineString Then
                             value = c.InlineString?.InnerText
                         ElseIf c.DataType IsNot Nothing AndAlso c.DataType.Value = S.CellValues.String Then
@@ -525,7 +525,7 @@ Namespace DevExpress.Spreadsheet
 
         Private Sub WriteCsv(stream As Stream)
             Dim sheet = Worksheets(0)
-            Dim w As New StreamWriter(stream, New Text.UTF8Encoding(True))
+            Dim w As New StreamWriter(stream, New System.Text.UTF8Encoding(True))
             For r = 0 To sheet.Rows.LastUsedIndex
                 Dim fields As New List(Of String)
                 For c = 0 To sheet.Columns.LastUsedIndex
@@ -645,8 +645,8 @@ Namespace DevExpress.XtraSpreadsheet
             _filling = True
             Try
                 Dim sheet = _document.Worksheets(0)
-                Dim cols = Math.Max(26, sheet.Columns.LastUsedIndex + 2)
-                Dim rows = Math.Max(100, sheet.Rows.LastUsedIndex + 2)
+                Dim cols = System.Math.Max(26, sheet.Columns.LastUsedIndex + 2)
+                Dim rows = System.Math.Max(100, sheet.Rows.LastUsedIndex + 2)
                 _grid.Columns.Clear()
                 For c = 0 To cols - 1
                     _grid.Columns.Add(DevExpress.Spreadsheet.Worksheet.LettersFromColumn(c), DevExpress.Spreadsheet.Worksheet.LettersFromColumn(c))

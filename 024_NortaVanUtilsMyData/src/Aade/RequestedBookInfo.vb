@@ -11,7 +11,7 @@ Namespace Aade
       <XmlAttribute("schemaLocation", Namespace:="http://www.w3.org/2001/XMLSchema-instance")>
       Public xsiSchemaLocation As String = "http://www.aade.gr/myDATA/invoice/v1.0/InvoicesDoc-v1.0.4"
 
-      Public Property continuationToken As NortaVan.Utils.MyData.Aade.continuationTokenType
+      Public Property continuationToken As continuationTokenType
 
       ''' <summary>
       ''' Each entry becomes its own bookInfo element, with no wrapper.

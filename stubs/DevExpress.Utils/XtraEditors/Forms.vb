@@ -33,6 +33,11 @@ Namespace DevExpress.XtraEditors
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public Property MdiChildCaptionFormatString As String = "{1} - {0}"
         Public Property HtmlText As String
+
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If IconOptions.Icon IsNot Nothing Then Icon = IconOptions.Icon
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class XtraUserControl

@@ -149,6 +149,7 @@ Namespace DevExpress.XtraBars.Docking
     ''' <summary>Keeps the dock panels of a form.</summary>
     Public Class DockManager
         Inherits Component
+        Implements ISupportInitialize
 
         Private ReadOnly _HiddenPanels As DockPanelCollection
         Private ReadOnly _TopZIndexControls As New List(Of String)
@@ -175,6 +176,12 @@ Namespace DevExpress.XtraBars.Docking
                 Return _TopZIndexControls
             End Get
         End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

@@ -90,7 +90,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
     ''' <summary>What every content container shares: captions, header buttons, parent, actions and the view that shows it.</summary>
     Public MustInherit Class BaseContentContainer
         Inherits Component
-        Implements IContentContainer, Base.INamed
+        Implements IContentContainer, Base.INamed, ISupportInitialize
 
         Private _Caption As String
         Private _Subtitle As String
@@ -184,6 +184,14 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Sub EndUpdate()
             If _UpdateCount > 0 Then _UpdateCount -= 1
             If _UpdateCount = 0 Then RefreshIfActive()
+        End Sub
+
+        Private Sub BeginInit() Implements ISupportInitialize.BeginInit
+            BeginUpdate()
+        End Sub
+
+        Private Sub EndInit() Implements ISupportInitialize.EndInit
+            EndUpdate()
         End Sub
 
         Friend Sub RefreshIfActive()

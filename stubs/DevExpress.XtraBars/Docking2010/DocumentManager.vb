@@ -229,6 +229,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views
     ''' <summary>A document: a control the view shows, given at once or asked for through QueryControl by ControlName.</summary>
     Public Class BaseDocument
         Inherits Component
+        Implements ISupportInitialize
 
         Private _Control As Control
 
@@ -270,6 +271,12 @@ Namespace DevExpress.XtraBars.Docking2010.Views
         Public Overrides Function ToString() As String
             Return If(Caption, If(ControlName, MyBase.ToString()))
         End Function
+
+        Private Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
     Public Class DocumentEventArgs

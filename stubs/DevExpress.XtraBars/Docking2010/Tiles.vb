@@ -43,7 +43,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
     ''' <summary>A tile of a TileContainer.</summary>
     Public Class BaseTile
         Inherits Component
-        Implements Base.INamed
+        Implements Base.INamed, ISupportInitialize
 
         Private ReadOnly _Elements As New TileItemElementCollection
         Private ReadOnly _Frames As New List(Of TileItemFrame)
@@ -163,6 +163,13 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
         Friend Sub RaiseClick(e As TileClickEventArgs)
             RaiseEvent Click(Me, e)
+        End Sub
+
+        Private Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub EndInit() Implements ISupportInitialize.EndInit
+            If _Owner IsNot Nothing Then _Owner.RefreshIfActive()
         End Sub
     End Class
 
@@ -306,14 +313,6 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Sub PerformClick(tile As BaseTile)
             If tile Is Nothing OrElse Not tile.Enabled Then Return
             RaiseEvent Press(Me, New TileEventArgs(tile))
-            If _Properties.ItemCheckMode = TileItemCheckMode.Single Then
-                For Each t In _Items
-                    If t IsNot tile Then t.Checked = False
-                Next
-                tile.Checked = Not tile.Checked
-            ElseIf _Properties.ItemCheckMode = TileItemCheckMode.Multiple Then
-                tile.Checked = Not tile.Checked
-            End If
             Dim e As New TileClickEventArgs(tile)
             tile.RaiseClick(e)
             RaiseEvent Click(Me, e)
@@ -324,6 +323,20 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             ElseIf tile.Document IsNot Nothing Then
                 OwnerView.ActivateDocument(tile.Document, Me)
             End If
+        End Sub
+
+        ''' <summary>Runs the user's check gesture (a right click) on a tile, as ItemCheckMode allows.</summary>
+        Public Sub PerformCheck(tile As BaseTile)
+            If tile Is Nothing OrElse Not tile.Enabled OrElse tile.Properties.AllowCheck = DevExpress.Utils.DefaultBoolean.False Then Return
+            Select Case _Properties.ItemCheckMode
+                Case TileItemCheckMode.Single
+                    For Each t In _Items
+                        If t IsNot tile Then t.Checked = False
+                    Next
+                    tile.Checked = Not tile.Checked
+                Case TileItemCheckMode.Multiple, TileItemCheckMode.Default
+                    tile.Checked = Not tile.Checked
+            End Select
         End Sub
 
         Private Function TileSize(tile As BaseTile) As Size
@@ -366,6 +379,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                     If normal.Font IsNot Nothing AndAlso normal.Options.UseFont Then btn.Font = normal.Font
                     AddHandler tile.CheckedChanged, Sub() btn.Checked = tile.Checked
                     AddHandler btn.Click, Sub() PerformClick(tile)
+                    AddHandler btn.MouseUp, Sub(sender As Object, me2 As MouseEventArgs)
+                                                If me2.Button = MouseButtons.Right Then PerformCheck(tile)
+                                            End Sub
                     tiles.Controls.Add(btn)
                 Next
                 column.Controls.Add(tiles)

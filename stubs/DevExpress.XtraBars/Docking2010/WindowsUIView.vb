@@ -366,7 +366,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             host.Controls.Add(_Root)
             _Root.BringToFront()
             Dim form = TryCast(host, Form)
-            If form IsNot Nothing Then
+            If form IsNot Nothing AndAlso form.Visible AndAlso form.IsHandleCreated Then
+                form.BeginInvoke(New MethodInvoker(AddressOf Start))
+            ElseIf form IsNot Nothing Then
                 AddHandler form.Shown, AddressOf Host_Shown
             Else
                 AddHandler host.HandleCreated, Sub() host.BeginInvoke(New MethodInvoker(AddressOf Start))
@@ -500,7 +502,6 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
         ''' <summary>Takes the documents' controls out of the hosts about to be disposed.</summary>
         Private Sub DetachDocumentControls(root As Control)
-            Dim bc = TryCast(_Active, BaseContentContainer)
             Dim docs = Documents.Where(Function(d) d.Control IsNot Nothing).Select(Function(d) d.Control).ToList()
             For Each ctl In docs
                 If ctl.Parent IsNot Nothing AndAlso (ctl.Parent Is root OrElse root.Contains(ctl)) Then ctl.Parent.Controls.Remove(ctl)
@@ -550,6 +551,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Private Function ActualActions() As List(Of IContentContainerAction)
             Dim list As New List(Of IContentContainerAction)
             Dim bc = TryCast(_Active, BaseContentContainer)
+            If _Active IsNot Nothing AndAlso _Active.Parent Is Nothing Then list.Add(ContentContainerAction.Exit)
             If bc IsNot Nothing Then list.AddRange(bc.OwnActions())
             If bc IsNot Nothing Then list.AddRange(bc.Actions)
             Dim doc = If(bc Is Nothing, Nothing, bc.ActiveDocument())

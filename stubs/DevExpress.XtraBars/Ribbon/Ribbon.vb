@@ -242,6 +242,7 @@ Namespace DevExpress.XtraBars.Ribbon
     ''' <summary>A gallery as a control: a list view of its items, grouped; a click runs the gallery's item click.</summary>
     Public Class GalleryControl
         Inherits UserControl
+        Implements ISupportInitialize
 
         Private ReadOnly _Gallery As New Gallery.StandaloneGallery
         Private ReadOnly _List As New ListView With {.Dock = DockStyle.Fill, .MultiSelect = False, .HideSelection = False}
@@ -286,6 +287,13 @@ Namespace DevExpress.XtraBars.Ribbon
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
             RefreshItems()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If IsHandleCreated Then RefreshItems()
         End Sub
 
         Private Sub List_ItemActivate(sender As Object, e As EventArgs)
@@ -493,6 +501,7 @@ Namespace DevExpress.XtraBars.Commands
     ''' <summary>A drop-down that shows a gallery.</summary>
     Public Class CommandBarGalleryDropDown
         Inherits Component
+        Implements ISupportInitialize
 
         Private ReadOnly _Gallery As New DevExpress.XtraBars.Ribbon.Gallery.StandaloneGallery
 
@@ -512,6 +521,12 @@ Namespace DevExpress.XtraBars.Commands
                 Return _Gallery
             End Get
         End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace
@@ -521,6 +536,7 @@ Namespace DevExpress.XtraBars.ToastNotifications
     ''' <summary>Keeps the application id for notifications; the stand-in shows none.</summary>
     Public Class ToastNotificationsManager
         Inherits Component
+        Implements ISupportInitialize
 
         Public Sub New()
         End Sub
@@ -530,6 +546,12 @@ Namespace DevExpress.XtraBars.ToastNotifications
         End Sub
 
         Public Property ApplicationId As String
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

@@ -416,7 +416,7 @@ Public Class xtraInfo
             ' The rate is looked up on every read, for Cyprus and today's date rather than any job
             ' date. Math.Round defaults to banker's rounding: 2.345 becomes 2.34 and 2.355 becomes
             ' 2.36.
-            Return Math.Round(FinalNetValue * dbHelper.Vat(Core.General.Countries.Cyprus, IntToTaxStatus(TaxStatus), Today), 2)
+            Return Math.Round(FinalNetValue * NortaVan.Utils.Params.Helper.Vat(Core.General.Countries.Cyprus, IntToTaxStatus(TaxStatus), Today), 2)
         End Get
     End Property
     ''' <summary>
@@ -617,7 +617,7 @@ Public Class xtraInfo
     Public ReadOnly Property TaxPercent As Decimal
         Get
             ' Same rate lookup as Vat; Today and Now.Date give the same date.
-            Return dbHelper.Vat(Core.General.Countries.Cyprus, xtraInfo.IntToTaxStatus(TaxStatus), Now.Date)
+            Return NortaVan.Utils.Params.Helper.Vat(Core.General.Countries.Cyprus, xtraInfo.IntToTaxStatus(TaxStatus), Now.Date)
         End Get
     End Property
 

@@ -571,7 +571,7 @@ Partial Public Class dbHelper
                     ' Used numbers come from every Incoming carpet of this collaborator in the
                     ' session, not only those of the current device; carpet OIDs are compared
                     ' directly with the roll numbers.
-                    exceptions = (From i In itmCollIDs Where i.Carpet.Collaborator.CODE = Collaborator.CODE Select i.Carpet.OID).ToList
+                    exceptions = (From i In itmCollIDs Where Val(i.Carpet.Collaborator) = Val(Collaborator.CODE) Select i.Carpet.OID).ToList
 
                     exceptions.AddRange(except.AsEnumerable)
 

@@ -335,7 +335,7 @@ Partial Public Class dbHelper
             Dim selectStat As SelectedData = dbHelper.Session.ExecuteQuery(sSql)
             ' Only the first result set is read.
             Dim data = selectStat.ResultSet(0).Rows
-            Return (From p In data Select New xtraInfo(p)).ToList
+            Return (From p In data Select New xtraInfo(CLng(p.Values(0)))).ToList
         Catch ex As Exception
             Throw ex
         End Try
@@ -348,7 +348,7 @@ Partial Public Class dbHelper
         Try
             Dim selectStat As SelectedData = dbHelper.Session.ExecuteQuery(sSql)
             Dim data = selectStat.ResultSet(0).Rows
-            Return (From p In data Select New xtraInfo(p)).FirstOrDefault
+            Return (From p In data Select New xtraInfo(CLng(p.Values(0)))).FirstOrDefault
         Catch ex As Exception
             Throw ex
         End Try

@@ -2,12 +2,13 @@ Imports DevExpress.Xpo
 Imports DevExpress.Xpo.Metadata
 Imports DevExpress.Xpo.Metadata.Helpers
 
+Namespace Global.NortaVan.Data.PersistentObjects
 ''' <summary>
 ''' Deep-copies XPO objects into one target session, including referenced objects and the items
 ''' of aggregated (owned) collections. Dispose also disposes the session given to the
 ''' constructor.
 ''' </summary>
-Public Class CloneIXPSimpleObjectHelper
+Public Class CloneHelper
     Implements IDisposable
     Private ReadOnly targetSession As Session
 
@@ -106,3 +107,4 @@ Public Class CloneIXPSimpleObjectHelper
         Return copy
     End Function
 End Class
+End Namespace
