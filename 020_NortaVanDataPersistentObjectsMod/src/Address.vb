@@ -133,4 +133,16 @@ Public Class Address
     End Property
 #End Region
 
+#Region "ENABLED"
+    Private fENABLED As Boolean
+    Public Property ENABLED As Boolean
+        Get
+            Return fENABLED
+        End Get
+        Set(value As Boolean)
+            SetPropertyValue(NameOf(ENABLED), fENABLED, value)
+        End Set
+    End Property
+#End Region
+
 End Class

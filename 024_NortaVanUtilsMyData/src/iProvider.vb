@@ -6,11 +6,11 @@ Imports System.Net.Http
 
 Public MustInherit Class iProvider
     Private _demo As Boolean
-    Private _Printer As FiscalPrinter
+    Private _Printer As NortaVan.Core.General.FiscalPrinter
     Private _UserName As String
     Private _Password As String
     Private _Key As String
-    Private Active As FiscalPrinter()
+    Private Active As NortaVan.Core.General.FiscalPrinter()
     Public ReadOnly Property Deprecated As Boolean
         Get
             ' A provider counts as deprecated when its printer is absent from the active list.
@@ -23,7 +23,7 @@ Public MustInherit Class iProvider
         End Get
     End Property
 
-    Public ReadOnly Property Printer As FiscalPrinter
+    Public ReadOnly Property Printer As NortaVan.Core.General.FiscalPrinter
         Get
             Return _Printer
         End Get

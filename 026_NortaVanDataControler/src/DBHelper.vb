@@ -358,6 +358,31 @@ Partial Public Class dbHelper
     End Try
   End Function
 
+  ''' <summary>
+  ''' The VAT rate for a country, tax status and day, as NortaVan.Utils.Params holds the rates.
+  ''' </summary>
+  Public Shared Function Vat(Country As Short, TaxStatus As Short, Day As Date) As Decimal
+    Return NortaVan.Utils.Params.Helper.Vat(Country, TaxStatus, Day)
+  End Function
+
+  ''' <summary>
+  ''' The model type a property points to: its own type for a reference, the item type for a
+  ''' collection, Nothing for a plain value.
+  ''' </summary>
+  Private Shared Function GetRelation(Prop As PropertyInfo) As Type
+    Dim t As Type = Prop.PropertyType
+    If GetType(XPBaseCollection).IsAssignableFrom(t) AndAlso t.IsGenericType Then t = t.GetGenericArguments()(0)
+    If GetType(IXPSimpleObject).IsAssignableFrom(t) Then Return t
+    Return Nothing
+  End Function
+
+  ''' <summary>
+  ''' One row of CarpetsCalcs as a carpet record; the first column is the carpet OID.
+  ''' </summary>
+  Private Shared Function XtraInfoMapper(Row As SelectStatementResultRow) As xtraInfo
+    Return New xtraInfo(CLng(Row.Values(0)))
+  End Function
+
   Private Shared _VatTable As XPCollection(Of NortaVan.Data.PersistentObjects.Model.TaxRate)
   Public Shared _TaxPairs As List(Of VatPairs)
 End Class

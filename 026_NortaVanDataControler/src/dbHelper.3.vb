@@ -96,7 +96,7 @@ Partial Public Class dbHelper
               .Enabled = True,
               .OnFirstLogon = False,
               .eMail = "admin@company.example",
-              .Role = UserRole.Admin
+              .Role = Core.General.UserRole.Admin
               }
             Dim dbDefaults = New BaseObjects.Model.Defaults(s) With {.Table = "Users", .Value = Guid.Empty}
             s.CommitChanges()

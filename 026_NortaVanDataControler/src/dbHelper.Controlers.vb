@@ -158,9 +158,33 @@ Partial Public Class dbHelper
         ''' Holds the Windows account name until a user is loaded or assigned.
         ''' </summary>
         Private Shared _UserName As String = Environment.UserName
-        Public Shared CurrentProfile As dbProfile
+        ''' <summary>
+        ''' The profile that PersistentObjects.dbHelper.Connect chose: one profile for both helpers.
+        ''' </summary>
+        Public Shared Property CurrentProfile As dbProfile
+            Get
+                Return PersistentObjects.dbHelper.Defaults.CurrentProfile
+            End Get
+            Set(value As dbProfile)
+                PersistentObjects.dbHelper.Defaults.CurrentProfile = value
+            End Set
+        End Property
         Public Shared Property CurrentBranch As Model.Branch
+            Get
+                Return PersistentObjects.dbHelper.Defaults.CurrentBranch
+            End Get
+            Set(value As Model.Branch)
+                PersistentObjects.dbHelper.Defaults.CurrentBranch = value
+            End Set
+        End Property
         Public Shared Property CurrentDevice As Model.PC
+            Get
+                Return PersistentObjects.dbHelper.Defaults.CurrentDevice
+            End Get
+            Set(value As Model.PC)
+                PersistentObjects.dbHelper.Defaults.CurrentDevice = value
+            End Set
+        End Property
         Private Shared _CurrentUser As Model.User
         Public Shared Property CurrentUser As Model.User
             Get
@@ -185,6 +209,9 @@ Partial Public Class dbHelper
             End Get
             Set(value As Model.User)
                 _CurrentUser = value
+                ' The other helper and the audit rows (General.CurrentUser) see the same user.
+                PersistentObjects.dbHelper.Defaults.CurrentUser = value
+                BaseObjects.General.CurrentUser = If(value Is Nothing, Guid.Empty, value.OID)
                 If Not (Object.Equals(_CurrentUser, Nothing)) Then
                     If String.IsNullOrEmpty(_CurrentUser.LastName) Or String.IsNullOrEmpty(_CurrentUser.FirstName) Then
                         _UserName = _CurrentUser.Name
@@ -233,7 +260,7 @@ Partial Public Class dbHelper
                         ' saved with the other columns.
                         Try
                             If TypeOf p Is ReflectionPropertyInfo Then
-                                o.SetMemberValue(p.Name, GetColumnDefault(p))
+                                o.SetMemberValue(p.Name, PersistentObjects.dbHelper.GetColumnDefault(p))
                             End If
                         Catch ex As Exception
                         End Try

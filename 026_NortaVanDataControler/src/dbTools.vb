@@ -113,7 +113,7 @@ Partial Public Class dbHelper
                     HelpSession.AutoCreateOption = DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema
                     Using nestedUow As NestedUnitOfWork = HelpSession.BeginNestedUnitOfWork
                         Dim mySavedInstances As New XPCollection(nestedUow, Data.ObjectClassInfo)
-                        Using HLP As New CloneHelper(nestedUow)
+                        Using HLP As New PersistentObjects.CloneHelper(nestedUow)
                             For Each ID In Data
                                 HLP.Clone(ID, True)
                             Next
@@ -140,7 +140,7 @@ Partial Public Class dbHelper
                     HelpSession.AutoCreateOption = DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema
                     Using nestedUow As NestedUnitOfWork = HelpSession.BeginNestedUnitOfWork
                         Dim mySavedInstances As New XPCollection(nestedUow, Row.ClassInfo)
-                        Using HLP As New CloneHelper(nestedUow)
+                        Using HLP As New PersistentObjects.CloneHelper(nestedUow)
                             HLP.Clone(Row, True)
                         End Using
                         nestedUow.CommitChanges()
@@ -173,7 +173,7 @@ Partial Public Class dbHelper
                     If (IncludeDetails) Then
                         Dim ListItems As List(Of String) = (From p As XPMemberInfo In Row.ClassInfo.Members
                                                             Where (p.IsNonAssociationList OrElse p.IsAssociationList)
-                                                            Select p.Name).ToList(Of String)
+                                                            Select p.Name).ToList
 
                         For Each LI As String In ListItems
                             ' Members whose names start with "_" are not exported.

@@ -738,7 +738,7 @@ Namespace DevExpress.XtraReports.UI
 
 End Namespace
 
-Namespace DevExpress.XtraReports.Native
+Namespace DevExpress.XtraReports.Serialization
 
     Public NotInheritable Class FileFormatDetector
         ''' <summary>Xml when the stream starts (after white space and a byte-order mark) with '&lt;', else Code; the stream's position is kept.</summary>

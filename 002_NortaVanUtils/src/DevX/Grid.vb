@@ -231,7 +231,7 @@ Public Class Grid
         End Try
     End Sub
 
-    Private Shared Sub client_DownloadFileCompleted(sender As Object, e As ComponentModel.AsyncCompletedEventArgs)
+    Private Shared Sub client_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
             Dim targetView As GridView = sender.tag
             targetView.RestoreLayoutFromXml(LayoutFile(targetView))

@@ -1066,7 +1066,7 @@ Friend Module Helper
     Public Async Function Send(Row As Data.PersistentObjects.Model.Invoice) As Task(Of SignResult)
 
         Dim Result As SignResult = New SignResult
-        Dim Printer As Data.PersistentObjects.Model.FiscalPrinter = Tools.GetFiscalPrinter(Row)
+        Dim Printer As Data.PersistentObjects.Model.FiscalPrinter = MyData.Tools.GetFiscalPrinter(Row)
 
         Dim InvoiceType As Schema.Invoice.AadeBookInvoiceType = Helper.GetInvoiceType(Row)
         Dim docStream = exportToStream(InvoiceType)
@@ -1083,8 +1083,8 @@ Friend Module Helper
 
         Dim myBranch As Data.PersistentObjects.Model.Branch = Row.GetMemberValue("Branch")
 
-        Dim user As String = Tools.GetUserName(Row)
-        Dim key As String = Tools.GetApiKey(Row)
+        Dim user As String = MyData.Tools.GetUserName(Row)
+        Dim key As String = MyData.Tools.GetApiKey(Row)
         ' The service authenticates each call with these two headers. The credentials are resolved
         ' per row.
         httpClient.DefaultRequestHeaders.Add("aade-user-id", user)

@@ -127,7 +127,7 @@ Namespace Simply
 
 #End Region
 #Region "JSON"
-        Public Async Function CreateAuthorizationSignature() As Task
+        Public Async Function CreateAuthorizationSignature() As Threading.Tasks.Task
 
 
         End Function

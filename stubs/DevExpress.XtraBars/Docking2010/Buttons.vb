@@ -38,6 +38,43 @@ Namespace DevExpress.XtraBars.Docking2010
         Public Event Click As EventHandler
         Public Event CheckedChanged As EventHandler
 
+        ''' <summary>Raised when a setting that the shown button reflects changes.</summary>
+        Friend Event Changed As EventHandler
+
+        Private Sub OnChanged()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Public Shadows Property Caption As String
+            Get
+                Return MyBase.Caption
+            End Get
+            Set(value As String)
+                MyBase.Caption = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Shadows Property Enabled As Boolean
+            Get
+                Return MyBase.Enabled
+            End Get
+            Set(value As Boolean)
+                MyBase.Enabled = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Shadows Property Visible As Boolean
+            Get
+                Return MyBase.Visible
+            End Get
+            Set(value As Boolean)
+                MyBase.Visible = value
+                OnChanged()
+            End Set
+        End Property
+
         Public Sub New()
         End Sub
 
@@ -110,6 +147,7 @@ Namespace DevExpress.XtraBars.Docking2010
             End Get
             Set(value As Image)
                 _ImageOptions.Image = value
+                OnChanged()
             End Set
         End Property
 
@@ -129,6 +167,7 @@ Namespace DevExpress.XtraBars.Docking2010
             Set(value As Boolean)
                 If MyBase.Checked = value Then Return
                 MyBase.Checked = value
+                OnChanged()
                 RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End Set
         End Property
@@ -148,7 +187,7 @@ Namespace DevExpress.XtraBars.Docking2010
         Friend Function CreateControl(onClick As Action(Of WindowsUIButton), font As Font) As Control
             Dim ctl As ButtonBase
             If Style = ButtonStyle.CheckButton Then
-                ctl = New CheckBox With {.Appearance = Appearance.Button, .Checked = Checked, .AutoCheck = False}
+                ctl = New CheckBox With {.Appearance = Appearance.Button, .AutoCheck = False}
             Else
                 ctl = New Button()
             End If
@@ -156,20 +195,22 @@ Namespace DevExpress.XtraBars.Docking2010
             ctl.FlatStyle = FlatStyle.Flat
             ctl.FlatAppearance.BorderSize = 0
             ctl.Margin = New Padding(4)
-            ctl.Enabled = Enabled
             ctl.Tag = Me
             If font IsNot Nothing Then ctl.Font = font
-            If UseCaption OrElse Image Is Nothing Then ctl.Text = Caption
-            If Image IsNot Nothing Then
-                ctl.Image = Image
-                ctl.TextImageRelation = If(ImageLocation = ImageLocation.AboveText, TextImageRelation.ImageAboveText,
-                                        If(ImageLocation = ImageLocation.AfterText, TextImageRelation.TextBeforeImage, TextImageRelation.ImageBeforeText))
-            End If
+            Dim apply As EventHandler = Sub()
+                                            ctl.Enabled = Enabled
+                                            ctl.Visible = Visible
+                                            ctl.Text = If(UseCaption OrElse Image Is Nothing, Caption, "")
+                                            If Image IsNot Nothing Then ctl.Image = Image
+                                            ctl.TextImageRelation = If(ImageLocation = ImageLocation.AboveText, TextImageRelation.ImageAboveText,
+                                                                    If(ImageLocation = ImageLocation.AfterText, TextImageRelation.TextBeforeImage, TextImageRelation.ImageBeforeText))
+                                            Dim cb = TryCast(ctl, CheckBox)
+                                            If cb IsNot Nothing Then cb.Checked = Checked
+                                        End Sub
+            apply(Me, EventArgs.Empty)
+            AddHandler Changed, apply
+            AddHandler ctl.Disposed, Sub() RemoveHandler Changed, apply
             AddHandler ctl.Click, Sub() onClick(Me)
-            AddHandler CheckedChanged, Sub()
-                                           Dim cb = TryCast(ctl, CheckBox)
-                                           If cb IsNot Nothing AndAlso cb.Checked <> Checked Then cb.Checked = Checked
-                                       End Sub
             Return ctl
         End Function
 
@@ -239,17 +280,15 @@ Namespace DevExpress.XtraBars.Docking2010
             For Each b In Ordered(buttons)
                 Dim wb = TryCast(b, WindowsUIButton)
                 If wb IsNot Nothing Then
-                    If wb.Visible Then
-                        Dim ctl = wb.CreateControl(onPress, font)
-                        If wb.Image Is Nothing AndAlso wb.ImageIndex >= 0 AndAlso images IsNot Nothing Then
-                            Try
-                                Dim img As Image = images.Images(wb.ImageIndex)
-                                CType(ctl, ButtonBase).Image = img
-                            Catch
-                            End Try
-                        End If
-                        target.Add(ctl)
+                    Dim ctl = wb.CreateControl(onPress, font)
+                    If wb.Image Is Nothing AndAlso wb.ImageIndex >= 0 AndAlso images IsNot Nothing Then
+                        Try
+                            Dim img As Image = images.Images(wb.ImageIndex)
+                            CType(ctl, ButtonBase).Image = img
+                        Catch
+                        End Try
                     End If
+                    target.Add(ctl)
                 ElseIf TypeOf b Is WindowsUISeparator Then
                     target.Add(New Label With {.AutoSize = False, .Width = 2, .Height = 24, .BorderStyle = BorderStyle.Fixed3D, .Margin = New Padding(6, 4, 6, 4)})
                 End If

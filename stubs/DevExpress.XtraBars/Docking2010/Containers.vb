@@ -106,9 +106,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Event ActualActionsChanged As EventHandler
 
         Public Sub New()
+            AddHandler _Buttons.CollectionChanged, Sub() If IsActive Then _View.RefreshHeader()
         End Sub
 
         Public Sub New(container As IContainer)
+            Me.New()
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 

@@ -212,22 +212,13 @@ Namespace DevExpress.XtraBars.Docking2010.Customization
             MyBase.OnKeyDown(e)
         End Sub
 
-        Private Function AppearanceColor(name As String, fallback As Color) As Color
-            Try
-                Dim c As Color = CallByName(_Properties.Appearance, name, CallType.Get)
-                If c <> Color.Empty Then Return c
-            Catch
-            End Try
-            Return fallback
-        End Function
-
         Private Sub BuildLayout()
             If _Built Then Return
             _Built = True
             SuspendLayout()
             Controls.Clear()
-            Dim back = AppearanceColor("BackColor", BackColor)
-            Dim fore = AppearanceColor("ForeColor", Color.Black)
+            Dim back = If(_Properties.Appearance.BackColor = Color.Empty, BackColor, _Properties.Appearance.BackColor)
+            Dim fore = If(_Properties.Appearance.ForeColor = Color.Empty, Color.Black, _Properties.Appearance.ForeColor)
             BackColor = back
             ForeColor = fore
             Dim layout As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 1, .RowCount = 4, .Padding = New Padding(24), .AutoSize = True}

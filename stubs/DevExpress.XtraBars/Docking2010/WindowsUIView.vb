@@ -181,7 +181,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Private _SubtitleLabel As Label
         Private _HeaderButtons As FlowLayoutPanel
         Private _Content As Panel
-        Private _ActionBar As FlowLayoutPanel
+        Private _ActionBar As TableLayoutPanel
+        Private _LeftActions As FlowLayoutPanel
+        Private _RightActions As FlowLayoutPanel
         Private _Started As Boolean
 
         Public Event QueryStartupContentContainer As QueryContentContainerEventHandler
@@ -417,8 +419,14 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             _Header.Controls.Add(_HeaderButtons)
             _Header.Controls.Add(_BackButton)
             _Content = New Panel With {.Dock = DockStyle.Fill, .Name = "Content"}
-            _ActionBar = New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True, .MinimumSize = New Size(0, 8), .Padding = New Padding(4),
-                                                   .BackColor = Color.FromArgb(40, 40, 40), .ForeColor = Color.White, .WrapContents = True}
+            _ActionBar = New TableLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True, .ColumnCount = 2, .RowCount = 1, .Padding = New Padding(4),
+                                                    .BackColor = Color.FromArgb(40, 40, 40), .ForeColor = Color.White, .Visible = False}
+            _ActionBar.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
+            _ActionBar.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
+            _LeftActions = New FlowLayoutPanel With {.AutoSize = True, .Dock = DockStyle.Fill, .WrapContents = True}
+            _RightActions = New FlowLayoutPanel With {.AutoSize = True, .Dock = DockStyle.Fill, .WrapContents = True}
+            _ActionBar.Controls.Add(_LeftActions, 0, 0)
+            _ActionBar.Controls.Add(_RightActions, 1, 0)
             _Root.Controls.Add(_Content)
             _Root.Controls.Add(_ActionBar)
             _Root.Controls.Add(_Header)
@@ -567,7 +575,8 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Friend Sub RefreshActionBar()
             If _ActionBar Is Nothing Then Return
             _ActionBar.SuspendLayout()
-            _ActionBar.Controls.Clear()
+            _LeftActions.Controls.Clear()
+            _RightActions.Controls.Clear()
             Dim cancel As New NavigationBarsCancelEventArgs
             RaiseEvent NavigationBarsShowing(Me, cancel)
             If cancel.Cancel Then
@@ -577,7 +586,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                 Return
             End If
             Dim container = _Active
-            For Each a In ActualActions().OrderBy(Function(x) If(ActionBar.EdgeOf(x) = ActionEdge.Right, 1, 0))
+            For Each a In ActualActions()
                 Dim act = a
                 Dim can As Boolean
                 Try
@@ -591,9 +600,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                                             .MinimumSize = New Size(72, 48), .Margin = New Padding(4)}
                 btn.FlatAppearance.BorderSize = 0
                 AddHandler btn.Click, Sub() RunAction(act)
-                _ActionBar.Controls.Add(btn)
+                If ActionBar.EdgeOf(act) = ActionEdge.Right Then _RightActions.Controls.Add(btn) Else _LeftActions.Controls.Add(btn)
             Next
-            _ActionBar.Visible = _ActionBar.Controls.Count > 0
+            _ActionBar.Visible = _LeftActions.Controls.Count + _RightActions.Controls.Count > 0
             _ActionBar.ResumeLayout()
             If _ActionBar.Visible Then RaiseEvent NavigationBarsShown(Me, EventArgs.Empty)
         End Sub

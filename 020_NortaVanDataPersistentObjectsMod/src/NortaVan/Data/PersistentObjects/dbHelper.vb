@@ -193,7 +193,7 @@ Namespace Global.NortaVan.Data.PersistentObjects
             Return result
         End Function
 
-        Private Shared Function GetColumnDefault(Column As DevExpress.Xpo.Metadata.ReflectionPropertyInfo) As Object
+        Public Shared Function GetColumnDefault(Column As DevExpress.Xpo.Metadata.ReflectionPropertyInfo) As Object
             Dim Result As Object = Nothing
 
 
