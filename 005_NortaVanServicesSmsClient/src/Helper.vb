@@ -63,7 +63,9 @@ Public Class Helper
         ' Only accounts that were enabled when the cache was filled can match here, and they
         ' are matched by OID.
         Dim sm = (From m In Accounts Where m.Account.OID = Message.Account.OID Select m).FirstOrDefault
-        sm.Check(sm.Account.Provider, Message.MessageID)
+        Dim results = sm.Check(sm.Account.Provider, Message.MessageID)
+        Message.Status = results.Status
+        check = results.Status = SmsMsgStatus.Delivered
 
         Return check
 

@@ -5,6 +5,12 @@ Imports NortaVan.Data.Controler
 Public Module Providers
 
     ''' <summary>
+    ''' The base address of a local replacement of the providers, as "http://localhost:8090/sms", from the
+    ''' NORTAVAN_SMS_SERVER environment variable or appSettings key. Empty keeps the providers' own addresses.
+    ''' </summary>
+    Public Property Server As String = If(Environment.GetEnvironmentVariable("NORTAVAN_SMS_SERVER"), System.Configuration.ConfigurationManager.AppSettings("NORTAVAN_SMS_SERVER"))
+
+    ''' <summary>
     ''' An unknown provider gives an empty string rather than Nothing, so callers never receive a
     ''' null address.
     ''' </summary>
@@ -27,6 +33,8 @@ Public Module Providers
                 Case Else
                     ProviderAddr = ""
             End Select
+            ' A local replacement of the providers (Server) keeps each provider apart by its host name.
+            If Not String.IsNullOrEmpty(Server) AndAlso ProviderAddr <> "" Then ProviderAddr = Server.TrimEnd("/"c) & "/" & New Uri(ProviderAddr).Host & New Uri(ProviderAddr).AbsolutePath
             Return ProviderAddr
 
         End Get

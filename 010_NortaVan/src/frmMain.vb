@@ -42,6 +42,15 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub LookAndFeel_StyleChanged(sender As Object, e As EventArgs)
+        NortaVan.UI.BaseObjects.UIHelper.Settings("UI_Theme") = UserLookAndFeel.Default.SkinName
+        NortaVan.UI.BaseObjects.UIHelper.Settings.Save()
+    End Sub
+
+    Public Sub HideNavigationBar()
+        NortaVan.UI.Controls.UiHelper.Navigation.HideNavigationBar()
+    End Sub
+
     Private Function GetApperance() As AppearanceObject
         Dim appearanceObject As New AppearanceObject()
         Dim currentSkin As Skin = MetroUISkins.GetSkin(DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveLookAndFeel)

@@ -14,6 +14,7 @@ Public Enum SyncAction
 	Import = 1
 End Enum
 
+Namespace dbConvertor.Models
 ''' <summary>
 ''' ImportStatus and dbSchema are Short-based; the other enums here are Integer.
 ''' </summary>
@@ -23,6 +24,7 @@ Public Enum ImportStatus As Short
 	Imported = 2
 	[Error] = 3
 End Enum
+End Namespace
 
 Public Enum dbSchema As Short
 	Unknown = 0

@@ -1146,7 +1146,7 @@ Public Class OrbitSchema
                             oInvoice = DeliveryInvoice
                             ' One Outgoing is made per distinct OrdCode. The first line with that
                             ' code supplies the OrdID used to find the Orders row.
-                            For Each dtl As Decimal In bufferX.Select(Function(dtl) dtl.OrdCode).Distinct.ToList
+                            For Each dtl As Decimal In bufferX.Select(Function(line) line.OrdCode).Distinct.ToList
                                 Dim CarpetLine = (From dd In bufferX Where dd.OrdCode = dtl).FirstOrDefault
                                 ' This builds in SQL the same key that Orders rows get: year, then
                                 ' 000, then OrdCode left-padded to five digits. It must match for

@@ -88,7 +88,7 @@ Partial Public Class UltraSchema
                         .DESCRIPTION = Row.GetMemberValue("ENTP_GRDESC").ToString.TrimEnd
                         ' Color.FromName does not throw on an unknown name; it returns a color
                         ' whose ToArgb is 0.
-                        .COLOR = Drawing.Color.FromName(Row.GetMemberValue("ENTP_COLOR")).ToArgb
+                        .COLOR = System.Drawing.Color.FromName(Row.GetMemberValue("ENTP_COLOR")).ToArgb
                         .ICON = Nothing
                         .ENABLED = True
                         .SORT = Nothing
@@ -172,7 +172,7 @@ Partial Public Class UltraSchema
 
                         .CODE = Row.GetMemberValue(ID)
                         .DESCRIPTION = Row.GetMemberValue("ENFS_GRDESC").ToString.TrimEnd
-                        .COLOR = Drawing.Color.FromName(Row.GetMemberValue("ENTP_COLOR")).ToArgb
+                        .COLOR = System.Drawing.Color.FromName(Row.GetMemberValue("ENTP_COLOR")).ToArgb
                         .ICON = Nothing
                         .ENABLED = True
                         .SORT = Nothing
@@ -762,7 +762,7 @@ Partial Public Class UltraSchema
 
                         .Start = Row.GetMemberValue("DRHG_FROM")
                         .Finish = Row.GetMemberValue("DRHG_TO")
-                        .ForeColor = Drawing.Color.White.ToArgb
+                        .ForeColor = System.Drawing.Color.White.ToArgb
                     End With
                     CType(oDrHrGroup.Session, NortaVan.Data.BaseObjects.oUnitOfWork).CommitChanges()
                     result = ImportStatus.Imported

@@ -751,8 +751,7 @@ Public Class frmMain
     ' Setting DataSource fills the columns from dummy's public properties. The field names used
     ' below must match those property names.
     Me.GridControl.DataSource = (From x In GridRows
-                                 Order By x.Category
-                                 Select x).ThenBy(Function(y) y.Sort).ToList
+                                 Order By x.Category).ThenBy(Function(y) y.Sort).ToList
 
     With GridView
       With .OptionsCustomization
@@ -1054,11 +1053,11 @@ Partial Public Class frmMain
 
         Dim SourceXPDictionary As DevExpress.Xpo.Metadata.XPDictionary = New DevExpress.Xpo.Metadata.ReflectionDictionary
 
-        For Each tab In SourceTables
+        For Each tableName In SourceTables
           ' Tables listed in ExcludedFromSchema get no class. AddClass also skips some tables, and
           ' GetTable returns Nothing for them.
-          If Not Schema.ExcludedFromSchema.Contains(tab) Then
-            Dim table() As DevExpress.Xpo.DB.DBTable = SourceDbDataStore.GetStorageTables({tab})
+          If Not Schema.ExcludedFromSchema.Contains(tableName) Then
+            Dim table() As DevExpress.Xpo.DB.DBTable = SourceDbDataStore.GetStorageTables({tableName})
             Call AddClass(SourceXPDictionary, table(0))
 
           End If

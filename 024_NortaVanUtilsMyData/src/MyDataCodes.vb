@@ -120,120 +120,120 @@ Public Module MyDataCodes
     ''' sits at index N - 1, for example code 20 at index 19. Adding or reordering entries breaks
     ''' any lookup done by position instead of by Code.
     ''' </summary>
-    Public Function vatExemptionCategories() As List(Of vatExemptionCategory)
-        Dim List As New List(Of vatExemptionCategory)
+    Public Function vatExemptionCategories() As List(Of vatExemptionCategoryItem)
+        Dim List As New List(Of vatExemptionCategoryItem)
 
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 1,
                  .Description = "Χωρίς ΦΠΑ – άρθρο 2 και 3 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 2,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 5 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 3,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 13 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 4,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 14 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 5,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 16 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 6,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 19 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 7,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 22 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 8,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 24 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 9,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 25 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 10,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 26 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 11,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 27 του Κώδικα ΦΠΑ"
                  })
         ' Codes 11, 12 and 13 cite the same article and differ only in the trailing detail of the
         ' description, so match on Code rather than on text.
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 12,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 27  - Πλοία Ανοικτής Θαλάσσης του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 13,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 27.1.γ - Πλοία Ανοικτής Θαλάσσης του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 14,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 28 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 15,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 39 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 16,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 39α του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 17,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 40 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 18,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 41 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 19,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 47 του Κώδικα ΦΠΑ"
                  })
         ' Codes 20 to 23 describe VAT as included rather than absent, so grouping entries by the
         ' words "Χωρίς ΦΠΑ" leaves these four out.
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 20,
                  .Description = "ΦΠΑ εμπεριεχόμενος - άρθρο 43 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 21,
                  .Description = "ΦΠΑ εμπεριεχόμενος - άρθρο 44 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 22,
                  .Description = "ΦΠΑ εμπεριεχόμενος - άρθρο 45 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 23,
                  .Description = "ΦΠΑ εμπεριεχόμενος - άρθρο 46 του Κώδικα ΦΠΑ"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 24,
                  .Description = "Χωρίς ΦΠΑ - άρθρο 6 του Κώδικα ΦΠΑ"
                  })
         ' Codes 25 and 26 cite references outside the articles of the VAT code, and 27 covers any
         ' remaining exemptions.
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 25,
                  .Description = "Χωρίς ΦΠΑ - ΠΟΛ.1029/1995"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 26,
                  .Description = "Χωρίς ΦΠΑ - ΠΟΛ.1167/2015"
                  })
-        List.Add(New vatExemptionCategory With {
+        List.Add(New vatExemptionCategoryItem With {
                  .Code = 27,
                  .Description = "Λοιπές Εξαιρέσεις ΦΠΑ"
                  })

@@ -51,7 +51,7 @@ Public MustInherit Class iProvider
             Dim CenSlide As String = "http://einvoice.example"
             ' Selects the endpoint by provider and Demo flag.
             Select Case Printer
-                Case FiscalPrinter.MyData
+                Case NortaVan.Core.General.FiscalPrinter.MyData
                     Select Case Demo
                         Case False
                             Return "https://mydatapi.aade.gr/myDATA"
@@ -60,7 +60,7 @@ Public MustInherit Class iProvider
                     End Select
 
                 ' Both Demo branches of this provider return the same address.
-                Case FiscalPrinter.CenSlide
+                Case NortaVan.Core.General.FiscalPrinter.CenSlide
                     Select Case Demo
                         Case False
                             Return "https://app-test.simplycloud.gr/v1/provider/Send"

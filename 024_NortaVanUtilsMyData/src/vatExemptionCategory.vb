@@ -1,4 +1,4 @@
-Public Class vatExemptionCategory
+Public Class vatExemptionCategoryItem
     ''' <summary>
     ''' Holds 1 to 27, as filled by vatExemptionCategories.
     ''' </summary>

@@ -179,7 +179,7 @@ Public Class ConnectionHelper
                         ' Locking set explicitly on a model class wins; only classes without the
                         ' attribute get LockAll.
                         If Object.Equals(_ola, Nothing) Then
-                            _ola = New OptimisticLockingAttribute With {.LockingKind = OptimisticLockingBehavior.LockAll, .Enabled = True}
+                            _ola = New OptimisticLockingAttribute(True) With {.LockingKind = OptimisticLockingBehavior.LockAll}
                             rc.AddAttribute(_ola)
                         End If
                         '2. check for optimistick locking behavior

@@ -1,11 +1,7 @@
-' Stand-in for DevExpress.Xpo.Metadata.Helpers.ServiceField: the type of the service columns that NortaVan's CloneHelper skips.
+' Stand-in for DevExpress.Xpo.Metadata.Helpers.ServiceField: what the service columns (lock field, GCRecord) are, as NortaVan's CloneHelper tests members against it.
 Namespace DevExpress.Xpo.Metadata.Helpers
 
-    Public MustInherit Class ServiceField
-        Inherits XPMemberInfo
-        Protected Sub New(owner As XPClassInfo, name As String, memberType As Type)
-            MyBase.New(owner, name, memberType)
-        End Sub
-    End Class
+    Public Interface ServiceField
+    End Interface
 
 End Namespace

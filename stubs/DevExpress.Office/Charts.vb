@@ -247,8 +247,15 @@ Namespace DevExpress.XtraCharts
         Public ReadOnly Property TopNOptions As New TopNOptions()
     End Class
 
+    Public Class NumericSummaryOptions
+        ''' <summary>SUM([member]), COUNT(), AVG([member]), MIN([member]) or MAX([member]).</summary>
+        Public Property SummaryFunction As String
+    End Class
+
     Public Class Series
         Inherits SeriesBase
+
+        Private _dataSource As Object
 
         Public Sub New()
         End Sub
@@ -261,12 +268,57 @@ Namespace DevExpress.XtraCharts
         Public Property Name As String
         Public Property Tag As Object
         Public ReadOnly Property Points As New SeriesPointCollection()
+        Public ReadOnly Property NumericSummaryOptions As New NumericSummaryOptions()
+        Friend Owner As ChartControl
+
+        ''' <summary>Binds the series alone: one point per argument value, summarised by SummaryFunction or else the value members summed.</summary>
+        Public Property DataSource As Object
+            Get
+                Return _dataSource
+            End Get
+            Set(value As Object)
+                _dataSource = value
+                Points.Clear()
+                Dim rows = DevExpress.Office.Internal.Data.Rows(value)
+                Dim m = System.Text.RegularExpressions.Regex.Match(If(NumericSummaryOptions.SummaryFunction, ""), "^\s*(\w+)\s*\(\s*(?:\[([^\]]+)\])?\s*\)\s*$")
+                For Each g In rows.GroupBy(Function(r) DevExpress.Office.Internal.Data.Member(r, ArgumentDataMember))
+                    Dim v As Double()
+                    If m.Success Then
+                        Dim values = g.Select(Function(r) DevExpress.Office.Internal.Data.ToDouble(DevExpress.Office.Internal.Data.Member(r, m.Groups(2).Value))).ToList()
+                        Select Case m.Groups(1).Value.ToUpperInvariant()
+                            Case "COUNT" : v = {CDbl(g.Count())}
+                            Case "AVG", "AVERAGE" : v = {If(values.Count = 0, 0, values.Average())}
+                            Case "MIN" : v = {If(values.Count = 0, 0, values.Min())}
+                            Case "MAX" : v = {If(values.Count = 0, 0, values.Max())}
+                            Case Else : v = {values.Sum()}
+                        End Select
+                    ElseIf ValueDataMembers.Count = 0 Then
+                        v = {CDbl(g.Count())}
+                    Else
+                        v = ValueDataMembers.Select(Function(x) g.Sum(Function(r) DevExpress.Office.Internal.Data.ToDouble(DevExpress.Office.Internal.Data.Member(r, x)))).ToArray()
+                    End If
+                    Points.Add(New SeriesPoint(g.Key, v))
+                Next
+                If Owner IsNot Nothing Then Owner.ShowTable()
+            End Set
+        End Property
     End Class
 
     Public Class SeriesCollection
         Inherits Collection(Of Series)
         Friend Owner As ChartControl
         Private _updating As Integer
+
+        Default Public Overloads ReadOnly Property Item(name As String) As Series
+            Get
+                Return Me.FirstOrDefault(Function(s) s.Name = name)
+            End Get
+        End Property
+
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            MyBase.InsertItem(index, item)
+            item.Owner = Owner
+        End Sub
 
         Public Sub AddRange(series As IEnumerable)
             For Each s As Series In series.Cast(Of Object)().ToList()

@@ -649,6 +649,7 @@ Namespace DevExpress.XtraScheduler
     Public Class SchedulerViewRepository
         Public ReadOnly Property WorkWeekView As New WorkWeekView()
         Public ReadOnly Property DayView As New DayView()
+        Public ReadOnly Property FullWeekView As New WorkWeekView()
     End Class
 
     Public Class SchedulerViewBase

@@ -71,6 +71,8 @@ Namespace DevExpress.XtraSpreadsheet.UI
         Public Property AlwaysUpdateDescription As Boolean
         Public Property CaptionAsValue As Boolean
         Public Property IsEmptyHint As Boolean
+        Public Property Hint As String
+        Public Property Enabled As Boolean = True
     End Class
 
     Public Class SpreadsheetCommandGalleryItemGroup

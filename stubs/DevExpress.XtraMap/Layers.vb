@@ -168,12 +168,20 @@ Namespace DevExpress.XtraMap
             IO.File.WriteAllLines(filePath, If(_data Is Nothing, Enumerable.Empty(Of MapItem)(), _data.Items).Select(Function(i) ItemWkt(i)))
         End Sub
 
-        Public Sub ExportToSvg(filePath As String, options As SvgExportOptions)
+        ''' <summary>Writes the items as SVG polylines in the options' projection, scaled to the initial map size.</summary>
+        Public Sub ExportToSvg(filePath As String, scale As Double, options As SvgExportOptions)
             Dim inv = Globalization.CultureInfo.InvariantCulture
             Dim items = If(_data Is Nothing, Enumerable.Empty(Of MapItem)(), _data.Items)
+            Dim projection As ProjectionBase = If(TryCast(options?.CoordinateSystem, GeoMapCoordinateSystem)?.Projection, New SphericalMercatorProjection())
+            Dim size = If(options Is Nothing OrElse options.InitialMapSize.IsEmpty, New Size(1024, 1024), options.InitialMapSize)
+            Dim side = Math.Max(size.Width, size.Height) * scale
+            Dim toSvg = Function(p As DevExpress.Map.CoordPoint) As String
+                            Dim u = projection.GeoPointToMapUnit(New GeoPoint(p.GetY, p.GetX))
+                            Return (u.X * side).ToString(inv) & "," & (u.Y * side).ToString(inv)
+                        End Function
             IO.File.WriteAllText(filePath, "<svg xmlns=""http://www.w3.org/2000/svg"">" &
                 String.Concat(items.Select(Function(i) "<polyline fill=""none"" stroke=""black"" points=""" &
-                    String.Join(" ", i.GetPoints().Select(Function(p) p.GetX.ToString(inv) & "," & (-p.GetY).ToString(inv))) & """/>")) & "</svg>")
+                    String.Join(" ", i.GetPoints().Select(toSvg)) & """/>")) & "</svg>")
         End Sub
 
         Private Shared Function ItemWkt(i As MapItem) As String
@@ -200,6 +208,8 @@ Namespace DevExpress.XtraMap
     End Class
 
     Public Class SvgExportOptions
+        Public Property CoordinateSystem As MapCoordinateSystem
+        Public Property InitialMapSize As Size
     End Class
 
     Public MustInherit Class MapTileSourceBase

@@ -262,10 +262,10 @@ Namespace DevExpress.XtraMap
                 End If
             Next
             Dim pt As New PointF(point.X, point.Y)
-            Dim toScreen As Func(Of CoordPoint, PointF) = Function(p) ToScreen(p)
+            Dim project As Func(Of CoordPoint, PointF) = Function(p) Me.ToScreen(p)
             For Each l In Layers.OfType(Of MapItemsLayerBase)().Where(Function(x) x.Visible).OrderByDescending(Function(x) x.ZIndex)
                 For Each item In l.DisplayedItems().Reverse()
-                    If item.IsHitTestVisible AndAlso item.HitTest(pt, toScreen) Then info.Add(item)
+                    If item.IsHitTestVisible AndAlso item.HitTest(pt, project) Then info.Add(item)
                 Next
             Next
             Return info

@@ -39,7 +39,7 @@ Public Class GridLayoutTests
 
     <Fact>
     Public Sub SavedLayout_IsRestoredWhenTheGridIsInitialized()
-        Dim layout = String.Format("Tests\{0}.xml", Guid.NewGuid())
+        Dim layout = String.Format("{0}.xml", Guid.NewGuid())
         Try
             Using form As New Form()
                 Dim view = NewGrid(form, layout)
@@ -67,7 +67,7 @@ Public Class GridLayoutTests
 
     <Fact>
     Public Sub Initialize_ThrowsWhenTheSavedLayoutIsNotXml()
-        Dim layout = String.Format("Tests\{0}.xml", Guid.NewGuid())
+        Dim layout = String.Format("{0}.xml", Guid.NewGuid())
         Using form As New Form()
             Dim view = NewGrid(form, layout)
             Grid.SaveGridLayout(view)

@@ -539,7 +539,7 @@ Namespace Model
 		Dim nCase = True
 		Dim q As String = Nothing
 
-		Select Case Equals(Me.ClassInfo.BaseClass.TableName, Nothing)
+		Select Case Equals(Me.ClassInfo.BaseClass.TableName, Nothing) OrElse Not Me.ClassInfo.BaseClass.IsPersistent
 			Case False
 				' The lock column is read from the base class's table when that table exists. A
 				' null column reads as -1, and a missing row makes CInt of Nothing return 0.
@@ -570,7 +570,7 @@ Namespace Model
 		Try
 			Dim q As String = Nothing
 
-			Select Case Equals(Me.ClassInfo.BaseClass.TableName, Nothing)
+			Select Case Equals(Me.ClassInfo.BaseClass.TableName, Nothing) OrElse Not Me.ClassInfo.BaseClass.IsPersistent
 				Case False
 					q = String.Format("SELECT MAX(Counter) from {0}", Me.ClassInfo.BaseClass.TableName)
 				Case nCase

@@ -409,7 +409,7 @@ Public Class IntBase
         Dim sSql As String = Nothing
         ' A class whose base class has no table is queried on its own table; otherwise the base
         ' class's table is queried.
-        If Equals(Me.ClassInfo.BaseClass.TableName, Nothing) Then
+        If Equals(Me.ClassInfo.BaseClass.TableName, Nothing) OrElse Not Me.ClassInfo.BaseClass.IsPersistent Then
             sSql = String.Format("Select isnull(OptimisticLockField,-1) From {0} where OID='{1}'", Me.ClassInfo.TableName, OID.ToString)
         Else
             sSql = String.Format("Select isnull(OptimisticLockField,-1) From {0} where OID='{1}'", Me.ClassInfo.BaseClass.TableName, OID.ToString)

@@ -12,21 +12,6 @@ Imports System.Net.Http.Headers
 Namespace Aade
 Friend Module Helper
     ''' <summary>
-    ''' Decides whether the rows are grouped by classification and VAT, or emitted one per item.
-    ''' </summary>
-    Private Function GroupCodes(Row As Data.PersistentObjects.Model.Invoice) As Boolean
-        Dim Result As Boolean = False
-        ' The lookup uses the document type and the owner's runtime type name, so each entity
-        ' class needs its own match entry.
-        Dim Q As IQueryable(Of Data.PersistentObjects.Model.DocuTypeMatch) = From x In New XPQuery(Of Data.PersistentObjects.Model.DocuTypeMatch)(Row.Session) Where x.DocumentType.OID = Row.TYPE.OID And x.Owner = Row.GetType.FullName
-        Dim R As Data.PersistentObjects.Model.DocuTypeMatch = Q.FirstOrDefault
-        ' With no match entry, the document defaults to one row per item.
-        If R IsNot Nothing Then
-            Result = R.GroupCodes
-        End If
-        Return Result
-    End Function
-    ''' <summary>
     ''' Builds a delivery document. Delivery notes carry zero amounts and movement data. Other types
     ''' carry discounted amounts and payments.
     ''' </summary>

@@ -1,4 +1,4 @@
-Namespace NortaVan.Services.SmsClient.Yuboto
+Namespace Global.NortaVan.Services.SmsClient.Yuboto
 
     ''' <summary>
     ''' Property names are lower-case so Newtonsoft.Json, which writes property names unchanged by

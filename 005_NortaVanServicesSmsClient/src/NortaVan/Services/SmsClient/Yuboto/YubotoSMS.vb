@@ -1,4 +1,4 @@
-Namespace NortaVan.Services.SmsClient.Yuboto
+Namespace Global.NortaVan.Services.SmsClient.Yuboto
 
     ' // Response for the Get Cost API
     Public Class CostResponse
@@ -251,6 +251,14 @@ Namespace NortaVan.Services.SmsClient.Yuboto
         ' /// List of dlr
         ' /// </summary>
         Public Property dlr As List(Of DlrPhonenumberChannel)
+    End Class
+
+    ' /// <summary>
+    ' /// One message sent to the phone number, on one channel: its id and report.
+    ' /// </summary>
+    Public Class DlrPhonenumberChannel
+        Inherits DlrChannel
+        Public Property id As String
     End Class
 
 End Namespace
