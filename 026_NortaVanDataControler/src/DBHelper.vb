@@ -27,7 +27,7 @@ Partial Public Class dbHelper
         Return ConnectionHelper.CreateUnitOfWork(LogMode.Full, True, False, LockingOption.Optimistic, OptimisticLockingReadBehavior.Mixed)
       Else
         Dim Profile As dbProfile = Defaults.CurrentProfile
-        Return ConnectionHelper.CreateUnitOfWork(Profile.dbLogMode, True, False, Profile.dbOptimisticLockingReadBehavior, Profile.dbOptimisticLockingReadBehavior)
+        Return ConnectionHelper.CreateUnitOfWork(Profile.dbLogMode, True, False, If(Profile.dbOptimisticLocking, LockingOption.Optimistic, LockingOption.None), Profile.dbOptimisticLockingReadBehavior)
       End If
     End Get
   End Property

@@ -3,19 +3,23 @@ Namespace Microsoft.SqlServer.Management.Common
 
     Public Class ServerConnection
 
+        Public Sub New()
+        End Sub
+
         Public Sub New(serverInstance As String)
             Me.ServerInstance = serverInstance
         End Sub
 
         Public Sub New(serverInstance As String, userName As String, password As String)
-            Me.New(serverInstance)
+            Me.ServerInstance = serverInstance
             Me.Login = userName
             Me.Password = password
+            Me.LoginSecure = False
         End Sub
 
-        Public ReadOnly Property ServerInstance As String
-        Public ReadOnly Property Login As String
-        Public ReadOnly Property Password As String
+        Public Property ServerInstance As String
+        Public Property Login As String
+        Public Property Password As String
 
     End Class
 

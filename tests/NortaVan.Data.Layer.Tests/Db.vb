@@ -28,11 +28,14 @@ Public Module Db
         Dim file = If(provider = dbFormat.SQLite, profile.Database, Path.Combine(Environment.GetEnvironmentVariable("NORTAVAN_SQLSERVER_FOLDER"), profile.Database & ".sqlite"))
         IO.File.Create(file).Dispose()
         Assert.True(NortaVan.Data.PersistentObjects.dbHelper.Connect(profile))
+        ' Signed in as the Admin user that CheckForDefaults made.
+        NortaVan.Data.Controler.dbHelper.Defaults.CurrentUser = NortaVan.Data.PersistentObjects.dbHelper.Session.GetObjectByKey(Of User)(Guid.Empty)
         Return profile
     End Function
 
+    ''' <summary>A unit of work as the screens take it, signed in as the current user.</summary>
     Public Function NewUnitOfWork() As oUnitOfWork
-        Return New oUnitOfWork(NortaVan.Data.PersistentObjects.dbHelper.Session.DataLayer, LogMode.Full, "tester", True, False, LockingOption.Optimistic)
+        Return NortaVan.Data.Controler.dbHelper.NewUnitOfWork
     End Function
 
 End Module

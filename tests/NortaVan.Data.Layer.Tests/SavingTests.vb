@@ -18,7 +18,7 @@ Public Class SavingTests
             Dim c1 = uow.GetObjectByKey(Of Customer)(oid1)
             Dim c2 = uow.GetObjectByKey(Of Customer)(oid2)
             Assert.NotEqual(Guid.Empty, oid1)
-            Assert.Equal("tester", c1.CreatedBy)
+            Assert.Equal("Admin", c1.CreatedBy)
             Assert.Equal(Environment.MachineName, c1.CreatedByMachine)
             Assert.True(c1.Created > Date.Now.AddMinutes(-5))
             ' Counter: MAX + 1 over the table, the placeholder row holding 0.
@@ -48,7 +48,7 @@ Public Class SavingTests
         End Using
         Using uow = Db.NewUnitOfWork()
             Dim c = uow.GetObjectByKey(Of Customer)(oid)
-            Assert.Equal("tester", c.UpdatedBy)
+            Assert.Equal("Admin", c.UpdatedBy)
             Assert.True(c.Updated > Date.Now.AddMinutes(-5))
             Dim update = New XPQuery(Of Audit)(uow).Where(Function(a) a.G = oid AndAlso a.Action = Core.General.Action.Update).ToList
             Assert.Single(update)

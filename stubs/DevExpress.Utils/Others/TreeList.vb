@@ -94,6 +94,11 @@ Namespace DevExpress.XtraTreeList.Nodes
             Return If(Values IsNot Nothing AndAlso columnIndex < Values.Length, Values(columnIndex), Nothing)
         End Function
 
+        Public Sub SetValue(columnIndex As Integer, value As Object)
+            Values(columnIndex) = value
+            If columnIndex = 0 Then View.Text = Convert.ToString(value)
+        End Sub
+
         Public Function GetDisplayText(columnIndex As Integer) As String
             Return Convert.ToString(GetValue(columnIndex))
         End Function

@@ -499,10 +499,6 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    Public Class TileBarItem
-        Inherits TileItem
-    End Class
-
     ''' The plain button that shows one tile; it reports double clicks too.
     Friend Class TileButton
         Inherits Button

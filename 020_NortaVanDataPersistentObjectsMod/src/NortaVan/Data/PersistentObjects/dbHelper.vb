@@ -514,6 +514,8 @@ Namespace Global.NortaVan.Data.PersistentObjects
             Protected Friend Shared Sub CreateSession(Datalayer As DevExpress.Xpo.IDataLayer)
                 Try
                     _Session = New oSession(Datalayer, logMode, True, False)
+                    ' The units of work of NortaVan.Data.Controler.dbHelper open on this same data layer.
+                    DevExpress.Xpo.XpoDefault.DataLayer = Datalayer
                     ' With modified properties tracked, XPO can write and lock-check only the
                     ' changed fields under optimistic locking.
                     _Session.TrackPropertiesModifications = True
