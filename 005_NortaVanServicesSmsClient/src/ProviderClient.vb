@@ -65,9 +65,9 @@ Public MustInherit Class ProviderClient
     Protected Shared Function ToStatus(Text As String) As SmsMsgStatus
         Dim word = If(Text, "").Replace("_", "").Replace(" ", "").Trim
         Select Case word.ToUpperInvariant
-            Case "UNDELIVERED", "NOTDELIVERED", "UNDELIV"
+            Case "UNDELIVERED"
                 Return SmsMsgStatus.NotDelivered
-            Case "QUEUE", "QUEUED", "SCHEDULED", "ACCEPTED"
+            Case "QUEUE", "ACCEPTED"
                 Return SmsMsgStatus.Pending
         End Select
         Dim status As SmsMsgStatus

@@ -25,7 +25,7 @@ Public Class frmBase
   ''' UIHelper.Settings must be assigned before the skin is applied, because the skin name is read
   ''' from the "UI_Theme" setting.
   ''' </summary>
-  Public Sub New(ByVal Settings As System.Configuration.ApplicationSettingsBase, Optional ByVal App As Apps = Apps.Workflow, Optional ByVal Feature As Feature = 0)
+  Public Sub New(ByVal Settings As System.Configuration.ApplicationSettingsBase, Optional ByVal App As Apps = Apps.Workflow, Optional ByVal Feature As NortaVan.Core.General.Feature = 0)
     MyBase.New()
     InitializeComponent()
 

@@ -137,7 +137,7 @@ Public Class oBaseRecordEditor
                 ' Creates a new record by reflection from the class named in Infos. The class
                 ' must be in NortaVan.Data.PersistentObjects and accept a unit of work as its
                 ' only constructor argument.
-                _Datasource = tmpAsm.CreateInstance(Infos.FullName, True, BindingFlags.Default, Nothing, {dbHelper.NewUnitOfWork}, Nothing, Nothing)
+                _Datasource = tmpAsm.CreateInstance(Infos.FullName, True, BindingFlags.Default, Nothing, {NortaVan.Data.Controler.dbHelper.NewUnitOfWork}, Nothing, Nothing)
                 If Not Equals(Params, Nothing) Then
                     For Each par As FieldValue In Params
                         ' XPO objects may only reference objects of their own session.
@@ -314,7 +314,7 @@ Public Class oBaseRecordEditor
         If Info IsNot Nothing Then
             ' Passing a type replaces Infos. Otherwise the metadata set by the constructor is
             ' used.
-            Infos = dbHelper.ClassInfos(Info)
+            Infos = NortaVan.Data.Controler.dbHelper.ClassInfos(Info)
         End If
         Try
             Me.SuspendLayout()

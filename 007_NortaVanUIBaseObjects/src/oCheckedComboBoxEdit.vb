@@ -48,7 +48,7 @@ Public Class oCheckedComboBoxEdit
             Dim pDataSource As DataTable
             ' EnumTable rows expose "DES" as the text and "OID" as the key, which the
             ' DataTable branch of the display text handler relies on.
-            pDataSource = dbHelper.EnumTable(thisColumnRole.Type, resMan, True, thisColumnRole.ZeroBased, thisColumnRole.ResourcePrefix)
+            pDataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(thisColumnRole.Type, resMan, True, thisColumnRole.ZeroBased, thisColumnRole.ResourcePrefix)
             Me.Properties.DataSource = pDataSource
             Me.Properties.DisplayMember = "DES"
             Me.Properties.ValueMember = "OID"
@@ -59,7 +59,7 @@ Public Class oCheckedComboBoxEdit
             ' Only types whose direct base type is the role type are listed, so deeper
             ' descendants are left out.
             Dim ObjTypes As List(Of KeyValuePair(Of String, Type)) = dbHelper.XPLiteObjects.Where(Function(o) o.Value.BaseType Is thisColumnRole.Type).ToList
-            Dim dataSource As DataTable = dbHelper.TableNames(ObjTypes)
+            Dim dataSource As DataTable = NortaVan.Data.PersistentObjects.dbHelper.TableNames(ObjTypes)
             Me.Properties.DataSource = dataSource
             Me.Properties.DisplayMember = "DES"
             Me.Properties.ValueMember = "OID"
@@ -73,7 +73,7 @@ Public Class oCheckedComboBoxEdit
             Me.Properties.ValueMember = IIf(Not object.Equals(thisColumnRole.ValueMember, Nothing), thisColumnRole.ValueMember, "OID")
             ' The data source is an XPCollection of the Owner class, which the display text
             ' handler resolves item by item.
-            Me.Properties.DataSource = dbHelper.xpCollection(dbHelper.ClassInfos(thisColumnRole.Owner), Nothing)
+            Me.Properties.DataSource = NortaVan.Data.PersistentObjects.dbHelper.xpCollection(NortaVan.Data.Controler.dbHelper.ClassInfos(thisColumnRole.Owner), Nothing)
         End If
         Dim thisEntryMethod = DirectCast(field.FindAttributeInfo(GetType(oFieldEntryMethod)), oFieldEntryMethod)
         ' VisibleOnly entry makes the editor read-only after all configuration is done.

@@ -42,7 +42,7 @@ Public Class oComboBoxEdit
                         Dim objectType = DirectCast(lookField, oColumnRole).Type.GetCustomAttributes(GetType(DevExpress.Xpo.PersistentAttribute), False).FirstOrDefault
                         If Not object.Equals(objectType, Nothing) Then
                             Dim ObjTypes As List(Of KeyValuePair(Of String, Type)) = dbHelper.XPLiteObjects.Where(Function(o) o.Value.BaseType Is DirectCast(lookField, oColumnRole).Type).ToList
-                            Dim dataSource As DataTable = dbHelper.TableNames(ObjTypes)
+                            Dim dataSource As DataTable = NortaVan.Data.PersistentObjects.dbHelper.TableNames(ObjTypes)
                             For Each itemraw As DataRow In dataSource.Rows
                                 Me.Properties.Items.Add(itemraw("OID"))
                             Next

@@ -85,7 +85,7 @@ Public Class oImageComboBoxEdit
             If Not Object.Equals(c, Nothing) Then
                 ' Only values that have a row in this table get an item. They appear in enum
                 ' declaration order and take their text from the DES column.
-                Dim OrdTable As DataTable = dbHelper.EnumTable(c.Type, em, True, False, c.ResourcePrefix)
+                Dim OrdTable As DataTable = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(c.Type, em, True, False, c.ResourcePrefix)
                 For Each ev In [Enum].GetValues(c.Type)
                     Try
                         Dim Row As DataRow = OrdTable.Rows.Find(ev)
@@ -168,7 +168,7 @@ Public Class oImageComboBoxEdit
                     Select Case Object.Equals(AType, Nothing)
                         Case False
                             Dim NameList = dbHelper.XPLiteObjects.Where(Function(i) i.Value.BaseType Is DirectCast(ColumnRole, oColumnRole).Type).ToList
-                            Dim TableList As DataTable = dbHelper.TableNames(NameList)
+                            Dim TableList As DataTable = NortaVan.Data.PersistentObjects.dbHelper.TableNames(NameList)
 
                             For Each ARow As DataRow In TableList.Rows
                                 Try

@@ -263,7 +263,7 @@ Public Class oIndex
                     If ColView.FieldName.Contains(".") Then
                         Dim Alias1 = ColView.FieldName.Split(".")(0)
 
-                        Dim TableName As String = dbHelper.ClassInfos(Alias1).TableName
+                        Dim TableName As String = NortaVan.Data.Controler.dbHelper.ClassInfos(Alias1).TableName
                         Caption = Tables.ResourceManager.GetString(TableName).Split(";")(0)
                     Else
                         ' Column captions are looked up by the upper-case field name.
@@ -326,7 +326,7 @@ Public Class oIndex
 
                             Case FieldRole.ImageComboBoxEdit
                                 'Το γνώρισμα Attribute για την εισαγωγή της εικόνας πρέπει να περιέχει όλους του τύπους προς επιλογή
-                                Dim modeltypes = dbHelper.ModelTypesCollection(Attribute.Owner)
+                                Dim modeltypes = NortaVan.Data.Controler.dbHelper.ModelTypesCollection(Attribute.Owner)
 
                             Case FieldRole.CheckComboBoxEdit
                                 ColView.ColumnEdit = New oRepositoryItemCheckedComboBoxEdit(PI)
@@ -344,7 +344,7 @@ Public Class oIndex
                             Dim lookup = New RepositoryItemGridLookUpEdit With
                                 {
                                     .Name = String.Format("ri_{0}", ColView.FieldName),
-                                    .DataSource = dbHelper.EnumTable(PI.MemberType, False, False, Nothing),
+                                    .DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(PI.MemberType, False, False, Nothing),
                                     .ValueMember = "OID",
                                     .DisplayMember = "DES",
                                     .UseAdvancedMode = DefaultBoolean.True,
@@ -411,7 +411,7 @@ Public Class oIndex
 
     Public Function LoadGridLayout() As Boolean
         Dim result As Boolean = False
-        If File.Exists(LayoutFile()) Then
+        If System.IO.File.Exists(LayoutFile()) Then
             Try
                 GridView.RestoreLayoutFromXml(LayoutFile)
                 result = True
@@ -474,14 +474,14 @@ Public Class oIndex
                     ' DefaultCriteria, and zero or less loads every record of the class.
                     Select Case Year > 0
                         Case True
-                            Filter = dbHelper.Filtering.DefaultCriteria(Infos, dbHelper.Filtering.FieldSource.Year, Year)
+                            Filter = NortaVan.Data.Controler.dbHelper.Filtering.DefaultCriteria(Infos, NortaVan.Data.Controler.dbHelper.Filtering.FieldSource.Year, Year)
                         Case False
                             Filter = Nothing
                     End Select
             End Select
 
 
-            BroadCriteria = New XPCollection(dbHelper.NewUnitOfWork, Infos.ClassType, Filter)
+            BroadCriteria = New XPCollection(NortaVan.Data.Controler.dbHelper.NewUnitOfWork, Infos.ClassType, Filter)
 
             BroadCriteria.LoadAsync(AddressOf CallBackLoadRecords)
         Catch ex As Exception

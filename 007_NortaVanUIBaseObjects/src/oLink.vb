@@ -23,6 +23,7 @@ Imports System.Reflection
         MyBase.New()
         'This call is required by the Component Designer.
         InitializeComponent()
+        AddHandler dx_GridControl.EmbeddedNavigator.ButtonClick, AddressOf dx_GridControl_EmbeddedNavigator_ButtonClick
 
         _field = Field
         _Association = Association
@@ -54,6 +55,7 @@ Imports System.Reflection
         MyBase.New()
         'This call is required by the Component Designer.
         InitializeComponent()
+        AddHandler dx_GridControl.EmbeddedNavigator.ButtonClick, AddressOf dx_GridControl_EmbeddedNavigator_ButtonClick
 
         _field = Field
         _Association = Association
@@ -135,7 +137,7 @@ Imports System.Reflection
     ''' the grid add a row, ChildRecord opens an editor for a new record, and HiddenRecord opens the
     ''' picker.
     ''' </summary>
-    Private Sub dx_GridControl_EmbeddedNavigator_ButtonClick(sender As Object, e As NavigatorButtonClickEventArgs) Handles dx_GridControl.EmbeddedNavigator.ButtonClick
+    Private Sub dx_GridControl_EmbeddedNavigator_ButtonClick(sender As Object, e As NavigatorButtonClickEventArgs)
         Select Case e.Button.ButtonType
             Case NavigatorButtonType.Append
                 If Not Equals(attr, Nothing) Then
@@ -153,7 +155,7 @@ Imports System.Reflection
                             If Not Equals(CurrentSource, Nothing) Then
                                 prs = CurrentSource.Session
                             Else
-                                prs = dbHelper.NewUnitOfWork
+                                prs = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
                             End If
 
                             ' Persistent classes are built through their Session constructor. The

@@ -166,7 +166,7 @@ Public Class oRecordEditor
     ''' <summary>
     ''' Passes the scanned data on with its barcode type.
     ''' </summary>
-    Event OnDataReceived(t As BarcodeType, e As String)
+    Event OnDataReceived(t As Motorola.Snapi.Constants.Enums.BarcodeType, e As String)
 
     ''' <summary>
     ''' Switches every attached device to the given USB host mode and then sets the attribute on
@@ -551,22 +551,22 @@ Public Class oRecordEditor
                 ctrl = New FastColoredTextBox With {.Name = Field.Name,
                                                     .Tag = Field.Name,
                                                     .Language = Language.HTML,
-                                                    .BackColor = Color.LightGray,
-                                                    .ForeColor = Color.Black}
+                                                    .BackColor = System.Drawing.Color.LightGray,
+                                                    .ForeColor = System.Drawing.Color.Black}
             Case FieldRole.Layout
                 ctrl = New FastColoredTextBox With {.Name = Field.Name,
                                                     .Tag = Field.Name,
                                                     .Language = Language.Custom,
-                                                    .BackColor = Color.LightGray,
-                                                    .ForeColor = Color.Black}
+                                                    .BackColor = System.Drawing.Color.LightGray,
+                                                    .ForeColor = System.Drawing.Color.Black}
             Case FieldRole.Path, FieldRole.Pattern
                 ctrl = New oButtonEdit(Field) With {.Name = Field.Name, .Tag = Field.Name}
             Case FieldRole.XML
                 ctrl = New FastColoredTextBox With {.Name = Field.Name,
                                                     .Tag = Field.Name,
                                                     .Language = Language.SQL,
-                                                    .BackColor = Color.LightGray,
-                                                    .ForeColor = Color.Black, .Multiline = True}
+                                                    .BackColor = System.Drawing.Color.LightGray,
+                                                    .ForeColor = System.Drawing.Color.Black, .Multiline = True}
             Case FieldRole.Number, FieldRole.Value
                 ctrl = New oTrackBar(Field)
 

@@ -43,7 +43,7 @@ Public Class oRepositoryItemCheckedComboBoxEdit
                     Dim rmKey As String = String.Format("NortaVan.Core.Resources.{0}", oColumnAttr.Resource.Name)
                     rm = New ResourceManager(rmKey, oColumnAttr.Resource.Assembly)
 
-                    Me.DataSource = dbHelper.EnumTable(oColumnAttr.Type, rm, True, False, oColumnAttr.ResourcePrefix)
+                    Me.DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(oColumnAttr.Type, rm, True, False, oColumnAttr.ResourcePrefix)
                 Else
                     ' The resource base name follows the enum's name:
                     ' NortaVan.Core.General.Status becomes NortaVan.Core.Resources.Status.
@@ -79,7 +79,7 @@ Public Class oRepositoryItemCheckedComboBoxEdit
             ElseIf Not Object.Equals(oColumnAttr.Owner, Nothing) Then
                 Me.DisplayMember = IIf(Not Object.Equals(oColumnAttr.DisplayMember, Nothing), oColumnAttr.DisplayMember, Me.DisplayMember)
                 Me.ValueMember = IIf(Not Object.Equals(oColumnAttr.ValueMember, Nothing), oColumnAttr.ValueMember, "OID")
-                Me.DataSource = dbHelper.xpCollection(dbHelper.ClassInfos(oColumnAttr.Owner), Nothing)
+                Me.DataSource = NortaVan.Data.PersistentObjects.dbHelper.xpCollection(NortaVan.Data.Controler.dbHelper.ClassInfos(oColumnAttr.Owner), Nothing)
             End If
         End If
     End Sub

@@ -57,7 +57,7 @@ Public Class oRepositoryItemComboBox
                 ' When the attribute is present, items come from the attribute's Type through
                 ' EnumTable, not from the field's own enum type. Rows that Find cannot match
                 ' are skipped.
-                Dim dt As DataTable = dbHelper.EnumTable(oColumnAttr.Type, rmItem, True, False, oColumnAttr.ResourcePrefix)
+                Dim dt As DataTable = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(oColumnAttr.Type, rmItem, True, False, oColumnAttr.ResourcePrefix)
                 For Each enumItem In [Enum].GetValues(oColumnAttr.Type)
                     ' Each value has its own Try, so one failing value does not stop the rest.
                     Try
@@ -259,7 +259,7 @@ Public Class oRepositoryItemImageComboBoxEdit
             Me.LargeImages = oImages
 
             If Not Object.Equals(oColumnAttr, Nothing) Then
-                Dim dt As DataTable = dbHelper.EnumTable(oColumnAttr.Type, rmItem, True, False, oColumnAttr.ResourcePrefix)
+                Dim dt As DataTable = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(oColumnAttr.Type, rmItem, True, False, oColumnAttr.ResourcePrefix)
                 For Each enumItem In [Enum].GetValues(oColumnAttr.Type)
                     Try
                         Dim dr As DataRow = dt.Rows.Find(enumItem)

@@ -105,7 +105,7 @@ Public Class CarpetCleaningScreen
 		Select Case UiHelper.MainFeature
 
 
-			Case Feature.Administration
+			Case Feature.Administration, Feature.Invoicing
 
 				Items.Add(tile_ControlPanel)
 				Items.Add(tile_Stats)

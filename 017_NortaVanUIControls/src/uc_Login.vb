@@ -102,7 +102,7 @@ Public Class uc_Login
 
     End Sub
 
-    Private Sub OnButtonClick(ByVal sender As Object, ByVal args As DxHtmlElementMouseEventArgs)
+    Private Sub OnButtonClick(ByVal sender As Object, ByVal args As DxHtmlElementMouseEventArgs) Handles htmlContentControl.ElementMouseClick
 
         Dim TestDevice As Boolean = True
 

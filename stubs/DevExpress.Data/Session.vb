@@ -919,6 +919,7 @@ Namespace DevExpress.Xpo
                 End If
                 If store.Execute(sql, values) = 0 AndAlso lockMember IsNot Nothing AndAlso LockingOption = LockingOption.Optimistic Then
                     lockMember.SetValue(obj, oldLock)
+                    Console.Error.WriteLine("DBG " & info.TableName & " " & CStr(KeyOf(obj).ToString()) & " old=" & If(oldLock Is Nothing, "null", oldLock.ToString()) & " stored=" & CStr(If(store.Scalar("SELECT " & SqliteStore.Quote(lockMember.MappingField) & " FROM " & table & " WHERE " & SqliteStore.Quote(keyMember.MappingField) & " = @p0", New Object() {SqliteStore.ToDb(KeyOf(obj))}), "none").ToString()))
                     Throw New DevExpress.Xpo.DB.Exceptions.LockingException()
                 End If
             End If
@@ -1210,6 +1211,7 @@ Namespace DevExpress.Xpo
             For Each obj In ToSaveList().ToList()
                 If IsDeletedObject(obj) Then Continue For
                 Dim target = DirectCast(GetParentObject(obj), PersistentBase)
+                Console.Error.WriteLine("DBGN " & obj.ClassInfo.TableName & " " & KeyOf(obj).ToString() & " objSessNested=" & (obj.Session Is Me).ToString() & " tgtSessParent=" & (target.Session Is Parent).ToString() & " tgtNew=" & Parent.IsNewObject(target).ToString())
                 CopyValues(obj, target, Function(o) GetParentObject(o))
                 Parent.Save(target)
                 obj.OldValues.Clear()

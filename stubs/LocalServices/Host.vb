@@ -10,7 +10,11 @@ Public Class Host
         New NavixyService,
         New VivaService,
         New SupportService,
-        New ActivationService
+        New ActivationService,
+        New SmsService,
+        New MyDataService,
+        New SimplyService,
+        New ParochosService
     }
 
     Private Shared _listener As HttpListener

@@ -87,12 +87,12 @@ Public Class JobsTests
     Public Sub ExportTable_WritesTheRowsToAnXmlFile()
         Db.Connect()
         Using uow = Db.NewUnitOfWork()
-            Dim c As New Advertisement(uow) With {.CODE = "01", .DESCRIPTION = "Exported"}
+            Dim c As New Customer(uow) With {.LastName = "Exported"}
             uow.CommitChanges()
         End Using
-        Dim data As New XPCollection(Helper.Session, GetType(Advertisement))
+        Dim data As New XPCollection(Helper.Session, GetType(Customer))
         Assert.True(Helper.Tools.dbTools.DataMigration.ExportTable(data))
-        Dim file = Path.Combine(Windows.Forms.Application.StartupPath, "Data", "Export", "Advertisements.xml")
+        Dim file = Path.Combine(Windows.Forms.Application.StartupPath, "Data", "Export", "Customers.xml")
         Assert.True(IO.File.Exists(file), file)
         Assert.Contains("Exported", IO.File.ReadAllText(file))
     End Sub

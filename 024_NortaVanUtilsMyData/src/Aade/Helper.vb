@@ -10,7 +10,7 @@ Imports System.Net.Http
 Imports System.Net.Http.Headers
 
 Namespace Aade
-Friend Module Helper
+Public Module Helper
     ''' <summary>
     ''' Builds a delivery document. Delivery notes carry zero amounts and movement data. Other types
     ''' carry discounted amounts and payments.
@@ -1075,7 +1075,7 @@ Friend Module Helper
         httpClient.DefaultRequestHeaders.Add("aade-user-id", user)
         httpClient.DefaultRequestHeaders.Add("Ocp-Apim-Subscription-Key", key)
         ' The query collection is empty, so the target is SendDocumentUri as configured.
-        Dim sendUri = $"{Printer.SendDocumentUri}{sendQuery}"
+        Dim sendUri = MyData.Tools.Address($"{Printer.SendDocumentUri}{sendQuery}")
         Dim toPost = Encoding.UTF8.GetBytes(docString)
         Using byteContent = New ByteArrayContent(toPost)
             Try
@@ -1120,6 +1120,8 @@ Friend Module Helper
                             })
                 End With
                 toDummy.response.Add(errorDoc)
+                Result.ErrorsCount = errorDoc.errors.Count
+                Result.ErrorMessage = String.Join(vbLf, errorDoc.errors.Select(Function(xxx) $"{xxx.code} : {xxx.message}"))
             End Try
         End Using
 
@@ -1128,20 +1130,54 @@ Friend Module Helper
         Return Result
 
     End Function
+    ''' <summary>
+    ''' Cancels a sent document by its mark through the provider account it was sent with. The call and the answer are
+    ''' written into log; the answer's first entry holds the cancellation mark or the errors.
+    ''' </summary>
     Public Async Function CancelDocument(Row As XPBaseObject,
                                          log As Data.PersistentObjects.Model.MyDataLog) As Task(Of Response)
         Dim Result As Response = Nothing
-
+        Dim Document As Data.PersistentObjects.Model.Invoice = CType(Row, Data.PersistentObjects.Model.Invoice)
+        Dim Printer As Data.PersistentObjects.Model.FiscalPrinter = MyData.Tools.GetFiscalPrinter(Document)
+        ' The cancel call sits beside SendInvoices and takes the mark as its query.
+        Dim cancelUri = $"{Printer.SendDocumentUri.Replace("SendInvoices", "CancelInvoice")}mark={Document.TaxMark}"
+        With log
+            .Invoice = Document
+            .Request = cancelUri
+            .Schema = "xml"
+            .Provider = NortaVan.Core.General.FiscalPrinter.MyData.ToString.ToLower
+            .DemoSign = Printer.TestMode
+        End With
+        Using httpClient As New HttpClient
+            httpClient.DefaultRequestHeaders.Add("aade-user-id", MyData.Tools.GetUserName(Document))
+            httpClient.DefaultRequestHeaders.Add("Ocp-Apim-Subscription-Key", MyData.Tools.GetApiKey(Document))
+            Dim postResult = Await httpClient.PostAsync(MyData.Tools.Address(cancelUri), New ByteArrayContent(New Byte() {}))
+            log.Response = Await postResult.Content.ReadAsStringAsync()
+            log.Status = CStr(CInt(postResult.StatusCode))
+            postResult.EnsureSuccessStatusCode()
+            Result = CType(New XmlSerializer(GetType(Response)).Deserialize(New StringReader(log.Response)), Response)
+        End Using
         Return Result
 
     End Function
+    ''' <summary>
+    ''' The company's income as myDATA books it between the two dates, summed per counterpart and type.
+    ''' </summary>
     Public Async Function RequestMyIncome(Row As Data.PersistentObjects.Model.Company,
                                           dateFrom As DateTime, dateTo As DateTime) As Task(Of RequestedBookInfo)
         Dim Result As RequestedBookInfo = Nothing
-
+        Dim query = HttpUtility.ParseQueryString(String.Empty)
+        query("dateFrom") = dateFrom.ToString("dd/MM/yyyy")
+        query("dateTo") = dateTo.ToString("dd/MM/yyyy")
+        Dim answer = Await CompanyRequest(Row, "RequestMyIncome", query)
+        Result = CType(New XmlSerializer(GetType(RequestedBookInfo)).Deserialize(New StringReader(answer)), RequestedBookInfo)
         Return Result
 
     End Function
+    ''' <summary>
+    ''' The documents the company has sent from the mark Mark on, with those of them cancelled; the filters given
+    ''' narrow the list, and a continuation token in the answer gives the keys of the next page.
+    ''' </summary>
     Public Async Function RequestTransmittedDocs(Row As Data.PersistentObjects.Model.Company, Mark As String,
                                                 Optional dateFrom As DateTime = Nothing,
                                                 Optional dateTo As DateTime = Nothing,
@@ -1152,9 +1188,34 @@ Friend Module Helper
                                                 Optional nextRowKey As String = Nothing
                                                 ) As Task(Of Schema.Invoice.RequestedDoc)
         Dim Result As Schema.Invoice.RequestedDoc = Nothing
-
+        Dim query = HttpUtility.ParseQueryString(String.Empty)
+        query("mark") = Mark
+        If dateFrom <> Nothing Then query("dateFrom") = dateFrom.ToString("dd/MM/yyyy")
+        If dateTo <> Nothing Then query("dateTo") = dateTo.ToString("dd/MM/yyyy")
+        If Not String.IsNullOrEmpty(receiverVatNumber) Then query("receiverVatNumber") = receiverVatNumber
+        If Not String.IsNullOrEmpty(invType) Then query("invType") = invType
+        If Not String.IsNullOrEmpty(maxMark) Then query("maxMark") = maxMark
+        If Not String.IsNullOrEmpty(nextPartitionKey) Then query("nextPartitionKey") = nextPartitionKey
+        If Not String.IsNullOrEmpty(nextRowKey) Then query("nextRowKey") = nextRowKey
+        Dim answer = Await CompanyRequest(Row, "RequestTransmittedDocs", query)
+        Result = CType(New XmlSerializer(GetType(Schema.Invoice.RequestedDoc)).Deserialize(New StringReader(answer)), Schema.Invoice.RequestedDoc)
         Return Result
 
+    End Function
+    ''' <summary>
+    ''' A request of the company's own myDATA books, with its myDATA user and key: to the test service while the
+    ''' company is in myDATA debug mode. A refusal throws with the service's answer.
+    ''' </summary>
+    Private Async Function CompanyRequest(Row As Data.PersistentObjects.Model.Company, Method As String, Query As Specialized.NameValueCollection) As Task(Of String)
+        Dim server = If(Row.MyDataDebug, "https://mydataapidev.aade.gr", "https://mydatapi.aade.gr/myDATA")
+        Using httpClient As New HttpClient
+            httpClient.DefaultRequestHeaders.Add("aade-user-id", Row.aade_user_id)
+            httpClient.DefaultRequestHeaders.Add("Ocp-Apim-Subscription-Key", Row.aade_password)
+            Dim getResult = Await httpClient.GetAsync(MyData.Tools.Address($"{server}/{Method}?{Query}"))
+            Dim answer = Await getResult.Content.ReadAsStringAsync()
+            If Not getResult.IsSuccessStatusCode Then Throw New HttpRequestException($"{CInt(getResult.StatusCode)} : {answer}")
+            Return answer
+        End Using
     End Function
 End Module
 End Namespace

@@ -82,7 +82,7 @@ Namespace Parochos.Requests
                             If response.status = 0 Then
                                 'Διαδικασία ελέγχου για αποστολή σε επανάληψη
                                 Do
-                                    Await Task.Delay(500)
+                                    Await Threading.Tasks.Task.Delay(500)
                                     response = Await [Get](request.externalSystemId, log)
                                 Loop Until response.status = 1 OrElse response.status = 2
                             End If
@@ -147,7 +147,7 @@ Namespace Parochos.Requests
             Dim json As Byte() = System.Text.Json.JsonSerializer.SerializeToUtf8Bytes(loginRequest)
             Dim client As New HttpClient()
             Dim query = HttpUtility.ParseQueryString(String.Empty)
-            Dim uri As String = $"{identityServer}/api/account/loginToSubscription"
+            Dim uri As String = MyData.Tools.Address($"{identityServer}/api/account/loginToSubscription")
             Using contentData As New ByteArrayContent(json)
 
                 Dim postContent As HttpResponseMessage
