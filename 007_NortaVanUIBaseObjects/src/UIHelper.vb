@@ -699,7 +699,7 @@ Public Class UIHelper
             .Text = Message
         End With
         'Compute expected label size
-        Dim expectedSize As Size = Size.Empty
+        Dim expectedSize As System.Drawing.Size = System.Drawing.Size.Empty
         Using graphics As Drawing.Graphics = Ctrl.CreateGraphics
             Using cache As New DevExpress.Utils.Drawing.GraphicsCache(graphics)
                 expectedSize = Ctrl.Appearance.CalcTextSizeInt(cache, Ctrl.Text, Ctrl.Width)
@@ -922,7 +922,7 @@ Public Class UIHelper
             .Text = msg
         End With
         'Compute expected label size
-        Dim expectedSize As Size = Size.Empty
+        Dim expectedSize As System.Drawing.Size = System.Drawing.Size.Empty
         Using graphics As Drawing.Graphics = Ctrl.CreateGraphics
             Using cache As New DevExpress.Utils.Drawing.GraphicsCache(graphics)
                 expectedSize = Ctrl.Appearance.CalcTextSizeInt(cache, Ctrl.Text, Ctrl.Width)
@@ -1112,7 +1112,7 @@ Public Class UIHelper
                 Dim Ed As EditorPage = CType(con, EditorPage)
                 Ed.Source = Parent
                 Ed.Parent = Parent
-                Ed.Datasource = CType(dbHelper.NewUnitOfWork.GetObjectByKey(Info, RowID), XPBaseObject)
+                Ed.Datasource = CType(dbHelper.NewUnitOfWork.GetObjectByKey(Info, RowID), DevExpress.Xpo.XPBaseObject)
                 Ed.OnSaveRecord = OnSave
                 Ed.OnDelete = OnDelete
                 Ed = Nothing

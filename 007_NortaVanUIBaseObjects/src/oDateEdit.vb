@@ -23,7 +23,7 @@ Public Class oDateEdit
         [ReadOnly] = Attr.ReadOnly OrElse Field.IsReadOnly
     End Sub
 
-    Public Sub New(ByVal Field As DevExpress.Xpo.Metadata.XPMemberInfo, ByVal ShowTime As Boolean)
+    Public Sub New(ByVal Field As DevExpress.Xpo.Metadata.XPMemberInfo, Optional ByVal ShowTime As Boolean = False)
         MyBase.New()
         _field = Field
         Name = UIHelper.FieldName(Field)

@@ -186,7 +186,7 @@ Public Class oIndex
                                                   End Function)
         ' When LoadAsync returns False, the caller gets an already completed task holding the
         ' collection.
-        Return If(res, t1, Task.FromResult(collection))
+        Return If(res, t1, System.Threading.Tasks.Task.FromResult(collection))
     End Function
 
     ''' <summary>

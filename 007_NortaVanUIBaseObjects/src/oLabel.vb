@@ -51,7 +51,7 @@ Public Class oLabel
         End Select
     End Sub
     Private Sub oLabel_DoubleClick(sender As Object, e As EventArgs)
-        ' Copies the displayed text through the WPF clipboard.
-        System.Windows.Clipboard.SetText(sender.text)
+        ' Copies the displayed text to the clipboard.
+        System.Windows.Forms.Clipboard.SetText(sender.text)
     End Sub
 End Class

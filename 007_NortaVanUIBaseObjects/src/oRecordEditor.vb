@@ -291,7 +291,7 @@ Public Class oRecordEditor
                 _DemoFly = New FlyoutPanel()
                 _DemoFly.OwnerControl = Me
                 _DemoFly.Options.AnchorType = DevExpress.Utils.Win.PopupToolWindowAnchor.TopRight
-                _DemoFly.Size = New Size(400, 400)
+                _DemoFly.Size = New System.Drawing.Size(400, 400)
                 _DemoFly.Options.CloseOnOuterClick = True
             End If
             Return _DemoFly
@@ -1024,7 +1024,7 @@ Public Class oRecordEditor
     Protected Friend ReadOnly Property LayoutPath As String
         Get
             If Not Object.Equals(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, Nothing) Then
-                If Not CType(dbHelper.Defaults.CurrentDevice, Persistent.Device).LayoutsPath.IsNullOrEmpty AndAlso IO.Directory.Exists(CType(dbHelper.Defaults.CurrentDevice, Persistent.Device).LayoutsPath) Then
+                If Not String.IsNullOrEmpty(CType(dbHelper.Defaults.CurrentDevice, Persistent.Device).LayoutsPath) AndAlso IO.Directory.Exists(CType(dbHelper.Defaults.CurrentDevice, Persistent.Device).LayoutsPath) Then
 
                     If Object.Equals(_LayoutPath, Nothing) Then
                         Return String.Format("{0}\Layouts\Forms", CType(dbHelper.Defaults.CurrentDevice, Persistent.Device).LayoutsPath)

@@ -122,7 +122,7 @@ Public Class oRepositoryItemComboBox
                             Try
                                 Dim classText As String
 
-                                Dim classImage As Drawing.Image = Nothing
+                                Dim classImage As System.Drawing.Image = Nothing
                                 Dim classImageIndex As Integer = -1
                                 Dim oXPClass As XPClassInfo = dbHelper.ClassInfos(oClass.Key)
                                 Dim tableName As String = Nothing
@@ -185,7 +185,7 @@ Public Class oRepositoryItemImageComboBoxEdit
 
             Dim rmItem As ResourceManager = Nothing
             Dim rmImgs As ResourceManager = Nothing
-            Dim oImages As New ImageCollection With {.ImageSize = New Size(32, 32)}
+            Dim oImages As New ImageCollection With {.ImageSize = New System.Drawing.Size(32, 32)}
             Me.LargeImages = oImages
 
             Dim rmKey As String = String.Format("NortaVan.Core.Resources.{0}", "Tables")
@@ -204,7 +204,7 @@ Public Class oRepositoryItemImageComboBoxEdit
                 Try
                     Dim classText As String
 
-                    Dim classImage As Drawing.Image = Nothing
+                    Dim classImage As System.Drawing.Image = Nothing
                     Dim classImageIndex As Integer = -1
                     Dim oXPClass As XPClassInfo = dbHelper.ClassInfos(oClass.Key)
                     Dim tableName As String = Nothing
@@ -255,7 +255,7 @@ Public Class oRepositoryItemImageComboBoxEdit
             End Try
             ' This is a new collection, so images added above for an EntityType field are not
             ' kept in it.
-            Dim oImages As New ImageCollection With {.ImageSize = New Size(32, 32)}
+            Dim oImages As New ImageCollection With {.ImageSize = New System.Drawing.Size(32, 32)}
             Me.LargeImages = oImages
 
             If Not Object.Equals(oColumnAttr, Nothing) Then
@@ -281,7 +281,7 @@ Public Class oRepositoryItemImageComboBoxEdit
                 For Each enumItem In [Enum].GetValues(Field.MemberType)
                     Try
                         Dim itmText As String = Nothing
-                        Dim itmImg As Drawing.Image = Nothing
+                        Dim itmImg As System.Drawing.Image = Nothing
                         Dim itmImgIndex As Integer = -1
 
                         If Not Object.Equals(rmItem, Nothing) Then
@@ -315,7 +315,7 @@ Public Class oRepositoryItemImageComboBoxEdit
 
                 Dim rmI As ResourceManager = Nothing
                 ' The image collection is assigned for every role, even when no item is added.
-                Dim oImages As New ImageCollection With {.ImageSize = New Size(32, 32)}
+                Dim oImages As New ImageCollection With {.ImageSize = New System.Drawing.Size(32, 32)}
                 Me.LargeImages = oImages
                 ' Only Classification and MonthDate fill the list; any other role leaves it
                 ' empty.
@@ -336,7 +336,7 @@ Public Class oRepositoryItemImageComboBoxEdit
                             Try
                                 Dim classText As String
 
-                                Dim classImage As Drawing.Image = Nothing
+                                Dim classImage As System.Drawing.Image = Nothing
                                 Dim classImageIndex As Integer = -1
                                 Dim oXPClass As XPClassInfo = dbHelper.ClassInfos(oClass.Key)
                                 Dim tableName As String = Nothing

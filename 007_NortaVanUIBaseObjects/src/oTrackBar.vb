@@ -24,8 +24,8 @@ Public Class oTrackBar
         Me.Tag = Field.Name
         ' Equal minimum and maximum heights pin the control at 38 pixels. A width of 0 leaves
         ' the width free.
-        Me.MinimumSize = New Size(0, 38)
-        Me.MaximumSize = New Size(0, 38)
+        Me.MinimumSize = New System.Drawing.Size(0, 38)
+        Me.MaximumSize = New System.Drawing.Size(0, 38)
         ' Buffered mode raises EditValueChanged once, 1000 ms after the last move, not at each
         ' step while dragging.
         Me.Properties.EditValueChangedDelay = 1000

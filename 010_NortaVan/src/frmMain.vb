@@ -65,7 +65,7 @@ Partial Public Class frmMain
             .BorderColor = currentBackColor
 
             .Options.UseForeColor = True
-            If currentSkinElement.Color.ForeColor = Color.Empty Then
+            If currentSkinElement.Color.ForeColor = System.Drawing.Color.Empty Then
                 .ForeColor = currentSkin(MetroUISkins.SkinActionsBarButton).Color.GetForeColor()
             Else
                 .ForeColor = currentSkinElement.Color.ForeColor

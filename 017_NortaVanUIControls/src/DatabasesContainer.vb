@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports DevExpress.XtraBars.Docking2010
 Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
 Imports NortaVan.Core.General
 Imports NortaVan.Data.Controler
@@ -44,10 +45,10 @@ Public Class DatabasesContainer
         UiHelper.ConnectAndView(CType(e.Tile.Tag, dbProfile))
     End Sub
 
-    Private Sub DatabasesContainer_ButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.ButtonEventArgs) Handles Me.ButtonClick
+    Private Sub DatabasesContainer_ButtonClick(sender As Object, e As ButtonEventArgs) Handles Me.ButtonClick
         Dim profiles = dbHelper.SharedCollections.dbProfiles
         Dim profile As New dbProfile(profiles.Session) With {.OID = Guid.NewGuid, .Position = profiles.Count, .Description = "Νέα βάση", .dbProvider = dbFormat.Sqlite, .Group = "Βάσεις εργασίας", .tileSize = DevExpress.XtraEditors.TileItemSize.Wide}
-        Editors.ShowEditor(Me, profile, Sub(row As Object)
+        Editors.ShowEditor(Me, profile, Sub(ByRef row As Object)
                                             profiles.Add(row)
                                             InitializeProfiles()
                                         End Sub, Sub()

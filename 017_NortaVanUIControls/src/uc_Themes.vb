@@ -11,11 +11,11 @@ Public Class uc_Themes
 
     Public Sub New()
         Name = "uc_Themes"
-        For Each gallery In {dx_gc_Skins, dx_gc_Palettes}
-            gallery.Gallery.ImageSize = New Size(48, 48)
-            gallery.Gallery.ShowItemText = True
-            gallery.Gallery.ItemCheckMode = DevExpress.XtraBars.Ribbon.Gallery.ItemCheckMode.SingleInGroup
-            gallery.Gallery.AutoSize = GallerySizeMode.None
+        For Each control In {dx_gc_Skins, dx_gc_Palettes}
+            control.Gallery.ImageSize = New Size(48, 48)
+            control.Gallery.ShowItemText = True
+            control.Gallery.ItemCheckMode = DevExpress.XtraBars.Ribbon.Gallery.ItemCheckMode.SingleInGroup
+            control.Gallery.AutoSize = GallerySizeMode.None
         Next
         AddHandler dx_gc_Skins.Gallery.ItemClick, AddressOf UiHelper.Gallery_ItemClick
         DevExpress.XtraBars.Helpers.SkinHelper.InitSkinGallery(dx_gc_Skins, False, True, False)

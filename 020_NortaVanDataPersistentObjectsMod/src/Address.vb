@@ -45,6 +45,19 @@ Public Class Address
     End Property
 #End Region
 
+#Region "Branch"
+    Private fBranch As Integer
+    ''' <summary>The number of the branch at this address, as myDATA knows it (0 for the main seat).</summary>
+    Public Property Branch As Integer
+        Get
+            Return fBranch
+        End Get
+        Set(value As Integer)
+            SetPropertyValue(NameOf(Branch), fBranch, value)
+        End Set
+    End Property
+#End Region
+
 #Region "Name"
     Private fName As String
     <Size(300)>

@@ -39,7 +39,7 @@ Namespace DevExpress.Xpo
     End Class
 
     ''' <summary>A list of persistent objects of one class: all that fit a criteria, or the members of an association.</summary>
-    Public MustInherit Class XPBaseCollection
+    Partial Public MustInherit Class XPBaseCollection
         Inherits Component
         Implements IBindingList, ITypedList
 
@@ -503,13 +503,15 @@ Namespace DevExpress.Xpo
         End Sub
 
         Private Sub Clear() Implements ICollection(Of T).Clear
-            For Each o In Me.ToList()
+            Dim items(Count - 1) As T
+            CopyTo(items, 0)
+            For Each o In items
                 BaseRemove(o)
             Next
         End Sub
 
         Private Sub CopyTo(array() As T, arrayIndex As Integer) Implements ICollection(Of T).CopyTo
-            Me.ToList().CopyTo(array, arrayIndex)
+            DirectCast(Me, ICollection).CopyTo(array, arrayIndex)
         End Sub
 
         Private ReadOnly Property Count_T As Integer Implements ICollection(Of T).Count

@@ -261,7 +261,7 @@ Namespace DevExpress.Xpo.Metadata
         Public ReadOnly Property IsPersistent As Boolean
             Get
                 If IsStandInBase Then Return False
-                If RuntimeBase IsNot Nothing Then Return FindAttributeInfo(GetType(NonPersistentAttribute)) Is Nothing
+                If RuntimeBase IsNot Nothing Then Return Not Attributes.Skip(RuntimeBase.NativeAttributesOf().Count()).OfType(Of NonPersistentAttribute)().Any()
                 Return ClassType.GetCustomAttributes(GetType(NonPersistentAttribute), False).Length = 0 AndAlso Not ClassType.IsAbstract
             End Get
         End Property

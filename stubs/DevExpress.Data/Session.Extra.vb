@@ -12,6 +12,18 @@ Namespace DevExpress.Xpo
             UpdateSchema(New Type() {})
         End Sub
 
+        Public Sub UpdateSchema(ParamArray assemblies As System.Reflection.Assembly())
+            UpdateSchema(assemblies.SelectMany(Function(a) a.GetTypes()).Where(Function(t) t.IsClass AndAlso Not t.IsAbstract AndAlso GetType(IXPSimpleObject).IsAssignableFrom(t) AndAlso t.GetCustomAttributes(GetType(NonPersistentAttribute), False).Length = 0).ToArray())
+        End Sub
+
+    End Class
+
+    Partial Public Class XPBaseCollection
+        Public ReadOnly Property [Object](index As Integer) As Object
+            Get
+                Return BaseItem(index)
+            End Get
+        End Property
     End Class
 
 End Namespace

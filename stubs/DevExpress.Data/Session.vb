@@ -919,7 +919,6 @@ Namespace DevExpress.Xpo
                 End If
                 If store.Execute(sql, values) = 0 AndAlso lockMember IsNot Nothing AndAlso LockingOption = LockingOption.Optimistic Then
                     lockMember.SetValue(obj, oldLock)
-                    Console.Error.WriteLine("DBG " & info.TableName & " " & CStr(KeyOf(obj).ToString()) & " old=" & If(oldLock Is Nothing, "null", oldLock.ToString()) & " stored=" & CStr(If(store.Scalar("SELECT " & SqliteStore.Quote(lockMember.MappingField) & " FROM " & table & " WHERE " & SqliteStore.Quote(keyMember.MappingField) & " = @p0", New Object() {SqliteStore.ToDb(KeyOf(obj))}), "none").ToString()))
                     Throw New DevExpress.Xpo.DB.Exceptions.LockingException()
                 End If
             End If
@@ -1206,12 +1205,13 @@ Namespace DevExpress.Xpo
             End Try
         End Sub
 
-        ''' <summary>Copies the changes to the parent session, which saves them when it commits.</summary>
+        ''' <summary>Copies the changes to the parent session, which saves them when it commits; a parent outside a transaction writes them together, so an object that another one refers to is written once, with its values.</summary>
         Protected Overrides Sub Flush()
+            Dim ownTransaction = Not Parent.InTransaction
+            If ownTransaction Then Parent.BeginTransaction()
             For Each obj In ToSaveList().ToList()
                 If IsDeletedObject(obj) Then Continue For
                 Dim target = DirectCast(GetParentObject(obj), PersistentBase)
-                Console.Error.WriteLine("DBGN " & obj.ClassInfo.TableName & " " & KeyOf(obj).ToString() & " objSessNested=" & (obj.Session Is Me).ToString() & " tgtSessParent=" & (target.Session Is Parent).ToString() & " tgtNew=" & Parent.IsNewObject(target).ToString())
                 CopyValues(obj, target, Function(o) GetParentObject(o))
                 Parent.Save(target)
                 obj.OldValues.Clear()
@@ -1220,6 +1220,7 @@ Namespace DevExpress.Xpo
                 Parent.Delete(GetParentObject(obj))
             Next
             ClearPending()
+            If ownTransaction Then Parent.CommitTransaction()
         End Sub
     End Class
 

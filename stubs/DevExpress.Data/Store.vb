@@ -558,15 +558,15 @@ Namespace DevExpress.Xpo.DB.Helpers
         Private Shared Function SqlType(column As DBColumn) As String
             Select Case column.ColumnType
                 Case DBColumnType.Boolean, DBColumnType.Byte, DBColumnType.SByte, DBColumnType.Int16, DBColumnType.UInt16, DBColumnType.Int32, DBColumnType.UInt32, DBColumnType.Int64, DBColumnType.UInt64
-                    Return "INTEGER"
+                    Return "INTEGER " & column.ColumnType.ToString()
                 Case DBColumnType.Decimal, DBColumnType.Double, DBColumnType.Single, DBColumnType.TimeSpan
-                    Return "REAL"
+                    Return "REAL " & column.ColumnType.ToString()
                 Case DBColumnType.ByteArray
                     Return "BLOB"
                 Case DBColumnType.String, DBColumnType.Char
                     Return If(column.Size > 0, "NVARCHAR(" & column.Size.ToString(CultureInfo.InvariantCulture) & ")", "TEXT")
                 Case Else
-                    Return "TEXT"
+                    Return "TEXT " & column.ColumnType.ToString()
             End Select
         End Function
 
@@ -663,6 +663,11 @@ Namespace DevExpress.Xpo.DB.Helpers
                 Dim typeName = Convert.ToString(r(2), CultureInfo.InvariantCulture).ToUpperInvariant()
                 Dim t = If(typeName.Contains("INT"), DBColumnType.Int64, If(typeName.Contains("REAL"), DBColumnType.Double, If(typeName.Contains("BLOB"), DBColumnType.ByteArray, DBColumnType.String)))
                 Dim isKey = Convert.ToInt64(r(5), CultureInfo.InvariantCulture) > 0
+                ' The column's own type, where the table was made here: its declared name ends with it ("TEXT Guid").
+                Dim words = typeName.Split(" "c)
+                Dim declared As DBColumnType
+                If words.Length > 1 AndAlso [Enum].TryParse(words(words.Length - 1), True, declared) Then t = declared
+                If isKey AndAlso typeName = "INTEGER" Then t = DBColumnType.Int32
                 table.Columns.Add(New DBColumn(CStr(r(1)), isKey, t, 0, False))
                 If isKey Then keys.Add(CStr(r(1)))
             Next

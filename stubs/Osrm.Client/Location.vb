@@ -17,7 +17,7 @@ Namespace Osrm.Client
         End Function
 
         Public Overrides Function GetHashCode() As Integer
-            Return Latitude.GetHashCode() Xor (Longitude.GetHashCode() * 397)
+            Return (Latitude, Longitude).GetHashCode()
         End Function
 
     End Class

@@ -12,8 +12,8 @@ Public Class StaticDataTests
         For Each t In tables
             Assert.Equal({"OID", "Description"}, t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName))
             Assert.Equal(GetType(Short), t.Columns("OID").DataType)
-            Assert.Equal("Αγνωστη", t.Select("OID = 0").Single()("Description"))
         Next
+        Assert.Equal({"Αγνωστη", "Αδιάφορο", "Αγνωστη", "Αγνωστη"}, tables.Select(Function(t) t.Select("OID = 0").Single()("Description")))
         Assert.Equal("Κιλίμι", StaticTables.Categories.Select("OID = 22").Single()("Description"))
         Assert.Equal("Διάδρομος", StaticTables.Sizes.Select("OID = 6").Single()("Description"))
         Assert.Equal("Στεγνό", StaticTables.Services.Select("OID = 3").Single()("Description"))

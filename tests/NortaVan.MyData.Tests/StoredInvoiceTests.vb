@@ -59,9 +59,11 @@ Public Class StoredInvoiceTests
             Assert.StartsWith("228 : ", again.ErrorMessage)
 
             ' A key the service does not know: the call fails, and the result says so.
-            sale.Branch.FiscalPrinter.Key = "stolen"
-            Dim refused = Await SignatureHelper.SendInvoice(NewSale(uow, "800000002", FiscalPrinterType.Issue, 102))
+            Dim other = NewSale(uow, "800000002", FiscalPrinterType.Issue, 102)
+            other.Branch.FiscalPrinter.Key = "stolen"
+            Dim refused = Await SignatureHelper.SendInvoice(other)
             Assert.Equal(1, refused.ErrorsCount)
+            Assert.Null(refused.Mark)
         End Using
     End Function
 

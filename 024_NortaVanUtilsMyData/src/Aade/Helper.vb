@@ -233,7 +233,7 @@ Public Module Helper
                                         ' The item code is the carpet's OID, read through IntBase.
                                         .itemCode = CType(y.Carpet, Data.BaseObjects.Model.IntBase).OID
                                         .itemDescr = CType(y.Carpet.Categorie, Data.PersistentObjects.Model.Auxiliary).DESCRIPTION
-                                        .measurementUnit = Data.PersistentObjects.Model.measurementUnit.Unit
+                                        .measurementUnit = Core.General.MyData.measurementUnit.mu_1
                                         .quantity = 1
                                     End If
                                 End If
@@ -892,7 +892,7 @@ Public Module Helper
                                     End If
                                     .itemCode = CType(y.Carpet, Data.BaseObjects.Model.IntBase).OID
                                     .itemDescr = CType(y.Carpet.Categorie, Data.PersistentObjects.Model.Auxiliary).DESCRIPTION
-                                    .measurementUnit = Data.PersistentObjects.Model.measurementUnit.Unit
+                                    .measurementUnit = Core.General.MyData.measurementUnit.mu_1
                                     .quantity = 1
                                 End With
                                 invRows.Add(nr)

@@ -327,6 +327,11 @@ Namespace DevExpress.XtraEditors
     ''' A list of check boxes: Items hold value, description and check state; a user's check raises ItemCheck.
     Public Class CheckedListBoxControl
         Inherits UserControl
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Private ReadOnly _list As CheckedListBox
         Private _filling As Boolean

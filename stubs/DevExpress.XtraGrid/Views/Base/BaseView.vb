@@ -43,6 +43,13 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property SourceRow As Object
         Public Property SourceRowHandle As Integer = GridControl.InvalidRowHandle
 
+        ''' 0 for the main view, one more for each master level above a detail view.
+        Public ReadOnly Property DetailLevel As Integer
+            Get
+                Return If(ParentView Is Nothing, 0, ParentView.DetailLevel + 1)
+            End Get
+        End Property
+
         Public Event Click As EventHandler
         Public Event DoubleClick As EventHandler
 

@@ -283,8 +283,16 @@ Namespace DevExpress.XtraGrid.Views.Base
 
 #Region "Data"
 
-        ''' The data source's list, as the view reads it (a DataTable gives its DataView).
+        ''' The object the view's rows come from: the GridControl's data source, or the master row's relation.
         Public Overrides ReadOnly Property DataSource As Object
+            Get
+                EnsureData()
+                Return _source
+            End Get
+        End Property
+
+        ''' The list the rows are read from (a DataTable gives its DataView).
+        Friend ReadOnly Property SourceList As IList
             Get
                 EnsureData()
                 Return _list

@@ -153,6 +153,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AllowGroup As Boolean = True
         Public Property AllowSort As Boolean = True
         Public Property AllowQuickHideColumns As Boolean = True
+        Public Property AllowRowSizing As Boolean
         Public Property AllowMergedGrouping As DefaultBoolean = DefaultBoolean.Default
         Public Property AllowChangeColumnParent As Boolean
         Public Property AllowBandMoving As Boolean = True
@@ -176,6 +177,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ShowDateTimeGroupIntervalItems As Boolean = True
         Public Property ShowGroupSortSummaryItems As Boolean = True
         Public Property ShowSplitItem As Boolean = True
+        Public Property ShowGroupSummaryEditorItem As Boolean = True
         Public Property ShowSummaryItemMode As DefaultBoolean = DefaultBoolean.Default
         Public Property DialogFormBorderEffect As DevExpress.XtraEditors.FormBorderEffect
     End Class
@@ -194,6 +196,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
     ''' A table of rows and columns; the column header menu, clicks and details of the rows raise its events.
     Public Class GridView
         Inherits ColumnView
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Private ReadOnly _details As New Dictionary(Of Object, BaseView)
 
@@ -327,7 +334,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' Adds a new item to the data source and focuses its row.
         Public Sub AddNewRow()
-            Dim list = TryCast(DataSource, IList)
+            Dim list = SourceList
             Dim bl = TryCast(list, System.ComponentModel.IBindingList)
             If bl IsNot Nothing AndAlso bl.AllowNew Then
                 bl.AddNew()

@@ -1,0 +1,54 @@
+Imports System.Globalization
+Imports DevExpress.XtraMap
+
+''' <summary>
+''' The Google geocoding calls and the coordinate parsing the maps share. The service address can be
+''' pointed elsewhere with the appSettings key "GIS_Google_Geocoding".
+''' </summary>
+Public Module Google
+
+    Private ReadOnly Property ServiceUrl As String
+        Get
+            Dim configured As String = Configuration.ConfigurationManager.AppSettings("GIS_Google_Geocoding")
+            Return If(String.IsNullOrEmpty(configured), "https://maps.googleapis.com/maps/api/geocode/xml", configured)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The XML answer of the geocoding service for an address.
+    ''' </summary>
+    Public Function GetStream(Address As String, Key As String, Region As String) As IO.Stream
+        Dim query As String = String.Format("address={0}&key={1}", Uri.EscapeDataString(If(Address, "")), Uri.EscapeDataString(If(Key, "")))
+        If Not String.IsNullOrEmpty(Region) Then query &= "&region=" & Uri.EscapeDataString(Region)
+        Return Download(query)
+    End Function
+
+    ''' <summary>
+    ''' The XML answer of the geocoding service for a point (the addresses found there).
+    ''' </summary>
+    Public Function GetStream(Point As GeoPoint, Key As String) As IO.Stream
+        Return Download(String.Format(CultureInfo.InvariantCulture, "latlng={0},{1}&key={2}", Point.Latitude, Point.Longitude, Uri.EscapeDataString(If(Key, ""))))
+    End Function
+
+    Private Function Download(Query As String) As IO.Stream
+        Using client As New Net.WebClient
+            Return New IO.MemoryStream(client.DownloadData(ServiceUrl & "?" & Query))
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' "latitude,longitude" with decimal points, as the geocoding service writes it.
+    ''' </summary>
+    Public Function StringToGeoPoint(Value As String) As GeoPoint
+        Dim parts = Value.Split(","c)
+        Return New GeoPoint(Double.Parse(parts(0), CultureInfo.InvariantCulture), Double.Parse(parts(1), CultureInfo.InvariantCulture))
+    End Function
+
+    ''' <summary>
+    ''' A latitude and longitude as the records store them, with a decimal comma or point.
+    ''' </summary>
+    Public Function StringToGeoPoint(Latitude As String, Longitude As String) As GeoPoint
+        Return New GeoPoint(Double.Parse(Latitude.Replace(",", "."), CultureInfo.InvariantCulture), Double.Parse(Longitude.Replace(",", "."), CultureInfo.InvariantCulture))
+    End Function
+
+End Module
