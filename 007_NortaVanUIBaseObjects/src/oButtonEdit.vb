@@ -42,8 +42,8 @@ Public Class oButtonEdit
         Me.Tag = Field.Name
         ' Equal minimum and maximum heights lock the control at 38 pixels whatever the font. A
         ' width of 0 leaves the width unconstrained.
-        Me.MinimumSize = New Size(0, 38)
-        Me.MaximumSize = New Size(0, 38)
+        Me.MinimumSize = New System.Drawing.Size(0, 38)
+        Me.MaximumSize = New System.Drawing.Size(0, 38)
         Dim BaseFont As System.Drawing.Font = DevExpress.Utils.AppearanceObject.DefaultFont
         ' Seven points above the default size, bold. The file, picker and password roles set
         ' their own appearance font back to the default size.

@@ -591,7 +591,7 @@ Public Class sg_PrintPreview : Inherits SplitGroup
                             ' the error message box.
                             If TypeOf pReportTag.Criteria Is BinaryOperator Then
                                 Dim bin As BinaryOperator = pReportTag.Criteria
-                                If bin.LeftOperand.PropertyName = pParameter.Name Then
+                                If CType(bin.LeftOperand, OperandProperty).PropertyName = pParameter.Name Then
                                     pParameter.Value = DirectCast(bin.RightOperand, OperandValue).Value
                                 End If
                             End If

@@ -24,15 +24,17 @@ Public Module Tools
 
     ''' <summary>
     ''' The machines that stand in for the providers' hosts: host name to base address, as "mydataapidev.aade.gr" to
-    ''' "http://localhost:8090/mydata". Filled from the setting ServerAddresses ("host=address;host=address"); left
-    ''' empty, every call goes to the code's own address.
+    ''' "http://localhost:8090/mydata". Filled from the NORTAVAN_MYDATA_SERVERS environment variable or appSettings key
+    ''' ("host=address;host=address"); left empty, every call goes to the code's own address.
     ''' </summary>
-    Public ReadOnly Property ServerAddresses As Dictionary(Of String, String) = My.MySettings.Default.ServerAddresses.Split({";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(p) p.Split({"="c}, 2)).ToDictionary(Function(p) p(0).Trim, Function(p) p(1).Trim, StringComparer.OrdinalIgnoreCase)
+    Public ReadOnly Property ServerAddresses As Dictionary(Of String, String) =
+        If(If(Environment.GetEnvironmentVariable("NORTAVAN_MYDATA_SERVERS"), Configuration.ConfigurationManager.AppSettings("NORTAVAN_MYDATA_SERVERS")), "").
+        Split({";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(p) p.Split({"="c}, 2)).ToDictionary(Function(p) p(0).Trim, Function(p) p(1).Trim, StringComparer.OrdinalIgnoreCase)
 
     ''' <summary>
     ''' The address to call for Url: the same path on the machine that stands in for its host, if one does.
     ''' </summary>
-    Public Function Address(Url As String) As String
+    Public Function ServiceAddress(Url As String) As String
         Dim target As Uri = Nothing
         Dim local As String = Nothing
         If Not System.Uri.TryCreate(Url, UriKind.Absolute, target) OrElse Not ServerAddresses.TryGetValue(target.Host, local) Then Return Url

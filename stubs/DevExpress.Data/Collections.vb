@@ -503,15 +503,13 @@ Namespace DevExpress.Xpo
         End Sub
 
         Private Sub Clear() Implements ICollection(Of T).Clear
-            Dim items(Count - 1) As T
-            CopyTo(items, 0)
-            For Each o In items
+            For Each o In Me.ToList()
                 BaseRemove(o)
             Next
         End Sub
 
         Private Sub CopyTo(array() As T, arrayIndex As Integer) Implements ICollection(Of T).CopyTo
-            DirectCast(Me, ICollection).CopyTo(array, arrayIndex)
+            Me.ToList().CopyTo(array, arrayIndex)
         End Sub
 
         Private ReadOnly Property Count_T As Integer Implements ICollection(Of T).Count

@@ -1075,7 +1075,7 @@ Public Module Helper
         httpClient.DefaultRequestHeaders.Add("aade-user-id", user)
         httpClient.DefaultRequestHeaders.Add("Ocp-Apim-Subscription-Key", key)
         ' The query collection is empty, so the target is SendDocumentUri as configured.
-        Dim sendUri = MyData.Tools.Address($"{Printer.SendDocumentUri}{sendQuery}")
+        Dim sendUri = MyData.Tools.ServiceAddress($"{Printer.SendDocumentUri}{sendQuery}")
         Dim toPost = Encoding.UTF8.GetBytes(docString)
         Using byteContent = New ByteArrayContent(toPost)
             Try
@@ -1151,7 +1151,7 @@ Public Module Helper
         Using httpClient As New HttpClient
             httpClient.DefaultRequestHeaders.Add("aade-user-id", MyData.Tools.GetUserName(Document))
             httpClient.DefaultRequestHeaders.Add("Ocp-Apim-Subscription-Key", MyData.Tools.GetApiKey(Document))
-            Dim postResult = Await httpClient.PostAsync(MyData.Tools.Address(cancelUri), New ByteArrayContent(New Byte() {}))
+            Dim postResult = Await httpClient.PostAsync(MyData.Tools.ServiceAddress(cancelUri), New ByteArrayContent(New Byte() {}))
             log.Response = Await postResult.Content.ReadAsStringAsync()
             log.Status = CStr(CInt(postResult.StatusCode))
             postResult.EnsureSuccessStatusCode()
@@ -1211,7 +1211,7 @@ Public Module Helper
         Using httpClient As New HttpClient
             httpClient.DefaultRequestHeaders.Add("aade-user-id", Row.aade_user_id)
             httpClient.DefaultRequestHeaders.Add("Ocp-Apim-Subscription-Key", Row.aade_password)
-            Dim getResult = Await httpClient.GetAsync(MyData.Tools.Address($"{server}/{Method}?{Query}"))
+            Dim getResult = Await httpClient.GetAsync(MyData.Tools.ServiceAddress($"{server}/{Method}?{Query}"))
             Dim answer = Await getResult.Content.ReadAsStringAsync()
             If Not getResult.IsSuccessStatusCode Then Throw New HttpRequestException($"{CInt(getResult.StatusCode)} : {answer}")
             Return answer

@@ -38,7 +38,7 @@ Namespace ElbeZo
             Try
                 Using client As New HttpClient()
                     Dim content As New StringContent(envelope.ToString(SaveOptions.DisableFormatting), Text.Encoding.UTF8, "application/soap+xml")
-                    Dim response = client.PostAsync(Tools.Address(Address), content).Result
+                    Dim response = client.PostAsync(Tools.ServiceAddress(Address), content).Result
                     Return VATResult.Read(XDocument.Parse(response.Content.ReadAsStringAsync().Result))
                 End Using
             Catch ex As Exception

@@ -12,13 +12,5 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
-
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
-        Public ReadOnly Property ServerAddresses() As String
-            Get
-                Return CType(Me("ServerAddresses"),String)
-            End Get
-        End Property
     End Class
 End Namespace

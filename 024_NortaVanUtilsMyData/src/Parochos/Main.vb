@@ -159,7 +159,7 @@ Namespace Parochos
             Dim client As New HttpClient()
             Dim queryString = HttpUtility.ParseQueryString(String.Empty)
 
-            Dim uriString As String = MyDataTools.Address(String.Format("{0}/api/" & apiName, Me.identityServer))
+            Dim uriString As String = MyDataTools.ServiceAddress(String.Format("{0}/api/" & apiName, Me.identityServer))
 
             ' The body sent is the UTF-8 JSON bytes of the login request.
             Using httpContent As New ByteArrayContent(jsonString)

@@ -176,7 +176,7 @@ Namespace Simply
                 Try
 
                     content.Headers.ContentType = New System.Net.Http.Headers.MediaTypeHeaderValue("application/json")
-                    httpResponseMessage = Await client.PostAsync(Tools.Address(fp.SendDocumentUri), content)
+                    httpResponseMessage = Await client.PostAsync(Tools.ServiceAddress(fp.SendDocumentUri), content)
 
                     If httpResponseMessage.IsSuccessStatusCode Then
                         ResponseJson = Await httpResponseMessage.Content.ReadAsStringAsync

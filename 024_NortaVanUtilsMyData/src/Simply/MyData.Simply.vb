@@ -50,7 +50,7 @@ Partial Public Module Helper
         Using content = New ByteArrayContent(b)
             Try
                 content.Headers.ContentType = New Net.Http.Headers.MediaTypeHeaderValue("application/json")
-                Dim response = Await client.PostAsync(Tools.Address(FiscalPrinter.SendDocumentUri), content)
+                Dim response = Await client.PostAsync(Tools.ServiceAddress(FiscalPrinter.SendDocumentUri), content)
 
                 If response.IsSuccessStatusCode Then
                     Dim responseContent = Await response.Content.ReadAsStringAsync()
@@ -135,7 +135,7 @@ Partial Public Module Helper
         Using content = New ByteArrayContent(b)
             Try
                 content.Headers.ContentType = New Net.Http.Headers.MediaTypeHeaderValue("application/json")
-                Dim response = Await client.PostAsync(Tools.Address(fp.SendPaymentsUri), content)
+                Dim response = Await client.PostAsync(Tools.ServiceAddress(fp.SendPaymentsUri), content)
 
                 ' Unlike Send, a non-success status does not throw here, so the caller receives
                 ' Nothing.

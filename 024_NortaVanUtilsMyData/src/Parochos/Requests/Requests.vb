@@ -147,7 +147,7 @@ Namespace Parochos.Requests
             Dim json As Byte() = System.Text.Json.JsonSerializer.SerializeToUtf8Bytes(loginRequest)
             Dim client As New HttpClient()
             Dim query = HttpUtility.ParseQueryString(String.Empty)
-            Dim uri As String = MyData.Tools.Address($"{identityServer}/api/account/loginToSubscription")
+            Dim uri As String = MyData.Tools.ServiceAddress($"{identityServer}/api/account/loginToSubscription")
             Using contentData As New ByteArrayContent(json)
 
                 Dim postContent As HttpResponseMessage
