@@ -24,10 +24,10 @@ Public Class AppsLayer
     ''' </summary>
     Private Structure RouteInfos
         Private _id As Guid
-        Private _color As Color
+        Private _color As System.Drawing.Color
         Private _start As GeoPoint
 
-        Public Sub New(id As Guid, color As Color, point As GeoPoint)
+        Public Sub New(id As Guid, color As System.Drawing.Color, point As GeoPoint)
             _id = id
             _color = color
             _start = point
@@ -39,7 +39,7 @@ Public Class AppsLayer
             End Get
         End Property
 
-        Private ReadOnly Property color As Color
+        Private ReadOnly Property color As System.Drawing.Color
             Get
                 Return _color
             End Get
@@ -231,29 +231,29 @@ Public Class AppsLayer
     ''' <summary>
     ''' COLOR holds an ARGB integer. Text that is not numeric throws InvalidCastException.
     ''' </summary>
-    Private Function atColor(Route As Route) As Color
-        Dim c As Color = Color.FromArgb(Route.COLOR)
+    Private Function atColor(Route As Route) As System.Drawing.Color
+        Dim c As System.Drawing.Color = System.Drawing.Color.FromArgb(Route.COLOR)
         Return c
     End Function
-    Private Function HourColor(Hour As HourGroup) As Color
-        Dim c As Color = Color.FromArgb(Hour.COLOR)
+    Private Function HourColor(Hour As HourGroup) As System.Drawing.Color
+        Dim c As System.Drawing.Color = System.Drawing.Color.FromArgb(Hour.COLOR)
         Return c
     End Function
 
     ''' <summary>
     ''' Any priority not listed stays Transparent.
     ''' </summary>
-    Private Function PriorityColor(Priority As Priorities) As Color
-        Dim c As Color = Color.Transparent
+    Private Function PriorityColor(Priority As Priorities) As System.Drawing.Color
+        Dim c As System.Drawing.Color = System.Drawing.Color.Transparent
         Select Case Priority
             Case Priorities.Low
-                c = Color.SlateBlue
+                c = System.Drawing.Color.SlateBlue
             Case Priorities.Normal
-                c = Color.LightGreen
+                c = System.Drawing.Color.LightGreen
             Case Priorities.High
-                c = Color.Orange
+                c = System.Drawing.Color.Orange
             Case Priorities.Urgent
-                c = Color.DarkRed
+                c = System.Drawing.Color.DarkRed
 
         End Select
         Return c
@@ -266,11 +266,11 @@ Public Class AppsLayer
         Dim newBitmap As Bitmap = Nothing
 
         ' Black's ARGB as decimal text, -16777216, is used until HourGroup.COLOR is non-empty.
-        Dim iconBackgroundColor As String = Color.FromKnownColor(KnownColor.Black).ToArgb.ToString
+        Dim iconBackgroundColor As String = System.Drawing.Color.FromKnownColor(KnownColor.Black).ToArgb.ToString
         If Not String.IsNullOrEmpty(row.HourGroup.COLOR) Then iconBackgroundColor = row.HourGroup.COLOR
         ' The cache key is route, sort number and hour colour as ARGB, for example
         ' "<guid>|3|-16777216" for black.
-        Dim Name = IconName(row.Route.OID, row.Sort, Color.FromArgb(iconBackgroundColor))
+        Dim Name = IconName(row.Route.OID, row.Sort, System.Drawing.Color.FromArgb(iconBackgroundColor))
 
         ' Cached bitmaps are shared: every element with this key gets the same instance.
         If Icons.ContainsKey(Name) Then
@@ -290,8 +290,8 @@ Public Class AppsLayer
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
             Dim r As New Rectangle(0, 0, newBitmap.Width, newBitmap.Height)
-            Dim pathColor As Color = atColor(row.Route)
-            Dim hourBackColor As Color = HourColor(row.HourGroup)
+            Dim pathColor As System.Drawing.Color = atColor(row.Route)
+            Dim hourBackColor As System.Drawing.Color = HourColor(row.HourGroup)
             g.FillRectangle(Brushes.Transparent, r)
             ' The hour block covers rows 4–22 and the route strip rows 22–27. The strip is
             ' drawn second, so it wins the shared row, and a 4 px transparent margin remains
@@ -310,7 +310,7 @@ Public Class AppsLayer
                 ' whole pixels.
                 Dim x As Double = CInt((actualSize / 2) - (size.Width / 2))
                 Dim y As Double = CInt((actualSize / 2) - (size.Height / 2))
-                g.DrawString(row.Sort, policaA, New SolidBrush(Color.White), x, y)
+                g.DrawString(row.Sort, policaA, New SolidBrush(System.Drawing.Color.White), x, y)
             End If
 
             ' ToBitmap yields a new bitmap, so the Finally can dispose newBitmap without
@@ -332,7 +332,7 @@ Public Class AppsLayer
         Return bmp
     End Function
 
-    Public Function IconName(Route As Guid, Counter As Integer, Color As Color) As String
+    Public Function IconName(Route As Guid, Counter As Integer, Color As System.Drawing.Color) As String
 
         Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, Color.ToArgb)
     End Function
@@ -341,7 +341,7 @@ Public Class AppsLayer
     ''' Keeps one polyline per route ID. A second call with the same ID returns the existing
     ''' line unchanged, ignoring the new colour and geometry.
     ''' </summary>
-    Private Function RoutePath(ID As Guid, Color As Color, Title As String, Route As Osrm.Client.Models.Route, Optional ExcludeLast As Boolean = False) As MapPolyline
+    Private Function RoutePath(ID As Guid, Color As System.Drawing.Color, Title As String, Route As Osrm.Client.Models.Route, Optional ExcludeLast As Boolean = False) As MapPolyline
         If Equals(RoutePaths, Nothing) Then RoutePaths = New Dictionary(Of Guid, MapPolyline)
         Dim _polly As MapPolyline = Nothing
         If Not RoutePaths.ContainsKey(ID) Then
@@ -442,7 +442,7 @@ Public Class AppsLayer
                         If Not Equals(customElement.Attributes("Tag"), Nothing) Then
                             customElement.Image = GetIcon(customElement.Attributes("Tag").Value)
                         Else
-                            customElement.Fill = Color.Red
+                            customElement.Fill = System.Drawing.Color.Red
                         End If
                         customElement.Padding = New Padding(4)
                     Catch ex As Exception
@@ -456,7 +456,7 @@ Public Class AppsLayer
                         If Not Equals(customElement.Attributes("Tag"), Nothing) Then
                             customElement.Image = GetIcon(customElement.Attributes("Tag").Value)
                         Else
-                            customElement.Fill = Color.Red
+                            customElement.Fill = System.Drawing.Color.Red
                         End If
                         customElement.Padding = New Padding(4)
                     Next
@@ -487,7 +487,7 @@ Public Class AppsLayer
         Dim Result As Boolean = False
 
         Dim ID As Guid = Route.OID
-        Dim PathColor As Color = Color.FromArgb(Route.COLOR)
+        Dim PathColor As System.Drawing.Color = System.Drawing.Color.FromArgb(Route.COLOR)
 
         Dim StartGeo As DevExpress.XtraMap.GeoPoint = Google.StringToGeoPoint(Route.StartPoint_Lat, Route.StartPoint_Lon)
         Dim EndGeo As DevExpress.XtraMap.GeoPoint = Google.StringToGeoPoint(Route.EndPoint_Lat, Route.EndPoint_Lon)
@@ -532,7 +532,7 @@ Public Class AppsLayer
                     End With
 
                     Try
-                        Dim response = osrm.Trip(request)
+                        Dim response = UIHelper.osrm.Trip(request)
                         If Not Equals(response, Nothing) AndAlso response.Trips.Count > 0 Then
                             Dim r As Osrm.Client.Models.Route = response.Trips(0)
                             Dim polly As MapPolyline = RoutePath(ID, PathColor, Description, r, False)
@@ -551,7 +551,7 @@ Public Class AppsLayer
                     End With
 
                     Try
-                        Dim response = osrm.Route(request)
+                        Dim response = UIHelper.osrm.Route(request)
                         If Not Equals(response, Nothing) AndAlso response.Routes.Count > 0 Then
                             Dim r As Osrm.Client.Models.Route = response.Routes(0)
 
@@ -593,7 +593,7 @@ Public Class AppsLayer
                         End With
 
                         Try
-                            Dim response = osrm.Route(request)
+                            Dim response = UIHelper.osrm.Route(request)
                             If Not Equals(response, Nothing) AndAlso response.Routes.Count > 0 Then
                                 Dim r As Osrm.Client.Models.Route = response.Routes(0)
 
@@ -618,7 +618,7 @@ Public Class AppsLayer
                         End With
 
                         Try
-                            Dim response = osrm.Trip(request)
+                            Dim response = UIHelper.osrm.Trip(request)
                             If Not Equals(response, Nothing) AndAlso response.Trips.Count > 0 Then
                                 Dim r As Osrm.Client.Models.Route = response.Trips(0)
                                 Dim polly As MapPolyline = RoutePath(ID, PathColor, Description, r, True)
@@ -683,7 +683,7 @@ Public Class AppsLayer
 
                                                   Return True
 
-                                              End Function).ContinueWith(Function(t As Task)
+                                              End Function).ContinueWith(Function(t As System.Threading.Tasks.Task)
                                                                              If t.IsFaulted Then
                                                                                  Return False
                                                                              ElseIf t.IsCompleted Then

@@ -163,7 +163,7 @@ Public Class FindPolygons
                 .Caption = NortaVan.Core.Resources.Captions.Buttons.ResourceManager.GetString(Button.ToString)
                 .Image = NortaVan.Core.Resources.Images.ButtonImages.ResourceManager.GetObject(Button.ToString)
                 .Tag = Button
-                .ImageOptions.Location = ImageLocation.AfterText
+                .ImageOptions.Location = DevExpress.XtraBars.Docking2010.ImageLocation.AfterText
             End With
 
             Buttons.Add(btn)

@@ -13,7 +13,7 @@ Public Class GeocodeLayer
         MyBase.Data = Adapter
         MyBase.ShapeTitlesVisibility = VisibilityMode.Visible
         MyBase.ShapeTitlesPattern = "{Title}"
-        Me.ItemStyle.TextColor = Color.Blue
+        Me.ItemStyle.TextColor = System.Drawing.Color.Blue
         MyBase.Visible = False
     End Sub
 

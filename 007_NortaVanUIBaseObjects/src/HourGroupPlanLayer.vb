@@ -54,7 +54,7 @@ Public Class HourGroupPlanLayer
                     .DefaultMapItemType = MapItemType.Polygon
                     ' This line is unqualified, so it sets the layer's own ItemStyle, not a
                     ' member of the adapter.
-                    ItemStyle.TextColor = Color.Black
+                    ItemStyle.TextColor = System.Drawing.Color.Black
                     .PropertyMappings.Add(New MapItemStrokeWidthMapping() With {
                                                .DefaultValue = 2
                                               })

@@ -112,7 +112,7 @@ Public Class HoursPerRouteOverlay
                     _Title.Items.Add(New MapOverlayTextItem() With {
                             .Text = "",
                         .Margin = New Padding(12, 2, 0, 2),
-                            .Size = New Size(50, 24)
+                            .Size = New System.Drawing.Size(50, 24)
                             })
                     _Title.Items.AddRange(GetRouteTitles)
                 Catch ex As Exception
@@ -135,7 +135,7 @@ Public Class HoursPerRouteOverlay
                 _Pieces.Items.Add(New MapOverlayTextItem() With {
                               .Text = "Τεμάχια",
                         .Margin = New Padding(12, 2, 0, 2),
-                              .Size = New Size(50, 24)
+                              .Size = New System.Drawing.Size(50, 24)
                               })
                 _Pieces.Items.AddRange(GetRoutePieces)
             End If
@@ -166,9 +166,9 @@ Public Class HoursPerRouteOverlay
             End Get
         End Property
 
-        Public Sub New(ByVal ID As Guid, ByVal Size As Size, ByVal Paddin As Padding, ByVal Margin As Padding,
+        Public Sub New(ByVal ID As Guid, ByVal Size As System.Drawing.Size, ByVal Paddin As Padding, ByVal Margin As Padding,
                        ByVal TextAllign As ContentAlignment, ByVal JoinOri As Orientation, ByVal Font As Font,
-                       ByVal Fill As Color, ByVal TextColor As Color)
+                       ByVal Fill As System.Drawing.Color, ByVal TextColor As System.Drawing.Color)
             _id = ID
             BackgroundStyle.Fill = Fill
             Me.Size = Size
@@ -196,9 +196,9 @@ Public Class HoursPerRouteOverlay
             End Get
         End Property
 
-        Public Sub New(ByVal ID As Guid, ByVal Size As Size, ByVal Paddin As Padding, ByVal Margin As Padding,
+        Public Sub New(ByVal ID As Guid, ByVal Size As System.Drawing.Size, ByVal Paddin As Padding, ByVal Margin As Padding,
                        ByVal TextAllign As ContentAlignment, ByVal JoinOri As Orientation, ByVal Font As Font,
-                       ByVal Fill As Color, ByVal TextColor As Color)
+                       ByVal Fill As System.Drawing.Color, ByVal TextColor As System.Drawing.Color)
             _id = ID
             BackgroundStyle.Fill = Fill
             Me.Size = Size
@@ -221,7 +221,7 @@ Public Class HoursPerRouteOverlay
             ' COLOR and ForeColor are packed ARGB values and must fit an Integer; e.g. &HFF0000FF
             ' gives opaque blue, while a zero alpha byte is fully transparent. Each chip gets its
             ' own 14pt font outside FontsCollection, and its text is left empty.
-            RouteTitles = (From o In _routes Order By o.SORT Select New RouteTitle(o.OID, New Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 14, FontStyle.Bold), Color.FromArgb(CInt(o.COLOR)), Color.FromArgb(CInt(o.ForeColor)))).ToList
+            RouteTitles = (From o In _routes Order By o.SORT Select New RouteTitle(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 14, FontStyle.Bold), System.Drawing.Color.FromArgb(CInt(o.COLOR)), System.Drawing.Color.FromArgb(CInt(o.ForeColor)))).ToList
         End If
         Return RouteTitles
     End Function
@@ -229,7 +229,7 @@ Public Class HoursPerRouteOverlay
     Public Function GetRoutePieces() As List(Of RoutePiecesSum)
         If Object.Equals(RoutePieces, Nothing) Then
             ' Same 24x24 layout as the titles, with a 9pt font.
-            RoutePieces = (From o In _routes Order By o.SORT Select New RoutePiecesSum(o.OID, New Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 9, FontStyle.Regular), Color.FromArgb(CInt(o.COLOR)), Color.FromArgb(CInt(o.ForeColor)))).ToList
+            RoutePieces = (From o In _routes Order By o.SORT Select New RoutePiecesSum(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 9, FontStyle.Regular), System.Drawing.Color.FromArgb(CInt(o.COLOR)), System.Drawing.Color.FromArgb(CInt(o.ForeColor)))).ToList
         End If
         Return RoutePieces
     End Function

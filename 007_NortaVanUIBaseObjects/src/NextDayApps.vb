@@ -14,7 +14,7 @@ Public Class NextDayApps
     Inherits VectorItemsLayer
 #Region "Fields"
     Protected _Parent As AppsLayer
-    Protected Colours() As Color = {Color.Red, Color.Magenta, Color.Blue, Color.Green, Color.Black, Color.Yellow}
+    Protected Colours() As System.Drawing.Color = {System.Drawing.Color.Red, System.Drawing.Color.Magenta, System.Drawing.Color.Blue, System.Drawing.Color.Green, System.Drawing.Color.Black, System.Drawing.Color.Yellow}
     Private _Adapter As ListSourceDataAdapter
     Private _attr_tag As MapItemAttributeMapping
 
@@ -30,7 +30,7 @@ Public Class NextDayApps
         ' and stroke defaults.
         Data = Adapter
     End Sub
-    Private ReadOnly Property Color As Color
+    Private ReadOnly Property Color As System.Drawing.Color
         Get
             Return Colours(ZIndex - 110)
         End Get

@@ -32,8 +32,8 @@ Public Class RegionsLayer
         Me.EnableSelection = False
         Me.EnableHighlighting = False
         Me.ToolTipPattern = "<b>{Name}</b>"
-        Me.ItemStyle.Fill = Color.FromArgb(123, Color.Black)
-        Me.ItemStyle.Stroke = Color.FromArgb(123, Color.Black)
+        Me.ItemStyle.Fill = System.Drawing.Color.FromArgb(123, System.Drawing.Color.Black)
+        Me.ItemStyle.Stroke = System.Drawing.Color.FromArgb(123, System.Drawing.Color.Black)
         Me.ItemStyle.StrokeWidth = 1
     End Sub
 
@@ -168,11 +168,11 @@ Public Class RegionsLayer
 
             Dim xpath As New MapPolyline()
             With xpath
-                .Stroke = Color.FromArgb(123, Color.Black)
+                .Stroke = System.Drawing.Color.FromArgb(123, System.Drawing.Color.Black)
                 .StrokeWidth = 4
                 .IsHitTestVisible = True
                 .HighlightedStrokeWidth = 4
-                .HighlightedStroke = Color.FromArgb(123, Color.Black)
+                .HighlightedStroke = System.Drawing.Color.FromArgb(123, System.Drawing.Color.Black)
             End With
 
             ' Geometry points keep their returned order, so the polyline follows the trip.
@@ -188,7 +188,7 @@ Public Class RegionsLayer
         Protected Overrides Function CreateItemInstance(obj As IList(Of MapItem)) As MapItem
 
             ' An alpha of 35 out of 255 leaves the red about 14% opaque.
-            Return New MapCallout() With {.Fill = Color.FromArgb(35, Color.Red)}
+            Return New MapCallout() With {.Fill = System.Drawing.Color.FromArgb(35, System.Drawing.Color.Red)}
 
         End Function
 

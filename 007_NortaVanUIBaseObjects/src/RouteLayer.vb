@@ -104,9 +104,9 @@ Public Class RouteLayer
 
             ' The circle spans 26x26 pixels inside the 28x28 bitmap.
             Dim rectangle = New Rectangle(0, 0, bm.Width - 2, bm.Height - 2)
-            Dim rectInside = New Rectangle(New Point(offset, offset), rectangle.Size - New Size(offset * 2, offset * 2))
+            Dim rectInside = New Rectangle(New Point(offset, offset), rectangle.Size - New System.Drawing.Size(offset * 2, offset * 2))
 
-            Dim linpathBrush As SolidBrush = New SolidBrush(Color.FromArgb(intColor))
+            Dim linpathBrush As SolidBrush = New SolidBrush(System.Drawing.Color.FromArgb(intColor))
 
             g.FillEllipse(linpathBrush, rectangle)
 
@@ -119,7 +119,7 @@ Public Class RouteLayer
             Dim iX As Double = outerDiameter / 2 - (textSize.Width / 2)
             Dim iY As Double = outerDiameter / 2 - (textSize.Height / 2)
 
-            g.DrawString(infos, font, New SolidBrush(Color.White), iX, iY)
+            g.DrawString(infos, font, New SolidBrush(System.Drawing.Color.White), iX, iY)
 
             ' ToBitmap returns a new bitmap, so bm can be disposed in Finally without
             ' affecting image.
@@ -159,7 +159,7 @@ Public Class RouteLayer
                 With _Path
                     ' Group.Tag must hold a Route, and its COLOR is read as ARGB. The colour
                     ' is read once, so later COLOR changes do not reach an existing Path.
-                    .Stroke = Color.FromArgb(CType(CType(Group.Tag, NortaVan.Data.PersistentObjects.Model.Route).COLOR, System.Int32))
+                    .Stroke = System.Drawing.Color.FromArgb(CType(CType(Group.Tag, NortaVan.Data.PersistentObjects.Model.Route).COLOR, System.Int32))
                     .StrokeWidth = 5
                     .IsHitTestVisible = False
                     ' Visibility is copied from the layer only when the polyline is created.

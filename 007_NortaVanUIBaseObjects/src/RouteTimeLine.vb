@@ -91,8 +91,8 @@ Public Class RouteTimeLine
                 ' between ticks.
                 Dim item = New MapOverlayTextItem
                 With item
-                    .BackgroundStyle.Fill = Color.Transparent
-                    .Size = New Size(30, 8)
+                    .BackgroundStyle.Fill = System.Drawing.Color.Transparent
+                    .Size = New System.Drawing.Size(30, 8)
                     .Padding = New Padding(0)
                     .TextAlignment = ContentAlignment.MiddleCenter
                     .JoiningOrientation = Orientation.Horizontal
@@ -102,8 +102,8 @@ Public Class RouteTimeLine
 
                 Dim item3 As New MapOverlayTextItem
                 With item3
-                    .BackgroundStyle.Fill = Color.Orange
-                    .Size = New Size(1, h)
+                    .BackgroundStyle.Fill = System.Drawing.Color.Orange
+                    .Size = New System.Drawing.Size(1, h)
                     ' Short half-hour ticks get 4 px of bottom padding and margin.
                     If h = 4 Then
                         .Padding = New Padding(0, 0, 0, 4)

@@ -28,15 +28,15 @@ Public Class RoutesPerHoursOverlay
             MyBase.Padding = New Padding(0, 0, 4, 0)
 
 
-            Dim ColorBar = New MapOverlayTextItem With {.Text = "", .Margin = New Padding(2), .Padding = New Padding(2), .Size = New Size(12, 20)}
+            Dim ColorBar = New MapOverlayTextItem With {.Text = "", .Margin = New Padding(2), .Padding = New Padding(2), .Size = New System.Drawing.Size(12, 20)}
             ' COLOR holds a packed ARGB value. Hot-tracked uses the same colour, so hovering does
             ' not change the bar.
-            ColorBar.JoiningOrientation = Orientation.Horizontal : ColorBar.BackgroundStyle.Fill = Color.FromArgb(CInt(Hg.COLOR)) : ColorBar.HotTrackedStyle.Fill = Color.FromArgb(CInt(Hg.COLOR))
+            ColorBar.JoiningOrientation = Orientation.Horizontal : ColorBar.BackgroundStyle.Fill = System.Drawing.Color.FromArgb(CInt(Hg.COLOR)) : ColorBar.HotTrackedStyle.Fill = System.Drawing.Color.FromArgb(CInt(Hg.COLOR))
 
             ' Disabled groups still build all their items but stay hidden.
             Me.Visible = IsMainGroup
 
-            Dim tHg As New MapOverlayTextItem With {.Text = _HourGroup.DESCRIPTION, .Margin = New Padding(2), .Size = New Size(38, 20), .TextAlignment = ContentAlignment.MiddleRight}
+            Dim tHg As New MapOverlayTextItem With {.Text = _HourGroup.DESCRIPTION, .Margin = New Padding(2), .Size = New System.Drawing.Size(38, 20), .TextAlignment = ContentAlignment.MiddleRight}
 
             Items.Add(tHg)
             Items.Add(ColorBar)
@@ -56,7 +56,7 @@ Public Class RoutesPerHoursOverlay
             Try
                 ' Boxes follow ascending SORT. The fill keeps the route's RGB with alpha set to 60
                 ' (about 24% opacity), and hovering shows the full route colour.
-                HourSums = _routes.OrderBy(Function(r) r.SORT).Select(Function(o) New HourSum(o.OID, HourGroupID, New Size(24, 20), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 14, FontStyle.Bold), Color.FromArgb(60, Color.FromArgb(CInt(o.COLOR))), Color.FromArgb(CInt(o.COLOR)))).ToList
+                HourSums = _routes.OrderBy(Function(r) r.SORT).Select(Function(o) New HourSum(o.OID, HourGroupID, New System.Drawing.Size(24, 20), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 14, FontStyle.Bold), System.Drawing.Color.FromArgb(60, System.Drawing.Color.FromArgb(CInt(o.COLOR))), System.Drawing.Color.FromArgb(CInt(o.COLOR)))).ToList
             Catch ex As Exception
                 Throw ex
             End Try
@@ -75,8 +75,8 @@ Public Class RoutesPerHoursOverlay
                 Try
                     _Title = New MapOverlay With {.Alignment = ContentAlignment.TopRight, .Margin = New Padding(0, 6, 6, 0)}
 
-                    Dim c As New MapOverlayTextItem With {.Text = "", .Margin = New Padding(2), .Size = New Size(12, 24)}
-                    Dim t1 As New MapOverlayTextItem With {.Text = _HourGroup.DESCRIPTION, .Margin = New Padding(2), .Size = New Size(48, 24), .JoiningOrientation = Orientation.Horizontal}
+                    Dim c As New MapOverlayTextItem With {.Text = "", .Margin = New Padding(2), .Size = New System.Drawing.Size(12, 24)}
+                    Dim t1 As New MapOverlayTextItem With {.Text = _HourGroup.DESCRIPTION, .Margin = New Padding(2), .Size = New System.Drawing.Size(48, 24), .JoiningOrientation = Orientation.Horizontal}
                     _Title.Items.Add(c)
                     _Title.Items.Add(t1)
                 Catch ex As Exception
@@ -111,7 +111,7 @@ Public Class RoutesPerHoursOverlay
         ''' <summary>
         ''' Padding comes before Margin in this signature, unlike the property order elsewhere.
         ''' </summary>
-        Public Sub New(RouteID As Guid, GroupID As Guid, Size As Size, Paddin As Padding, Margin As Padding, TextAllign As ContentAlignment, JoinOri As Orientation, Font As Font, Fill As Color, HotTracked As Color)
+        Public Sub New(RouteID As Guid, GroupID As Guid, Size As System.Drawing.Size, Paddin As Padding, Margin As Padding, TextAllign As ContentAlignment, JoinOri As Orientation, Font As Font, Fill As System.Drawing.Color, HotTracked As System.Drawing.Color)
 
             Try
 

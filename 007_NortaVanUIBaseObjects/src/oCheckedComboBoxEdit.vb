@@ -73,7 +73,7 @@ Public Class oCheckedComboBoxEdit
             Me.Properties.ValueMember = IIf(Not object.Equals(thisColumnRole.ValueMember, Nothing), thisColumnRole.ValueMember, "OID")
             ' The data source is an XPCollection of the Owner class, which the display text
             ' handler resolves item by item.
-            Me.Properties.DataSource = NortaVan.Data.PersistentObjects.dbHelper.xpCollection(NortaVan.Data.Controler.dbHelper.ClassInfos(thisColumnRole.Owner), Nothing)
+            Me.Properties.DataSource = NortaVan.Data.Controler.dbHelper.xpCollection(NortaVan.Data.Controler.dbHelper.ClassInfos(thisColumnRole.Owner), Nothing)
         End If
         Dim thisEntryMethod = DirectCast(field.FindAttributeInfo(GetType(oFieldEntryMethod)), oFieldEntryMethod)
         ' VisibleOnly entry makes the editor read-only after all configuration is done.

@@ -344,7 +344,7 @@ Public Class oIndex
                             Dim lookup = New RepositoryItemGridLookUpEdit With
                                 {
                                     .Name = String.Format("ri_{0}", ColView.FieldName),
-                                    .DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(PI.MemberType, False, False, Nothing),
+                                    .DataSource = NortaVan.Data.Controler.dbHelper.EnumTable(PI.MemberType, False, False, Nothing),
                                     .ValueMember = "OID",
                                     .DisplayMember = "DES",
                                     .UseAdvancedMode = DefaultBoolean.True,

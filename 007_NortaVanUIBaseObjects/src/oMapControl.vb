@@ -10,6 +10,8 @@ Public Class oMapControl
     Private ReadOnly _LocationStorage As New MapItemStorage
     Private ReadOnly _LocationLayer As New VectorItemsLayer With {.Data = _LocationStorage}
     Private _CurrentLocation As GeoPoint
+    Private _AppointmentsLayer As AppsLayer
+    Private _uow As NortaVan.Data.BaseObjects.oUnitOfWork
 
     Public Sub New()
         MyBase.New()
@@ -43,6 +45,43 @@ Public Class oMapControl
             _LocationStorage.Items.Add(New MapPushpin With {.Location = value})
             CenterPoint = value
         End Set
+    End Property
+
+    ''' <summary>
+    ''' The layer of the current location.
+    ''' </summary>
+    Public ReadOnly Property CurrentLayer As VectorItemsLayer
+        Get
+            Return _LocationLayer
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The layer of the day's appointments, made and added on first use.
+    ''' </summary>
+    Public ReadOnly Property AppointmentsLayer As AppsLayer
+        Get
+            If _AppointmentsLayer Is Nothing Then
+                _AppointmentsLayer = New AppsLayer(Me)
+                Layers.Add(_AppointmentsLayer)
+            End If
+            Return _AppointmentsLayer
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The layers of the next days' appointments, in day order.
+    ''' </summary>
+    Public ReadOnly Property NextDaysApps As New List(Of NextDayApps)
+
+    ''' <summary>
+    ''' The unit of work the map's layers read their records in.
+    ''' </summary>
+    Public ReadOnly Property uow As NortaVan.Data.BaseObjects.oUnitOfWork
+        Get
+            If Equals(_uow, Nothing) Then _uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
+            Return _uow
+        End Get
     End Property
 
 End Class

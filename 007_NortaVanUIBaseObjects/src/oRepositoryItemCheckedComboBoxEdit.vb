@@ -79,7 +79,7 @@ Public Class oRepositoryItemCheckedComboBoxEdit
             ElseIf Not Object.Equals(oColumnAttr.Owner, Nothing) Then
                 Me.DisplayMember = IIf(Not Object.Equals(oColumnAttr.DisplayMember, Nothing), oColumnAttr.DisplayMember, Me.DisplayMember)
                 Me.ValueMember = IIf(Not Object.Equals(oColumnAttr.ValueMember, Nothing), oColumnAttr.ValueMember, "OID")
-                Me.DataSource = NortaVan.Data.PersistentObjects.dbHelper.xpCollection(NortaVan.Data.Controler.dbHelper.ClassInfos(oColumnAttr.Owner), Nothing)
+                Me.DataSource = NortaVan.Data.Controler.dbHelper.xpCollection(NortaVan.Data.Controler.dbHelper.ClassInfos(oColumnAttr.Owner), Nothing)
             End If
         End If
     End Sub

@@ -53,8 +53,8 @@ Public Class AppSum
     ''' Element fonts are derived from this one: +12 for the count, +16 for the next-day strip, -2
     ''' for the average.
     ''' </summary>
-    Private f As Drawing.Font = AppearanceObject.DefaultFont
-    Protected Colours As Drawing.Color() = {Drawing.Color.Red, Drawing.Color.Magenta, Drawing.Color.Blue, Drawing.Color.Green, Drawing.Color.Black, Drawing.Color.Yellow}
+    Private f As System.Drawing.Font = AppearanceObject.DefaultFont
+    Protected Colours As System.Drawing.Color() = {System.Drawing.Color.Red, System.Drawing.Color.Magenta, System.Drawing.Color.Blue, System.Drawing.Color.Green, System.Drawing.Color.Black, System.Drawing.Color.Yellow}
 
     Public Sub New(parent As AppSums, Day As Date)
         MyBase.New()
@@ -118,8 +118,8 @@ Public Class AppSum
 
 
         With AppearanceItem
-            .Normal.BackColor = Drawing.Color.Transparent
-            .Selected.BackColor = Drawing.Color.FromArgb(99, Drawing.Color.WhiteSmoke)
+            .Normal.BackColor = System.Drawing.Color.Transparent
+            .Selected.BackColor = System.Drawing.Color.FromArgb(99, System.Drawing.Color.WhiteSmoke)
         End With
         ' A tile with several frames would cycle through them on its own. Animation is off so
         ' frames change only through SetContent in timer_Tick.
@@ -277,7 +277,7 @@ Public Class AppSum
                     .Width = 120
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .TextOptions.HAlignment = HorzAlignment.Near
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
@@ -285,7 +285,7 @@ Public Class AppSum
                             .Options.UseFont = True
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .TextOptions.HAlignment = HorzAlignment.Near
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
@@ -307,7 +307,7 @@ Public Class AppSum
                     .TextAlignment = TileItemContentAlignment.MiddleCenter
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size + 12)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size + 12)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -315,7 +315,7 @@ Public Class AppSum
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size + 12)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size + 12)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -336,7 +336,7 @@ Public Class AppSum
                     .TextAlignment = TileItemContentAlignment.BottomCenter
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -344,7 +344,7 @@ Public Class AppSum
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -365,7 +365,7 @@ Public Class AppSum
                     .TextAlignment = TileItemContentAlignment.MiddleLeft
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size - 2)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size - 2)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -373,7 +373,7 @@ Public Class AppSum
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size - 2)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size - 2)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -395,7 +395,7 @@ Public Class AppSum
                     .TextAlignment = TileItemContentAlignment.BottomLeft
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size + 16)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size + 16)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -403,7 +403,7 @@ Public Class AppSum
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size + 16)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size + 16)
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -436,7 +436,7 @@ Public Class AppSum
                             End With
                             With .Appearance
                                 With .Normal
-                                    .Font = New Drawing.Font(f.FontFamily.Name, 10)
+                                    .Font = New System.Drawing.Font(f.FontFamily.Name, 10)
                                 End With
                             End With
                         End With
@@ -454,7 +454,7 @@ Public Class AppSum
                             End With
                             With .Appearance
                                 With .Normal
-                                    .Font = New Drawing.Font(f.FontFamily.Name, 10)
+                                    .Font = New System.Drawing.Font(f.FontFamily.Name, 10)
                                 End With
                             End With
                         End With
@@ -479,7 +479,7 @@ Public Class AppSum
                     End With
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, 10)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, 10)
                         End With
                     End With
                 End With
@@ -517,7 +517,7 @@ Public Class AppSum
                     End With
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .TextOptions.HAlignment = HorzAlignment.Center
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
@@ -525,7 +525,7 @@ Public Class AppSum
                             .Options.UseFont = True
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .TextOptions.HAlignment = HorzAlignment.Center
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
@@ -567,7 +567,7 @@ Public Class AppSum
                     End With
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .TextOptions.HAlignment = HorzAlignment.Center
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
@@ -575,7 +575,7 @@ Public Class AppSum
                             .Options.UseFont = True
                         End With
                         With .Selected
-                            .Font = New Drawing.Font(f.FontFamily.Name, f.Size)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, f.Size)
                             .TextOptions.HAlignment = HorzAlignment.Center
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
@@ -604,7 +604,7 @@ Public Class AppSum
                     End With
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font(f.FontFamily.Name, 10)
+                            .Font = New System.Drawing.Font(f.FontFamily.Name, 10)
                         End With
                     End With
                 End With
@@ -612,7 +612,7 @@ Public Class AppSum
             Return _elm_Weather
         End Get
     End Property
-    Private ReadOnly Property NextDayColor As Drawing.Color
+    Private ReadOnly Property NextDayColor As System.Drawing.Color
         Get
             ' Colours tiles by their distance after the selected tile in the first group. Tiles 1
             ' to 5 positions later map to Colours(0) to Colours(4). The selected tile, earlier
@@ -622,13 +622,13 @@ Public Class AppSum
             Dim iMe As Integer = Parent.Groups.Item(0).Items.IndexOf(Parent.SelectedItem)
             Dim iThis As Integer = Parent.Groups.Item(0).Items.IndexOf(Me)
             If iThis <= iMe Then
-                Return Drawing.Color.Transparent
+                Return System.Drawing.Color.Transparent
             Else
                 Dim iPlus As Integer = iThis - iMe
                 If iPlus <= 5 Then
                     Return Colours(iPlus - 1)
                 Else
-                    Return Drawing.Color.Transparent
+                    Return System.Drawing.Color.Transparent
                 End If
             End If
         End Get
@@ -918,7 +918,7 @@ Public Class AppSum
             End If
         End Get
     End Property
-    Public ReadOnly Property Location As Drawing.Point
+    Public ReadOnly Property Location As System.Drawing.Point
         Get
             Return Parent.GetItemLocation(Parent, 0, 0, 0, 0)
         End Get
@@ -942,19 +942,19 @@ Public Class AppSum
         ' otherwise.
         If Object.Equals(HourGroup, Nothing) OrElse HourGroup.OID = Guid.Empty Then
             Parent.BeginUpdate()
-            AppearanceItem.Normal.BackColor = Drawing.Color.FromArgb(80, Drawing.Color.DimGray)
-            AppearanceItem.Selected.BackColor = Drawing.Color.FromArgb(80, Drawing.Color.WhiteSmoke)
-            AppearanceItem.Normal.ForeColor = Drawing.Color.White
-            AppearanceItem.Selected.ForeColor = Drawing.Color.Black
+            AppearanceItem.Normal.BackColor = System.Drawing.Color.FromArgb(80, System.Drawing.Color.DimGray)
+            AppearanceItem.Selected.BackColor = System.Drawing.Color.FromArgb(80, System.Drawing.Color.WhiteSmoke)
+            AppearanceItem.Normal.ForeColor = System.Drawing.Color.White
+            AppearanceItem.Selected.ForeColor = System.Drawing.Color.Black
             If Not Object.Equals(DropDownControl, Nothing) Then
-                DropDownControl.BackColor = Drawing.Color.Transparent
+                DropDownControl.BackColor = System.Drawing.Color.Transparent
             End If
             Parent.EndUpdate()
         Else
-            AppearanceItem.Normal.BackColor = Drawing.Color.Orange
-            AppearanceItem.Selected.BackColor = Drawing.Color.Orange
-            AppearanceItem.Normal.ForeColor = Drawing.Color.Black
-            AppearanceItem.Selected.ForeColor = Drawing.Color.Black
+            AppearanceItem.Normal.BackColor = System.Drawing.Color.Orange
+            AppearanceItem.Selected.BackColor = System.Drawing.Color.Orange
+            AppearanceItem.Normal.ForeColor = System.Drawing.Color.Black
+            AppearanceItem.Selected.ForeColor = System.Drawing.Color.Black
         End If
         ' Checked marks the tiles on which the current contact already has a booking.
         Checked = HasAppointment

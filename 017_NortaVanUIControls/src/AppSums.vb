@@ -158,17 +158,17 @@ Public Partial Class AppSums
         WideTileWidth = 160
         ItemPadding = New Windows.Forms.Padding(2)
         SelectionBorderWidth = 2
-        SelectionColor = Color.OrangeRed
+        SelectionColor = System.Drawing.Color.OrangeRed
         DropDownOptions.AutoHeight = DefaultBoolean.True
         With AppearanceItem
             With .Normal
-                .BackColor = Color.Transparent
+                .BackColor = System.Drawing.Color.Transparent
                 .TextOptions.WordWrap = WordWrap.Wrap
                 .TextOptions.Trimming = Trimming.EllipsisCharacter
                 .Options.UseTextOptions = True
             End With
             With .Selected
-                .BackColor = Color.FromArgb(80, Color.WhiteSmoke)
+                .BackColor = System.Drawing.Color.FromArgb(80, System.Drawing.Color.WhiteSmoke)
                 .TextOptions.WordWrap = WordWrap.Wrap
                 .TextOptions.Trimming = Trimming.EllipsisCharacter
                 .Options.UseTextOptions = True
@@ -218,10 +218,10 @@ Public Partial Class AppSums
                     }
                     With item.AppearanceItem
                         With .Normal
-                            .BackColor = Color.Transparent
+                            .BackColor = System.Drawing.Color.Transparent
                         End With
                         With .Selected
-                            .BackColor = Color.FromArgb(99, Color.WhiteSmoke)
+                            .BackColor = System.Drawing.Color.FromArgb(99, System.Drawing.Color.WhiteSmoke)
                         End With
                     End With
                     item.UpdateTile(False)
@@ -265,10 +265,10 @@ Public Partial Class AppSums
         }
         With item.AppearanceItem
             With .Normal
-                .BackColor = Color.Transparent
+                .BackColor = System.Drawing.Color.Transparent
             End With
             With .Selected
-                .BackColor = Color.FromArgb(99, Color.WhiteSmoke)
+                .BackColor = System.Drawing.Color.FromArgb(99, System.Drawing.Color.WhiteSmoke)
             End With
         End With
 

@@ -30,15 +30,9 @@ Partial Public Class CallCenter
 
 #Region "Controls"
 
-    ''' <summary>
-    ''' With WithEvents, Handles clauses follow whatever instance is assigned to these fields.
-    ''' </summary>
-    Public WithEvents Map As oMapControl
-    Public WithEvents AppSums As AppSums
-    Private WithEvents fleet_timer As System.Windows.Forms.Timer
-    Private WithEvents TrucksLayer As TrucksLayer
-    Protected Friend WithEvents PlansLayer As RoutePlans
-    Private WithEvents DataTimer As System.Windows.Forms.Timer
+    Private _fleet_timer As System.Windows.Forms.Timer
+    Private _TrucksLayer As TrucksLayer
+    Private _PlansLayer As RoutePlans
 
 #End Region
 
@@ -120,7 +114,7 @@ Partial Public Class CallCenter
             AddHandler WindowsUIButtonPanel_Settings.ButtonClick, AddressOf WindowsUIButtonPanel_Settings_ButtonClick
             WindowsUIButtonPanel_Settings.Orientation = Orientation.Vertical
             ' Each button gets 56 pixels of height. Seven buttons make the panel 150 by 392.
-            WindowsUIButtonPanel_Settings.Size = New Size(150, 56 * (WindowsUIButtonPanel_Settings.Buttons.Count))
+            WindowsUIButtonPanel_Settings.Size = New System.Drawing.Size(150, 56 * (WindowsUIButtonPanel_Settings.Buttons.Count))
             WindowsUIButtonPanel_Settings.WrapButtons = False
             WindowsUIButtonPanel_Settings.ContentAlignment = ContentAlignment.TopCenter
             WindowsUIButtonPanel_Settings.Padding = New Padding(10)
@@ -169,7 +163,7 @@ Partial Public Class CallCenter
                 _Settings_Phone.ImageOptions.Location = DevExpress.XtraBars.Docking2010.ImageLocation.AfterText
                 ' Evaluated once, on first access. The phone editor is reachable only when the
                 ' device has a VoIP account. CType requires CurrentDevice to be a Device.
-                _Settings_Phone.Enabled = Not Object.Equals(CType(dbHelper.Defaults.CurrentDevice, Device).VoipAccount, Nothing)
+                _Settings_Phone.Enabled = Not Object.Equals(CType(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, Device).VoipAccount, Nothing)
 
             End If
             Return _Settings_Phone
@@ -231,7 +225,7 @@ Partial Public Class CallCenter
             If Object.Equals(_Settings_LockMap, Nothing) Then
                 ' Checked is set in the initializer before the handler is attached, so
                 ' building the button never saves anything or changes the map.
-                _Settings_LockMap = New WindowsUIButton() With {.Style = ButtonStyle.CheckButton, .Caption = "Κλείδωμα Χάρτη", .Checked = Not String.IsNullOrEmpty(dbHelper.Defaults.CurrentDevice.GIS_ScrollArea)}
+                _Settings_LockMap = New WindowsUIButton() With {.Style = ButtonStyle.CheckButton, .Caption = "Κλείδωμα Χάρτη", .Checked = Not String.IsNullOrEmpty(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ScrollArea)}
                 _Settings_LockMap.ImageOptions.Image = Images.ButtonImages.Lock
                 _Settings_LockMap.ImageOptions.Location = DevExpress.XtraBars.Docking2010.ImageLocation.AfterText
                 AddHandler _Settings_LockMap.CheckedChanged, AddressOf LockMap_CheckedChanged
@@ -257,7 +251,7 @@ Partial Public Class CallCenter
                 ' tests.
                 Dim _area As String = String.Format("{0};{1};{2};{3}", _bounds.Left, _bounds.Top, _bounds.Right, _bounds.Bottom)
 
-                With dbHelper.Defaults.CurrentDevice
+                With NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice
                     ' The current zoom becomes the minimum, so zooming out past the locked
                     ' view is blocked.
                     .GIS_MinZoomLevel = Map.ZoomLevel
@@ -280,7 +274,7 @@ Partial Public Class CallCenter
                     .MinZoomLevel = 1.0
                     .ResumeLayout()
                 End With
-                With dbHelper.Defaults.CurrentDevice
+                With NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice
                     .GIS_MinZoomLevel = 1
                     ' Nothing makes String.IsNullOrEmpty true, so the button starts unchecked
                     ' next time.
@@ -302,16 +296,16 @@ Partial Public Class CallCenter
         If e.Button Is Settings_User Then
             ' Each editor edits the live default object, and its callback runs after the
             ' change.
-            UiHelper.Editors.ShowEditor(Me, dbHelper.Defaults.CurrentUser, AddressOf OnAfterChangeUser, Nothing, False, False, False, False)
+            UiHelper.Editors.ShowEditor(Me, NortaVan.Data.Controler.dbHelper.Defaults.CurrentUser, AddressOf OnAfterChangeUser, Nothing, False, False, False, False)
         ElseIf e.Button Is Settings_Phone Then
-            UiHelper.Editors.ShowEditor(Me, CType(dbHelper.Defaults.CurrentDevice, Device).VoipAccount, AddressOf OnAfterChangePhone, Nothing, False, False, False, False)
+            UiHelper.Editors.ShowEditor(Me, CType(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, Device).VoipAccount, AddressOf OnAfterChangePhone, Nothing, False, False, False, False)
         ElseIf e.Button Is Settings_Device Then
-            UiHelper.Editors.ShowEditor(Me, dbHelper.Defaults.CurrentDevice, AddressOf OnAfterChangeDevice, Nothing, False, False, False, False)
+            UiHelper.Editors.ShowEditor(Me, NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, AddressOf OnAfterChangeDevice, Nothing, False, False, False, False)
         ElseIf e.Button Is Settings_Branch Then
-            UiHelper.Editors.ShowEditor(Me, dbHelper.Defaults.CurrentBranch, AddressOf OnAfterChangeBranch, Nothing, False, False, False, False)
+            UiHelper.Editors.ShowEditor(Me, NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch, AddressOf OnAfterChangeBranch, Nothing, False, False, False, False)
         ElseIf e.Button Is Settings_Company Then
             ' The company is reached through the current branch, so CurrentBranch must be set.
-            UiHelper.Editors.ShowEditor(Me, dbHelper.Defaults.CurrentBranch.Company, AddressOf OnAfterChangeCompany, Nothing, False, False, False, False)
+            UiHelper.Editors.ShowEditor(Me, NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company, AddressOf OnAfterChangeCompany, Nothing, False, False, False, False)
         ElseIf e.Button Is Settings_Restriction Then
         End If
     End Sub
@@ -323,7 +317,7 @@ Partial Public Class CallCenter
                 Dim _bounds As MapBounds = New MapBounds(_coord1, _coord2)
                 Dim _area As String = String.Format("{0};{1};{2};{3}", _bounds.Left, _bounds.Top, _bounds.Right, _bounds.Bottom)
 
-                With dbHelper.Defaults.CurrentDevice
+                With NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice
                     .GIS_MinZoomLevel = Map.ZoomLevel
                     .GIS_ScrollArea = _area
                     .Session.CommitTransaction()
@@ -338,7 +332,7 @@ Partial Public Class CallCenter
                     .ScrollArea = Nothing
                     .MinZoomLevel = 1.0
                 End With
-                With dbHelper.Defaults.CurrentDevice
+                With NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice
                     .GIS_MinZoomLevel = 1
                     .GIS_ScrollArea = Nothing
                     .Session.CommitTransaction()
@@ -360,14 +354,14 @@ Partial Public Class CallCenter
     ''' </summary>
     Private Sub ApplyMapSettings()
 
-        With dbHelper.Defaults.CurrentDevice
+        With NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice
             Map.RenderMode = .GIS_RenderMode
             Map.ReloadProvider()
 
             Map.NavigationPanelOptions.Visible = .GIS_ShowNavPanel
 
-            Me.TrucksLayer.Visible = dbHelper.Defaults.CurrentDevice.GIS_ShowTrucks
-            Me.PlansLayer.Visible = dbHelper.Defaults.CurrentDevice.GIS_ShowPlans
+            Me.TrucksLayer.Visible = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ShowTrucks
+            Me.PlansLayer.Visible = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ShowPlans
             ' Only the first group of AppSums is visited. Items in other groups keep their
             ' timers.
             For Each _apps As AppSum In AppSums.Groups(0).Items
@@ -386,7 +380,7 @@ Partial Public Class CallCenter
                 .Stop()
                 ' A value of 30 gives 30000 ms. Zero or less keeps the existing interval, but
                 ' the timer is still restarted.
-                If dbHelper.Defaults.CurrentDevice.GIS_Truck_Interval > 0 Then .Interval = dbHelper.Defaults.CurrentDevice.GIS_Truck_Interval * 1000
+                If NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_Truck_Interval > 0 Then .Interval = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_Truck_Interval * 1000
                 .Start()
             End With
         End With

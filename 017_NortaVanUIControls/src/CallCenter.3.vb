@@ -120,7 +120,7 @@ Partial Public Class CallCenter
                 Dim MapQueriesView As WindowsUIButtonPanel = New WindowsUIButtonPanel With {.Orientation = Orientation.Vertical, .Dock = DockStyle.Fill, .ContentAlignment = ContentAlignment.TopLeft, .Padding = New Padding(15)}
                 ' The list is read from a new unit of work, and only queries whose QueryTarget
                 ' is MAP get a button.
-                Dim myQueries As XPQuery(Of Query) = New XPQuery(Of Query)(dbHelper.NewUnitOfWork)
+                Dim myQueries As XPQuery(Of Query) = New XPQuery(Of Query)(NortaVan.Data.Controler.dbHelper.NewUnitOfWork)
                 For Each myQuery In myQueries
                     If myQuery.QueryTarget = QueryTarget.MAP Then
                         Dim _wuibuttonitem As New WindowsUIButton With {.Style = ButtonStyle.CheckButton,
@@ -269,7 +269,7 @@ Partial Public Class CallCenter
                     Dim font = New Font("Arial Narrow", 16, FontStyle.Bold, GraphicsUnit.Pixel)
 
                     For Each sec In Secs
-                        Dim img = MakeNumberBitmap(32, Color.Transparent, Color.Black, False, font, sec)
+                        Dim img = MakeNumberBitmap(32, System.Drawing.Color.Transparent, System.Drawing.Color.Black, False, font, sec)
                         ' The caption stays empty because the number is drawn into the image.
                         ' The Integer sec is passed where MakeNumberBitmap takes a String, so
                         ' 120 is drawn as "120".
@@ -281,7 +281,7 @@ Partial Public Class CallCenter
                     .Orientation = Orientation.Vertical
                     ' The height leaves out one of the buttons. With Pause, the separator and
                     ' eight intervals there are 10 buttons, so the height is 56 * 9 = 504 px.
-                    .Size = New Size(65, 56 * (.Buttons.Count - 1))
+                    .Size = New System.Drawing.Size(65, 56 * (.Buttons.Count - 1))
                     .WrapButtons = False
                     .ContentAlignment = ContentAlignment.TopCenter
                     .Padding = New Padding(10)
@@ -304,7 +304,7 @@ Partial Public Class CallCenter
     ''' Returns a new square bitmap of width by width pixels, which the caller keeps, since it
     ''' is assigned as a button image.
     ''' </summary>
-    Private Function MakeNumberBitmap(width As Integer, bg_color As Color, fg_color As Color, draw_border As Boolean, fg_font As Font, txt As String) As Bitmap
+    Private Function MakeNumberBitmap(width As Integer, bg_color As System.Drawing.Color, fg_color As System.Drawing.Color, draw_border As Boolean, fg_font As Font, txt As String) As Bitmap
         ' Make the bitmap.
         Dim bm As New Bitmap(width, width)
 
@@ -313,11 +313,11 @@ Partial Public Class CallCenter
             gr.SmoothingMode = SmoothingMode.AntiAlias
             gr.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
-            gr.Clear(Color.Transparent)
+            gr.Clear(System.Drawing.Color.Transparent)
             ' The drawing rectangle is inset 2 px on each side, so a 32 px bitmap gets a 28 x
             ' 28 area at (2, 2).
             Dim r As New Rectangle(2, 2, width - 4, width - 4)
-            Using br As New LinearGradientBrush(r, Color.Transparent, Color.Transparent, LinearGradientMode.BackwardDiagonal)
+            Using br As New LinearGradientBrush(r, System.Drawing.Color.Transparent, System.Drawing.Color.Transparent, LinearGradientMode.BackwardDiagonal)
                 gr.FillEllipse(br, r)
             End Using
 

@@ -270,7 +270,7 @@ Partial Public Class CallCenter
 
         If Not Equals(Target.CurrentCustomer, Nothing) Then
             With dbHelper.NewUnitOfWork
-                Dim iAddress As New Address(.Session)
+                Dim iAddress As New NortaVan.Data.PersistentObjects.Model.Address(.Session)
                 iAddress.Customer = .GetObjectByKey(Of Customer)(Target.CurrentCustomer.OID)
                 UiHelper.Editors.ShowEditor(Me, iAddress, AddressOf AfterSave, Nothing, True, False, True, False)
             End With
@@ -321,6 +321,7 @@ Partial Public Class CallCenter
                 _fleet_timer = New Timer With {
                     .Interval = dbHelper.Defaults.CurrentDevice.GIS_Truck_Interval * 1000
                 }
+                AddHandler _fleet_timer.Tick, AddressOf fleet_timer_Tick
             End If
             Return _fleet_timer
         End Get

@@ -65,7 +65,7 @@ Partial Public Class CallCenter
             ' current device's GIS settings.
             If Object.Equals(_TrucksLayer, Nothing) Then
                 _TrucksLayer = New TrucksLayer(Map, False)
-                _TrucksLayer.Visible = dbHelper.Defaults.CurrentDevice.GIS_ShowTrucks
+                _TrucksLayer.Visible = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ShowTrucks
             End If
             Return _TrucksLayer
         End Get
@@ -76,7 +76,7 @@ Partial Public Class CallCenter
                 _FleetLayer = New FleetLayer(Map, False) With {.Visible = False}
                 ' The final visibility follows GIS_ShowTrucks, the same flag the trucks layer
                 ' uses.
-                _FleetLayer.Visible = dbHelper.Defaults.CurrentDevice.GIS_ShowTrucks
+                _FleetLayer.Visible = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ShowTrucks
             End If
             Return _FleetLayer
         End Get
@@ -85,7 +85,7 @@ Partial Public Class CallCenter
         Get
             If Object.Equals(_RegionsLayer, Nothing) Then
                 _RegionsLayer = New RegionsLayer(Map)
-                _RegionsLayer.Visible = dbHelper.Defaults.CurrentDevice.GIS_ShowRegions
+                _RegionsLayer.Visible = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ShowRegions
             End If
             Return _RegionsLayer
         End Get
@@ -273,7 +273,7 @@ Partial Public Class CallCenter
     Private Sub Map_MouseMove(sender As Object, e As MouseEventArgs)
 
         ' Hover popups are shown only when the device enables GIS_PopupOnHover.
-        If dbHelper.Defaults.CurrentDevice.GIS_PopupOnHover Then
+        If NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_PopupOnHover Then
             Dim hitInfo = Map.CalcHitInfo(e.Location)
             If hitInfo.InMapDot Then
 
@@ -397,7 +397,7 @@ Partial Public Class CallCenter
 
                     Dim t = CType(ui.OverlayItem, HoursPerRouteOverlay.RouteTitle)
                     ' The route is read by its overlay ID through a new unit of work.
-                    RoutePop.Assign(CType(dbHelper.NewUnitOfWork.GetObjectByKey(GetType(Route), t.ID), Route))
+                    RoutePop.Assign(CType(NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(GetType(Route), t.ID), Route))
 
                     Dim popLines = Map.Overlays.Count
 

@@ -67,7 +67,7 @@ Public Class CarpetCleaningScreen
 		InitializeComponent()
 		' Registers this screen in the view's content containers so it can be activated and used
 		' as a parent page.
-		View.ContentContainers.Add(Me)
+		UiHelper.View.ContentContainers.Add(Me)
 		'---------------------------------------
 		Properties.Padding = New Padding(10)
 		' The tile size comes from the current device's settings, so each terminal can size tiles
@@ -156,7 +156,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_ControlPanel As Tile
 		Get
 			If _tile_ControlPanel Is Nothing Then
-				_tile_ControlPanel = New ModuleTile(UiHelper.Manager.Container, "ControlPanel", "Εικόνα επιχείρησης", TileItemSize.Wide, Color.FromArgb(126, 56, 120), CoreResources.Tiles.Dashboard, "Συνοπτική εικόνα", "Στατιστικά", "", True, Nothing)
+				_tile_ControlPanel = New ModuleTile(UiHelper.Manager.Container, "ControlPanel", "Εικόνα επιχείρησης", TileItemSize.Wide, System.Drawing.Color.FromArgb(126, 56, 120), CoreResources.Tiles.Dashboard, "Συνοπτική εικόνα", "Στατιστικά", "", True, Nothing)
 			End If
 			Return _tile_ControlPanel
 		End Get
@@ -165,7 +165,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Stats As Tile
 		Get
 			If _tile_Stats Is Nothing Then
-				_tile_Stats = New ModuleTile(UiHelper.Manager.Container, "Statistics", "Εικόνα επιχείρησης", TileItemSize.Medium, Color.FromArgb(218, 133, 80), CoreResources.Tiles.Statistics, "Στατιστικά", "Στατιστικά", "", True, Nothing)
+				_tile_Stats = New ModuleTile(UiHelper.Manager.Container, "Statistics", "Εικόνα επιχείρησης", TileItemSize.Medium, System.Drawing.Color.FromArgb(218, 133, 80), CoreResources.Tiles.Statistics, "Στατιστικά", "Στατιστικά", "", True, Nothing)
 			End If
 			Return _tile_Stats
 		End Get
@@ -175,7 +175,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Indexes As Tile
 		Get
 			If _tile_Indexes Is Nothing Then
-				_tile_Indexes = New ModuleTile(UiHelper.Manager.Container, "Indexes", "Εικόνα επιχείρησης", TileItemSize.Wide, Color.ForestGreen, CoreResources.Tiles.History, "Ευρετήρια")
+				_tile_Indexes = New ModuleTile(UiHelper.Manager.Container, "Indexes", "Εικόνα επιχείρησης", TileItemSize.Wide, System.Drawing.Color.ForestGreen, CoreResources.Tiles.History, "Ευρετήρια")
 			End If
 			Return _tile_Indexes
 		End Get
@@ -184,7 +184,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_CustomerIndex As Tile
 		Get
 			If _tile_CustomerIndex Is Nothing Then
-				_tile_CustomerIndex = New ModuleTile(UiHelper.Manager.Container, "CustomerIndex", "Εικόνα επιχείρησης", TileItemSize.Medium, Color.ForestGreen, CoreResources.Tiles.Customers, "Πελάτες")
+				_tile_CustomerIndex = New ModuleTile(UiHelper.Manager.Container, "CustomerIndex", "Εικόνα επιχείρησης", TileItemSize.Medium, System.Drawing.Color.ForestGreen, CoreResources.Tiles.Customers, "Πελάτες")
 			End If
 			Return _tile_CustomerIndex
 		End Get
@@ -192,7 +192,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_AppsIndex As Tile
 		Get
 			If _tile_AppsIndex Is Nothing Then
-				_tile_AppsIndex = New ModuleTile(UiHelper.Manager.Container, "AppsIndex", "Εικόνα επιχείρησης", TileItemSize.Small, Color.FromArgb(218, 133, 21), CoreResources.Tiles.Schedule, "Ραντεβού")
+				_tile_AppsIndex = New ModuleTile(UiHelper.Manager.Container, "AppsIndex", "Εικόνα επιχείρησης", TileItemSize.Small, System.Drawing.Color.FromArgb(218, 133, 21), CoreResources.Tiles.Schedule, "Ραντεβού")
 			End If
 			Return _tile_AppsIndex
 		End Get
@@ -200,7 +200,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_MsgIndex As Tile
 		Get
 			If _tile_MsgIndex Is Nothing Then
-				_tile_MsgIndex = New ModuleTile(UiHelper.Manager.Container, "MsgIndex", "Εικόνα επιχείρησης", TileItemSize.Small, Color.FromArgb(218, 133, 21), CoreResources.Tiles.Message, "Μηνύματα")
+				_tile_MsgIndex = New ModuleTile(UiHelper.Manager.Container, "MsgIndex", "Εικόνα επιχείρησης", TileItemSize.Small, System.Drawing.Color.FromArgb(218, 133, 21), CoreResources.Tiles.Message, "Μηνύματα")
 			End If
 			Return _tile_MsgIndex
 		End Get
@@ -208,7 +208,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_InvoicesIndex As Tile
 		Get
 			If _tile_InvoicesIndex Is Nothing Then
-				_tile_InvoicesIndex = New ModuleTile(UiHelper.Manager.Container, "InvoicesIndex", "Εικόνα επιχείρησης", TileItemSize.Small, Color.FromArgb(218, 180, 21), CoreResources.Tiles.Invoice, "Παραστατικά")
+				_tile_InvoicesIndex = New ModuleTile(UiHelper.Manager.Container, "InvoicesIndex", "Εικόνα επιχείρησης", TileItemSize.Small, System.Drawing.Color.FromArgb(218, 180, 21), CoreResources.Tiles.Invoice, "Παραστατικά")
 			End If
 			Return _tile_InvoicesIndex
 		End Get
@@ -216,7 +216,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_CarpetIndex As Tile
 		Get
 			If _tile_CarpetIndex Is Nothing Then
-				_tile_CarpetIndex = New ModuleTile(UiHelper.Manager.Container, "CarpetIndex", "Εικόνα επιχείρησης", TileItemSize.Small, Color.FromArgb(218, 120, 180), CoreResources.Tiles.Box, "Είδη")
+				_tile_CarpetIndex = New ModuleTile(UiHelper.Manager.Container, "CarpetIndex", "Εικόνα επιχείρησης", TileItemSize.Small, System.Drawing.Color.FromArgb(218, 120, 180), CoreResources.Tiles.Box, "Είδη")
 			End If
 			Return _tile_CarpetIndex
 		End Get
@@ -225,7 +225,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Reports As Tile
 		Get
 			If _tile_Reports Is Nothing Then
-				_tile_Reports = New ModuleTile(UiHelper.Manager.Container, "Reports", "Εικόνα επιχείρησης", TileItemSize.Medium, Color.FromArgb(255, 67, 67), CoreResources.Tiles.Document, "Αναφορές")
+				_tile_Reports = New ModuleTile(UiHelper.Manager.Container, "Reports", "Εικόνα επιχείρησης", TileItemSize.Medium, System.Drawing.Color.FromArgb(255, 67, 67), CoreResources.Tiles.Document, "Αναφορές")
 			End If
 			Return _tile_Reports
 		End Get
@@ -235,7 +235,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_CallCenter As Tile
 		Get
 			If _tile_CallCenter Is Nothing Then
-				_tile_CallCenter = New ModuleTile(UiHelper.Manager.Container, "CallCenter", "Εργασίες", TileItemSize.Wide, Color.YellowGreen, CoreResources.Tiles.CallCenter, "Εξυπηρέτηση πελατών", "", "Εξυπηρέτηση πελατών", True, Nothing)
+				_tile_CallCenter = New ModuleTile(UiHelper.Manager.Container, "CallCenter", "Εργασίες", TileItemSize.Wide, System.Drawing.Color.YellowGreen, CoreResources.Tiles.CallCenter, "Εξυπηρέτηση πελατών", "", "Εξυπηρέτηση πελατών", True, Nothing)
 			End If
 			Return _tile_CallCenter
 		End Get
@@ -245,7 +245,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Routes As Tile
 		Get
 			If _tile_Routes Is Nothing Then
-				_tile_Routes = New ModuleTile(UiHelper.Manager.Container, "Routes", "Εργασίες", TileItemSize.Medium, Color.FromArgb(102, 82, 162), CoreResources.Tiles.Route, "Δρομολόγια", "Διαμορφώστε τα δρομολόγιά σας ", "", True, Nothing) With {.Enabled = True}
+				_tile_Routes = New ModuleTile(UiHelper.Manager.Container, "Routes", "Εργασίες", TileItemSize.Medium, System.Drawing.Color.FromArgb(102, 82, 162), CoreResources.Tiles.Route, "Δρομολόγια", "Διαμορφώστε τα δρομολόγιά σας ", "", True, Nothing) With {.Enabled = True}
 
 			End If
 			Return _tile_Routes
@@ -255,7 +255,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Routes_Touch As Tile
 		Get
 			If _tile_Routes_Touch Is Nothing Then
-				_tile_Routes_Touch = New ModuleTile(UiHelper.Manager.Container, "RoutesTouch", "Εργασίες", TileItemSize.Medium, Color.FromArgb(102, 82, 162), CoreResources.Tiles.Route, "Δρομολόγια 1", "Διαμορφώστε τα δρομολόγιά σας ", "", True, Nothing)
+				_tile_Routes_Touch = New ModuleTile(UiHelper.Manager.Container, "RoutesTouch", "Εργασίες", TileItemSize.Medium, System.Drawing.Color.FromArgb(102, 82, 162), CoreResources.Tiles.Route, "Δρομολόγια 1", "Διαμορφώστε τα δρομολόγιά σας ", "", True, Nothing)
 
 			End If
 			Return _tile_Routes_Touch
@@ -266,7 +266,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Receipts As Tile
 		Get
 			If _tile_Receipts Is Nothing Then
-				_tile_Receipts = New ModuleTile(UiHelper.Manager.Container, "Receipts", "Εργασίες", TileItemSize.Medium, Color.FromArgb(224, 200, 26), CoreResources.Tiles.Document, "Παραλαβές", "Καταχωρήστε τα παραστατικά παραλαβής χαλιών", "", True, Nothing)
+				_tile_Receipts = New ModuleTile(UiHelper.Manager.Container, "Receipts", "Εργασίες", TileItemSize.Medium, System.Drawing.Color.FromArgb(224, 200, 26), CoreResources.Tiles.Document, "Παραλαβές", "Καταχωρήστε τα παραστατικά παραλαβής χαλιών", "", True, Nothing)
 			End If
 			Return _tile_Receipts
 		End Get
@@ -275,7 +275,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Messures As Tile
 		Get
 			If _tile_Messures Is Nothing Then
-				_tile_Messures = New ModuleTile(UiHelper.Manager.Container, "Messures", "Εργασίες", TileItemSize.Medium, Color.FromArgb(218, 133, 21), CoreResources.Tiles.measure, "Μετρήσεις", "Κοστολόγηση ειδών", "", True, Nothing)
+				_tile_Messures = New ModuleTile(UiHelper.Manager.Container, "Messures", "Εργασίες", TileItemSize.Medium, System.Drawing.Color.FromArgb(218, 133, 21), CoreResources.Tiles.measure, "Μετρήσεις", "Κοστολόγηση ειδών", "", True, Nothing)
 			End If
 			Return _tile_Messures
 		End Get
@@ -346,7 +346,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Messurements As Tile
 		Get
 			If _tile_Messurements Is Nothing Then
-				_tile_Messurements = New ModuleTile(UiHelper.Manager.Container, "Messurements", "Εργασίες", TileItemSize.Wide, Color.FromArgb(126, 115, 95), CoreResources.Tiles.measure, "Μετρήσεις", "", "Μετρήσεις", True, Nothing)
+				_tile_Messurements = New ModuleTile(UiHelper.Manager.Container, "Messurements", "Εργασίες", TileItemSize.Wide, System.Drawing.Color.FromArgb(126, 115, 95), CoreResources.Tiles.measure, "Μετρήσεις", "", "Μετρήσεις", True, Nothing)
 			End If
 			Return _tile_Messurements
 		End Get
@@ -355,7 +355,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property Tile_Placement As Tile
 		Get
 			If _tile_Placement Is Nothing Then
-				_tile_Placement = New ModuleTile(UiHelper.Manager.Container, "Placement", "Εργασίες", TileItemSize.Medium, Color.ForestGreen, CoreResources.Tiles.Warehouse, "Τοποθέτηση", "", "Τοποθέτηση ειδών σε ράφι", True, Nothing)
+				_tile_Placement = New ModuleTile(UiHelper.Manager.Container, "Placement", "Εργασίες", TileItemSize.Medium, System.Drawing.Color.ForestGreen, CoreResources.Tiles.Warehouse, "Τοποθέτηση", "", "Τοποθέτηση ειδών σε ράφι", True, Nothing)
 			End If
 			Return _tile_Placement
 		End Get
@@ -366,7 +366,7 @@ Public Class CarpetCleaningScreen
 			If _tile_PLC Is Nothing Then
 				' The name "RalvoRix" differs from the property name. It pairs with the
 				' "RalvoRix" case in MainScreen_Click.
-				_tile_PLC = New ModuleTile(UiHelper.Manager.Container, "RalvoRix", "RalvoRix", TileItemSize.Wide, Color.YellowGreen, CoreResources.Tiles.measure, "Λήψη δεδομένω από PLC", "", "Μετρήσεις", True, Nothing)
+				_tile_PLC = New ModuleTile(UiHelper.Manager.Container, "RalvoRix", "RalvoRix", TileItemSize.Wide, System.Drawing.Color.YellowGreen, CoreResources.Tiles.measure, "Λήψη δεδομένω από PLC", "", "Μετρήσεις", True, Nothing)
 			End If
 			Return _tile_PLC
 		End Get
@@ -377,7 +377,7 @@ Public Class CarpetCleaningScreen
 			If _tile_licenses Is Nothing Then
 				' The name "Account" pairs with the "Account" case in MainScreen_Click, which
 				' opens LicensePage.
-				_tile_licenses = New ModuleTile(UiHelper.Manager.Container, "Account", "Παραμετροποίηση", TileItemSize.Wide, Color.FromArgb(102, 82, 162), CoreResources.Tiles.profile, "Ο λογαριασμός μου", " ", "Παραμετροποίηση", True, Nothing)
+				_tile_licenses = New ModuleTile(UiHelper.Manager.Container, "Account", "Παραμετροποίηση", TileItemSize.Wide, System.Drawing.Color.FromArgb(102, 82, 162), CoreResources.Tiles.profile, "Ο λογαριασμός μου", " ", "Παραμετροποίηση", True, Nothing)
 			End If
 			Return _tile_licenses
 		End Get
@@ -386,7 +386,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_VerionHistory As Tile
 		Get
 			If _tile_VerionHistory Is Nothing Then
-				_tile_VerionHistory = New ModuleTile(UiHelper.Manager.Container, "VersionHistory", "Παραμετροποίηση", TileItemSize.Wide, Color.DarkOrchid, CoreResources.Tiles.History, "Ιστορικό αλλαγών", " ", "Παραμετροποίηση", True, Nothing)
+				_tile_VerionHistory = New ModuleTile(UiHelper.Manager.Container, "VersionHistory", "Παραμετροποίηση", TileItemSize.Wide, System.Drawing.Color.DarkOrchid, CoreResources.Tiles.History, "Ιστορικό αλλαγών", " ", "Παραμετροποίηση", True, Nothing)
 			End If
 			Return _tile_VerionHistory
 		End Get
@@ -394,7 +394,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Settings_RalvoRix As Tile
 		Get
 			If _tile_Settings_RalvoRix Is Nothing Then
-				_tile_Settings_RalvoRix = New ModuleTile(UiHelper.Manager.Container, "RalvoRixSettings", "Παραμετροποίηση", TileItemSize.Medium, Color.Goldenrod, CoreResources.Tiles.Settings, "Σταθερές", "Κάντε κλίκ εδώ για να ορίσετε τις ρυθμίσεις που αφορούν το συγκεκριμένο τερματικό", "", True, Nothing)
+				_tile_Settings_RalvoRix = New ModuleTile(UiHelper.Manager.Container, "RalvoRixSettings", "Παραμετροποίηση", TileItemSize.Medium, System.Drawing.Color.Goldenrod, CoreResources.Tiles.Settings, "Σταθερές", "Κάντε κλίκ εδώ για να ορίσετε τις ρυθμίσεις που αφορούν το συγκεκριμένο τερματικό", "", True, Nothing)
 			End If
 			Return _tile_Settings_RalvoRix
 		End Get
@@ -402,7 +402,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Tables As Tile
 		Get
 			If _tile_Tables Is Nothing Then
-				_tile_Tables = New ModuleTile(UiHelper.Manager.Container, "Tables", "Παραμετροποίηση", TileItemSize.Medium, Color.Plum, CoreResources.Tiles.Tables, "Πίνακες", " ", "Παραμετροποίηση", True, Nothing)
+				_tile_Tables = New ModuleTile(UiHelper.Manager.Container, "Tables", "Παραμετροποίηση", TileItemSize.Medium, System.Drawing.Color.Plum, CoreResources.Tiles.Tables, "Πίνακες", " ", "Παραμετροποίηση", True, Nothing)
 			End If
 			Return _tile_Tables
 		End Get
@@ -410,7 +410,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Themes As Tile
 		Get
 			If _tile_Themes Is Nothing Then
-				_tile_Themes = New ModuleTile(UiHelper.Manager.Container, "Themes", "Παραμετροποίηση", TileItemSize.Medium, Color.Goldenrod, CoreResources.Tiles.Themes, "Θέματα", "Κάντε κλίκ εδώ για να επιλέξετε την εμφάνιση που επιθυμείτε", "", True, Nothing)
+				_tile_Themes = New ModuleTile(UiHelper.Manager.Container, "Themes", "Παραμετροποίηση", TileItemSize.Medium, System.Drawing.Color.Goldenrod, CoreResources.Tiles.Themes, "Θέματα", "Κάντε κλίκ εδώ για να επιλέξετε την εμφάνιση που επιθυμείτε", "", True, Nothing)
 			End If
 			Return _tile_Themes
 		End Get
@@ -418,7 +418,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Word As Tile
 		Get
 			If _tile_Word Is Nothing Then
-				_tile_Word = New ModuleTile(UiHelper.Manager.Container, "Word", "Εργαλεία", TileItemSize.Small, Color.DeepSkyBlue, CoreResources.Tiles.Word, "Εγγραφα") With {.Enabled = True}
+				_tile_Word = New ModuleTile(UiHelper.Manager.Container, "Word", "Εργαλεία", TileItemSize.Small, System.Drawing.Color.DeepSkyBlue, CoreResources.Tiles.Word, "Εγγραφα") With {.Enabled = True}
 			End If
 			Return _tile_Word
 		End Get
@@ -426,7 +426,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Excel As Tile
 		Get
 			If _tile_Excel Is Nothing Then
-				_tile_Excel = New ModuleTile(UiHelper.Manager.Container, "Excel", "Εργαλεία", TileItemSize.Small, Color.ForestGreen, CoreResources.Tiles.Excel, "Φύλλα εργασίας") With {.Enabled = True}
+				_tile_Excel = New ModuleTile(UiHelper.Manager.Container, "Excel", "Εργαλεία", TileItemSize.Small, System.Drawing.Color.ForestGreen, CoreResources.Tiles.Excel, "Φύλλα εργασίας") With {.Enabled = True}
 			End If
 			Return _tile_Excel
 		End Get
@@ -437,7 +437,7 @@ Public Class CarpetCleaningScreen
 			If _tile_CarpetStatus Is Nothing Then
 				' The name "CarpetsState" pairs with the case of the same name in
 				' MainScreen_Click.
-				_tile_CarpetStatus = New ModuleTile(UiHelper.Manager.Container, "CarpetsState", "Εργαλεία", TileItemSize.Small, Color.ForestGreen, CoreResources.Tiles.Excel, "Κατάσταση χαλιών") With {.Enabled = True}
+				_tile_CarpetStatus = New ModuleTile(UiHelper.Manager.Container, "CarpetsState", "Εργαλεία", TileItemSize.Small, System.Drawing.Color.ForestGreen, CoreResources.Tiles.Excel, "Κατάσταση χαλιών") With {.Enabled = True}
 			End If
 			Return _tile_CarpetStatus
 		End Get
@@ -445,7 +445,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Status As Tile
 		Get
 			If _tile_Status Is Nothing Then
-				_tile_Status = New ModuleTile(UiHelper.Manager.Container, "Status", "Εργαλεία", TileItemSize.Small, Color.ForestGreen, CoreResources.Tiles.Excel, "Status") With {.Enabled = True}
+				_tile_Status = New ModuleTile(UiHelper.Manager.Container, "Status", "Εργαλεία", TileItemSize.Small, System.Drawing.Color.ForestGreen, CoreResources.Tiles.Excel, "Status") With {.Enabled = True}
 			End If
 			Return _tile_Status
 		End Get
@@ -453,7 +453,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Campains As Tile
 		Get
 			If _tile_Campains Is Nothing Then
-				_tile_Campains = New ModuleTile(UiHelper.Manager.Container, "Campains", "Εργαλεία", TileItemSize.Wide, Color.Tomato, CoreResources.Tiles.Campains, "Καμπάνιες", "Δημιουργήστε καμπάνιες μηνυμάτων", "", True, Nothing)
+				_tile_Campains = New ModuleTile(UiHelper.Manager.Container, "Campains", "Εργαλεία", TileItemSize.Wide, System.Drawing.Color.Tomato, CoreResources.Tiles.Campains, "Καμπάνιες", "Δημιουργήστε καμπάνιες μηνυμάτων", "", True, Nothing)
 			End If
 			Return _tile_Campains
 		End Get
@@ -461,7 +461,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Tools As Tile
 		Get
 			If _tile_Tools Is Nothing Then
-				_tile_Tools = New ModuleTile(UiHelper.Manager.Container, "Tools", "Εργαλεία", TileItemSize.Medium, Color.Plum, CoreResources.Tiles.Settings, "Εργαλεία")
+				_tile_Tools = New ModuleTile(UiHelper.Manager.Container, "Tools", "Εργαλεία", TileItemSize.Medium, System.Drawing.Color.Plum, CoreResources.Tiles.Settings, "Εργαλεία")
 			End If
 			Return _tile_Tools
 		End Get
@@ -469,7 +469,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_UltraMobile As Tile
 		Get
 			If _tile_UltraMobile Is Nothing Then
-				_tile_UltraMobile = New ModuleTile(UiHelper.Manager.Container, "UltraMobile", "Εργαλεία", TileItemSize.Medium, Color.FromArgb(132, 117, 69), CoreResources.Tiles.UltraMobile, "Διακίνηση", "Εισαγωγή παραστατικών από Ultra Mobile", Nothing, False, Nothing)
+				_tile_UltraMobile = New ModuleTile(UiHelper.Manager.Container, "UltraMobile", "Εργαλεία", TileItemSize.Medium, System.Drawing.Color.FromArgb(132, 117, 69), CoreResources.Tiles.UltraMobile, "Διακίνηση", "Εισαγωγή παραστατικών από Ultra Mobile", Nothing, False, Nothing)
 			End If
 			Return _tile_UltraMobile
 		End Get
@@ -477,7 +477,7 @@ Public Class CarpetCleaningScreen
 	Public ReadOnly Property tile_Production As Tile
 		Get
 			If _tile_Production Is Nothing Then
-				_tile_Production = New ModuleTile(UiHelper.Manager.Container, "Production", "Εργαλεία", TileItemSize.Medium, Color.FromArgb(81, 92, 107), CoreResources.Tiles.Production, "Παραγωγή", "", Nothing, False, Nothing)
+				_tile_Production = New ModuleTile(UiHelper.Manager.Container, "Production", "Εργαλεία", TileItemSize.Medium, System.Drawing.Color.FromArgb(81, 92, 107), CoreResources.Tiles.Production, "Παραγωγή", "", Nothing, False, Nothing)
 			End If
 			Return _tile_Production
 		End Get
@@ -547,9 +547,9 @@ Public Class CarpetCleaningScreen
 					Case "RalvoRix"
 						' Both RalvoRix pages are looked up by name in the view's containers, so
 						' they must already be registered there.
-						moduleTile.ActivationTarget = View.ContentContainers("RalvoRix")
+						moduleTile.ActivationTarget = UiHelper.View.ContentContainers("RalvoRix")
 					Case "RalvoRixSettings"
-						moduleTile.ActivationTarget = View.ContentContainers("RalvoRixSettings")
+						moduleTile.ActivationTarget = UiHelper.View.ContentContainers("RalvoRixSettings")
 
 					Case "Tables"
 						moduleTile.ActivationTarget = New TableCategories
@@ -605,10 +605,10 @@ Public Class CarpetCleaningScreen
 	''' </summary>
 	Private Sub InitUltraMobile(e As TileClickEventArgs)
 
-		Dim oDocIndex As pg_UltraMobile = View.ContentContainers("UltraMobile")
-		If Object.Equals(View.ContentContainers("UltraMobile"), Nothing) Then
+		Dim oDocIndex As pg_UltraMobile = UiHelper.View.ContentContainers("UltraMobile")
+		If Object.Equals(UiHelper.View.ContentContainers("UltraMobile"), Nothing) Then
 			oDocIndex = New NortaVan.UI.Controls.pg_UltraMobile
-			View.ContentContainers.Add(oDocIndex)
+			UiHelper.View.ContentContainers.Add(oDocIndex)
 			oDocIndex.Parent = Me
 			' The tile's target is set only when the container is created here.
 			CType(e.Tile, Tile).ActivationTarget = oDocIndex
@@ -620,7 +620,7 @@ Public Class CarpetCleaningScreen
 	End Sub
 	Private Sub InitUltraMobileDocs(e As TileClickEventArgs)
 
-		Dim myIndex As oIndex = View.ContentContainers("Sqlite")
+		Dim myIndex As oIndex = UiHelper.View.ContentContainers("Sqlite")
 		Dim myTile As Tile = CType(e.Tile, Tile)
 		' The Sqlite index is found and parented only once per tile, while its target is still
 		' unset.
@@ -656,6 +656,6 @@ Public Class CarpetCleaningScreen
 
 		Dim myLogin As uc_Login = CType(nPage.Document.Control, uc_Login)
 
-		View.ActivateContainer(SharedContainers.LoginScreen)
+		UiHelper.View.ActivateContainer(SharedContainers.LoginScreen)
 	End Sub
 End Class

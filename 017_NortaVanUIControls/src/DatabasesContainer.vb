@@ -47,7 +47,7 @@ Public Class DatabasesContainer
 
     Private Sub DatabasesContainer_ButtonClick(sender As Object, e As ButtonEventArgs) Handles Me.ButtonClick
         Dim profiles = dbHelper.SharedCollections.dbProfiles
-        Dim profile As New dbProfile(profiles.Session) With {.OID = Guid.NewGuid, .Position = profiles.Count, .Description = "Νέα βάση", .dbProvider = dbFormat.Sqlite, .Group = "Βάσεις εργασίας", .tileSize = DevExpress.XtraEditors.TileItemSize.Wide}
+        Dim profile As New dbProfile(profiles.Session) With {.OID = Guid.NewGuid, .Position = profiles.Count, .Description = "Νέα βάση", .dbProvider = dbFormat.Sqlite, .CheckOnStartUp = True, .Group = "Βάσεις εργασίας", .tileSize = DevExpress.XtraEditors.TileItemSize.Wide}
         Editors.ShowEditor(Me, profile, Sub(ByRef row As Object)
                                             profiles.Add(row)
                                             InitializeProfiles()

@@ -32,9 +32,9 @@ Public Class DayApps
 #End Region
 
 #Region "Colors"
-    Private ColorEnabled As Color = Color.Orange
-    Private ColorDisabled As Color = Color.FromArgb(255, 128, 128, 128)
-    Private ColorSelected As Color = Color.Crimson
+    Private ColorEnabled As Color = System.Drawing.Color.Orange
+    Private ColorDisabled As Color = System.Drawing.Color.FromArgb(255, 128, 128, 128)
+    Private ColorSelected As Color = System.Drawing.Color.Crimson
 #End Region
 
     ''' <summary>
@@ -57,7 +57,7 @@ Public Class DayApps
         ' Session must be set before Initialize, because the count element runs a query through it
         ' while being built.
         Me.Session = Session
-        Me.AppearanceItem.Selected.BorderColor = Color.Red
+        Me.AppearanceItem.Selected.BorderColor = System.Drawing.Color.Red
         Me.ItemSize = TileItemSize.Default
         Call Initialize()
     End Sub
@@ -182,7 +182,7 @@ Public Class DayApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Default
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -284,7 +284,7 @@ Public Class DayApps
     Private ReadOnly Property DayColor As Color
         Get
             Return If(Not Allowed, _
-                      Color.Gray, _
+                      System.Drawing.Color.Gray, _
                       Me.AppearanceItem.Normal.BackColor)
         End Get
     End Property
@@ -338,7 +338,7 @@ Public Class DayApps
             Const UNSELSECTED As Boolean = False
             Const SELSECTED As Boolean = True
 
-            Dim c As Color = Color.Transparent
+            Dim c As Color = System.Drawing.Color.Transparent
             Select Case Selected
                 Case UNSELSECTED
                     Select Case Allowed
@@ -363,7 +363,7 @@ Public Class DayApps
             Const DISABLED As Boolean = True
             Const UNSELSECTED As Boolean = False
             Const SELSECTED As Boolean = True
-            Dim c As Color = Color.Transparent
+            Dim c As Color = System.Drawing.Color.Transparent
             Select Case Selected
                 Case UNSELSECTED
                     c = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))

@@ -7,6 +7,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.Utils
 
+Namespace Helpers
 ''' <summary>
 ''' Links this helper to the Device model type; the constructor only calls the base helper.
 ''' </summary>
@@ -39,3 +40,4 @@ Public Class Device
 
 
 End Class
+End Namespace

@@ -15,12 +15,12 @@ Public Class HourApps
     Private _dx_tle_Finish As TileItemElement
     Private _dx_tle_Apps As TileItemElement
     Private _ParentTile As DayApps
-    Private ColorEnabled As Color = Color.Orange
+    Private ColorEnabled As Color = System.Drawing.Color.Orange
     ''' <summary>
     ''' Opaque gray, with alpha FF and red, green and blue each 128.
     ''' </summary>
-    Private ColorDisabled As Color = Color.FromArgb(&HFF808080)
-    Private ColorSelected As Color = Color.Crimson
+    Private ColorDisabled As Color = System.Drawing.Color.FromArgb(&HFF808080)
+    Private ColorSelected As Color = System.Drawing.Color.Crimson
     Private ZeroDate As Date = New Date(1900, 1, 1, 0, 0, 0)
 
     ''' <summary>
@@ -36,7 +36,7 @@ Public Class HourApps
         Me.Session = Session
         apps = New XPQuery(Of Appointment)(Session)
         Hours = New XPQuery(Of HourGroup)(Session)
-        AppearanceItem.Selected.BorderColor = Color.Red
+        AppearanceItem.Selected.BorderColor = System.Drawing.Color.Red
         ' This must run after _HourGroup is assigned, because the element getters read
         ' HourGroup while building their text.
         Initialize()
@@ -76,7 +76,7 @@ Public Class HourApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -110,7 +110,7 @@ Public Class HourApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -144,7 +144,7 @@ Public Class HourApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -177,7 +177,7 @@ Public Class HourApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -295,7 +295,7 @@ Public Class HourApps
     Private ReadOnly Property GroupColor As Color
         Get
             If Allowed = False Then
-                Return Color.Gray
+                Return System.Drawing.Color.Gray
             Else
                 Return AppearanceItem.Normal.BackColor
             End If
@@ -319,7 +319,7 @@ Public Class HourApps
                 Case True
                     Return ColorSelected
             End Select
-            Return Color.Transparent
+            Return System.Drawing.Color.Transparent
         End Get
     End Property
 
@@ -330,7 +330,7 @@ Public Class HourApps
         Get
             Select Case Selected
                 Case False
-                    Return Color.FromArgb(51, 51, 51)
+                    Return System.Drawing.Color.FromArgb(51, 51, 51)
                 Case True
                     Select Case Allowed
                         Case True
@@ -339,7 +339,7 @@ Public Class HourApps
                             Return ColorDisabled
                     End Select
             End Select
-            Return Color.Transparent
+            Return System.Drawing.Color.Transparent
         End Get
     End Property
 

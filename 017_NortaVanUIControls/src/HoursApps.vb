@@ -29,7 +29,7 @@ Public Class HoursApps
         Me.Session = Session
         apps = New XPQuery(Of Appointment)(Session)
         Hours = New XPQuery(Of HourGroup)(Session)
-        AppearanceItem.Selected.BorderColor = Color.Red
+        AppearanceItem.Selected.BorderColor = System.Drawing.Color.Red
         ' Elements are built lazily on first access, so this runs after the session and queries
         ' are set.
         Initialize()
@@ -98,7 +98,7 @@ Public Class HoursApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -132,7 +132,7 @@ Public Class HoursApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -165,7 +165,7 @@ Public Class HoursApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -197,7 +197,7 @@ Public Class HoursApps
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
-                            .BorderColor = Color.Red
+                            .BorderColor = System.Drawing.Color.Red
                             .TextOptions.WordWrap = WordWrap.Wrap
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
@@ -317,14 +317,14 @@ Public Class HoursApps
     End Property
     Private ReadOnly Property GroupColor As Color
         Get
-            If Not Allowed Then Return Color.Gray
+            If Not Allowed Then Return System.Drawing.Color.Gray
             Return AppearanceItem.Normal.BackColor
         End Get
     End Property
     Default Public ReadOnly Property BackColor(Selected As Boolean) As Color
         Get
             ' Selected is a Boolean, so one of the cases below always replaces this default.
-            BackColor = Color.Transparent
+            BackColor = System.Drawing.Color.Transparent
             Select Case Selected
                 Case False
                     Select Case Allowed
@@ -335,31 +335,31 @@ Public Class HoursApps
                     End Select
                 Case True
                     ' A selected slot is crimson whatever the value of Allowed.
-                    BackColor = ColorSelected
+                    BackSystem.Drawing.Color = ColorSelected
             End Select
         End Get
     End Property
     Public ReadOnly Property ForeColor(Selected As Boolean) As Color
         Get
-            ForeColor = Color.Transparent
+            ForeColor = System.Drawing.Color.Transparent
             Select Case Selected
                 Case False
                     ' Unselected text is dark gray. Selected text takes the orange or gray shade
                     ' shown over the crimson fill.
-                    ForeColor = Color.FromArgb(51, 51, 51)
+                    ForeColor = System.Drawing.Color.FromArgb(51, 51, 51)
                 Case True
                     Select Case Allowed
                         Case False
                             ForeColor = ColorDisabled
                         Case True
-                            ForeColor = ColorEnabled
+                            ForeSystem.Drawing.Color = ColorEnabled
                     End Select
             End Select
         End Get
     End Property
-    Private ColorEnabled As Color = Color.Orange
-    Private ColorDisabled As Color = Color.FromArgb(&HFF, &H80, &H80, &H80)
-    Private ColorSelected As Color = Color.Crimson
+    Private ColorEnabled As Color = System.Drawing.Color.Orange
+    Private ColorDisabled As Color = System.Drawing.Color.FromArgb(&HFF, &H80, &H80, &H80)
+    Private ColorSelected As Color = System.Drawing.Color.Crimson
     Private ZeroDate As Date = New Date(1900, 1, 1, 0, 0, 0)
     Public Sub Refresh()
         ' The integer count becomes the text, for example 3 shows as "3".

@@ -30,7 +30,7 @@ Public Class HoursChooser : Inherits TileControl
         Dim app As New AppearanceObject
         Dim skin As Skin = MetroUISkins.GetSkin(DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveLookAndFeel)
         Dim skinElement As SkinElement = skin(MetroUISkins.SkinActionsBar)
-        Dim skinElementColor As Color = skinElement.Color.GetBackColor()
+        Dim skinElementColor As System.Drawing.Color = skinElement.Color.GetBackColor()
         Dim caption_font As String = WindowsUIViewPainter.DefaultFont.FontFamily.Name
         With app
             .Options.UseBackColor = True
@@ -41,7 +41,7 @@ Public Class HoursChooser : Inherits TileControl
 
             ' When the actions bar defines no text color, the bar button's color is used so text
             ' doesn't go unset.
-            If skinElement.Color.ForeColor = Color.Empty Then
+            If skinElement.Color.ForeColor = System.Drawing.Color.Empty Then
                 .ForeColor = skin(MetroUISkins.SkinActionsBarButton).Color.GetForeColor()
             Else
                 .ForeColor = skinElement.Color.ForeColor

@@ -104,7 +104,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
                         .Text = "ΡΑΝΤΕΒΟΥ"
                         .Margin = New Padding(0, 2, 0, 2)
                         .Padding = New Padding(2, 0, 0, 2)
-                        .Size = New Size(62, 24)
+                        .Size = New System.Drawing.Size(62, 24)
                         .TextAlignment = ContentAlignment.MiddleLeft
                         .TextStyle.Font = New Font(AppearanceObject.DefaultFont.FontFamily, 8, FontStyle.Regular)
                     End With
@@ -139,7 +139,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
                     .Text = "ΠΑΡΑΔΟΣΗ"
                     .Margin = New Padding(0, 2, 0, 2)
                     .Padding = New Padding(2, 0, 0, 2)
-                    .Size = New Size(62, 24)
+                    .Size = New System.Drawing.Size(62, 24)
                     .TextAlignment = ContentAlignment.MiddleLeft
                     .TextStyle.Font = New Font(AppearanceObject.DefaultFont.FontFamily, 8, FontStyle.Regular)
                 End With
@@ -168,7 +168,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
                     .Text = "ΠΑΡΑΛΑΒΗ"
                     .Margin = New Padding(0, 2, 0, 2)
                     .Padding = New Padding(2, 0, 0, 2)
-                    .Size = New Size(62, 24)
+                    .Size = New System.Drawing.Size(62, 24)
                     .TextAlignment = ContentAlignment.MiddleLeft
                     .TextStyle.Font = New Font(AppearanceObject.DefaultFont.FontFamily, 8, FontStyle.Regular)
                 End With
@@ -236,7 +236,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
     End Function
 
     Public Class RouteTitle : Inherits MapOverlayTextItem
-        Sub New(ByVal ID As Guid, ByVal Size As Size, ByVal Paddin As Padding, ByVal Margin As Padding, ByVal TextAllign As System.Drawing.ContentAlignment, ByVal JoinOri As System.Windows.Forms.Orientation, ByVal Font As Font, ByVal Fill As Color, ByVal TextColor As Color)
+        Sub New(ByVal ID As Guid, ByVal Size As System.Drawing.Size, ByVal Paddin As Padding, ByVal Margin As Padding, ByVal TextAllign As System.Drawing.ContentAlignment, ByVal JoinOri As System.Windows.Forms.Orientation, ByVal Font As Font, ByVal Fill As System.Drawing.Color, ByVal TextColor As System.Drawing.Color)
             ' Must be set before CurrentColor is read below.
             Me._OriginalColor = Fill
             Me._id = ID
@@ -253,7 +253,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
             ' Hovering shows the route color even when the badge is drawn gray.
             MyBase.HotTrackedStyle.Fill = Fill
         End Sub
-        Private _OriginalColor As Color
+        Private _OriginalColor As System.Drawing.Color
 
         Private _id As Guid
         Public ReadOnly Property ID As Guid
@@ -275,11 +275,11 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
         ''' <summary>
         ''' Gray when unchecked, otherwise the fill passed to the constructor.
         ''' </summary>
-        Public ReadOnly Property CurrentColor As Color
+        Public ReadOnly Property CurrentColor As System.Drawing.Color
             Get
                 Select Case Checked
                     Case False
-                        Return Color.Gray
+                        Return System.Drawing.Color.Gray
                     Case True
                         Return _OriginalColor
                 End Select
@@ -288,7 +288,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
     End Class
     Private RouteTitles As List(Of RouteTitle)
     Public Class RoutePiecesSum : Inherits MapOverlayTextItem
-        Sub New(ByVal ID As Guid, ByVal Size As Size, ByVal Paddin As Padding, ByVal Margin As Padding, ByVal TextAllign As System.Drawing.ContentAlignment, ByVal JoinOri As System.Windows.Forms.Orientation, ByVal Font As Font, ByVal Fill As Color, ByVal TextColor As Color)
+        Sub New(ByVal ID As Guid, ByVal Size As System.Drawing.Size, ByVal Paddin As Padding, ByVal Margin As Padding, ByVal TextAllign As System.Drawing.ContentAlignment, ByVal JoinOri As System.Windows.Forms.Orientation, ByVal Font As Font, ByVal Fill As System.Drawing.Color, ByVal TextColor As System.Drawing.Color)
             Me._id = ID
             MyBase.BackgroundStyle.Fill = Fill
             MyBase.Size = Size
@@ -311,7 +311,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
     End Class
     Private RoutePieces As List(Of RoutePiecesSum)
     Public Class RouteItemsSum : Inherits MapOverlayTextItem
-        Sub New(ByVal ID As Guid, ByVal Size As Size, ByVal Paddin As Padding, ByVal Margin As Padding, ByVal TextAllign As System.Drawing.ContentAlignment, ByVal JoinOri As System.Windows.Forms.Orientation, ByVal Font As Font, ByVal Fill As Color, ByVal TextColor As Color)
+        Sub New(ByVal ID As Guid, ByVal Size As System.Drawing.Size, ByVal Paddin As Padding, ByVal Margin As Padding, ByVal TextAllign As System.Drawing.ContentAlignment, ByVal JoinOri As System.Windows.Forms.Orientation, ByVal Font As Font, ByVal Fill As System.Drawing.Color, ByVal TextColor As System.Drawing.Color)
             Me._id = ID
             MyBase.BackgroundStyle.Fill = Fill
             MyBase.Size = Size

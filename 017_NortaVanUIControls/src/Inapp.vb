@@ -16,8 +16,8 @@ Public Class InApp
 
         ' Border and background share one colour, so the border does not show as a separate
         ' edge.
-        AppearanceItem.Normal.BackColor = Color.DimGray
-        AppearanceItem.Normal.BorderColor = Color.DimGray
+        AppearanceItem.Normal.BackColor = System.Drawing.Color.DimGray
+        AppearanceItem.Normal.BorderColor = System.Drawing.Color.DimGray
         ' Without these Use flags the colours above are not applied and the tile keeps its
         ' default look.
         AppearanceItem.Normal.Options.UseBackColor = True

@@ -45,7 +45,7 @@ Partial Public Class InvoiceHelper
                     ' Exempt lines are taken off the taxable base. For example, a pre-tax amount
                     ' of 100 with 20 exempt and a rate of 0.24 gives 80 × 0.24 = 19.20.
                     Dim aVatExemptedOutgoingsSum = aDelivery.Outgoings.Where(Function(x) x.VatExemption <> VatExemption.None).Sum(Function(y) y.NetValue)
-                    If Math.Round(aDelivery.Discount - 0.01, 2) > aDelivery.Tax - Math.Round((aDelivery.PreTaxAmount - aVatExemptedOutgoingsSum) * dbHelper.Vat(aDelivery.Branch.Company.City.Country, aDelivery.ACCEPTER.TaxStatus, aDelivery.PUBLISHED), 2, MidpointRounding.AwayFromZero) > Math.Round(aDelivery.Discount + 0.01, 2) Then
+                    If Math.Round(aDelivery.Discount - 0.01, 2) > aDelivery.Tax - Math.Round((aDelivery.PreTaxAmount - aVatExemptedOutgoingsSum) * NortaVan.Data.Controler.dbHelper.Vat(aDelivery.Branch.Company.City.Country, aDelivery.ACCEPTER.TaxStatus, aDelivery.PUBLISHED), 2, MidpointRounding.AwayFromZero) > Math.Round(aDelivery.Discount + 0.01, 2) Then
                         lExceptions.Add(New Core.General.Exceptions.InvoiceValidationException("Πρόβλημα στον ΦΠΑ του παραστατικού", ErrorLevel, TraceEventType.Critical))
                     End If
                     If aDelivery.PreTaxAmount + aDelivery.Tax <> aDelivery.PayableAmount Then
@@ -71,7 +71,7 @@ Partial Public Class InvoiceHelper
                     End If
                     Dim aVatExemptedItemsSum = aSale.SaleItems.Where(Function(x) x.vatExemptionCategory <> VatExemption.None).Sum(Function(y) y.NetValue)
                     ' The Sale VAT check is exact, with no one-cent tolerance.
-                    If aSale.Tax <> Math.Round((aSale.PreTaxAmount - aVatExemptedItemsSum) * dbHelper.Vat(aSale.Branch.Company.City.Country, aSale.ACCEPTER.TaxStatus, aSale.PUBLISHED), 2) Then
+                    If aSale.Tax <> Math.Round((aSale.PreTaxAmount - aVatExemptedItemsSum) * NortaVan.Data.Controler.dbHelper.Vat(aSale.Branch.Company.City.Country, aSale.ACCEPTER.TaxStatus, aSale.PUBLISHED), 2) Then
                         lExceptions.Add(New Core.General.Exceptions.InvoiceValidationException("Πρόβλημα στον ΦΠΑ του παραστατικού", ErrorLevel, TraceEventType.Critical))
                     End If
                     If aSale.NetAmount + aSale.OtherCharges <> aSale.PreTaxAmount Then

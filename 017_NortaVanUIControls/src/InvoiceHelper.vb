@@ -79,7 +79,7 @@ Partial Public Class InvoiceHelper
           If CType(invoice, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = Core.General.MyData.paymentMethod.Credit_Card).Count > 0 Then
             ' A card payment with a branch fiscal printer of type Unknown or tormosv2 is
             ' Critical.
-            If CType(invoice, Invoice).Branch.FiscalPrinter.FiscalPrinterType = FiscalPrinter.Unknown OrElse CType(invoice, Invoice).Branch.FiscalPrinter.FiscalPrinterType = FiscalPrinter.tormosv2 Then
+            If CType(invoice, Invoice).Branch.FiscalPrinter.FiscalPrinterType = NortaVan.Core.General.FiscalPrinter.Unknown OrElse CType(invoice, Invoice).Branch.FiscalPrinter.FiscalPrinterType = NortaVan.Core.General.FiscalPrinter.tormosv2 Then
               res.Add(New InvoiceValidationException("Δεν είναι δυνατή η λήψη υπογραφής πληρωμών", MyDataErrorGroup, TraceEventType.Critical))
             End If
           End If

@@ -144,27 +144,27 @@ Public Class LicenseManager : Inherits DevExpress.XtraBars.Docking2010.Views.Win
         Return _Element
     End Function
 
-    Private _Captions As Resources.ResourceManager
-    Private _Images As Resources.ResourceManager
+    Private _Captions As System.Resources.ResourceManager
+    Private _Images As System.Resources.ResourceManager
 
     ''' <summary>
     ''' Both resource managers are built once per instance against UiHelper.Resources.gfn. The base
     ''' name must match the embedded resource name exactly.
     ''' </summary>
-    Private ReadOnly Property Captions As Resources.ResourceManager
+    Private ReadOnly Property Captions As System.Resources.ResourceManager
         Get
             If Equals(_Captions, Nothing) Then
                 Dim rsName As String = "NortaVan.Core.Resources.Features"
-                _Captions = New Resources.ResourceManager(rsName, UiHelper.Resources.gfn)
+                _Captions = New System.Resources.ResourceManager(rsName, UiHelper.Resources.gfn)
             End If
             Return _Captions
         End Get
     End Property
-    Private ReadOnly Property Images As Resources.ResourceManager
+    Private ReadOnly Property Images As System.Resources.ResourceManager
         Get
             If Equals(_Images, Nothing) Then
                 Dim rsName As String = "NortaVan.Core.Resources.FeaturesImages"
-                _Images = New Resources.ResourceManager(rsName, UiHelper.Resources.gfn)
+                _Images = New System.Resources.ResourceManager(rsName, UiHelper.Resources.gfn)
             End If
             Return _Images
         End Get

@@ -7,9 +7,9 @@ Public Class MyLicenseInfos
     Private _App As Core.General.Apps
     Private _Feature As Core.General.Feature
 
-    Private _Captions As Resources.ResourceManager
-    Private _Images As Resources.ResourceManager
-    Private _Descriptions As Resources.ResourceManager
+    Private _Captions As System.Resources.ResourceManager
+    Private _Images As System.Resources.ResourceManager
+    Private _Descriptions As System.Resources.ResourceManager
 
 
     Public Sub New()
@@ -36,33 +36,33 @@ Public Class MyLicenseInfos
         End Get
     End Property
 
-    Private ReadOnly Property Captions() As Resources.ResourceManager
+    Private ReadOnly Property Captions() As System.Resources.ResourceManager
         Get
             If Object.Equals(_Captions, Nothing) = True Then
                 Dim scn As String = "NortaVan.Core.Resources.Features"
                 ' This is created once per control, on first use. The constructor does not open
                 ' the resource set, so a wrong base name fails only at the first lookup.
-                _Captions = New Resources.ResourceManager(scn, UiHelper.Resources.gfn)
+                _Captions = New System.Resources.ResourceManager(scn, UiHelper.Resources.gfn)
             End If
             Return _Captions
         End Get
     End Property
 
-    Private ReadOnly Property Images() As Resources.ResourceManager
+    Private ReadOnly Property Images() As System.Resources.ResourceManager
         Get
             If Object.Equals(_Images, Nothing) = True Then
                 Dim scn As String = "NortaVan.Core.Resources.FeaturesImages"
-                _Images = New Resources.ResourceManager(scn, UiHelper.Resources.gfn)
+                _Images = New System.Resources.ResourceManager(scn, UiHelper.Resources.gfn)
             End If
             Return _Images
         End Get
     End Property
 
-    Private ReadOnly Property Descriptions() As Resources.ResourceManager
+    Private ReadOnly Property Descriptions() As System.Resources.ResourceManager
         Get
             If Object.Equals(_Descriptions, Nothing) = True Then
                 Dim scn As String = "NortaVan.Core.Resources.FeaturesDescriptions"
-                _Descriptions = New Resources.ResourceManager(scn, UiHelper.Resources.gfn)
+                _Descriptions = New System.Resources.ResourceManager(scn, UiHelper.Resources.gfn)
             End If
             Return _Descriptions
         End Get

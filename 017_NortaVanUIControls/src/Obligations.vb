@@ -83,11 +83,11 @@ Public Class Obligations
     End Property
 
     Private Sub ShowRecurrenceForm()
-        Dim editedAptCopy As Appointment = controller.EditedAppointmentCopy ' it is current copy of edited recurrence Apt.
-        Dim editedPattern As Appointment = controller.EditedPattern
+        Dim editedAptCopy As DevExpress.XtraScheduler.Appointment = controller.EditedAppointmentCopy ' it is current copy of edited recurrence Apt.
+        Dim editedPattern As DevExpress.XtraScheduler.Appointment = controller.EditedPattern
         ' The dialog edits this copy, not the live pattern, so Cancel leaves the appointment
         ' unchanged.
-        Dim patternCopy As Appointment = CType(controller, AppointmentFormController).PrepareToRecurrenceEdit() ' copy of edited recurrence Apt's pattern atm.
+        Dim patternCopy As DevExpress.XtraScheduler.Appointment = CType(controller, AppointmentFormController).PrepareToRecurrenceEdit() ' copy of edited recurrence Apt's pattern atm.
 
         ' The scheduler's first day of week is passed so that the weekly options in the dialog
         ' match the calendar.
@@ -122,7 +122,7 @@ Public Class Obligations
     Public Class MyAppointmentFormController
         Inherits AppointmentFormController
 
-        Public Sub New(control As SchedulerControl, apt As Appointment)
+        Public Sub New(control As SchedulerControl, apt As DevExpress.XtraScheduler.Appointment)
             MyBase.New(control, apt)
         End Sub
     End Class

@@ -1,3 +1,4 @@
+Namespace Helpers
 Imports System
 Imports NortaVan.Data.PersistentObjects.Model
 Imports NortaVan.UI.BaseObjects
@@ -131,3 +132,4 @@ Public Class PC
     End Sub
 
 End Class
+End Namespace

@@ -16,7 +16,7 @@ Public Class PhotoHelper
     ''' </summary>
     Private Shared Function GetAppID(ByVal Row As Object) As Guid
         Dim AppID As Guid = Guid.Empty
-        Dim uow = dbHelper.NewUnitOfWork
+        Dim uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
         If TypeOf Row Is xtraInfo Then
             Dim ID As Long = CType(Row, xtraInfo).OID
             ' A carpet is linked to its appointment through the first Incoming receipt that
@@ -55,14 +55,14 @@ Public Class PhotoHelper
     ''' </summary>
     Private Shared Function GetCarpetIDs(ByVal Row As Object) As List(Of Long)
         Dim retVal As New List(Of Long)
-        Dim uow = dbHelper.NewUnitOfWork
+        Dim uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
         If TypeOf Row Is xtraInfo Then
             Dim ID As Long = CType(Row, xtraInfo).OID
             retVal.Add(ID)
         ElseIf TypeOf Row Is Appointment Then
 
         ElseIf TypeOf Row Is Receipt Then
-            Dim cIDs = dbHelper.NewUnitOfWork.Query(Of Receipt)().
+            Dim cIDs = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.Query(Of Receipt)().
                          Where(Function(x) x.OID = CType(Row, Receipt).OID).
                          SelectMany(Function(x) x.Incomings()).
                          Select(Function(c) c.Carpet.OID)
@@ -74,7 +74,7 @@ Public Class PhotoHelper
             retVal.Add(ID)
         ElseIf TypeOf Row Is Customer Then
             ' Collects the carpets from every receipt whose ACCEPTER is this customer.
-            Dim cIDs = dbHelper.NewUnitOfWork.Query(Of Receipt)().
+            Dim cIDs = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.Query(Of Receipt)().
                          Where(Function(x) x.ACCEPTER.OID = CType(Row, Customer).OID).
                          SelectMany(Function(x) x.Incomings()).
                          Select(Function(c) c.Carpet.OID)
@@ -94,13 +94,13 @@ Public Class PhotoHelper
                 ' When the company has no photo path, the temp folder is used instead. A
                 ' missing folder is reported to the user in a message box and never thrown to
                 ' the caller.
-                If Not Object.Equals(dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath, Nothing) Then
-                    retval = IO.Directory.Exists(dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath)
+                If Not Object.Equals(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath, Nothing) Then
+                    retval = IO.Directory.Exists(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath)
                 Else
                     retval = IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.Temp)
                 End If
                 If Not retval Then
-                    Dim msg As String = String.Format("Ο φάκελος {0} δεν βρέθηκε", dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath)
+                    Dim msg As String = String.Format("Ο φάκελος {0} δεν βρέθηκε", NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath)
                     Throw New IO.DirectoryNotFoundException(msg)
                 End If
             Catch ex As Exception
@@ -117,8 +117,8 @@ Public Class PhotoHelper
             If Object.Equals(_PhotoFolder, Nothing) Then
                 Try
                     If PhotoFolderExists Then
-                        If Not Object.Equals(dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath, Nothing) Then
-                            _PhotoFolder = New IO.DirectoryInfo(dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath)
+                        If Not Object.Equals(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath, Nothing) Then
+                            _PhotoFolder = New IO.DirectoryInfo(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.App_PhotoPath)
                         Else
                             _PhotoFolder = New IO.DirectoryInfo(My.Computer.FileSystem.SpecialDirectories.Temp)
                         End If

@@ -280,10 +280,10 @@ Public Class PlanLayer
     ''' COLOR holds a packed ARGB integer, so its top byte is the alpha.
     ''' </summary>
     Private Function atColor(Route As Route) As Color
-        Return Color.FromArgb(CInt(Route.COLOR))
+        Return System.Drawing.Color.FromArgb(CInt(Route.COLOR))
     End Function
     Private Function HourColor(Hour As Global.NortaVan.Data.PersistentObjects.Model.HourGroup) As Color
-        Return Color.FromArgb(CInt(Hour.COLOR))
+        Return System.Drawing.Color.FromArgb(CInt(Hour.COLOR))
     End Function
 
 
@@ -298,7 +298,7 @@ Public Class PlanLayer
         ' The cache key holds the route, Sort and hour colour. Text colour and route colour
         ' are not in it, so a cached icon keeps the colours it was first drawn with.
         ' row.HourGroup is the persistent model type here, not the nested HourGroup class.
-        Dim iName As String = IconName(row.Route.OID, row.Sort, Color.FromArgb(CInt(row.HourGroup.COLOR)))
+        Dim iName As String = IconName(row.Route.OID, row.Sort, System.Drawing.Color.FromArgb(CInt(row.HourGroup.COLOR)))
 
         'Αν υπάρχει
 
@@ -315,9 +315,9 @@ Public Class PlanLayer
 
                 font = New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
                 If (Not Object.Equals(row.HourGroup.ForeColor, Nothing)) Then
-                    textColor = Color.FromArgb(CInt(row.HourGroup.ForeColor))
+                    textColor = System.Drawing.Color.FromArgb(CInt(row.HourGroup.ForeColor))
                 Else
-                    textColor = Color.White
+                    textColor = System.Drawing.Color.White
                 End If
 
                 bmp = New Bitmap(size, size, Imaging.PixelFormat.Format64bppPArgb)
@@ -328,8 +328,8 @@ Public Class PlanLayer
 
                 Dim rect As New Rectangle(0, 0, bmp.Width, bmp.Height)
 
-                Dim backcolor As Color = Color.LightBlue
-                Dim bordercolor As Color = Color.DarkBlue
+                Dim backcolor As Color = System.Drawing.Color.LightBlue
+                Dim bordercolor As Color = System.Drawing.Color.DarkBlue
 
                 ' topColor (the route colour) fills the lower strip and bottomColor (the hour
                 ' colour) fills the upper block.
@@ -393,7 +393,7 @@ Public Class PlanLayer
     ''' Example: Sort 5 and Color.Blue give "&lt;route guid&gt;|5|-16776961".
     ''' </summary>
     Public Function IconName(Route As Guid, Counter As Integer, Color As Color) As String
-        Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, Color.ToArgb)
+        Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, System.Drawing.Color.ToArgb)
     End Function
 
     ''' <summary>
@@ -500,18 +500,18 @@ Public Class PlanLayer
         ' Only geocoded ("0,0" marks not geocoded), sequenced appointments are used, in visit
         ' order. The dots become commas before CDbl, so parsing relies on a current culture
         ' with a comma decimal separator.
-        Dim lst As List(Of Location) = Route.Appointments _
+        Dim lst As List(Of Osrm.Client.Location) = Route.Appointments _
                 .Where(Function(ap) Not ap.Customer.Location = "0,0" AndAlso ap.Sort > 0) _
                 .OrderBy(Function(ap) ap.Sort) _
                 .Select(Function(ap) New Location(CDbl(ap.DotLat.Replace(".", ",")), CDbl(ap.DotLon.Replace(".", ",")))).ToList()
 
-        Dim waypoints As New List(Of Location)
+        Dim waypoints As New List(Of Osrm.Client.Location)
 
         ' Start and end are always added, so a request has at least two points even with no
         ' stops.
-        waypoints.Add(New Location(StartPoint.Latitude, StartPoint.Longitude))
+        waypoints.Add(New Osrm.Client.Location(StartPoint.Latitude, StartPoint.Longitude))
         waypoints.AddRange(lst)
-        waypoints.Add(New Location(EndPoint.Latitude, EndPoint.Longitude))
+        waypoints.Add(New Osrm.Client.Location(EndPoint.Latitude, EndPoint.Longitude))
 
 
         If (waypoints.Count > 0) Then
@@ -546,7 +546,7 @@ Public Class PlanLayer
         End Select
 
 
-        Dim lst As List(Of Location) = Route.Appointments _
+        Dim lst As List(Of Osrm.Client.Location) = Route.Appointments _
                 .Where(Function(ap) Not ap.Customer.Location = "0,0" AndAlso ap.Sort > 0) _
                 .OrderBy(Function(ap) ap.Sort) _
                 .Select(Function(ap) New Location(CDbl(ap.DotLat.Replace(".", ",")), CDbl(ap.DotLon.Replace(".", ",")))).ToList()
@@ -569,7 +569,7 @@ Public Class PlanLayer
                 If Not (Object.Equals(OpenRoute, Nothing)) Then
 
                     Dim geometry As New MapPolyline
-                    Dim RCO As Color = Color.FromArgb(CInt(Route.COLOR))
+                    Dim RCO As System.Drawing.Color = System.Drawing.Color.FromArgb(CInt(Route.COLOR))
                     With geometry
                         .Stroke = RCO
                         .StrokeWidth = 4
@@ -577,7 +577,7 @@ Public Class PlanLayer
                         .HighlightedStrokeWidth = 4
                         .HighlightedStroke = RCO
                         ' The fill is the route colour at alpha 80 of 255.
-                        .Fill = Color.FromArgb(80, RCO.R, RCO.G, RCO.B)
+                        .Fill = System.Drawing.Color.FromArgb(80, RCO.R, RCO.G, RCO.B)
                     End With
 
                     Dim rPoints = OpenRoute.Geometry _
@@ -745,7 +745,7 @@ Public Class PlanLayer
         CType(Path.Data, MapItemStorage).Items.Clear()
 
         Dim geometry As New MapPolyline
-        geometry.Stroke = Color.FromArgb(CInt(Route.COLOR))
+        geometry.Stroke = System.Drawing.Color.FromArgb(CInt(Route.COLOR))
         geometry.StrokeWidth = 4
         geometry.IsHitTestVisible = False
 
@@ -786,7 +786,7 @@ Public Class PlanLayer
 
                         Dim NewPath As New MapPolyline
                         With NewPath
-                            .Stroke = Color.FromArgb(CInt(Route.COLOR))
+                            .Stroke = System.Drawing.Color.FromArgb(CInt(Route.COLOR))
                             .StrokeWidth = 4
                             .IsHitTestVisible = False
 
@@ -1007,12 +1007,12 @@ Public Class PlanLayer
                 .OrderByDescending(Function(ap) ap.Customer.Region.SORT) _
                 .Select(Function(ap) ap).ToList
 
-        Dim locations As List(Of Location) = appList _
+        Dim locations As List(Of Osrm.Client.Location) = appList _
                 .Select(Function(ap) New Location(CDbl(ap.Customer.Lat), CDbl(ap.Customer.Lon))).ToList
 
         ' The start point is inserted at index 0, so table row and column i match appList(i -
         ' 1).
-        locations.Insert(0, New Location(CDbl(Route.StartPoint_Lat), CDbl(Route.StartPoint_Lon)))
+        locations.Insert(0, New Osrm.Client.Location(CDbl(Route.StartPoint_Lat), CDbl(Route.StartPoint_Lon)))
 
         Dim request As New Osrm.Client.Models.TableRequest() With {.Coordinates = locations.ToArray}
 
@@ -1530,10 +1530,10 @@ Public Class PlanLayer
         End Property
 
         Private Function atColor(Route As Route) As Color
-            Return Color.FromArgb(CInt(Route.COLOR))
+            Return System.Drawing.Color.FromArgb(CInt(Route.COLOR))
         End Function
         Private Function HourColor(Hour As Global.NortaVan.Data.PersistentObjects.Model.HourGroup) As Color
-            Return Color.FromArgb(CInt(Hour.COLOR))
+            Return System.Drawing.Color.FromArgb(CInt(Hour.COLOR))
         End Function
 
 
@@ -1547,7 +1547,7 @@ Public Class PlanLayer
 
             ' Every HourGroup has its own icon cache, separate from the layer's. The cache is
             ' lost when the groups are rebuilt.
-            Dim iName As String = IconName(row.Route.OID, row.Sort, Color.FromArgb(CInt(row.HourGroup.COLOR)))
+            Dim iName As String = IconName(row.Route.OID, row.Sort, System.Drawing.Color.FromArgb(CInt(row.HourGroup.COLOR)))
 
             'Αν υπάρχει
 
@@ -1564,9 +1564,9 @@ Public Class PlanLayer
 
                     font = New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
                     If (Not Object.Equals(row.HourGroup.ForeColor, Nothing)) Then
-                        textColor = Color.FromArgb(CInt(row.HourGroup.ForeColor))
+                        textColor = System.Drawing.Color.FromArgb(CInt(row.HourGroup.ForeColor))
                     Else
-                        textColor = Color.White
+                        textColor = System.Drawing.Color.White
                     End If
 
                     bmp = New Bitmap(size, size, Imaging.PixelFormat.Format64bppPArgb)
@@ -1577,8 +1577,8 @@ Public Class PlanLayer
 
                     Dim rect As New Rectangle(0, 0, bmp.Width, bmp.Height)
 
-                    Dim backcolor As Color = Color.LightBlue
-                    Dim bordercolor As Color = Color.DarkBlue
+                    Dim backcolor As Color = System.Drawing.Color.LightBlue
+                    Dim bordercolor As Color = System.Drawing.Color.DarkBlue
 
                     Dim topColor As Color = atColor(row.Route)
                     Dim bottomColor As Color = HourColor(row.HourGroup)
@@ -1631,7 +1631,7 @@ Public Class PlanLayer
         End Function
 
         Public Function IconName(Route As Guid, Counter As Integer, Color As Color) As String
-            Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, Color.ToArgb)
+            Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, System.Drawing.Color.ToArgb)
         End Function
         Protected Friend Sub ReloadIcons()
 
@@ -1671,11 +1671,11 @@ Public Class PlanLayer
 
                     _GroupPath = New MapPolyline
                     With _GroupPath
-                        .Stroke = Color.FromArgb(CInt(Route.COLOR))
+                        .Stroke = System.Drawing.Color.FromArgb(CInt(Route.COLOR))
                         .StrokeWidth = 4
                         .IsHitTestVisible = True
                         .HighlightedStrokeWidth = 4
-                        .HighlightedStroke = Color.Red
+                        .HighlightedStroke = System.Drawing.Color.Red
                     End With
                     _GroupPath.Attributes.Add(New MapItemAttribute With {.Name = "HourGroupDesc", .Type = GetType(Double), .Value = Me.HourGroupDesc})
                     _GroupPath.ToolTipPattern = "{HourGroupDesc}"
@@ -1730,7 +1730,7 @@ Public Class PlanLayer
                     .BorderColor = Me.TileBackColor
                 End With
                 With .Selected
-                    .BorderColor = Color.Transparent
+                    .BorderColor = System.Drawing.Color.Transparent
                 End With
             End With
 
@@ -1742,16 +1742,16 @@ Public Class PlanLayer
                 ' for more than 8, Gold for unsequenced geocoded stops.
                 Select Case HourGroup.State
                     Case GroupState.NotGeocoded
-                        Return Color.Red
+                        Return System.Drawing.Color.Red
 
                     Case GroupState.NotStarted, GroupState.NotStoped
-                        Return Color.OrangeRed
+                        Return System.Drawing.Color.OrangeRed
 
                     Case GroupState.NeedStops
-                        Return Color.Orange
+                        Return System.Drawing.Color.Orange
 
                     Case GroupState.NeedOptimization
-                        Return Color.Gold
+                        Return System.Drawing.Color.Gold
 
                     Case GroupState.Optimized
                         ' Nothing here is the empty colour, so the tile falls back to its
@@ -1799,7 +1799,7 @@ Public Class PlanLayer
                                 .Options.UseFont = True
                                 .Options.UseTextOptions = True
                                 .TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-                                .BorderColor = Color.Red
+                                .BorderColor = System.Drawing.Color.Red
                                 .TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
                                 .TextOptions.Trimming = DevExpress.Utils.Trimming.EllipsisCharacter
                             End With
@@ -1835,7 +1835,7 @@ Public Class PlanLayer
                                 .Options.UseFont = True
                                 .Options.UseTextOptions = True
                                 .TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-                                .BorderColor = Color.Red
+                                .BorderColor = System.Drawing.Color.Red
                                 .TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
                                 .TextOptions.Trimming = DevExpress.Utils.Trimming.EllipsisCharacter
                             End With
@@ -1895,14 +1895,14 @@ Public Class PlanLayer
                     .BorderColor = Me.TileBackColor
                 End With
                 With .Selected
-                    .BorderColor = Color.Transparent
+                    .BorderColor = System.Drawing.Color.Transparent
                 End With
             End With
 
         End Sub
         Private ReadOnly Property TileBackColor As Color
             Get
-                If Appointment.DotLat.StartsWith("0") Then Return Color.Red
+                If Appointment.DotLat.StartsWith("0") Then Return System.Drawing.Color.Red
                 Return Nothing
             End Get
 
@@ -1928,7 +1928,7 @@ Public Class PlanLayer
                                 .Options.UseFont = True
                                 .Options.UseTextOptions = True
                                 .TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-                                .BorderColor = Color.Red
+                                .BorderColor = System.Drawing.Color.Red
                                 .TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
                                 .TextOptions.Trimming = DevExpress.Utils.Trimming.EllipsisCharacter
                             End With
@@ -1964,7 +1964,7 @@ Public Class PlanLayer
                                 .Options.UseFont = True
                                 .Options.UseTextOptions = True
                                 .TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-                                .BorderColor = Color.Red
+                                .BorderColor = System.Drawing.Color.Red
                                 .TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
                                 .TextOptions.Trimming = DevExpress.Utils.Trimming.EllipsisCharacter
                             End With
@@ -1999,7 +1999,7 @@ Public Class PlanLayer
                                 .Options.UseFont = True
                                 .Options.UseTextOptions = True
                                 .TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-                                .BorderColor = Color.Red
+                                .BorderColor = System.Drawing.Color.Red
                                 .TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
                                 .TextOptions.Trimming = DevExpress.Utils.Trimming.EllipsisCharacter
                             End With

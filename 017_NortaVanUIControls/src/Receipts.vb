@@ -18,7 +18,7 @@ Public Class Receipts
 
     Public Sub New()
         MyBase.New(Controler.dbHelper.ClassInfos(Data.Constants.ClassNames.Receipt), False, Data.Constants.DataEntryPageName._Receipts, False)
-        Document = View.AddDocument("Παραλαβές", "uc_Receipts")
+        Document = UiHelper.View.AddDocument("Παραλαβές", "uc_Receipts")
         ' Detaching the base EditorPage handler and clearing the base buttons leaves Search as
         ' this page's only button, so clicks never reach the inherited button logic.
         RemoveHandler ButtonClick, AddressOf EditorPage_ButtonClick

@@ -191,11 +191,11 @@ Imports Osrm.Client.Models
                 Regions.Add(Region)
             Next
 
-            Dim List = New List(Of Location)
-            Dim response As Responses.NearestResponse = UiHelper.osrm.Nearest(New Location() {New Location(dbHelper.Defaults.CurrentBranch.Company.Lat, dbHelper.Defaults.CurrentBranch.Company.Lon)})
+            Dim List = New List(Of Osrm.Client.Location)
+            Dim response As Responses.NearestResponse = UiHelper.osrm.Nearest(New Osrm.Client.Location() {New Osrm.Client.Location(dbHelper.Defaults.CurrentBranch.Company.Lat, dbHelper.Defaults.CurrentBranch.Company.Lon)})
             ' The company is coordinate 0, so region i - 1 is coordinate i, and Regions(i - 1)
             ' pairs with Waypoints(i).
-            List.Add(New Location(dbHelper.Defaults.CurrentBranch.Company.Lat, dbHelper.Defaults.CurrentBranch.Company.Lon))
+            List.Add(New Osrm.Client.Location(dbHelper.Defaults.CurrentBranch.Company.Lat, dbHelper.Defaults.CurrentBranch.Company.Lon))
             List.AddRange(Regions.Select(Function(a) New Location(a.Lat, a.Lon)))
 
             Dim req As TripRequest = New TripRequest()

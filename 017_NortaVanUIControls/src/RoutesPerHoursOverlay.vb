@@ -37,8 +37,8 @@ Public Class RoutesPerHoursOverlay
            .JoiningOrientation = System.Windows.Forms.Orientation.Horizontal}
             ' COLOR holds a packed ARGB integer. The mark uses it for both normal and hot-tracked
             ' fill, so hovering does not change it.
-            MarkImage.BackgroundStyle.Fill = Color.FromArgb(Hg.COLOR)
-            MarkImage.HotTrackedStyle.Fill = Color.FromArgb(Hg.COLOR)
+            MarkImage.BackgroundStyle.Fill = System.Drawing.Color.FromArgb(Hg.COLOR)
+            MarkImage.HotTrackedStyle.Fill = System.Drawing.Color.FromArgb(Hg.COLOR)
             ' Rows for hour groups whose ENABLED flag is off start hidden.
             Me.Visible = IsMainGroup
 
@@ -74,7 +74,7 @@ Public Class RoutesPerHoursOverlay
                 ' of 255, and hover shows the full colour. For example, COLOR &HFFFF0000 gives a
                 ' faint red tile that turns solid red on hover.
                 HourSums = (From o In _routes.OrderBy(Function(o) o.SORT)
-                            Select New HourSum(o.OID, HourGroupID, New System.Drawing.Size(24, 20), New System.Windows.Forms.Padding(2), New System.Windows.Forms.Padding(2), System.Drawing.ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 12.0!, FontStyle.Bold), Color.FromArgb(60, Color.FromArgb(o.COLOR)), Color.FromArgb(o.COLOR))).ToList
+                            Select New HourSum(o.OID, HourGroupID, New System.Drawing.Size(24, 20), New System.Windows.Forms.Padding(2), New System.Windows.Forms.Padding(2), System.Drawing.ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 12.0!, FontStyle.Bold), System.Drawing.Color.FromArgb(60, System.Drawing.Color.FromArgb(o.COLOR)), System.Drawing.Color.FromArgb(o.COLOR))).ToList
             Catch ex As Exception
                 Throw ex
             End Try
@@ -87,11 +87,11 @@ Public Class RoutesPerHoursOverlay
     ''' </summary>
     Public Class HourSum
         Inherits DevExpress.XtraMap.MapOverlayTextItem
-        Private _OriginalColor As Color
+        Private _OriginalColor As System.Drawing.Color
         Private _GroupID As Guid
         Private _RouteID As Guid
 
-        Public Sub New(RouteID As Guid, GroupID As Guid, Size As System.Drawing.Size, Paddin As System.Windows.Forms.Padding, Margin As System.Windows.Forms.Padding, TextAllign As System.Drawing.ContentAlignment, JoinOri As System.Windows.Forms.Orientation, Font As Font, Fill As Color, HotTracked As Color)
+        Public Sub New(RouteID As Guid, GroupID As Guid, Size As System.Drawing.Size, Paddin As System.Windows.Forms.Padding, Margin As System.Windows.Forms.Padding, TextAllign As System.Drawing.ContentAlignment, JoinOri As System.Windows.Forms.Orientation, Font As Font, Fill As System.Drawing.Color, HotTracked As System.Drawing.Color)
             Try
                 ' Stores the translucent fill rather than the raw route colour, so checking the
                 ' tile again restores the faded look.
@@ -137,11 +137,11 @@ Public Class RoutesPerHoursOverlay
             End Set
         End Property
 
-        Public ReadOnly Property CurrentColor As Color
+        Public ReadOnly Property CurrentColor As System.Drawing.Color
             Get
                 Select Case Checked
                     Case False
-                        Return Color.Gray
+                        Return System.Drawing.Color.Gray
                     Case True
                         Return _OriginalColor
                 End Select
@@ -155,9 +155,9 @@ Public Class RoutesPerHoursOverlay
     ''' </summary>
     Public Class HourGroupOverlay
         Inherits DevExpress.XtraMap.MapOverlay
-        Private _OriginalColor As Color
+        Private _OriginalColor As System.Drawing.Color
         Private _ID As Guid
-        Public Sub New(ID As Guid, Text As String, Fill As Color, TextColor As Color)
+        Public Sub New(ID As Guid, Text As String, Fill As System.Drawing.Color, TextColor As System.Drawing.Color)
             _OriginalColor = Fill
             _CaptionTxt = Text
             _ID = ID
@@ -183,11 +183,11 @@ Public Class RoutesPerHoursOverlay
             End Set
         End Property
 
-        Public ReadOnly Property CurrentColor As Color
+        Public ReadOnly Property CurrentColor As System.Drawing.Color
             Get
                 Select Case Checked
                     Case False
-                        Return Color.Gray
+                        Return System.Drawing.Color.Gray
                     Case True
                         Return _OriginalColor
                 End Select
@@ -237,7 +237,7 @@ Public Class RoutesPerHoursOverlay
         Get
 
             If Object.Equals(_Title, Nothing) Then
-                _Title = New HourGroupOverlay(_HourGroup.OID, _HourGroup.DESCRIPTION, Color.FromArgb(_HourGroup.COLOR), Color.White)
+                _Title = New HourGroupOverlay(_HourGroup.OID, _HourGroup.DESCRIPTION, System.Drawing.Color.FromArgb(_HourGroup.COLOR), System.Drawing.Color.White)
             End If
             Return _Title
 

@@ -137,7 +137,7 @@ Public Class Schedule
 
 
     Private Sub OnAppointmentsChanged(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)
-        For Each appointment As Appointment In e.Objects
+        For Each appointment As DevExpress.XtraScheduler.Appointment In e.Objects
             Dim appointmentObject As XPBaseObject = TryCast(appointment.GetSourceObject(CType(sender, SchedulerStorage)), XPBaseObject)
             ' Both inserted and changed appointments come here; appointments without an
             ' XPBaseObject source are not saved.

@@ -42,8 +42,8 @@ Public Class tile_CarpetInfos
             With .Selected
                 ' The maroon back colour only shows because UseBackColor is set. Without that
                 ' option the skin colour is used instead.
-                .BackColor = Color.Maroon
-                .BorderColor = Color.Maroon
+                .BackColor = System.Drawing.Color.Maroon
+                .BorderColor = System.Drawing.Color.Maroon
                 .Font = New System.Drawing.Font("Segoe UI", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                 .Options.UseBackColor = True
                 .Options.UseFont = True
@@ -194,8 +194,8 @@ Public Class tile_CustomerInfos
                 .Options.UseFont = True
             End With
             With .Selected
-                .BackColor = Color.Maroon
-                .BorderColor = Color.Maroon
+                .BackColor = System.Drawing.Color.Maroon
+                .BorderColor = System.Drawing.Color.Maroon
                 .Font = New System.Drawing.Font("Segoe UI", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                 .Options.UseBackColor = True
                 .Options.UseFont = True

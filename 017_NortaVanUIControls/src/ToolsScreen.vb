@@ -336,7 +336,7 @@ Public Class ToolsScreen
             Me._handle = SplashScreenManager.ShowOverlayForm(CType(sender, WindowsUI.Page).Document.Control)
 
             ' Only carpets of season 2025 are listed.
-            query = New XPView(dbHelper.NewUnitOfWork, GetType(Carpet)) With {.Criteria = New BinaryOperator("Seazon", 2025)}
+            query = New XPView(dbHelper.NewUnitOfWork, GetType(NortaVan.Data.PersistentObjects.Model.Carpet)) With {.Criteria = New BinaryOperator("Seazon", 2025)}
             With query
                 .AddProperty("OID", "OID", False, True, DevExpress.Xpo.SortDirection.Ascending)
                 .AddProperty("Category", "Categorie.DESCRIPTION", False, True, DevExpress.Xpo.SortDirection.Ascending)
@@ -405,7 +405,7 @@ Public Class ToolsScreen
         Dim DocIndex As NortaVan.UI.BaseObjects.oIndex = UiHelper.View.ContentContainers("Sqlite")
         Dim SenderTile As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile = e.Tile
         If Object.Equals(SenderTile.ActivationTarget, Nothing) Then
-            SenderTile.ActivationTarget = UiHelper.IndexPages.FindIndex(dbHelper.ClassInfos(GetType(Sqlite)), True, True)
+            SenderTile.ActivationTarget = UiHelper.IndexPages.FindIndex(dbHelper.ClassInfos(GetType(NortaVan.Data.PersistentObjects.Model.Sqlite)), True, True)
             SenderTile.ActivationTarget.Parent = Me
         End If
     End Sub
@@ -499,7 +499,7 @@ Public Class ToolsScreen
             Dim sess As New Session With {.ConnectionString = strConn, .AutoCreateOption = DevExpress.Xpo.DB.AutoCreateOption.None}
             ' Reads every MBNC row from the selected file.
             Dim XmlCarpets As New XPCollection(Of Data.MobilePoint.MobileData.MBNC)(sess)
-            Dim xu As XPQuery(Of Carpet) = New XPQuery(Of Carpet)(uow)
+            Dim xu As XPQuery(Of NortaVan.Data.PersistentObjects.Model.Carpet) = New XPQuery(Of NortaVan.Data.PersistentObjects.Model.Carpet)(uow)
 
             ' The result must stay a List(Of CheckXmlCarpet). Both update methods cast the grid's
             ' DataSource back to that type.

@@ -158,8 +158,8 @@ Public Class TrucksLayer
                     ' Data is loaded before the mappings are added. Lines read Lon1/Lat1 and
                     ' Lon2/Lat2 and are coloured from Color.
                     GetData()
-                    .PropertyMappings.Add(New MapItemFillMapping() With {.DefaultValue = Color.Red, .Member = "Color"})
-                    .PropertyMappings.Add(New MapItemStrokeMapping() With {.DefaultValue = Color.Red, .Member = "Color"})
+                    .PropertyMappings.Add(New MapItemFillMapping() With {.DefaultValue = System.Drawing.Color.Red, .Member = "Color"})
+                    .PropertyMappings.Add(New MapItemStrokeMapping() With {.DefaultValue = System.Drawing.Color.Red, .Member = "Color"})
                     .PropertyMappings.Add(New MapLinePoint1XMapping() With {.Member = "Lon1"})
                     .PropertyMappings.Add(New MapLinePoint1YMapping() With {.Member = "Lat1"})
                     .PropertyMappings.Add(New MapLinePoint2XMapping() With {.Member = "Lon2"})
@@ -217,10 +217,10 @@ Public Class TrucksLayer
                 Dim Pths As List(Of TruckPoints) = Items.Where(Function(t) t.Truck = ID).Distinct.ToList
                 Dim Res As MatchResponse = GetMatches(Pths)
                 If (Not Object.Equals(Res, Nothing)) Then
-                    Dim matching As Route = Res.Matchings(0)
+                    Dim matching As Osrm.Client.Models.Route = Res.Matchings(0)
                     ' ID must parse as a Guid. If it doesn't, or a response has no matchings, the
                     ' exception ends this tick for every remaining truck.
-                    Dim Pl As MapPolyline = RoutePath(New Guid(ID), Color.Black, "", matching, True)
+                    Dim Pl As MapPolyline = RoutePath(New Guid(ID), System.Drawing.Color.Black, "", matching, True)
                 End If
             Next
         Catch ex As Exception
@@ -249,7 +249,7 @@ Public Class TrucksLayer
     ''' <summary>
     ''' Creates / Recreate and Add a MapPolyline to the Paths layer
     ''' </summary>
-    Private Function RoutePath(ID As Guid, Color As Color, Title As String, Route As Route, Optional ByVal ExcludeLast As Boolean = False) As MapPolyline
+    Private Function RoutePath(ID As Guid, Color As Color, Title As String, Route As Osrm.Client.Models.Route, Optional ByVal ExcludeLast As Boolean = False) As MapPolyline
         If Object.Equals(RoutePaths, Nothing) Then
             RoutePaths = New Dictionary(Of Guid, MapPolyline)
         End If
@@ -318,7 +318,7 @@ Public Class TrucksLayer
                 .Mappings.Latitude = "Lat"
                 .Mappings.Longitude = "Lon"
                 .Mappings.Text = "Plate"
-                .PropertyMappings.Add(New MapItemStrokeMapping() With {.DefaultValue = Color.Red, .Member = "Color"})
+                .PropertyMappings.Add(New MapItemStrokeMapping() With {.DefaultValue = System.Drawing.Color.Red, .Member = "Color"})
 
             End With
         End If
@@ -360,7 +360,7 @@ Public Class TrucksLayer
     ''' <summary>
     ''' Returns the first route, or Nothing when there is no response or it holds no routes.
     ''' </summary>
-    Private ReadOnly Property OpenRoute As Route
+    Private ReadOnly Property OpenRoute As Osrm.Client.Models.Route
         Get
             If (Not Object.Equals(_Response, Nothing)) AndAlso (_Response.Routes.Count > 0) Then
                 Return _Response.Routes(0)
@@ -384,11 +384,11 @@ Public Class TrucksLayer
         ' The match service is called only with more than two points. A WebException yields
         ' Nothing, and any other exception propagates to the caller.
         If Data.Count > 2 Then
-            Dim Locs As List(Of Location) = Data.Select(Function(ap)
+            Dim Locs As List(Of Osrm.Client.Location) = Data.Select(Function(ap)
                                                              Dim Coord As Location = New Location(ap.Lat1, ap.Lon1)
                                                              Return Coord
                                                          End Function).ToList
-            Dim Coordinates As New List(Of Location)
+            Dim Coordinates As New List(Of Osrm.Client.Location)
             Coordinates.AddRange(Locs)
             If Coordinates.Count > 0 Then
                 Try

@@ -52,7 +52,7 @@ Partial Public Class UiHelper
             ' The page is created on first use and reused afterwards, so its grid keeps only
             ' the last data source assigned.
             If Object.Equals(_idx_inv_Receipts, Nothing) Then
-                _idx_inv_Receipts = New BaseObjects.IndexPage(Manager, dbHelper.ClassInfos(GetType(Receipt)), GetType(Helpers.Indexes.ReceiptsQE), True, True)
+                _idx_inv_Receipts = New BaseObjects.IndexPage(Manager, NortaVan.Data.Controler.dbHelper.ClassInfos(GetType(Receipt)), GetType(Helpers.Indexes.ReceiptsQE), True, True)
             End If
             Return _idx_inv_Receipts
         End Get
@@ -61,7 +61,7 @@ Partial Public Class UiHelper
     Public Shared ReadOnly Property idx_inv_Deliveries As BaseObjects.IndexPage
         Get
             If Object.Equals(_idx_inv_Deliveries, Nothing) Then
-                _idx_inv_Deliveries = New BaseObjects.IndexPage(Manager, dbHelper.ClassInfos(GetType(Delivery)), GetType(Helpers.Indexes.ReceiptsQE), True, True)
+                _idx_inv_Deliveries = New BaseObjects.IndexPage(Manager, NortaVan.Data.Controler.dbHelper.ClassInfos(GetType(Delivery)), GetType(Helpers.Indexes.ReceiptsQE), True, True)
             End If
             Return _idx_inv_Deliveries
         End Get
@@ -110,8 +110,8 @@ Partial Public Class UiHelper
 
         ' The theme is stored both on the current device record in the database and in the
         ' local settings, so both are written.
-        dbHelper.Defaults.CurrentDevice.UI_Theme = e.Item.Tag.ToString
-        dbHelper.Defaults.CurrentDevice.Save()
+        NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.UI_Theme = e.Item.Tag.ToString
+        NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Save()
 
         Settings("UI_Theme") = e.Item.Tag.ToString
         Settings.Save()
@@ -125,8 +125,8 @@ Partial Public Class UiHelper
         DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(e.Item.Tag.ToString)
         DevExpress.LookAndFeel.UserLookAndFeel.Default.UpdateStyleSettings()
 
-        dbHelper.Defaults.CurrentDevice.UI_Theme = e.Item.Tag.ToString
-        dbHelper.Defaults.CurrentDevice.Save()
+        NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.UI_Theme = e.Item.Tag.ToString
+        NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Save()
 
         Settings("UI_Theme") = e.Item.Tag.ToString
         Settings.Save()
@@ -143,7 +143,7 @@ Partial Public Class UiHelper
             .SnapControl.DataSource = Preview.SnapControl.DataSource
             ' The designer shares the preview's data source; a file is loaded only when the
             ' preview's path exists.
-            If File.Exists(Preview.File) Then .SnapControl.LoadDocument(Preview.File)
+            If System.IO.File.Exists(Preview.File) Then .SnapControl.LoadDocument(Preview.File)
         End With
         View.ActivateContainer(SnapPage)
     End Sub

@@ -46,7 +46,7 @@ Public Shared Sub EditOnFly(ByVal Row As XPCustomObject)
 
     ' Editors are cached per persistent class, so rows of the same type share one flyout
     ' and each call only swaps in the new row.
-    Edit = (From f In FlyoutEdits Where Object.Equals(f.ClassInfo, Row.ClassInfo) Select f).FirstOrDefault
+    Edit = (From f In FlyoutEdits Where Object.Equals(f.infos, Row.ClassInfo) Select f).FirstOrDefault
 
     If Object.Equals(Edit, Nothing) Then
         Dim newEdit As oFlyoutEdit = New oFlyoutEdit(Row.ClassInfo, Manager.ContainerControl)
@@ -68,7 +68,7 @@ Public Shared Sub ConnectAndView(Profile As dbProfile)
     Try
         Overlay = DevExpress.XtraSplashScreen.SplashScreenManager.ShowOverlayForm(Manager.ContainerControl)
 
-        If dbHelper.Connect(Profile, False) = False Then
+        If NortaVan.Data.PersistentObjects.dbHelper.Connect(Profile, False) = False Then
             SplashScreenManager.CloseOverlayForm(Overlay)
             UiHelper.ShowMessageBox(My.Resources.ConnectToDatabase, "Πρόβλημα κατά την δημιουργία της σύνδεσης")
         End If
@@ -203,7 +203,7 @@ Public Shared Sub ConnectAndView(Format As dbFormat, ConnectionString As String,
     Try
         ' The CheckForSchema flag is what can raise SchemaCorrectionNeededException, which
         ' then offers the upgrade below.
-        dbHelper.Connect(Format, ConnectionString, UseThreadSafe, CheckForSchema, "NortaVan")
+        NortaVan.Data.PersistentObjects.dbHelper.Connect(Format, ConnectionString, UseThreadSafe, CheckForSchema, "NortaVan")
         Dim Pcs = New XPQuery(Of Device)(NortaVan.Data.Controler.dbHelper.NewUnitOfWork()).Where(
      Function(d) d.DESCRIPTION = My.Computer.Name).ToList
 
@@ -304,13 +304,13 @@ Private Shared Function UpdateSchema(ByVal Profile As dbProfile, Reason As uc_Up
         ' The control is 600x240 inside a 620x260 dialog, which leaves a 20-pixel margin
         ' on each axis.
         Dim UpdateUI As uc_UpdateSchema = New uc_UpdateSchema(Profile, Reason) With {
-                .Size = New Size(600, 240)
+                .Size = New System.Drawing.Size(600, 240)
     }
 
         ' The dialog's owner is the first open form, so at least one form must already be
         ' open.
         Dim dlg As New FlyoutDialog(Application.OpenForms(0), FlyoutAction1, UpdateUI) With {
-                .Size = New Size(620, 260)
+                .Size = New System.Drawing.Size(620, 260)
     }
         UI = dlg
     End If

@@ -20,13 +20,13 @@ Imports DevExpress.XtraLayout
 
 Partial Public Class UiHelper
 
-  Public Shared Sub ShowSmsGrid(ParentContainer As BaseContentContainer, Template As Guid, Parameters As dbHelper.Structures.ParamPair())
+  Public Shared Sub ShowSmsGrid(ParentContainer As BaseContentContainer, Template As Guid, Parameters As NortaVan.Data.Controler.dbHelper.Structures.ParamPair())
     Dim MsgTemplate As Model.MessageTemplate = Nothing
     Dim Subtitle As String = Nothing
     Dim Grid As SmsCampainGrid
     ' The unit of work is used only to read the description. The grid gets the Guid, not this
     ' object.
-    Using uow As oUnitOfWork = dbHelper.NewUnitOfWork
+    Using uow As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
       MsgTemplate = uow.GetObjectByKey(GetType(Model.MessageTemplate), Template)
       ' If the key is not found, Subtitle stays Nothing but the grid still opens for the key.
       If Not Object.Equals(MsgTemplate, Nothing) Then Subtitle = String.Format("Καμπάνια sms : {0}", MsgTemplate.DESCRIPTION)
@@ -40,7 +40,7 @@ Partial Public Class UiHelper
     View.ActivateContainer(Grid)
   End Sub
 
-  Public Shared Sub ShowSmsGrid(ParentContainer As BaseContentContainer, Campain As Model.SmsCampain, Parameters As dbHelper.Structures.ParamPair())
+  Public Shared Sub ShowSmsGrid(ParentContainer As BaseContentContainer, Campain As Model.SmsCampain, Parameters As NortaVan.Data.Controler.dbHelper.Structures.ParamPair())
     With SmsCampainGrid
       .Parent = ParentContainer
       .Subtitle = String.Format("Καμπάνια sms : {0}", Campain.Title)
@@ -60,31 +60,31 @@ Partial Public Class UiHelper
   Public Class DeviceSettings
     Public Shared ReadOnly Property DocumentPrinter As String
       Get
-        Return dbHelper.Defaults.CurrentDevice.DocumentPrinter
+        Return NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.DocumentPrinter
       End Get
     End Property
 
     Public Shared ReadOnly Property LabelPrinter As String
       Get
-        Return dbHelper.Defaults.CurrentDevice.LabelPrinter
+        Return NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.LabelPrinter
       End Get
     End Property
 
     Public Shared ReadOnly Property ReportsPrinter As String
       Get
-        Return dbHelper.Defaults.CurrentDevice.ReportPrinter
+        Return NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.ReportPrinter
       End Get
     End Property
 
     Public Shared Function IsPrinterValid(PrinterName As String) As Boolean
       ' FirstOrDefault gives Nothing when no installed printer name equals PrinterName, so the
       ' result is False.
-      Return Not Object.Equals((From p As String In (From f In Drawing.Printing.PrinterSettings.InstalledPrinters Select CStr(f)) Where p = PrinterName).FirstOrDefault(), Nothing)
+      Return Not Object.Equals((From p As String In (From f In System.Drawing.Printing.PrinterSettings.InstalledPrinters Select CStr(f)) Where p = PrinterName).FirstOrDefault(), Nothing)
     End Function
 
     Public Shared ReadOnly Property StartPoint As String
       Get
-        Return dbHelper.Defaults.CurrentDevice.Branch.Location
+        Return NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Location
       End Get
     End Property
 
@@ -149,7 +149,7 @@ Partial Public Class UiHelper
           .Parent = Parent
           ' GetObjectByKey returns Nothing when no row has this key, so the page opens with no
           ' record.
-          .Datasource = dbHelper.NewUnitOfWork.GetObjectByKey(Info, RowID)
+          .Datasource = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(Info, RowID)
           .OnSaveRecord = OnSave
           .OnDelete = OnDelete
         End With

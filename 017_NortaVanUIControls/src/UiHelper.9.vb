@@ -204,7 +204,7 @@ Partial Public Class UiHelper
                     _ThemesPage = New PageGroup(Manager.Container)
                     Dim skns As New DevExpress.XtraBars.Ribbon.GalleryControl With {.Dock = DockStyle.Fill}
                     With skns
-                        .Gallery.ImageSize = New Size(48, 48)
+                        .Gallery.ImageSize = New System.Drawing.Size(48, 48)
                         .Gallery.ShowItemText = True
                         ' SingleInGroup lets only one item per gallery group be checked.
                         .Gallery.ItemCheckMode = DevExpress.XtraBars.Ribbon.Gallery.ItemCheckMode.SingleInGroup
@@ -217,7 +217,7 @@ Partial Public Class UiHelper
                     Dim colors As New DevExpress.XtraBars.Ribbon.GalleryControl With {.Dock = DockStyle.Fill}
 
                     With colors
-                        .Gallery.ImageSize = New Size(48, 48)
+                        .Gallery.ImageSize = New System.Drawing.Size(48, 48)
                         .Gallery.ShowItemText = True
                         .Gallery.ItemCheckMode = DevExpress.XtraBars.Ribbon.Gallery.ItemCheckMode.SingleInGroup
                         .Gallery.AutoSize = DevExpress.XtraBars.Ribbon.GallerySizeMode.None
@@ -287,7 +287,7 @@ Partial Public Class UiHelper
                                                    ' Each click queries through a new unit of work and
                                                    ' replaces the grid's source. Until the first click
                                                    ' the grid stays empty.
-                                                   Dim v As New XPView(dbHelper.NewUnitOfWork, GetType(Carpet))
+                                                   Dim v As New XPView(NortaVan.Data.Controler.dbHelper.NewUnitOfWork, GetType(Carpet))
                                                    v.AddProperty("OID", "OID")
                                                    ' Column aliases differ from the paths here:
                                                    ' Category reads Categorie.DESCRIPTION and Shelf
@@ -393,7 +393,7 @@ Partial Public Class UiHelper
         Private Sub view_NavigationBarsShown(ByVal sender As Object, ByVal e As EventArgs)
         End Sub
 
-        Private Sub view_PopupMenuShowing(ByVal sender As Object, ByVal e As PopupMenuShowingEventArgs)
+        Private Sub view_PopupMenuShowing(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
 
         End Sub
         Protected Friend Shared Sub view_ContentContainerActionCustomization(sender As Object, e As ContentContainerActionCustomizationEventArgs)

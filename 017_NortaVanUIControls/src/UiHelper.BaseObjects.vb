@@ -163,7 +163,7 @@ Partial Public Class UiHelper
             If Object.Equals(_CarpetQuickEnrty, Nothing) Then
                 ' The editor page for Carpet is created once and reused. No container or view
                 ' registration is done here.
-                _CarpetQuickEnrty = New EditorPage(dbHelper.ClassInfos(GetType(NortaVan.Data.PersistentObjects.Model.Carpet)), True, False, False, True)
+                _CarpetQuickEnrty = New EditorPage(NortaVan.Data.Controler.dbHelper.ClassInfos(GetType(NortaVan.Data.PersistentObjects.Model.Carpet)), True, False, False, True)
             End If
             Return _CarpetQuickEnrty
         End Get
@@ -190,7 +190,7 @@ Partial Public Class UiHelper
                 ' The receipts index page is built once from the Receipt class info, with
                 ' ReceiptsQE as its associated editor type.
                 _idx_Receipts = New IndexPage(Manager,
-                                              dbHelper.ClassInfos(GetType(Receipt)),
+                                              NortaVan.Data.Controler.dbHelper.ClassInfos(GetType(Receipt)),
                                               GetType(ReceiptsQE), True, True)
             End If
             Return _idx_Receipts

@@ -36,7 +36,7 @@ Public Class pg_BulkPrint
                 .Image = Resources.Images.ButtonImages.ResourceManager.GetObject(cmd.ToString)
                 ' The Tag holds the enum value that the ButtonClick handler casts back.
                 .Tag = cmd
-                .ImageLocation = ImageLocation.AboveText
+                .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.AboveText
                 .Enabled = True
             End With
             Buttons.Add(wb)
@@ -54,7 +54,7 @@ Public Class pg_BulkPrint
                     .Style = ButtonStyle.CheckButton
                     .Caption = "Δελτία"
                     .Checked = False
-                    .ImageLocation = ImageLocation.BeforeText
+                    .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.BeforeText
                     .Enabled = True
                     .GroupIndex = 1
                     .IsLeft = True
@@ -72,7 +72,7 @@ Public Class pg_BulkPrint
                     .Style = ButtonStyle.CheckButton
                     .Caption = "Τιμολόγια"
                     .Checked = False
-                    .ImageLocation = ImageLocation.BeforeText
+                    .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.BeforeText
                     .Enabled = True
                     .GroupIndex = 1
                     .IsLeft = True
@@ -92,7 +92,7 @@ Public Class pg_BulkPrint
                     .Style=ButtonStyle.CheckButton
                     .Caption="Εκτυπωμένα"
                     .Checked=false
-                    .ImageLocation=ImageLocation.AboveText
+                    .ImageLocation=DevExpress.XtraBars.Docking2010.ImageLocation.AboveText
                     .Enabled=True
                 end With
             end If

@@ -17,7 +17,7 @@ Public Class pg_DesignRoutes
 #Region "Fields"
 
     Private _uow As Data.BaseObjects.oUnitOfWork
-    Dim CurrentPlan As RoutePlan
+    Dim CurrentPlan As NortaVan.Data.PersistentObjects.Model.RoutePlan
 
 #Region "ClearAction"
     Dim _ClearAction As Views.WindowsUI.DelegateAction
@@ -93,7 +93,7 @@ Public Class pg_DesignRoutes
     ''' Must be called before any day button, double-click or clear action is used. Those paths all
     ''' read CurrentPlan.
     ''' </summary>
-    Sub Assign(ByVal Plan As RoutePlan)
+    Sub Assign(ByVal Plan As NortaVan.Data.PersistentObjects.Model.RoutePlan)
         CurrentPlan = Plan
         Me.Subtitle = String.Format("Σχεδιασμός δρομολογίου ( {0} )", CurrentPlan.DESCRIPTION)
         With PlansLayer
@@ -196,8 +196,8 @@ Public Class pg_DesignRoutes
             ' The "Tag" attribute holds the Polygon itself. The "Title" attribute added below
             ' feeds the {Title} pattern.
             Dim planPolygon As Polygon = PolygonShape.Attributes.Where(Function(a) a.Name = "Tag").Select(Function(a) a.Value).FirstOrDefault
-            PolygonShape.Fill = System.Drawing.Color.FromArgb(120, Color.Gray)
-            PolygonShape.Stroke = System.Drawing.Color.FromArgb(120, Color.DarkGray)
+            PolygonShape.Fill = System.Drawing.Color.FromArgb(120, System.Drawing.Color.Gray)
+            PolygonShape.Stroke = System.Drawing.Color.FromArgb(120, System.Drawing.Color.DarkGray)
             PolygonShape.TitleOptions.Pattern = "{Title}"
             PolygonShape.Attributes.Add(New MapItemAttribute With {.Name = "Title", .Value = planPolygon.DESCRIPTION})
         Next
@@ -296,10 +296,10 @@ Public Class pg_DesignRoutes
             If Object.Equals(plan, Nothing) Then
 
 
-                Dim pDetail As RoutePlanDetail
+                Dim pDetail As NortaVan.Data.PersistentObjects.Model.RoutePlanDetail
 
                 Try
-                    pDetail = New RoutePlanDetail(CurrentPlan.Session)
+                    pDetail = New NortaVan.Data.PersistentObjects.Model.RoutePlanDetail(CurrentPlan.Session)
                     With pDetail
                         .RoutePlan = CurrentPlan
                         .DayOfWeek = day
@@ -353,7 +353,7 @@ Public Class pg_DesignRoutes
             If Object.Equals(clickedItem, Nothing) Then Return
             ' The True argument makes XPO read the region from the database rather than from the
             ' session cache.
-            Dim pRegion As Region = uow.GetObjectByKey(dbHelper.ClassInfos(GetType(Region)), e.Item.Attributes.Item("OID").Value, True)
+            Dim pRegion As NortaVan.Data.PersistentObjects.Model.Region = uow.GetObjectByKey(dbHelper.ClassInfos(GetType(NortaVan.Data.PersistentObjects.Model.Region)), e.Item.Attributes.Item("OID").Value, True)
             If Not Object.Equals(pRegion, Nothing) Then
 
                 pRegion.PolygonID = clickedItem.Attributes.Item("OBJECTID").Value
@@ -416,11 +416,11 @@ Public Class pg_DesignRoutes
         End Get
     End Property
 
-    Private _Regions As XPQuery(Of Region)
-    Private ReadOnly Property Regions As XPQuery(Of Region)
+    Private _Regions As XPQuery(Of NortaVan.Data.PersistentObjects.Model.Region)
+    Private ReadOnly Property Regions As XPQuery(Of NortaVan.Data.PersistentObjects.Model.Region)
         Get
             If Object.Equals(_Regions, Nothing) Then
-                _Regions = New XPQuery(Of Region)(uow)
+                _Regions = New XPQuery(Of NortaVan.Data.PersistentObjects.Model.Region)(uow)
             End If
             Return _Regions
         End Get

@@ -203,7 +203,7 @@ Public Class pg_Reports
             SqlDataSource.DisableCustomQueryValidation = True
 
 
-            Dim CS As Object = New CustomStringConnectionParameters(ConnectionHelper.ConnectionString)
+            Dim CS As Object = New CustomStringConnectionParameters(NortaVan.Data.Controler.ConnectionHelper.ConnectionString)
             Dim SqlDs As SqlDataSource = New SqlDataSource("MainConnection", CS)
 
             ' Create a custom SQL query.

@@ -12,9 +12,6 @@ Imports DevExpress.XtraEditors
 Partial Public Class pg_UltraMobile
     Inherits Page
 
-    Private WithEvents Grid As DevExpress.XtraGrid.GridControl
-    Private WithEvents GridView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
-
     Public Sub SynchShelvesWithOrbitFunction()
         Dim Handle As IOverlaySplashScreenHandle = Nothing
         Dim TotalUpdates As Integer = 0
@@ -167,7 +164,7 @@ Partial Public Class pg_UltraMobile
                                                                                ' The tables must exist before the first Save. The
                                                                                ' types come from ConnectionHelper, so data1 must be
                                                                                ' among them.
-                                                                               WUOW.UpdateSchema(ConnectionHelper.GetPersistentTypes)
+                                                                               WUOW.UpdateSchema(NortaVan.Data.Controler.ConnectionHelper.GetPersistentTypes)
                                                                                ' Records are written in ascending Packed order,
                                                                                ' whatever order the grid shows.
                                                                                For Each ScC In UltraList.OrderBy(Function(x) x.Packed).ToList

@@ -22,7 +22,7 @@ Partial Public Class pg_UltraMobile
 
         ' Stops before the wait form opens when the company has no sync folder, so there is
         ' nothing to close afterwards.
-        If Equals(CType(dbHelper.Defaults.CurrentDevice, Device).Branch.Company.App_SynchPath, Nothing) Then
+        If Equals(CType(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, Device).Branch.Company.App_SynchPath, Nothing) Then
             ShowMessageBox("Εξαγωγή εγγραφών", "Δεν έχει οριστεί φάκελος για την εξαγωγή των αρχείων")
             Exit Sub
         End If
@@ -34,7 +34,7 @@ Partial Public Class pg_UltraMobile
 
             DevExpress.XtraSplashScreen.SplashScreenManager.ShowDefaultWaitForm(Manager.MdiParent, True, True, "Εξαγωγή δεδομένων", "Παρακαλώ περιμένετε...")
 
-            _Path = CType(dbHelper.Defaults.CurrentDevice, Device).Branch.Company.App_SynchPath
+            _Path = CType(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, Device).Branch.Company.App_SynchPath
 
             ' The file name has minute precision, so two exports within the same minute produce
             ' the same file name in the same folder.
@@ -192,11 +192,11 @@ Partial Public Class pg_UltraMobile
 
 #Region "Functions"
 
-    Sub LoadData(ByVal Field As DevExpress.Xpo.Metadata.XPMemberInfo)
+    Overloads Sub LoadData(ByVal Field As DevExpress.Xpo.Metadata.XPMemberInfo)
 
         Try
 
-            Dim _ScannedCarpets As New List(Of ScannedCarpet)
+            Dim _ScannedCarpets As New List(Of NortaVan.Data.PersistentObjects.Model.ScannedCarpet)
             Dim _Page As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page = View.ContentContainers("UltraMobile")
             Dim _Document As DevExpress.XtraBars.Docking2010.Views.BaseDocument = _Page.Document
             Dim _Control As uc_UltraMobile = _Document.Control

@@ -77,7 +77,7 @@ Partial Public Class pg_UltraMobile
                                          CInt(Archived))
 
 
-                    scanedCarpets = uow.GetObjectsByKeyFromQuery(dbHelper.ClassInfos("ScannedCarpet"), True, query).Cast(Of ScannedCarpet)().ToList
+                    scanedCarpets = uow.GetObjectsByKeyFromQuery(NortaVan.Data.Controler.dbHelper.ClassInfos("ScannedCarpet"), True, query).Cast(Of ScannedCarpet)().ToList
 
 
                 Else
@@ -92,7 +92,7 @@ Partial Public Class pg_UltraMobile
 
 
 
-                    scanedCarpets = uow.GetObjectsByKeyFromQuery(dbHelper.ClassInfos("ScannedCarpet"), True, query).Cast(Of ScannedCarpet)().ToList
+                    scanedCarpets = uow.GetObjectsByKeyFromQuery(NortaVan.Data.Controler.dbHelper.ClassInfos("ScannedCarpet"), True, query).Cast(Of ScannedCarpet)().ToList
                 End If
             Else
                 ' Only this SQL-free branch drops the Archived and collaborator filters, and it

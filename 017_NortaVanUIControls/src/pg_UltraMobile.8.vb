@@ -24,7 +24,7 @@ Partial Public Class pg_UltraMobile
             Return _FlyProgress
         End Get
     End Property
-    Sub LoadData(Collaborator As Collaborator)
+    Overloads Sub LoadData(Collaborator As Collaborator)
         Try
         Catch ex As Exception
             UiHelper.ShowMessageBox("Φόρτωση δεδομένων", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Hand)

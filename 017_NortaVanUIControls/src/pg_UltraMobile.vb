@@ -57,7 +57,7 @@ Private _handle As IOverlaySplashScreenHandle = Nothing
 
 Private taskHelper As TaskHelperClass
 Private SioreHelper As ExportSioreHelperClass
-Private buttonImage As Drawing.Image
+Private buttonImage As System.Drawing.Image
 Private hotButtonImage As Image
 Private overlayLabel As OverlayTextPainter
 Private overlayButton As OverlayImagePainter

@@ -114,7 +114,7 @@ Public Class pg_UltraMobileDocs
                 ' receive Nothing.
                 Dim Session As [Session] = Nothing
                 If myGridView.RowCount > 0 Then
-                    Dim row As Appointment = myGridView.GetRow(0)
+                    Dim row As NortaVan.Data.UltraMobile.Model.Appointment = myGridView.GetRow(0)
                     Session = row.Session
                 End If
 
@@ -136,7 +136,7 @@ Public Class pg_UltraMobileDocs
 
                     For Each rowHandle As Int32 In rowHandles
 
-                        Dim row As Appointment = myGridView.GetRow(rowHandle)
+                        Dim row As NortaVan.Data.UltraMobile.Model.Appointment = myGridView.GetRow(rowHandle)
                         appointments.Add(row)
 
                     Next
@@ -229,7 +229,7 @@ Public Class pg_UltraMobileDocs
 
         Dim fileName As String = ReportFile
 
-        If File.Exists(fileName) Then
+        If System.IO.File.Exists(fileName) Then
 
             'The File.Exists(fileName) call checks whether the saved layout file exists or not.
 
@@ -426,7 +426,7 @@ Public Class pg_UltraMobileDocs
 
             If Not Object.Equals(myView.GetFocusedRow(), Nothing) Then
 
-                Dim row As Appointment = myView.GetFocusedRow()
+                Dim row As NortaVan.Data.UltraMobile.Model.Appointment = myView.GetFocusedRow()
                 Dim view = CType(MatchCarpets.FlyoutControl, uc_UltraMobileItems)
 
                 view.Assign(row.Session, row.OID)

@@ -117,7 +117,7 @@ Public Class sg_Receipts
                             .IndentBetweenGroups = 0
                             .IndentBetweenItems = 5
                             .ItemPadding = New Padding(0)
-                            .ItemSize = New Size(248, 90)
+                            .ItemSize = New System.Drawing.Size(248, 90)
                             .LayoutMode = DevExpress.XtraGrid.Views.Tile.TileViewLayoutMode.Kanban
                             .Orientation = System.Windows.Forms.Orientation.Vertical
                             .Padding = New Padding(8)
@@ -152,8 +152,8 @@ Public Class sg_Receipts
                 .Orientation = Orientation.Vertical
                 .AllowSelectedItem = True
                 .Groups.Add(New TileBarGroup)
-                .AppearanceItem.Selected.BackColor = Color.Orange
-                .MaximumSize = New Size(220, 0)
+                .AppearanceItem.Selected.BackColor = System.Drawing.Color.Orange
+                .MaximumSize = New System.Drawing.Size(220, 0)
                 .Dock = DockStyle.Fill
             End With
         End If
@@ -540,7 +540,7 @@ Public Class sg_Receipts
                 ' Fiscal document types print a single original copy. Other types print one copy
                 ' per entry in DocumentCopies.
                 If Not Doc.TYPE.FiscalCode <= 0 Then
-                    Print(file, Doc, DocumentCopies.Prwto)
+                    Print(file, Doc, NortaVan.Core.General.DocumentCopies.Prwto)
 
                 Else
                     Dim tmpCopies() As String = New String() {}
@@ -554,7 +554,7 @@ Public Class sg_Receipts
                     ' With no copy list configured, one original copy is printed.
                     If loops = 0 Then
                         Dim rrr As New XtraReport
-                        Print(file, Doc, DocumentCopies.Prwto)
+                        Print(file, Doc, NortaVan.Core.General.DocumentCopies.Prwto)
                         Exit Sub
                     End If
                     For Each cps As String In tmpCopies
@@ -571,7 +571,7 @@ Public Class sg_Receipts
         End If
     End Sub
 
-    Private Sub Print(ByVal file As FileInfo, ByVal Row As Receipt, ByVal Copy As DocumentCopies)
+    Private Sub Print(ByVal file As FileInfo, ByVal Row As Receipt, ByVal Copy As NortaVan.Core.General.DocumentCopies)
         Dim Report As New XtraReport
         Dim sel As New List(Of Receipt)
         sel.Add(Row)
@@ -592,7 +592,7 @@ Public Class sg_Receipts
         End With
     End Sub
 
-    Private Function AddParameters(ByVal Report As XtraReport, ByVal Data As Receipt, ByVal Copy As DocumentCopies) As Boolean
+    Private Function AddParameters(ByVal Report As XtraReport, ByVal Data As Receipt, ByVal Copy As NortaVan.Core.General.DocumentCopies) As Boolean
 
         ' Non-fiscal types get a copy caption looked up by the enum name, for example the original
         ' copy. Fiscal types get the eline value instead. RelatedValue is set in both cases.

@@ -135,19 +135,19 @@ Partial Public Class sg_Routes
 
             Dim lstAppointment As List(Of Appointment) = appointments.ToList()
 
-            Dim points As New List(Of Location)()
+            Dim points As New List(Of Osrm.Client.Location)()
 
-            Dim pointStartPoint As New Location(_route.StartPoint_Lat,
+            Dim pointStartPoint As New Osrm.Client.Location(_route.StartPoint_Lat,
                                                 _route.StartPoint_Lon)
 
-            Dim pointEndPoint As New Location(_route.EndPoint_Lat,
+            Dim pointEndPoint As New Osrm.Client.Location(_route.EndPoint_Lat,
                                               _route.EndPoint_Lon)
 
             ' A customer whose coordinate is Nothing passes the filter above and is placed at
             ' 0 here. The query only runs when AddRange reads it, so appointment order is
             ' kept.
             Dim locs = From a In lstAppointment
-                       Select New Location(CType(IIf(IsNothing(a.Customer.Lat), "0", a.Customer.Lat), Double),
+                       Select New Osrm.Client.Location(CType(IIf(IsNothing(a.Customer.Lat), "0", a.Customer.Lat), Double),
                                            CType(IIf(IsNothing(a.Customer.Lon), "0", a.Customer.Lon), Double))
 
             ' This sets which points go to the routing service. Any_Any and Time put the
@@ -226,11 +226,11 @@ Partial Public Class sg_Routes
             With newPath
                 ' COLOR holds an ARGB integer. The highlight uses the same colour and width,
                 ' so hovering does not change the line.
-                .Stroke = Color.FromArgb(CType(_r.COLOR, Integer))
+                .Stroke = System.Drawing.Color.FromArgb(CType(_r.COLOR, Integer))
                 .StrokeWidth = 4
                 .IsHitTestVisible = True
                 .HighlightedStrokeWidth = 4
-                .HighlightedStroke = Color.FromArgb(CType(_r.COLOR, Integer))
+                .HighlightedStroke = System.Drawing.Color.FromArgb(CType(_r.COLOR, Integer))
                 .Visible = True
             End With
 

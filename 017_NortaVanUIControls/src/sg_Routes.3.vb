@@ -48,15 +48,15 @@ Partial Public Class sg_Routes
             ' match the coordinates sent below, because results are mapped back by position.
             Dim l_appointments = l_cur_Route.Appointments.Where(Function(ap) ap.Customer.Lat <> "0" AndAlso ap.Customer.Lon <> "0").Select(Function(ap) ap).ToList()
 
-            Dim l_locations As New List(Of Location)
+            Dim l_locations As New List(Of Osrm.Client.Location)
 
             ' The start point snapped to the road network. Its location is used below to find
             ' the start among the returned waypoints.
-            Dim dwr As NearestResponse = osrm.Nearest(New Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
+            Dim dwr As NearestResponse = osrm.Nearest(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
 
             ' The start goes in as coordinate 0 and the appointments follow in list order.
             ' Waypoint 0 of the result is therefore the start.
-            l_locations.Add(New Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
+            l_locations.Add(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
             l_locations.AddRange(l_appointments.Select(Function(a) Routes.FinalLocation(a)))
 
             ' With "any" the server may begin the round trip at any coordinate, which is why
@@ -154,11 +154,11 @@ Partial Public Class sg_Routes
             Dim l_cur_Route As NortaVan.Data.PersistentObjects.Model.Route = Routes.dx_views_main.GetFocusedRow
             Dim l_appointments = l_cur_Route.Appointments.Where(Function(ap) ap.Customer.Lat <> "0" AndAlso ap.Customer.Lon <> "0").Select(Function(ap) ap).ToList()
 
-            Dim l_locations As New List(Of Location)
+            Dim l_locations As New List(Of Osrm.Client.Location)
 
-            Dim dwr As NearestResponse = osrm.Nearest(New Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
+            Dim dwr As NearestResponse = osrm.Nearest(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
 
-            l_locations.Add(New Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
+            l_locations.Add(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
             l_locations.AddRange(l_appointments.Select(Function(a) Routes.FinalLocation(a)))
 
             ' "first" and "last" make the trip begin at the route start and end at the last
@@ -236,12 +236,12 @@ Partial Public Class sg_Routes
 
         Dim dd = l_appointments
         ' Uses the customer's own Lat/Lon rather than FinalLocation.
-        Dim ll_locations As List(Of Location) = dd.Select(Function(ap) New Location(ap.Customer.Lat, ap.Customer.Lon)).ToList()
+        Dim ll_locations As List(Of Osrm.Client.Location) = dd.Select(Function(ap) New Location(ap.Customer.Lat, ap.Customer.Lon)).ToList()
 
         ' Index 0 is the start and the last index is the end. With 3 appointments the table is
         ' 5 by 5, and the appointments sit at 1 to 3.
-        ll_locations.Insert(0, New Location(MyRoute.StartPoint_Lat, MyRoute.StartPoint_Lon))
-        ll_locations.Add(New Location(MyRoute.EndPoint_Lat, MyRoute.EndPoint_Lon))
+        ll_locations.Insert(0, New Osrm.Client.Location(MyRoute.StartPoint_Lat, MyRoute.StartPoint_Lon))
+        ll_locations.Add(New Osrm.Client.Location(MyRoute.EndPoint_Lat, MyRoute.EndPoint_Lon))
 
         'OSRM v5 table service request
         Dim cc As New TableRequest With {

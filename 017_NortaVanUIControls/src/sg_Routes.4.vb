@@ -89,7 +89,7 @@ Partial Public Class sg_Routes
             SplashScreenManager.ShowDefaultWaitForm(Map.FindForm, True, True, "Αναζήτηση φωτογραφιών δρομολογίου", "Παρακαλώ περιμένετε...")
             ' With no focused route, the cast yields Nothing and reading Appointments throws. The
             ' outer Catch turns that into a message box.
-            Dim apts As XPCollection(Of Appointment) = DirectCast(Routes.dx_views_main.GetFocusedRow, Route).Appointments
+            Dim apts As XPCollection(Of NortaVan.Data.PersistentObjects.Model.Appointment) = DirectCast(Routes.dx_views_main.GetFocusedRow, NortaVan.Data.PersistentObjects.Model.Route).Appointments
             Dim ct As Integer = 0
             ' Appointments are handled in route order by Sort. ToList fixes that order before any
             ' document is changed or committed.
@@ -163,7 +163,7 @@ Partial Public Class sg_Routes
     Private Sub Button_LockCarpets_Click(sender As Object, e As EventArgs)
         Try
             SplashScreenManager.ShowDefaultWaitForm(Map.FindForm, True, True, "Κλείδωμα ειδων", "Παρακαλώ περιμένετε...")
-            Dim apts As XPCollection(Of Appointment) = DirectCast(Routes.dx_views_main.GetFocusedRow, Route).Appointments
+            Dim apts As XPCollection(Of NortaVan.Data.PersistentObjects.Model.Appointment) = DirectCast(Routes.dx_views_main.GetFocusedRow, NortaVan.Data.PersistentObjects.Model.Route).Appointments
             Dim ct As Integer = 0
             Dim sorted = apts.OrderBy(Function(ap) ap.Sort).Select(Function(ap) ap).ToList
             For Each ap In sorted
@@ -255,7 +255,7 @@ Partial Public Class sg_Routes
                 .Orientation = Orientation.Vertical
                 ' The fixed 90x150 size, with wrapping off, holds the two buttons in one vertical
                 ' column.
-                .Size = New Size(90, 150)
+                .Size = New System.Drawing.Size(90, 150)
                 .WrapButtons = False
             End With
             With _CommunicationAction
@@ -288,8 +288,8 @@ Partial Public Class sg_Routes
             _TimoPopAction = New DelegatePopupControlAction(AddressOf CanShowMainActions)
             Dim panel As WindowsUIButtonPanel = New WindowsUIButtonPanel()
             With panel
-                Dim types = uow.Query(Of AppType)()
-                For Each au As AppType In types
+                Dim types = uow.Query(Of NortaVan.Data.PersistentObjects.Model.AppType)()
+                For Each au As NortaVan.Data.PersistentObjects.Model.AppType In types
                     ' Tag carries the AppType that TimoPopButton_Click reads back to choose the
                     ' document type.
                     Dim btn = New WindowsUIButton With {.Caption = au.DESCRIPTION, .Tag = au}
@@ -298,7 +298,7 @@ Partial Public Class sg_Routes
                 Next
                 .Orientation = Orientation.Vertical
                 ' Height grows by 80 per type, so 3 types give 240. No types gives a height of 0.
-                .Size = New Size(90, 80 * types.Count)
+                .Size = New System.Drawing.Size(90, 80 * types.Count)
                 .WrapButtons = True
             End With
             With _TimoPopAction
@@ -319,8 +319,8 @@ Partial Public Class sg_Routes
     ''' </summary>
     Private Sub TimoPopButton_Click(sender As Object, e As EventArgs)
         Try
-            Dim apts As XPCollection(Of Appointment) = DirectCast(Routes.dx_views_main.GetFocusedRow, Route).Appointments
-            Dim typ As AppType = DirectCast(CType(sender, WindowsUIButton).Tag, AppType)
+            Dim apts As XPCollection(Of NortaVan.Data.PersistentObjects.Model.Appointment) = DirectCast(Routes.dx_views_main.GetFocusedRow, NortaVan.Data.PersistentObjects.Model.Route).Appointments
+            Dim typ As NortaVan.Data.PersistentObjects.Model.AppType = DirectCast(CType(sender, WindowsUIButton).Tag, NortaVan.Data.PersistentObjects.Model.AppType)
             ' Related is compared as a full type name string and must match exactly. The Sale case
             ' has no code, so clicking it does nothing.
             Select Case typ.Related

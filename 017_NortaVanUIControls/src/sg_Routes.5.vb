@@ -218,7 +218,7 @@ Partial Public Class sg_Routes
     Public Function CanShowProductionAction() As Boolean
         ' The action needs a well-formed production URI for the current device's company, a
         ' focused route, and the main view focused.
-        Return Uri.IsWellFormedUriString(dbHelper.Defaults.CurrentDevice.Branch.Company.ProductionApiUri, UriKind.RelativeOrAbsolute) AndAlso Not _
+        Return Uri.IsWellFormedUriString(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.ProductionApiUri, UriKind.RelativeOrAbsolute) AndAlso Not _
             Equals(CurrentRow, Nothing) AndAlso Equals(Routes.dx_GridControl.FocusedView, Routes.dx_views_main)
     End Function
     Public Sub ProductionActionFunction()

@@ -91,7 +91,7 @@ Partial Public Class sg_Routes
 					.NavigationPanelOptions.Visible = False
 
 					' Specify the map control's zoom level.
-					.Zoom(dbHelper.Defaults.CurrentDevice.GIS_ZoomLevel)
+					.Zoom(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.GIS_ZoomLevel)
 				End With
 				_Map.EndInit()
 				AddHandler _Map.MouseMove, AddressOf Map_MouseMove

@@ -31,18 +31,18 @@ Partial Public Class sg_Routes
     Private Sub ButtonOptimizeByArea_Click(sender As Object, e As EventArgs)
         Try
             SplashScreenManager.ShowDefaultWaitForm(Me.Map.FindForm, True, True, "Βελτιστοποίηση διαδρομής", "Παρακαλώ περιμένετε...")
-            Dim rt As Route = Routes.dx_views_main.GetFocusedRow
-            Dim ls_areas As List(Of Guid) = rt.Appointments.OrderByDescending(Function(ap As Appointment) ap.Customer.Region.SORT).Select(Function(ap As Appointment) ap.Customer.Region.OID).Distinct.ToList
+            Dim rt As NortaVan.Data.PersistentObjects.Model.Route = Routes.dx_views_main.GetFocusedRow
+            Dim ls_areas As List(Of Guid) = rt.Appointments.OrderByDescending(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) ap.Customer.Region.SORT).Select(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) ap.Customer.Region.OID).Distinct.ToList
             Dim k As Integer = 1
 
             ' Customers whose Lat or Lon is the string "0" are treated as having no position and
             ' get no row in the matrix. The rest are ordered by region SORT, highest first.
-            Dim ls_appo = rt.Appointments.Where(Function(ap As Appointment) (ap.Customer.Lat <> "0" AndAlso ap.Customer.Lon <> "0")).OrderByDescending(Function(ap As Appointment) ap.Customer.Region.SORT).Select(Function(ap As Appointment) ap).ToList
-            Dim ls_location As List(Of Location) = ls_appo.Select(Function(ap As Appointment) (New Location(ap.Customer.Lat, ap.Customer.Lon))).ToList
+            Dim ls_appo = rt.Appointments.Where(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) (ap.Customer.Lat <> "0" AndAlso ap.Customer.Lon <> "0")).OrderByDescending(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) ap.Customer.Region.SORT).Select(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) ap).ToList
+            Dim ls_location As List(Of Osrm.Client.Location) = ls_appo.Select(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) (New Location(ap.Customer.Lat, ap.Customer.Lon))).ToList
             ' The start point sits at index 0 and the end point at the last index, so appointment
             ' i in ls_appo is row and column i + 1 of the duration matrix.
-            ls_location.Insert(0, New Location(rt.StartPoint_Lat, rt.StartPoint_Lon))
-            ls_location.Add(New Location(rt.EndPoint_Lat, rt.EndPoint_Lon))
+            ls_location.Insert(0, New Osrm.Client.Location(rt.StartPoint_Lat, rt.StartPoint_Lon))
+            ls_location.Add(New Osrm.Client.Location(rt.EndPoint_Lat, rt.EndPoint_Lon))
             Dim ls_weigths As New List(Of Integer)
             Dim r As DataRow = Nothing
 
@@ -87,12 +87,12 @@ Partial Public Class sg_Routes
 
         Try
             SplashScreenManager.ShowDefaultWaitForm(Me.Map.FindForm, True, True, "Βελτιστοποίηση διαδρομής", "Παρακαλώ περιμένετε...")
-            Dim rt As Route = Routes.dx_views_main.GetFocusedRow
+            Dim rt As NortaVan.Data.PersistentObjects.Model.Route = Routes.dx_views_main.GetFocusedRow
             ' Appointments go in by start time, so matrix index i + 1 is the i-th appointment of
             ' the day.
-            Dim ls_appo As List(Of Location) = rt.Appointments.OrderBy(Function(a As Appointment) a.Start).Select(Function(a As Appointment) New Location(a.Customer.Lat, a.Customer.Lon)).ToList
-            ls_appo.Insert(0, New Location(rt.StartPoint_Lat, rt.StartPoint_Lon))
-            ls_appo.Add(New Location(rt.EndPoint_Lat, rt.EndPoint_Lon))
+            Dim ls_appo As List(Of Osrm.Client.Location) = rt.Appointments.OrderBy(Function(a As NortaVan.Data.PersistentObjects.Model.Appointment) a.Start).Select(Function(a As NortaVan.Data.PersistentObjects.Model.Appointment) New Location(a.Customer.Lat, a.Customer.Lon)).ToList
+            ls_appo.Insert(0, New Osrm.Client.Location(rt.StartPoint_Lat, rt.StartPoint_Lon))
+            ls_appo.Add(New Osrm.Client.Location(rt.EndPoint_Lat, rt.EndPoint_Lon))
             Dim tableResponse = osrm.Table(ls_appo.ToArray)
             Dim durs = tableResponse.Durations.SelectMany(Function(x As Double()) (From y As Double In x Select New With {.Source = 0, .Destination = 0, .Duration = y}))
 
@@ -181,7 +181,7 @@ Partial Public Class sg_Routes
         Dim rep_path As String = String.Format("{0}\Layouts\Reports\RoutePlanning\", Application.StartupPath)
         Dim ls_routes_oids As New List(Of Guid)
         For Each selectedIndex In Routes.dx_views_main.GetSelectedRows
-            ls_routes_oids.Add(CType(Routes.dx_views_main.GetRow(selectedIndex), Route).OID)
+            ls_routes_oids.Add(CType(Routes.dx_views_main.GetRow(selectedIndex), NortaVan.Data.PersistentObjects.Model.Route).OID)
         Next
         Dim c1 As New BinaryOperator("DoDate", CurrentDay, BinaryOperatorType.Equal)
         Dim c2 As New InOperator("Route", ls_routes_oids.ToArray)
@@ -190,7 +190,7 @@ Partial Public Class sg_Routes
         ' canceled.
         Dim groupOperator As New GroupOperator(GroupOperatorType.And, {c1, c2, c3})
 
-        Dim rpt_params As ReportTag = New ReportTag With {.Type = GetType(Appointment), .Dir = New DirectoryInfo(rep_path), .Criteria = groupOperator}
+        Dim rpt_params As ReportTag = New ReportTag With {.Type = GetType(NortaVan.Data.PersistentObjects.Model.Appointment), .Dir = New DirectoryInfo(rep_path), .Criteria = groupOperator}
         ShowPreviewGroup(UiHelper.View.ActiveContentContainer, rpt_params, False)
 
     End Sub
@@ -200,18 +200,18 @@ Partial Public Class sg_Routes
             Dim rep_path As String = String.Format("{0}\Layouts\Reports\RoutePlanning\Custom", Application.StartupPath)
             Dim ls_routes_oids As New List(Of Guid)
             For Each selectedIndex In Routes.dx_views_main.GetSelectedRows
-                ls_routes_oids.Add(CType(Routes.dx_views_main.GetRow(selectedIndex), Route).OID)
+                ls_routes_oids.Add(CType(Routes.dx_views_main.GetRow(selectedIndex), NortaVan.Data.PersistentObjects.Model.Route).OID)
             Next
             Dim c1 As New BinaryOperator("DoDate", CurrentDay, BinaryOperatorType.Equal)
             Dim c2 As New InOperator("Route", ls_routes_oids.ToArray)
             ' Unlike the calendar, no Canceled condition applies here.
             Dim groupOperator As New GroupOperator(GroupOperatorType.And, {c1, c2})
-            Dim apps As New XPCollection(Of Appointment)(dbHelper.NewUnitOfWork, groupOperator)
+            Dim apps As New XPCollection(Of NortaVan.Data.PersistentObjects.Model.Appointment)(dbHelper.NewUnitOfWork, groupOperator)
             Dim pickings As New List(Of Object)
 
             ' Each outgoing carpet of a Delivery document becomes one row, and other document
             ' types add nothing.
-            For Each appoint As Appointment In apps
+            For Each appoint As NortaVan.Data.PersistentObjects.Model.Appointment In apps
                 For Each dc As AppDocs In appoint.Documents
                     If TypeOf dc.Document Is Delivery Then
                         For Each ot As Outgoing In CType(dc.Document, Delivery).Outgoings

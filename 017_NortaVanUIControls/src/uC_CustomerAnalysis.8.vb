@@ -56,7 +56,7 @@ Partial Public Class uc_CustomerAnalysis
                     Next
                     uow.CommitChanges()
                     CurrentView.GridControl.DataSource = FilterCarpets(CShort(LastFilter(0)), CType(LastFilter(1), CarpetStates), CType(LastFilter(2), CarpetStates))
-                    ApplySelection(CurrentView.GridControl, View.Carpets)
+                    ApplySelection(CurrentView.GridControl, uc_CustomerAnalysis.View.Carpets)
                 End Using
 
             Case -3
@@ -132,7 +132,7 @@ Partial Public Class uc_CustomerAnalysis
         ' Reloads the grid with the last filter, so LastFilter must hold at least three
         ' entries.
         CurrentView.GridControl.DataSource = FilterCarpets(CShort(LastFilter(0)), CType(LastFilter(1), CarpetStates), CType(LastFilter(2), CarpetStates))
-        ApplySelection(CurrentView.GridControl, View.Carpets)
+        ApplySelection(CurrentView.GridControl, uc_CustomerAnalysis.View.Carpets)
 
         If TypeOf UiHelper.View.ActiveContentContainer Is CallCenter Then
             With CType(UiHelper.View.ActiveContentContainer, CallCenter).ContactDetails

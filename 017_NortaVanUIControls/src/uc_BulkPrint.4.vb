@@ -92,7 +92,7 @@ Partial Public Class uc_BulkPrint
 
     Private Sub PrintReceipt(ByVal OID As Guid)
         ' The receipt is loaded in a fresh unit of work, so its commits are separate from Me.uow.
-        Dim row As Receipt = dbHelper.NewUnitOfWork.GetObjectByKey(GetType(Receipt), OID)
+        Dim row As Receipt = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(GetType(Receipt), OID)
         Dim title As String = "Εκτύπωση παραστατικού"
         Dim tfn As String = row.ClassInfo.FullName
         Dim d As IContentContainer = UiHelper.View.ActiveContentContainer
@@ -169,7 +169,7 @@ Partial Public Class uc_BulkPrint
                 file = New FileInfo(InvoiceHelper.Matching.ReportFile(tfn, row.TYPE))
                 ' Fiscal types always print a single Original copy.
                 If CType(row, Invoice).TYPE.FiscalCode > 0 Then
-                    Me.PrintR(file, row, DocumentCopies.Original)
+                    Me.PrintR(file, row, NortaVan.Core.General.DocumentCopies.Original)
                 Else
                     ' Non-fiscal types print one copy per entry in the comma-separated copies
                     ' setting. For example, "1,2" prints twice. Each entry must convert to Short;
@@ -186,12 +186,12 @@ Partial Public Class uc_BulkPrint
         End If
     End Sub
 
-    Private Sub PrintR(ByVal file As FileInfo, Row As Receipt, Copy As DocumentCopies)
+    Private Sub PrintR(ByVal file As FileInfo, Row As Receipt, Copy As NortaVan.Core.General.DocumentCopies)
         Dim rp As New XtraReport
         Dim lst As New List(Of Receipt) From {Row}
         With rp
             .LoadLayout(file.FullName)
-            InvoicePrintHelper.Print(file, Row, DirectCast(Copy, DocumentCopies))
+            InvoicePrintHelper.Print(file, Row, DirectCast(Copy, NortaVan.Core.General.DocumentCopies))
         End With
     End Sub
 
@@ -200,7 +200,7 @@ Partial Public Class uc_BulkPrint
     ''' resource text keyed by the copy's enum name. If the resource manager cannot be created, the
     ''' parameter is left untouched. The function always returns True.
     ''' </summary>
-    Private Function AddReceiptParameters(ByVal Report As XtraReport, ByVal Data As Receipt, ByVal Copy As DocumentCopies) As Boolean
+    Private Function AddReceiptParameters(ByVal Report As XtraReport, ByVal Data As Receipt, ByVal Copy As NortaVan.Core.General.DocumentCopies) As Boolean
         Dim rm As System.Resources.ResourceManager
         Dim cNames As String = "NortaVan.Core.Resources.DocumentCopies"
         rm = Nothing

@@ -37,11 +37,11 @@ Partial Public Class uc_BulkPrint
         Dim copies() As String = InvoiceHelper.Matching.Copies(FullName, Invoice.TYPE).Split(Chr(44))
         Dim copiesCount As Integer = copies.Count
         If copiesCount = 0 Then
-            Dim Copy As DocumentCopies = Nothing
+            Dim Copy As NortaVan.Core.General.DocumentCopies = Nothing
             InvoicePrintHelper.Print(Report, Invoice, Copy)
         Else
             For Each Entry As String In copies
-                Dim Copy As DocumentCopies = Entry
+                Dim Copy As NortaVan.Core.General.DocumentCopies = Entry
                 InvoicePrintHelper.Print(Report, Invoice, Copy)
             Next
         End If
@@ -57,16 +57,16 @@ Partial Public Class uc_BulkPrint
     ''' <summary>
     ''' Always returns True.
     ''' </summary>
-    Private Function AddDeliveryParameters(ByVal Report As XtraReport, ByVal Delivery As Delivery, ByVal Copy As DocumentCopies) As Boolean
+    Private Function AddDeliveryParameters(ByVal Report As XtraReport, ByVal Delivery As Delivery, ByVal Copy As NortaVan.Core.General.DocumentCopies) As Boolean
         Dim relatedDocs As String
 
         ' Documents with an undefined fiscal code get a copy label. All others get the eline text
         ' instead.
         If Delivery.TYPE.FiscalCode = DocumentFiscalCodes.Unknown Then
             Dim sResourceLocator As String = "NortaVan.Core.Resources.DocumentCopies"
-            Dim oResourceManager As Resources.ResourceManager = Nothing
+            Dim oResourceManager As System.Resources.ResourceManager = Nothing
             Try
-                oResourceManager = New Resources.ResourceManager(sResourceLocator, UiHelper.Resources.gfn)
+                oResourceManager = New System.Resources.ResourceManager(sResourceLocator, UiHelper.Resources.gfn)
             Catch ex As Exception
             End Try
             ' If the resource manager cannot be created, CopyValue is left unset and printing

@@ -55,7 +55,7 @@ Partial Public Class uc_BulkPrint
         Dim msgTitle = "Εκτύπωση παραστατικού"
         Dim splash As IOverlaySplashScreenHandle = Nothing
         splash = SplashScreenManager.ShowOverlayForm(dx_GridControl)
-        Dim Delivery = dbHelper.NewUnitOfWork.GetObjectByKey(Of Delivery)(OID)
+        Dim Delivery = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(Of Delivery)(OID)
         If Equals(Delivery, Nothing) Then
             SplashScreenManager.CloseOverlayForm(splash)
             ShowMessageBox(msgTitle, "Επιλέξτε πρώτα παραστατικό", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -111,13 +111,13 @@ Partial Public Class uc_BulkPrint
                 If Not Equals(dx_gle_ShippingMethod.EditValue, Nothing) AndAlso CType(dx_gle_ShippingMethod.EditValue, Guid) <> Guid.Empty Then
                     ' The selection is loaded through the delivery's own session so the assigned
                     ' object belongs to the same unit of work as the delivery.
-                    Delivery.ShippingMethod = (Delivery.Session).GetObjectByKey(Of ShippingMethod)(dx_gle_ShippingMethod.EditValue)
+                    Delivery.ShippingMethod = (Delivery.Session).GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.ShippingMethod)(dx_gle_ShippingMethod.EditValue)
                 End If
             End If
 
             If myerrors.Where(Function(x) x.Field = "NortaVan.Data.PersistentObjects.Model.ShippingPurpose").Count > 0 Then
                 If Not Equals(dx_gle_ShippingPurpose.EditValue, Nothing) AndAlso CType(dx_gle_ShippingPurpose.EditValue, Guid) <> Guid.Empty Then
-                    Delivery.ShippingPurpose = (Delivery.Session).GetObjectByKey(Of ShippingPurpose)(dx_gle_ShippingPurpose.EditValue)
+                    Delivery.ShippingPurpose = (Delivery.Session).GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.ShippingPurpose)(dx_gle_ShippingPurpose.EditValue)
                 End If
             End If
 

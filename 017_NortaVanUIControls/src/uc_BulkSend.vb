@@ -27,7 +27,7 @@ Public Class uc_BulkSend
         AddHandler dx_tgsw_SendRetail.EditValueChanged, AddressOf dx_tgsw_Compress_EditValueChanged
         ' The retail switch can only be used when the current company is set to send retail
         ' documents.
-        dx_tgsw_SendRetail.Enabled = dbHelper.Defaults.CurrentBranch.Company.SendRetailDocs
+        dx_tgsw_SendRetail.Enabled = NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.SendRetailDocs
 
     End Sub
 
@@ -129,7 +129,7 @@ Public Class uc_BulkSend
         _docs = Nothing
         DateTimeChartRangeControlClient.DataProvider.DataSource = GetChartData()
 
-        dx_range_dates.SelectedRange = New RangeControlRange(dbHelper.Defaults.CurrentBranch.Company.SendDate, Date.Today)
+        dx_range_dates.SelectedRange = New RangeControlRange(NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.SendDate, Date.Today)
     End Sub
 
     Private Sub dx_tgsw_Debug_EditValueChanged(sender As Object, e As EventArgs)
@@ -154,8 +154,8 @@ Public Class uc_BulkSend
     Private Sub uc_BulkSend_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             DateTimeChartRangeControlClient.Range.Max = Date.Today
-            DateTimeChartRangeControlClient.Range.Min = dbHelper.Defaults.CurrentBranch.Company.SendDate
-            dx_range_dates.SelectedRange = New RangeControlRange(dbHelper.Defaults.CurrentBranch.Company.SendDate, Date.Today)
+            DateTimeChartRangeControlClient.Range.Min = NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.SendDate
+            dx_range_dates.SelectedRange = New RangeControlRange(NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.SendDate, Date.Today)
             ' Handlers are attached after the initial range is set, so that assignment does not
             ' raise them.
             AddHandler dx_range_dates.RangeChanged, AddressOf dx_range_dates_RangeChanged
@@ -195,7 +195,7 @@ Public Class uc_BulkSend
                                     ToList
             Case 0
                 Dim _list As New List(Of Tuple(Of Date, Integer, Integer))
-                Dim first = New Tuple(Of Date, Integer, Integer)(dbHelper.Defaults.CurrentBranch.Company.SendDate.Date, 0, 0)
+                Dim first = New Tuple(Of Date, Integer, Integer)(NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.SendDate.Date, 0, 0)
                 Dim last = New Tuple(Of Date, Integer, Integer)(Date.Today.Date, 0, 0)
                 _list.Add(first)
                 _list.Add(last)
@@ -229,7 +229,7 @@ Public Class uc_BulkSend
             If Equals(_docs, Nothing) Then
                 ' Only numbered, printed documents with no TaxMark, from the company send date to
                 ' today, are loaded.
-                _docs = dbHelper.NewUnitOfWork.Query(Of Invoice)().
+                _docs = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.Query(Of Invoice)().
                     Where(Function(d) (d.PUBLISHED >= dbHelper.Defaults.CurrentBranch.Company.SendDate.Date AndAlso
                     d.PUBLISHED <= Date.Today.Date) AndAlso
                     d.NUMBER > 0 AndAlso d.PRINTED = True AndAlso

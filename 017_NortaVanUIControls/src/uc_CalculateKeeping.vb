@@ -200,18 +200,18 @@ Public Class uc_CalculateKeeping
         Dim retValue As Object = Nothing
         If Object.Equals(Customer, Nothing) Then Return Nothing
         If Year = -1 Then 'τα έτη πριν την τρέχουσα
-            Dim lq = Data.Controler.dbHelper.GetXtraInfos(Data.Controler.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, DateTime.Today.Year, True)
+            Dim lq = Data.Controler.dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, DateTime.Today.Year, True)
             ' This branch ignores FromState and ToState and always caps at AcceptedFromCustomer.
             retValue = (From xx In lq Where xx.Seazon < DateTime.Today.Year AndAlso xx.State <= Core.General.CarpetStates.AcceptedFromCustomer Select xx Order By xx.Seazon Descending, xx.Code).ToList
         ElseIf Year = -2 Then ' Ολα
-            Dim lq = Data.Controler.dbHelper.GetXtraInfos(Data.Controler.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, Year, True)
+            Dim lq = Data.Controler.dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, Year, True)
             retValue = (From xx In lq Where xx.State >= FromState AndAlso xx.State <= ToState Select xx Order By xx.Seazon Descending, xx.Code).ToList
         ElseIf Year = 0 Then 'Νέοι
-            Dim lq = Data.Controler.dbHelper.GetXtraInfos(Data.Controler.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, Year, True)
+            Dim lq = Data.Controler.dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, Year, True)
             retValue = (From xx In lq Where xx.State >= FromState AndAlso xx.State <= ToState Select xx Order By xx.Seazon Descending, xx.Code).ToList
         Else
             ' Only the specific-year branch queries through the customer's own session.
-            Dim lq = Data.Controler.dbHelper.GetXtraInfos(Customer.Session, Data.Controler.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, Year, True)
+            Dim lq = Data.Controler.dbHelper.GetXtraInfos(Customer.Session, NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Customer, Customer.OID.ToString, Year, True)
             retValue = (From xx In lq Where xx.State >= FromState AndAlso xx.State <= ToState Select xx Order By xx.Seazon Descending, xx.Code).ToList
         End If
         Return retValue

@@ -119,7 +119,7 @@ Public Class uc_Carpets
         Dim riUnits As New Repository.RepositoryItemGridLookUpEdit
         With riUnits
             .Name = "ri_Units"
-            .DataSource = NortaVan.Data.Controler.dbHelper.EnumTable(GetType(Core.General.Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing)
+            .DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(Core.General.Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing)
             .ValueMember = "OID"
             .DisplayMember = "DES"
             .View.Columns.Add(New Columns.GridColumn With {.FieldName = "OID", .Caption = "Κλειδί", .Visible = False})

@@ -213,7 +213,7 @@ Public Class uc_CleanStorage
                 Next
 
                 With dx_ccbe_Statuses.Properties
-                    .DataSource = dbHelper.EnumTable(GetType(Core.General.CarpetStates), Core.Resources.Enumerations.CarpetStates.ResourceManager, False, False, Nothing)
+                    .DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(Core.General.CarpetStates), Core.Resources.Enumerations.CarpetStates.ResourceManager, False, False, Nothing)
                     .ValueMember = "OID"
                     .DisplayMember = "DES"
                 End With

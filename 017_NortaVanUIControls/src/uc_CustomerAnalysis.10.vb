@@ -48,7 +48,7 @@ Partial Public Class uc_CustomerAnalysis
                 Dim B = b1 + i * 5
                 ' The amount is drawn into the image, so the caption stays empty. Tag carries the
                 ' amount as a number.
-                Dim _btn As New WindowsUIButton() With {.Caption = "", .Image = MakeNumberBitmap(32, Color.Transparent, Color.Black, False, f, B), .Tag = B}
+                Dim _btn As New WindowsUIButton() With {.Caption = "", .Image = MakeNumberBitmap(32, System.Drawing.Color.Transparent, System.Drawing.Color.Black, False, f, B), .Tag = B}
                 With _btn
                     .ImageOptions.Location = DevExpress.XtraBars.Docking2010.ImageLocation.BeforeText
                 End With
@@ -85,7 +85,7 @@ Partial Public Class uc_CustomerAnalysis
             bp.Buttons.Insert(13, _btn11)
             With bp
                 .Orientation = System.Windows.Forms.Orientation.Vertical
-                .Size = New Size(135, 330)
+                .Size = New System.Drawing.Size(135, 330)
                 .WrapButtons = True
                 .ContentAlignment = System.Drawing.ContentAlignment.TopCenter
                 .Padding = New Padding(10)
@@ -98,16 +98,16 @@ Partial Public Class uc_CustomerAnalysis
     ''' so only the text and the optional border are visible. bg_color is used only as the border
     ''' pen.
     ''' </summary>
-    Private Function MakeNumberBitmap(ByVal width As Integer, ByVal bg_color As Color, ByVal fg_color As Color, ByVal draw_border As Boolean, ByVal fg_font As Font, ByVal txt As String) As Bitmap
+    Private Function MakeNumberBitmap(ByVal width As Integer, ByVal bg_color As System.Drawing.Color, ByVal fg_color As System.Drawing.Color, ByVal draw_border As Boolean, ByVal fg_font As Font, ByVal txt As String) As Bitmap
         Dim bm As New Bitmap(width, width)
         Using gr As Graphics = Graphics.FromImage(bm)
             gr.SmoothingMode = SmoothingMode.AntiAlias
             gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
-            gr.Clear(Color.Transparent)
+            gr.Clear(System.Drawing.Color.Transparent)
             ' Make a rectangle just inside the bounding rectangle.
             Dim rect As New Rectangle(2, 2, width - 4, width - 4)
             ' Make a gradient brush.
-            Using br As New LinearGradientBrush(rect, Color.Transparent, Color.Transparent, LinearGradientMode.BackwardDiagonal)
+            Using br As New LinearGradientBrush(rect, System.Drawing.Color.Transparent, System.Drawing.Color.Transparent, LinearGradientMode.BackwardDiagonal)
                 ' Draw the ellipse.
                 gr.FillEllipse(br, rect)
             End Using

@@ -111,7 +111,7 @@ Partial Public Class uc_CustomerAnalysis
                     With riTypes
                         .Name = "ri_Types"
                         .LargeImages = dx_ic_Types
-                        For Each row As DataRow In dbHelper.EnumTable(GetType(CategoryTypes),
+                        For Each row As DataRow In NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(CategoryTypes),
                                                   Core.Resources.Enumerations.CategoryTypes.ResourceManager).Rows
 
                             ' The image index is the position of the enum member's name among the
@@ -130,7 +130,7 @@ Partial Public Class uc_CustomerAnalysis
                     With riStates
                         .Name = "ri_States"
                         .LargeImages = dx_ic_States
-                        For Each row As DataRow In dbHelper.EnumTable(GetType(Core.General.CarpetStates),
+                        For Each row As DataRow In NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(Core.General.CarpetStates),
                                                      Core.Resources.Enumerations.CarpetStates.ResourceManager).Rows
                             ' State icons follow the same rule: each image key must equal a
                             ' CarpetStates member name.
@@ -163,7 +163,7 @@ Partial Public Class uc_CustomerAnalysis
                     Dim riUnits As New RepositoryItemGridLookUpEdit
                     With riUnits
                         .Name = "ri_Units"
-                        .DataSource = dbHelper.EnumTable(GetType(Units), Core.Resources.Enumerations.Units.ResourceManager, True)
+                        .DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(Units), Core.Resources.Enumerations.Units.ResourceManager, True)
                         .ValueMember = "OID"
                         .DisplayMember = "DES"
                         .View.Columns.Add(New GridColumn() With {.FieldName = "OID", .Caption = "Κλειδί", .Visible = False})
@@ -254,7 +254,9 @@ Partial Public Class uc_CustomerAnalysis
                     Try
                         ' Negative handles are group rows, which carry no data object.
                         If iRow >= 0 Then
-                            Owner.Basket.Add(CType(.GetRow(iRow), xtraInfo))
+                            Dim info = CType(.GetRow(iRow), xtraInfo)
+                            info.Index = iRow : info.X = .GridControl.Name
+                            Owner.Basket.Add(info)
                         End If
                     Catch fex As Exception
                         Continue For

@@ -21,21 +21,21 @@ Partial Public Class uc_CustomerAnalysis
             Return Nothing
         ElseIf Year = -1 Then
             ' The current year is passed here, not -1. FromState and ToState are ignored.
-            With dbHelper.GetXtraInfos(dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, CShort(Date.Today.Year), True)
+            With dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, CShort(Date.Today.Year), True)
                 retval = .Where(Function(xx) xx.Seazon < Date.Today.Year AndAlso xx.State <= CarpetStates.RentalCycleHasEnded).Select(Function(xx) xx).OrderByDescending(Function(xx) xx.Seazon).ThenBy(Function(xx) xx.Code).ToList
             End With
         ElseIf Year = -2 Then
-            With dbHelper.GetXtraInfos(dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, Year, True)
+            With dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, Year, True)
                 ' Strictly greater, so carpets already in FromState are excluded, unlike the 0
                 ' branch.
                 retval = .Where(Function(xx) xx.State > FromState).Select(Function(xx) xx).OrderByDescending(Function(xx) xx.Seazon).ThenBy(Function(xx) xx.Code).ToList
             End With
         ElseIf Year = 0 Then
-            With dbHelper.GetXtraInfos(dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, Year, True)
+            With dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, Year, True)
                 retval = .Where(Function(xx) xx.State >= FromState).Select(Function(xx) xx).OrderByDescending(Function(xx) xx.Seazon).ThenBy(Function(xx) xx.Code).ToList
             End With
         Else
-            With dbHelper.GetXtraInfos(dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, Year, True)
+            With dbHelper.GetXtraInfos(NortaVan.Data.PersistentObjects.dbHelper.xtraInfosType.Carpet, Customer.OID.ToString, Year, True)
                 ' Both bounds are inclusive. A FromState above ToState gives an empty list.
                 retval = .Where(Function(xx) xx.State >= FromState AndAlso xx.State <= ToState).Select(Function(xx) xx).OrderByDescending(Function(xx) xx.Seazon).ThenBy(Function(xx) xx.Code).ToList
             End With

@@ -226,13 +226,13 @@ Partial Public Class uc_CustomerAnalysis
             ' Each new record gets its own unit of work. The customer is reloaded into it because
             ' XPO cannot link objects from different sessions.
             Dim uow As oUnitOfWork = dbHelper.NewUnitOfWork
-            Dim row As XPBaseObject = Nothing
+            Dim row As DevExpress.Xpo.XPBaseObject = Nothing
             Dim c As Customer = uow.GetObjectByKey(Me.Customer.ClassInfo, Me.Customer.OID)
 
             Select Case CShort(DocumentManager.View.ActiveDocument.Tag)
 
                 Case View.Addresses
-                    row = New Address(uow) With {.Customer = c}
+                    row = New NortaVan.Data.PersistentObjects.Model.Address(uow) With {.Customer = c}
                 Case View.RelatedCustomers
                     row = New RelatedCustomer(uow) With {.Parent = c}
                 Case View.Notes
@@ -242,7 +242,7 @@ Partial Public Class uc_CustomerAnalysis
                         Dim SmsMessage = New SmsMessage(uow) With {.Customer = c, .Campain = uow.GetObjectByKey(Of Campain)(Guid.Empty)}
                         ' If no account is enabled, Account is Nothing and reading Sender throws.
                         ' The catch then shows the error and returns before any editor opens.
-                        SmsMessage.Account = (From a As SmsAccount In New XPQuery(Of SmsAccount)(uow) Where a.Enabled = True).FirstOrDefault()
+                        SmsMessage.Account = (From a As SmsAccount In New DevExpress.Xpo.XPQuery(Of SmsAccount)(uow) Where a.Enabled = True).FirstOrDefault()
                         SmsMessage.Sender = SmsMessage.Account.Sender
                         row = SmsMessage
                     Catch ex As Exception

@@ -45,7 +45,7 @@ Partial Public Class uc_CustomerAnalysis
             If Pricelist.ENABLED Then
                 ' Copied to a local so each menu action keeps the pricelist of its own iteration.
                 Dim currentPricelist As Pricelist = Pricelist
-                Dim act As New DelegateAction(Function() canBulkChanges(), Function() ChangePriceList(currentPricelist))
+                Dim act As New DelegateAction(Function() canBulkChanges(), Sub() ChangePriceList(currentPricelist))
                 act.Caption = Pricelist.DESCRIPTION
                 act.Image = Pricelist.ICON
                 ItemListContextMenu.Actions.Add(act)

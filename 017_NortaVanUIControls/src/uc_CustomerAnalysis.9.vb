@@ -32,16 +32,16 @@ Partial Public Class uc_CustomerAnalysis
         Dim _currentView = TryCast(_idx_Carpets.MainView, GridView)
         Dim _InfoObj
         Dim _rowIndex As Integer
-        Dim _CarpetRecalc As Carpet
+        Dim _CarpetRecalc As NortaVan.Data.PersistentObjects.Model.Carpet
 
         Try
             UiHelper.Manager.ContainerControl.Cursor = Cursors.WaitCursor
-            Using _uow As oUnitOfWork = dbHelper.NewUnitOfWork
+            Using _uow As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
                 For _rowIndex = 0 To _currentView.RowCount - 1
                     Try
                         _InfoObj = _currentView.GetRow(_rowIndex)
                         If _InfoObj.State = CarpetStates.Returned AndAlso _InfoObj.State = CarpetStates.ReadyReturn OrElse _InfoObj.State = CarpetStates.Sended Then Continue For
-                        _CarpetRecalc = _uow.GetObjectByKey(Of Carpet)(_InfoObj.OID)
+                        _CarpetRecalc = _uow.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Carpet)(_InfoObj.OID)
                         For Each _task In _CarpetRecalc.CarpetDetails
                             Dim _carpetInfos As New CarpetInfos(_CarpetRecalc)
                             _carpetInfos.CalculateTask(_task, True, Nothing, False)
@@ -116,13 +116,13 @@ Partial Public Class uc_CustomerAnalysis
 
     Public Sub LockActionFunction()
         Dim _currentView = CType(_idx_Carpets.MainView, GridView)
-        Dim _carpets As Carpet
+        Dim _carpets As NortaVan.Data.PersistentObjects.Model.Carpet
         Dim _InfoObj
 
-        Using _uow As oUnitOfWork = dbHelper.NewUnitOfWork
+        Using _uow As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             For Each _selectedrow As Int32 In _currentView.GetSelectedRows
                 _InfoObj = _currentView.GetRow(_selectedrow)
-                _carpets = _uow.GetObjectByKey(Of Carpet)(_InfoObj.OID)
+                _carpets = _uow.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Carpet)(_InfoObj.OID)
                 _carpets.Finalized = True
                 ' Each row is committed on its own, so an exception partway through leaves earlier
                 ' rows already locked. Nothing here catches it.
@@ -140,12 +140,12 @@ Partial Public Class uc_CustomerAnalysis
     End Sub
     Public Sub UnlockActionFunction()
         Dim _currentView = CType(_idx_Carpets.MainView, GridView)
-        Dim _carpets As Carpet
+        Dim _carpets As NortaVan.Data.PersistentObjects.Model.Carpet
         Dim _InfoObj
-        Using _uow As oUnitOfWork = dbHelper.NewUnitOfWork
+        Using _uow As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             For Each _selectedrow As Int32 In _currentView.GetSelectedRows
                 _InfoObj = _currentView.GetRow(_selectedrow)
-                _carpets = _uow.GetObjectByKey(Of Carpet)(_InfoObj.OID)
+                _carpets = _uow.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Carpet)(_InfoObj.OID)
                 _carpets.Finalized = False
                 _uow.CommitChanges()
                 CType(_InfoObj, xtraInfo).Refresh()
@@ -327,12 +327,12 @@ Partial Public Class uc_CustomerAnalysis
             ' shown above is what the user sees meanwhile.
             Dim response = ProductionHelper.Client.GetAsync(_uri).Result
             response.EnsureSuccessStatusCode()
-            Dim scannedCarpets As List(Of ScannedCarpet) = response.Content.ReadAsAsync(Of IEnumerable(Of ScannedCarpet))().Result.ToList()
-            Dim _scannedCarpet As ScannedCarpet
-            Dim r As Carpet
+            Dim scannedCarpets As List(Of NortaVan.Data.PersistentObjects.Model.ScannedCarpet) = response.Content.ReadAsAsync(Of IEnumerable(Of NortaVan.Data.PersistentObjects.Model.ScannedCarpet))().Result.ToList()
+            Dim _scannedCarpet As NortaVan.Data.PersistentObjects.Model.ScannedCarpet
+            Dim r As NortaVan.Data.PersistentObjects.Model.Carpet
             For Each _selectedrow As Int32 In _currentView.GetSelectedRows
                 _InfoObj = _currentView.GetRow(_selectedrow)
-                r = dbHelper.NewUnitOfWork.GetObjectByKey(Of Carpet)(_InfoObj.OID)
+                r = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Carpet)(_InfoObj.OID)
                 ' The scan results are matched to rows by Code, and rows with no match are
                 ' skipped.
                 _scannedCarpet = (From c In scannedCarpets Where c.Code = r.Code Select c).FirstOrDefault
@@ -343,7 +343,7 @@ Partial Public Class uc_CustomerAnalysis
                 ' unit of work.
                 Using uow = CType(r.Session, oUnitOfWork)
                     Try
-                        Dim rcarpet As Carpet = CType(uow.GetObjectByKey(r.ClassInfo, r.OID), Carpet)
+                        Dim rcarpet As NortaVan.Data.PersistentObjects.Model.Carpet = CType(uow.GetObjectByKey(r.ClassInfo, r.OID), NortaVan.Data.PersistentObjects.Model.Carpet)
                         ' Sizes are taken from the scan only when the stored area is zero and the
                         ' scanned area differs from it. For example, stored 0 × 3.2 gives area 0
                         ' and scanned 2 × 3 gives 6, so both sides are replaced and the tasks are

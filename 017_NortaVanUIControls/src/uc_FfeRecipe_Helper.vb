@@ -33,15 +33,15 @@ Module RandomColors
     ''' </summary>
     Private m_Rnd As New Random()
 
-    Public Function RandomQBColor() As Color
+    Public Function RandomQBColor() As System.Drawing.Color
         ' The upper bound of Next is exclusive, so the index is 0 to 14.
         Dim nColorIndex As Integer = m_Rnd.Next(0, 15)
         ' QBColor leaves the top byte zero, so adding &HFF000000 sets the alpha to fully opaque.
-        Return Color.FromArgb(QBColor(nColorIndex) + &HFF000000)
+        Return System.Drawing.Color.FromArgb(QBColor(nColorIndex) + &HFF000000)
     End Function
 
-    Public Function RandomRGBColor() As Color
+    Public Function RandomRGBColor() As System.Drawing.Color
         ' Each channel is 0 to 254 because the upper bound is exclusive; alpha is always 255.
-        Return Color.FromArgb(255, m_Rnd.Next(0, 255), m_Rnd.Next(0, 255), m_Rnd.Next(0, 255))
+        Return System.Drawing.Color.FromArgb(255, m_Rnd.Next(0, 255), m_Rnd.Next(0, 255), m_Rnd.Next(0, 255))
     End Function
 End Module

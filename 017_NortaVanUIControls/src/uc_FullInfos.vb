@@ -26,7 +26,7 @@ Public Class uc_FullInfos
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        MyColors = New Dictionary(Of String, Color)
+        MyColors = New Dictionary(Of String, System.Drawing.Color)
         MyColors.Add("Σφάλμα", ColorTranslator.FromHtml("#5F8B95")) 'ErrorCarpet
         MyColors.Add("Ορφανό", ColorTranslator.FromHtml("#BA4D51")) 'OrphanedCarpet
         MyColors.Add("Τιναγμένο", ColorTranslator.FromHtml("#AF8A53")) 'Dusting
@@ -84,13 +84,17 @@ Public Class uc_FullInfos
         End With
     End Sub
 
-    Public ReadOnly Property Customer As Customer
+    Public Property Customer As Customer
         Get
-            ' The control must sit directly inside a uc_CallCenter. Any other parent makes the
-            ' cast fail, and no parent gives a null reference when CurrentCustomer is read.
-            Return CType(Parent, uc_CallCenter).CurrentCustomer
+            ' Directly inside a uc_CallCenter the panel shows its current customer; elsewhere (uc_Store)
+            ' the customer its owner sets.
+            If TypeOf Parent Is uc_CallCenter Then Return CType(Parent, uc_CallCenter).CurrentCustomer
+            Return _Customer
         End Get
-    End Property
+        Set(value As Customer)
+            _Customer = value
+        End Set
+    End Property : Private _Customer As Customer
 
     Public Sub Initialize()
         ' Without a customer nothing is refreshed and the panel keeps its previous contents.
@@ -184,7 +188,7 @@ Public Class uc_FullInfos
             ' to the current year, all under the Processing caption.
             If Object.Equals(_DummyYears, Nothing) Then
                 Dim years As New List(Of Short)
-                For i = dbHelper.Defaults.CurrentDevice.DB_StatsFrom To Date.Today.Year
+                For i = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.DB_StatsFrom To Date.Today.Year
                     years.Add(i)
                 Next
                 _DummyYears = (From c In years
@@ -204,10 +208,10 @@ Public Class uc_FullInfos
             If (Not Object.Equals(Data, Nothing) AndAlso Data.Count > 0) Then
                 ' Years before DB_StatsFrom are dropped, so they never appear on the chart.
                 Dim infos = (From c In Data
-                             Where c.Year >= dbHelper.Defaults.CurrentDevice.DB_StatsFrom
+                             Where c.Year >= NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.DB_StatsFrom
                              Select New ChartInfos With {.Seazon = c.Year, .s = c.State, .State = UiHelper.Resources.GetResourceText(ca, CType(c.State, CarpetStates).ToString, -1), .Items = c.Pieces}).OrderBy(Function(x) x.s).ThenBy(Function(x) x.Seazon).ToList
                 Dim years As New List(Of Short)
-                For i = dbHelper.Defaults.CurrentDevice.DB_StatsFrom To Date.Today.Year
+                For i = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.DB_StatsFrom To Date.Today.Year
                     ' Every year from DB_StatsFrom to the current year gets at least one row, so
                     ' no year is missing on the X axis. Filler rows carry zero items under the
                     ' ErrorCarpet caption. They are added after sorting, so they sit at the end of
@@ -528,7 +532,7 @@ Public Class uc_FullInfos
                                       .EMAIL = GetEmail()})
             ' The date lookups and basket sums run off the UI thread. Only the continuation,
             ' scheduled on the captured UI context, touches HtmlContentControl.
-            Await Task.Run(Sub()
+            Await System.Threading.Tasks.Task.Run(Sub()
                                data(0).LAST_CALL = (From c In New XPQuery(Of CallLog)(Customer.Session) Where c.Customer.OID = Customer.OID Select c.DoDate).Max
                                data(0).LAST_APP = (From c In New XPQuery(Of Appointment)(Customer.Session) Where c.Customer.OID = Customer.OID Select c.DoDate).Max
                                data(0).LAST_NOTE = (From c In New XPQuery(Of Note)(Customer.Session) Where c.Customer.OID = Customer.OID Select c.Created).Max
@@ -695,23 +699,23 @@ Public Class uc_FullInfos
     ''' The keys must equal the captions the resource manager returns for each CarpetStates value,
     ''' or the bars get no color.
     ''' </summary>
-    Public ReadOnly Property SeriesColors As List(Of KeyValuePair(Of String, Color))
+    Public ReadOnly Property SeriesColors As List(Of KeyValuePair(Of String, System.Drawing.Color))
         Get
             If Object.Equals(_SeriesColors, Nothing) Then
-                _SeriesColors = New List(Of KeyValuePair(Of String, Color))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Σφάλμα", Color.Red))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Ορφανό", Color.Black))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Σε εξέλιξη", Color.SteelBlue))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Τιναγμένο", Color.Gray))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Πλυμένο", Color.Blue))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Στεγνώνει", Color.AliceBlue))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Προς επισκευή", Color.Brown))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Ενημέρωση", Color.Green))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Συσκευασμένο", Color.Orange))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Ετοιμο", Color.DarkOliveGreen))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Προγραμματισμένο", Color.Magenta))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Τιμολογημένο", Color.DarkSlateBlue))
-                _SeriesColors.Add(New KeyValuePair(Of String, Color)("Κλειδωμένο", Color.Orchid))
+                _SeriesColors = New List(Of KeyValuePair(Of String, System.Drawing.Color))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Σφάλμα", System.Drawing.Color.Red))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Ορφανό", System.Drawing.Color.Black))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Σε εξέλιξη", System.Drawing.Color.SteelBlue))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Τιναγμένο", System.Drawing.Color.Gray))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Πλυμένο", System.Drawing.Color.Blue))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Στεγνώνει", System.Drawing.Color.AliceBlue))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Προς επισκευή", System.Drawing.Color.Brown))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Ενημέρωση", System.Drawing.Color.Green))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Συσκευασμένο", System.Drawing.Color.Orange))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Ετοιμο", System.Drawing.Color.DarkOliveGreen))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Προγραμματισμένο", System.Drawing.Color.Magenta))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Τιμολογημένο", System.Drawing.Color.DarkSlateBlue))
+                _SeriesColors.Add(New KeyValuePair(Of String, System.Drawing.Color)("Κλειδωμένο", System.Drawing.Color.Orchid))
             End If
             Return _SeriesColors
         End Get
@@ -728,8 +732,8 @@ Public Class uc_FullInfos
         Next
     End Sub
 
-    Private _SeriesColors As List(Of KeyValuePair(Of String, Color))
-    Private MyColors As Dictionary(Of String, Color)
+    Private _SeriesColors As List(Of KeyValuePair(Of String, System.Drawing.Color))
+    Private MyColors As Dictionary(Of String, System.Drawing.Color)
     Private Shared LargeFont As New Font("Segoe UI", 39.75!)
     Private Shared SmallFont As New Font("Segoe UI", 21.75!)
     Private dx_cb_Rating As RatingContextButton

@@ -36,7 +36,7 @@ Public Class uc_MyDataCheck
 
             With dx_ccbe_invType
                 ' Items use OID as value and DES as text, so the checked values are OIDs.
-                .Properties.DataSource = dbHelper.EnumTable(GetType(Core.General.MyData.invoiceType), Core.Resources.Enumerations.invoiceType.ResourceManager, False, False, Nothing)
+                .Properties.DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(Core.General.MyData.invoiceType), Core.Resources.Enumerations.invoiceType.ResourceManager, False, False, Nothing)
                 .Properties.ValueMember = "OID"
                 .Properties.DisplayMember = "DES"
             End With

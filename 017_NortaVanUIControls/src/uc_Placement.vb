@@ -17,7 +17,7 @@ Public Class uc_Placement
     Protected Friend ReadOnly Property uow As oUnitOfWork
         Get
             If Object.Equals(_uow, Nothing) Then
-                _uow = dbHelper.NewUnitOfWork
+                _uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             End If
             Return _uow
         End Get
@@ -174,7 +174,7 @@ Public Class uc_Placement
         Try
 
             ' The button's Tag is the key that picks which class's objects are offered as tiles.
-            cinfo = dbHelper.ClassInfos(CType(sender, DevExpress.XtraEditors.ButtonEdit).Tag)
+            cinfo = NortaVan.Data.Controler.dbHelper.ClassInfos(CType(sender, DevExpress.XtraEditors.ButtonEdit).Tag)
             Using dlg As New TileIndex(cinfo, action)
                 dlg.ShowDialog()
                 ' The shelf changes only when a tile is selected and the dialog closed with OK.
@@ -244,7 +244,7 @@ Public Class uc_Placement
                     End With
                 End With
                 Me.GridView.Columns.Add(exp)
-                .DataSource = (From item In dbHelper.xpCollection(info) Order By item.CODE Select item).ToList
+                .DataSource = (From item In NortaVan.Data.PersistentObjects.dbHelper.xpCollection(info) Order By item.CODE Select item).ToList
             End With
 
         End Sub
@@ -295,7 +295,7 @@ Public Class uc_Placement
 
             ' Every object becomes one tile in the single group, ordered by CODE and labelled with
             ' it. Tag carries the object itself, and the caller casts it to a Shelf.
-            For Each item As DevExpress.Xpo.XPCustomObject In (From x In dbHelper.xpCollection(info) Order By x.CODE).ToList
+            For Each item As DevExpress.Xpo.XPCustomObject In (From x In NortaVan.Data.PersistentObjects.dbHelper.xpCollection(info) Order By x.CODE).ToList
 
                 Dim ti As New DevExpress.XtraEditors.TileItem With {
                     .ItemSize = DevExpress.XtraEditors.TileItemSize.Medium,

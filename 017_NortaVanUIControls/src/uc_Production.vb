@@ -17,7 +17,7 @@ Public Class uc_Production
             ' Created on first use and then reused. The collaborator and remark queries share this
             ' one unit of work.
             If Equals(_uow, Nothing) Then
-                _uow = NewUnitOfWork
+                _uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             End If
             Return _uow
         End Get

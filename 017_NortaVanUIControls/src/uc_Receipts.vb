@@ -689,7 +689,7 @@ Public Class uc_Receipts
                 With NewCheck
                     .Name = String.Format("Check_{0}", row.OID.ToString)
                     .Appearance.Options.UseBackColor = True
-                    .Appearance.BackColor = Color.Red
+                    .Appearance.BackColor = System.Drawing.Color.Red
                     ' The check item's Tag points back to its column, and the column's Tag points
                     ' to the Service. The EditValueChanged handlers follow this chain.
                     .Tag = col
@@ -764,7 +764,7 @@ Public Class uc_Receipts
                 With NewCheck
                     .Name = String.Format("Check_{0}", row.OID.ToString)
                     .Appearance.Options.UseBackColor = True
-                    .Appearance.BackColor = Color.Red
+                    .Appearance.BackColor = System.Drawing.Color.Red
                     .Tag = col
                     AddHandler NewCheck.EditValueChanged, AddressOf ServiceColumn_EditValueChanged
                 End With

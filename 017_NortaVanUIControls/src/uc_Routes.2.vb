@@ -27,6 +27,6 @@ Partial Public Class uc_Routes
     ''' another route or its appointments, appointment rows dropped on their own route, and
     ''' reordering within the same route's appointments.
     ''' </summary>
-    Private AllowedStatus As DragDropStatus() = New DragDropStatus() {DragDropStatus.Route_To_OtherRoute, DragDropStatus.Route_To_OtherRouteDetails, DragDropStatus.RouteDetails_To_SameRoute, DragDropStatus.RouteDetails_To_SameRouteDetails_OtherRows, DragDropStatus.RouteDetails_To_OtherRoute, DragDropStatus.RouteDetails_To_OtherRouteDetails}
+    Private AllowedStatus As DragDropStatus() = New DragDropStatus() {NortaVan.UI.Controls.DragDropStatus.Route_To_OtherRoute, NortaVan.UI.Controls.DragDropStatus.Route_To_OtherRouteDetails, NortaVan.UI.Controls.DragDropStatus.RouteDetails_To_SameRoute, NortaVan.UI.Controls.DragDropStatus.RouteDetails_To_SameRouteDetails_OtherRows, NortaVan.UI.Controls.DragDropStatus.RouteDetails_To_OtherRoute, NortaVan.UI.Controls.DragDropStatus.RouteDetails_To_OtherRouteDetails}
 
 End Class

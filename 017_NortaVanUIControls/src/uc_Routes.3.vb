@@ -18,8 +18,6 @@ Imports NortaVan.Utils.Tracking
 Partial Public Class uc_Routes
     Inherits DevExpress.XtraEditors.XtraUserControl
 
-    Public Property Map As NortaVan.UI.BaseObjects.oMapControl
-
     Protected Friend ReadOnly Property uow As oUnitOfWork
         Get
             ' Created once on first use and kept for the life of the control.

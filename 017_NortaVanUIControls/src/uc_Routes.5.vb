@@ -259,7 +259,7 @@ Partial Class uc_Routes
             ' One collection is created on first use and shared by every instance.
             If Object.Equals(_Svg, Nothing) Then
                 _Svg = New DevExpress.Utils.SvgImageCollection()
-                _Svg.ImageSize = New Size(24, 24)
+                _Svg.ImageSize = New System.Drawing.Size(24, 24)
 
                 With _Svg
                     .Add("save", "image://svgimages/save/save.svg")

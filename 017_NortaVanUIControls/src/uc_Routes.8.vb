@@ -10,8 +10,6 @@ Imports NortaVan.Utils.DevX
 Partial Public Class uc_Routes
     Inherits DevExpress.XtraEditors.XtraUserControl
 
-    Public Property Map As oMapControl
-
     Private Sub dx_views_details_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles dx_views_details.CellValueChanged
         'Με αφορμή την αλλαγή στο χρόνο άφιξης ενημερώνω τα δεδομένα
         Dim App As Appointment = CType(CType(sender, GridView).GetRow(e.RowHandle), Appointment)

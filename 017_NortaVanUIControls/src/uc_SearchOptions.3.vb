@@ -79,7 +79,7 @@ Partial Public Class uc_SearchOptions
         Dim SearchCheck As ButtonsPanelControl.GroupBoxButton = CType(dx_lcg_Criteria.CustomHeaderButtons(2), ButtonsPanelControl.GroupBoxButton)
         AddHandler dx_lcg_Criteria.CustomButtonChecked, AddressOf dx_lcg_Criteria_CustomButtonChecked
         With CType(dx_lcg_Criteria.CustomHeaderButtons(2), ButtonsPanelControl.GroupBoxButton)
-            .Checked = dbHelper.Defaults.CurrentDevice.UI_SearchDelay > 0
+            .Checked = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.UI_SearchDelay > 0
         End With
 
         For Each SearchItem In SearchItems()
@@ -95,7 +95,7 @@ Partial Public Class uc_SearchOptions
                     .EditValueChangedFiringMode = DevExpress.XtraEditors.Controls.EditValueChangedFiringMode.Buffered
                     ' The device delay is in seconds and the editor wants milliseconds, so a delay
                     ' of 2 gives 2000 ms.
-                    .EditValueChangedDelay = dbHelper.Defaults.CurrentDevice.UI_SearchDelay * 1000
+                    .EditValueChangedDelay = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.UI_SearchDelay * 1000
                 End With
                 AddHandler Edit.EditValueChanged, AddressOf dx_be_EditValueChanged
             Case False

@@ -282,7 +282,7 @@ Public Class uc_StorageState
                                           InitStates()
                                       End Sub))
         BeginInvoke(New MethodInvoker(Sub()
-                                          InitSums()
+                                          Initialize_Summaries()
                                       End Sub))
         BeginInvoke(New MethodInvoker(Sub()
                                           InitCategories()

@@ -39,7 +39,7 @@ Public Class uc_UltraMobile
     ri_Collaborators.ValueMember = "OID"
     ri_Collaborators.DisplayMember = "DES"
 
-    Dim ic As New ImageCollection() With {.ImageSize = New Size(24, 24)}
+    Dim ic As New ImageCollection() With {.ImageSize = New System.Drawing.Size(24, 24)}
     ri_Status.LargeImages = SvgImageCollection
     For Each _state As iCarpetState In System.Enum.GetValues(GetType(iCarpetState))
       Dim item As ImageComboBoxItem = New ImageComboBoxItem()

@@ -180,18 +180,18 @@ Public Class uc_UpdateDimsFromFile
                                 ' also read in Sort order.
                                 Dim currectFieldVal As String = row(field.Sort - 1)
                                 Select Case field.FieldSource
-                                    Case PlcField.Ignore
+                                    Case NortaVan.Core.General.PlcField.Ignore
                                     ' Only a two-digit year is taken, as 2000 + value, e.g. "24"
                                     ' gives 2024. Other lengths keep the current year.
-                                    Case PlcField.Date_dd_MM_yy_HH_mm_dd_m_yy
+                                    Case NortaVan.Core.General.PlcField.Date_dd_MM_yy_HH_mm_dd_m_yy
                                         Dim tmpYear As Short = 0
                                         Integer.TryParse(currectFieldVal, tmpYear)
                                         If tmpYear.ToString.Length.Equals(2) Then
                                             createdYear = 2000 + tmpYear
                                         End If
-                                    Case PlcField.collaborator
+                                    Case NortaVan.Core.General.PlcField.collaborator
                                         Integer.TryParse(currectFieldVal, createdCollaborator)
-                                    Case PlcField.code
+                                    Case NortaVan.Core.General.PlcField.code
                                         ' An empty code stops reading this row's remaining fields,
                                         ' which keep their defaults. A code of up to 5 characters
                                         ' is the pattern only. A 12 or 13 character code splits
@@ -209,53 +209,53 @@ Public Class uc_UpdateDimsFromFile
                                                 createdPattern = Integer.Parse(currectFieldVal.Substring(7, 5))
                                         End Select
 
-                                    Case PlcField.length_dd
+                                    Case NortaVan.Core.General.PlcField.length_dd
                                         ' The dot becomes a comma so that parsing works under a
                                         ' culture whose decimal separator is the comma.
                                         Decimal.TryParse(currectFieldVal.Replace(".", ","), Length)
 
-                                    Case PlcField.Length_Centimeters
+                                    Case NortaVan.Core.General.PlcField.Length_Centimeters
                                         Dim LenghtPart As Short = 0
                                         Short.TryParse(currectFieldVal, LenghtPart)
                                         Length += LenghtPart
 
-                                    Case PlcField.length_ft
+                                    Case NortaVan.Core.General.PlcField.length_ft
                                         Dim LenghtPart As Short = 0
                                         Short.TryParse(currectFieldVal, LenghtPart)
                                         Length += (LenghtPart / 100)
 
-                                    Case PlcField.length_in
+                                    Case NortaVan.Core.General.PlcField.length_in
                                         Dim LenghtPart As Short = 0
                                         Short.TryParse(currectFieldVal, LenghtPart)
                                         Length += (LenghtPart / 1000)
 
 
-                                    Case PlcField.width_dd
+                                    Case NortaVan.Core.General.PlcField.width_dd
                                         Decimal.TryParse(currectFieldVal.Replace(".", ","), Width)
 
-                                    Case PlcField.Width_Centimeters
+                                    Case NortaVan.Core.General.PlcField.Width_Centimeters
                                         Dim WidthPart As Short = 0
                                         Short.TryParse(currectFieldVal, WidthPart)
                                         Width += WidthPart
 
-                                    Case PlcField.width_ft
+                                    Case NortaVan.Core.General.PlcField.width_ft
                                         Dim WidthPart As Short = 0
                                         Short.TryParse(currectFieldVal, WidthPart)
                                         Width += (WidthPart / 100)
 
-                                    Case PlcField.width_in
+                                    Case NortaVan.Core.General.PlcField.width_in
                                         Dim WidthPart As Short = 0
                                         Short.TryParse(currectFieldVal, WidthPart)
                                         Width += (WidthPart / 1000)
 
-                                    Case PlcField.Created
+                                    Case NortaVan.Core.General.PlcField.Created
                                         Date.TryParse(currectFieldVal, Packedd)
-                                    Case PlcField.Packed
+                                    Case NortaVan.Core.General.PlcField.Packed
                                         DateTime.TryParse(currectFieldVal, PackedTime)
 
-                                    Case PlcField.Category
+                                    Case NortaVan.Core.General.PlcField.Category
                                         Category = currectFieldVal
-                                    Case PlcField.Unknown
+                                    Case NortaVan.Core.General.PlcField.Unknown
                                         ' A none field holds only the length. Width is fixed to 1,
                                         ' so after scaling it becomes 100. An empty value stops
                                         ' reading the row.
@@ -452,7 +452,7 @@ Public Class uc_UpdateDimsFromFile
         dx_me_logs.Text = " "
         ' Lets the cleared log paint before the long loop starts.
         Application.DoEvents()
-        Using unit As oUnitOfWork = dbHelper.NewUnitOfWork
+        Using unit As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
 
 
             Dim counter As Integer = 0
@@ -466,28 +466,28 @@ Public Class uc_UpdateDimsFromFile
                         Continue For
                     End If
 
-                    Dim carpet As ScannedCarpet = unit.GetObjectByKey(Of ScannedCarpet)(row.Code)
+                    Dim carpet As NortaVan.Data.PersistentObjects.Model.ScannedCarpet = unit.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.ScannedCarpet)(row.Code)
 
                     If Not Object.Equals(carpet, Nothing) Then
                         With carpet
                             .InputUnit = InputUnit.Fractions
                             .Length = row.Length
                             .Width = row.Width
-                            Dim orderCategorie As Categorie = Nothing
+                            Dim orderCategorie As NortaVan.Data.PersistentObjects.Model.Categorie = Nothing
                             ' "00" maps to the category keyed by Guid.Empty. Numeric text is
                             ' matched on PLC_CODE. Any unmatched category falls back to
                             ' Guid.Empty.
                             Select Case row.Category
                                 Case "00"
-                                    orderCategorie = unit.GetObjectByKey(Of Categorie)(Guid.Empty)
+                                    orderCategorie = unit.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Categorie)(Guid.Empty)
                                 Case Else
                                     If IsNumeric(row.Category) Then
-                                        orderCategorie = unit.Query(Of Categorie).Where(Function(x) x.PLC_CODE = CDbl(row.Category)).FirstOrDefault
+                                        orderCategorie = unit.Query(Of NortaVan.Data.PersistentObjects.Model.Categorie).Where(Function(x) x.PLC_CODE = CDbl(row.Category)).FirstOrDefault
                                     Else
-                                        orderCategorie = unit.Query(Of Categorie).Where(Function(x) Not Object.Equals(x.PLC_CODE_TXT, Nothing) AndAlso x.PLC_CODE_TXT = row.Category).FirstOrDefault
+                                        orderCategorie = unit.Query(Of NortaVan.Data.PersistentObjects.Model.Categorie).Where(Function(x) Not Object.Equals(x.PLC_CODE_TXT, Nothing) AndAlso x.PLC_CODE_TXT = row.Category).FirstOrDefault
                                     End If
                                     If Object.Equals(orderCategorie, Nothing) Then
-                                        orderCategorie = unit.GetObjectByKey(Of Categorie)(Guid.Empty)
+                                        orderCategorie = unit.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Categorie)(Guid.Empty)
                                     End If
                             End Select
 
@@ -502,24 +502,24 @@ Public Class uc_UpdateDimsFromFile
                         RecordsUpdated += 1
                     Else
 
-                        Dim orderCategorie As Categorie = Nothing
+                        Dim orderCategorie As NortaVan.Data.PersistentObjects.Model.Categorie = Nothing
                         Select Case row.Category
                             Case "00"
-                                orderCategorie = unit.GetObjectByKey(Of Categorie)(Guid.Empty)
+                                orderCategorie = unit.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Categorie)(Guid.Empty)
                             Case Else
                                 If IsNumeric(row.Category) Then
-                                    orderCategorie = unit.Query(Of Categorie).Where(Function(x) x.PLC_CODE = CDbl(row.Category)).FirstOrDefault
+                                    orderCategorie = unit.Query(Of NortaVan.Data.PersistentObjects.Model.Categorie).Where(Function(x) x.PLC_CODE = CDbl(row.Category)).FirstOrDefault
                                 Else
                                     ' For new carpets a text category is matched on CODE. For
                                     ' existing carpets it is matched on PLC_CODE_TXT.
-                                    orderCategorie = unit.Query(Of Categorie).Where(Function(x) x.CODE = row.Category).FirstOrDefault
+                                    orderCategorie = unit.Query(Of NortaVan.Data.PersistentObjects.Model.Categorie).Where(Function(x) x.CODE = row.Category).FirstOrDefault
                                 End If
                                 If Object.Equals(orderCategorie, Nothing) Then
-                                    orderCategorie = unit.GetObjectByKey(Of Categorie)(Guid.Empty)
+                                    orderCategorie = unit.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Categorie)(Guid.Empty)
                                 End If
                         End Select
 
-                        Dim newCarpet As New ScannedCarpet(unit)
+                        Dim newCarpet As New NortaVan.Data.PersistentObjects.Model.ScannedCarpet(unit)
                         With newCarpet
                             .OID = row.Code
                             .InputUnit = InputUnit.Fractions
@@ -531,7 +531,7 @@ Public Class uc_UpdateDimsFromFile
                             .Created = .Packed
                             ' All service slots of a new carpet point to the service keyed by
                             ' Guid.Empty.
-                            .MainService = unit.GetObjectByKey(Of Service)(Guid.Empty)
+                            .MainService = unit.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.Service)(Guid.Empty)
                             .OtherServices = .MainService
                             .TopBorderService = .MainService
                             .BottomBorderService = .MainService

@@ -44,7 +44,7 @@ Public Class uc_UpdateFromPlc
       pg = Nothing
 
 
-      Using uow = dbHelper.NewUnitOfWork
+      Using uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
 
         ' Rows are read from the view, so the grid's current filter and sort decide which carpets
         ' are updated and in what order.
@@ -239,7 +239,7 @@ Public Class uc_UpdateFromPlc
   ''' = 3.45. With setting 10: 0.347, rounded to 0.35, gives 3.5.
   ''' </summary>
   Private Function DimRounded(Value As Decimal) As Decimal
-    Select Case dbHelper.Defaults.CurrentDevice.Branch.Company.PLC_RoundDimensions
+    Select Case NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.Branch.Company.PLC_RoundDimensions
       Case 0 : Return CDec((CType(Value, Double) * 0.01).ToString("0.00"))
       Case 5 : Dim Temp As Double = (CType(Value, Double) * 0.01)
         Return CDec((Math.Round(Temp / 5.0, 2) * 5.0).ToString("0.00"))

@@ -18,7 +18,7 @@ Public Class uc_UpdatePrices
 
     Private ReadOnly Property uow As oUnitOfWork
         Get
-            If Equals(_uow, Nothing) Then _uow = NewUnitOfWork
+            If Equals(_uow, Nothing) Then _uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             Return _uow
         End Get
     End Property
@@ -72,7 +72,7 @@ Public Class uc_UpdatePrices
         Dim t = items.OrderBy(Function(x) x).ToList
         dx_ccbe_Seasons.Properties.Items.AddRange(t.OrderByDescending(Function(x) x).Select(Function(o) New CheckedListBoxItem With {.Value = o}).ToArray)
 
-        dx_ccbe_Categories.Properties.Items.AddRange((From x In NewUnitOfWork.Query(Of Model.Categorie)() Where x.ENABLED = True Order By x.SORT, x.DESCRIPTION Select New CheckedListBoxItem With {.Value = x.OID, .Description = x.DESCRIPTION}).ToArray)
+        dx_ccbe_Categories.Properties.Items.AddRange((From x In NortaVan.Data.Controler.dbHelper.NewUnitOfWork.Query(Of Model.Categorie)() Where x.ENABLED = True Order By x.SORT, x.DESCRIPTION Select New CheckedListBoxItem With {.Value = x.OID, .Description = x.DESCRIPTION}).ToArray)
         dx_sb_Update.Enabled = ValidOption()
     End Sub
 
@@ -93,7 +93,7 @@ Public Class uc_UpdatePrices
             Dim qoKeep = dx_ts_Keep.IsOn
             ' Inside this block uow is this new local unit of work, not the cached property, and
             ' it is disposed at End Using.
-            Using uow = NewUnitOfWork
+            Using uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
                 Dim periods = New List(Of Date)
                 ' The loop is inclusive of both ends, so 1 Jan to 1 Feb yields 32 dates. Contains
                 ' compares exact Date values, so a receipt matches only when PUBLISHED equals one

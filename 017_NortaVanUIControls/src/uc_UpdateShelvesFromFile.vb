@@ -70,7 +70,7 @@ Public Class uc_UpdateShelvesFromFile
         ' Starting with a space lets the Trim checks below tell whether anything was added.
         Dim snc As String = " "
         Dim shc As String = " "
-        Using oUow As oUnitOfWork = dbHelper.NewUnitOfWork
+        Using oUow As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             For Each esn As SScanRow In Records
                 Try
                     Dim Carpet As Model.Carpet = oUow.GetObjectByKey(Of Model.Carpet)(esn.Code)

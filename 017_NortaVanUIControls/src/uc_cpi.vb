@@ -408,7 +408,7 @@ Partial Public Class uc_cpi
         Dim Tag = (mce.Attributes.Item("Tag").Value)
         If TypeOf Tag Is Appointment Then
             ' The customer is loaded through a new unit of work by key.
-            Dim Customer = dbHelper.NewUnitOfWork.GetObjectByKey(Of Customer)(Tag.Customer.OID)
+            Dim Customer = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(Of Customer)(Tag.Customer.OID)
             If Equals(CType(UiHelper.View.ActiveContentContainer, CallCenter).Target.CurrentCustomer, Nothing) OrElse Customer IsNot Nothing AndAlso CType(UiHelper.View.ActiveContentContainer, CallCenter).Target.CurrentCustomer.OID <> Customer.OID Then
                 CType(UiHelper.View.ActiveContentContainer, CallCenter).Target.SetCurrentCustomer(Customer.OID, False, False)
             End If
@@ -417,7 +417,7 @@ Partial Public Class uc_cpi
             Dim s = CType(Tag, CustomData)
 
             ' The CustomData OID must be a Guid string, or New Guid throws a FormatException.
-            Dim Customer = dbHelper.NewUnitOfWork.GetObjectByKey(Of Customer)(New Guid(s.OID))
+            Dim Customer = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(Of Customer)(New Guid(s.OID))
             If Equals(CType(UiHelper.View.ActiveContentContainer, CallCenter).Target.CurrentCustomer, Nothing) OrElse Customer IsNot Nothing AndAlso CType(UiHelper.View.ActiveContentContainer, CallCenter).Target.CurrentCustomer.OID <> Customer.OID Then
                 CType(UiHelper.View.ActiveContentContainer, CallCenter).Target.SetCurrentCustomer(Customer.OID, False, False)
             End If

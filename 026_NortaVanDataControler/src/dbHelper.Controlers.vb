@@ -148,6 +148,7 @@ Partial Public Class dbHelper
             unknown = 0
             index = 1
             combo = 2
+            Year = 3
         End Enum
     End Class
 

@@ -6,6 +6,7 @@
 Public Class oColumnRole
     Inherits Attribute
 
+    Public Property SourceValues As Integer
     Private _Value As FieldRole
     Private _SecondRole As FieldRole
     Private _Type As Type

@@ -190,6 +190,17 @@ Namespace DevExpress.Xpo
             Return Threading.Tasks.Task.CompletedTask
         End Function
 
+        ''' Loads now and hands the loaded collection to the callback; True: the load was started.
+        Public Function LoadAsync(callback As AsyncLoadCollectionCallback) As Boolean
+            Try
+                Load()
+                callback?.Invoke(New ICollection() {Me}, Nothing)
+            Catch ex As Exception
+                callback?.Invoke(Nothing, ex)
+            End Try
+            Return True
+        End Function
+
         Public Sub LoadAsync(callback As Action(Of Exception))
             Try
                 Load()
@@ -401,6 +412,9 @@ Namespace DevExpress.Xpo
         Public Sub New(session As Session, objType As Type)
             MyBase.New(session, session.GetClassInfo(objType), Nothing, Nothing)
         End Sub
+        Public Sub New(session As Session, classInfo As XPClassInfo, loadingEnabled As Boolean)
+            MyBase.New(session, classInfo, Nothing, Nothing)
+        End Sub
         Public Sub New(session As Session, objType As Type, loadingEnabled As Boolean)
             MyBase.New(session, session.GetClassInfo(objType), Nothing, Nothing)
             Me.LoadingEnabled = loadingEnabled
@@ -503,13 +517,15 @@ Namespace DevExpress.Xpo
         End Sub
 
         Private Sub Clear() Implements ICollection(Of T).Clear
-            For Each o In Me.ToList()
+            Dim items(Count - 1) As T
+            CopyTo(items, 0)
+            For Each o In items
                 BaseRemove(o)
             Next
         End Sub
 
         Private Sub CopyTo(array() As T, arrayIndex As Integer) Implements ICollection(Of T).CopyTo
-            Me.ToList().CopyTo(array, arrayIndex)
+            DirectCast(Me, ICollection).CopyTo(array, arrayIndex)
         End Sub
 
         Private ReadOnly Property Count_T As Integer Implements ICollection(Of T).Count
@@ -741,16 +757,23 @@ Namespace DevExpress.Xpo
     End Class
 
     ''' <summary>A binding source whose data source is a persistent object or a collection of them.</summary>
+    Public Delegate Sub AsyncLoadCollectionCallback(result As ICollection(), ex As Exception)
+
     Public Class XPBindingSource
         Inherits System.Windows.Forms.BindingSource
+        Private _ObjectClassInfo As XPClassInfo
         Public Sub New()
         End Sub
         Public Sub New(container As IContainer)
             MyBase.New(container)
         End Sub
         Public Property ObjectType As Type
-        Public ReadOnly Property ObjectClassInfo As XPClassInfo
+        Public Property ObjectClassInfo As XPClassInfo
+            Set(value As XPClassInfo)
+                _ObjectClassInfo = value
+            End Set
             Get
+                If _ObjectClassInfo IsNot Nothing AndAlso DataSource Is Nothing Then Return _ObjectClassInfo
                 Dim obj = TryCast(DataSource, PersistentBase)
                 If obj IsNot Nothing Then Return obj.ClassInfo
                 Dim c = TryCast(DataSource, XPBaseCollection)

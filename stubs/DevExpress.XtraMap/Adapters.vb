@@ -341,6 +341,10 @@ Namespace DevExpress.XtraMap
         Public Property SourceCoordinateSystem As MapCoordinateSystem
         Public Sub LoadPrjFile(fileUri As Uri)
         End Sub
+        ''' The coordinate system of the shapefile's .prj beside FileUri; geographic (longitude/latitude) here.
+        Public Function LoadPrjFile() As MapCoordinateSystem
+            Return New GeoMapCoordinateSystem()
+        End Function
         Public Sub LoadPrjFile(path As String)
         End Sub
     End Class

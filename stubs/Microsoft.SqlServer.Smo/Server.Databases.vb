@@ -16,12 +16,6 @@ Namespace Microsoft.SqlServer.Management.Smo
     Partial Public Class DatabaseCollection
         Implements IEnumerable(Of Database)
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Names().Count
-            End Get
-        End Property
-
         Private Function Names() As List(Of String)
             If Not Directory.Exists(_server.DataDirectory) Then Return New List(Of String)
             Return Directory.GetFiles(_server.DataDirectory, "*.sqlite").Select(Function(f) Path.GetFileNameWithoutExtension(f)).OrderBy(Function(n) n, StringComparer.OrdinalIgnoreCase).ToList()

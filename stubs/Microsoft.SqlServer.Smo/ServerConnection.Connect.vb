@@ -16,7 +16,7 @@ Namespace Microsoft.SqlServer.Management.Common
         Public Property LoginSecure As Boolean = True
         Public Property ConnectTimeout As Integer = 15
         Public Property SqlExecutionModes As SqlExecutionModes = SqlExecutionModes.ExecuteSql
-        Public ReadOnly Property IsOpen As Boolean
+        Private _open As Boolean
 
         Public Sub Connect()
             If Not IsThisMachine(ServerInstance) Then
@@ -27,15 +27,15 @@ Namespace Microsoft.SqlServer.Management.Common
                 Throw New ConnectionFailureException($"Failed to connect to server {ServerInstance}.",
                     New Exception($"Login failed for user '{Login}'."))
             End If
-            _IsOpen = True
+            _open = True
         End Sub
 
         Public Sub Disconnect()
-            _IsOpen = False
+            _open = False
         End Sub
 
         Public Sub ForceDisconnected()
-            _IsOpen = False
+            _open = False
         End Sub
 
         ''' <summary>The machine's name, alone or with an instance name, or one of the local aliases.</summary>

@@ -11,12 +11,7 @@ Namespace Microsoft.SqlServer.Management.Smo
         Public Shared Function EnumAvailableSqlServers(localOnly As Boolean) As DataTable
             Dim table As New DataTable("SqlServers")
             table.Columns.Add("Name", GetType(String))
-            table.Columns.Add("Server", GetType(String))
-            table.Columns.Add("Instance", GetType(String))
-            table.Columns.Add("IsClustered", GetType(Boolean))
-            table.Columns.Add("Version", GetType(String))
-            table.Columns.Add("IsLocal", GetType(Boolean))
-            table.Rows.Add(Environment.MachineName, Environment.MachineName, "", False, "", True)
+            table.Rows.Add(Environment.MachineName)
             Return table
         End Function
 

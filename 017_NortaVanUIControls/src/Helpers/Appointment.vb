@@ -202,7 +202,7 @@ Namespace Helpers
 
                     ' The unit of work serves only these queries. Tiles keep plain names and OIDs,
                     ' not persistent objects.
-                    Using uow As oUnitOfWork = dbHelper.NewUnitOfWork
+                    Using uow As oUnitOfWork = Data.Controler.dbHelper.NewUnitOfWork
 
                         Dim rg As New DevExpress.XtraEditors.TileGroup With {.Name = "Recent", .Visible = True, .Text = "Recent"}
                         _tiles_categories.Groups.Add(rg)
@@ -212,7 +212,7 @@ Namespace Helpers
                         ' ToList, so every group is loaded and then trimmed in memory.
                         Dim r = (From o In New XPQuery(Of Incoming)(uow) Where o.Carpet.Categorie.ENABLED = True AndAlso o.Carpet.Categorie.ShowInPopup
                                  Group By x = New With {.Category = o.Carpet.Categorie} Into g = Group
-                                 Select x.Category, Items = g.Count).OrderByDescending(Function(z) z.Items).ToList.Take(dbHelper.Defaults.CurrentDevice.RecentItemsCount)
+                                 Select x.Category, Items = g.Count).OrderByDescending(Function(z) z.Items).ToList.Take(Data.Controler.dbHelper.Defaults.CurrentDevice.RecentItemsCount)
 
                         Dim recentIds As New List(Of Guid)
                         For Each row In r
@@ -257,7 +257,7 @@ Namespace Helpers
                         .Visibility = DevExpress.Utils.ContextItemVisibility.Visible
                         .AlignmentOptions.Panel = DevExpress.Utils.ContextItemPanel.Text
                         .AlignmentOptions.Position = DevExpress.Utils.ContextItemPosition.Far
-                        .ImageOptionsCollection.ItemNormal.Image = ImageHelper.ResizeImage(NortaVan.Core.Resources.Images.ButtonImages.Add, New Size(24, 24), True)
+                        .ImageOptionsCollection.ItemNormal.Image = ImageHelper.ResizeImage(NortaVan.Core.Resources.Images.ButtonImages.Add, New System.Drawing.Size(24, 24), True)
                     End With
 
                     AddHandler _cb_add.Click, AddressOf cb_add_Click
@@ -275,7 +275,7 @@ Namespace Helpers
                         .Visibility = DevExpress.Utils.ContextItemVisibility.Visible
                         .AlignmentOptions.Panel = DevExpress.Utils.ContextItemPanel.Text
                         .AlignmentOptions.Position = DevExpress.Utils.ContextItemPosition.Near
-                        .ImageOptionsCollection.ItemNormal.Image = ImageHelper.ResizeImage(NortaVan.Core.Resources.Images.ButtonImages.Minus, New Size(24, 24), True)
+                        .ImageOptionsCollection.ItemNormal.Image = ImageHelper.ResizeImage(NortaVan.Core.Resources.Images.ButtonImages.Minus, New System.Drawing.Size(24, 24), True)
                     End With
 
                     AddHandler _cb_remove.Click, AddressOf cb_remove_Click
@@ -534,7 +534,7 @@ Namespace Helpers
                                     .DiscountRate = Math.Round(.Discount / .GrossAmount * 100, 2)
                                     .NetAmount = .GrossAmount - .Discount
                                     .PreTaxAmount = .NetAmount + .OtherCharges
-                                    .Tax = Math.Round(.PreTaxAmount * dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
+                                    .Tax = Math.Round(.PreTaxAmount * Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
                                     .PayableAmount = .PreTaxAmount + .Tax
                                     .Total = .PayableAmount - .Deposit
                                 End With
@@ -544,7 +544,7 @@ Namespace Helpers
                             Dim Row As AppDocs = e.Row
                             ' The payable amount may not exceed GrossAmount times (1 + VAT),
                             ' rounded to 2 places.
-                            If Row.isDelivery AndAlso Not (e.Value > Math.Round(CType(Row.Document, Model.Delivery).GrossAmount * (1 + dbHelper.Vat(CType(Row.Document, Model.Delivery).Branch.Company.City.Country, CType(Row.Document, Model.Delivery).ACCEPTER.TaxStatus, CType(Row.Document, Model.Delivery).PUBLISHED)), 2)) Then
+                            If Row.isDelivery AndAlso Not (e.Value > Math.Round(CType(Row.Document, Model.Delivery).GrossAmount * (1 + Data.Controler.dbHelper.Vat(CType(Row.Document, Model.Delivery).Branch.Company.City.Country, CType(Row.Document, Model.Delivery).ACCEPTER.TaxStatus, CType(Row.Document, Model.Delivery).PUBLISHED)), 2)) Then
                                 With CType(Row.Document, Model.Delivery)
                                     ' This works backwards from the payable amount: the tax is
                                     ' split out of it first, then net and discount follow.
@@ -552,7 +552,7 @@ Namespace Helpers
                                     ' 124 give tax 24, pre-tax 100, net 100, discount 50 and rate
                                     ' 33.33.
                                     .PayableAmount = e.Value
-                                    .Tax = .PayableAmount - Math.Round(.PayableAmount / (1 + dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED)), 2)
+                                    .Tax = .PayableAmount - Math.Round(.PayableAmount / (1 + Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED)), 2)
                                     .PreTaxAmount = .PayableAmount - .Tax
                                     .NetAmount = .PreTaxAmount - .OtherCharges
                                     .Discount = .GrossAmount - .NetAmount
@@ -572,7 +572,7 @@ Namespace Helpers
                                     .Discount = .GrossAmount - .NetAmount
                                     .DiscountRate = Math.Round(.Discount / .GrossAmount * 100, 2)
                                     .PreTaxAmount = .NetAmount + .OtherCharges
-                                    .Tax = Math.Round(.PreTaxAmount * dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
+                                    .Tax = Math.Round(.PreTaxAmount * Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
                                     .PayableAmount = .PreTaxAmount + .Tax
                                     .Total = .PayableAmount - .Deposit
                                 End With
@@ -581,14 +581,14 @@ Namespace Helpers
                         Case "Delivery_Tax"
                             Dim Row As AppDocs = e.Row
                             ' The tax may be at most GrossAmount times VAT, rounded to 2 places.
-                            If Row.isDelivery AndAlso (e.Value >= 0 AndAlso e.Value <= Math.Round(CType(Row.Document, Model.Delivery).GrossAmount * dbHelper.Vat(CType(Row.Document, Model.Delivery).Branch.Company.City.Country, CType(Row.Document, Model.Delivery).ACCEPTER.TaxStatus, CType(Row.Document, Model.Delivery).PUBLISHED), 2)) Then
+                            If Row.isDelivery AndAlso (e.Value >= 0 AndAlso e.Value <= Math.Round(CType(Row.Document, Model.Delivery).GrossAmount * Data.Controler.dbHelper.Vat(CType(Row.Document, Model.Delivery).Branch.Company.City.Country, CType(Row.Document, Model.Delivery).ACCEPTER.TaxStatus, CType(Row.Document, Model.Delivery).PUBLISHED), 2)) Then
                                 With CType(Row.Document, Model.Delivery)
                                     .Tax = e.Value
                                     ' Multiplying VAT by 100 and the quotient by 100 cancel out,
                                     ' so pre-tax is simply tax divided by VAT. Example: tax 24 at
                                     ' VAT 0.24 gives pre-tax 100. Net, discount, payable and total
                                     ' then follow from that pre-tax amount.
-                                    .PreTaxAmount = Math.Round(.Tax / (dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED) * 100) * 100, 2)
+                                    .PreTaxAmount = Math.Round(.Tax / (Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED) * 100) * 100, 2)
                                     .NetAmount = .PreTaxAmount - .OtherCharges
                                     .Discount = .GrossAmount - .NetAmount
                                     .DiscountRate = Math.Round(.Discount / .GrossAmount * 100, 2)
@@ -944,7 +944,7 @@ Namespace Helpers
                         ' Objects are fetched by key into the appointment's session, so the new
                         ' document references objects from the same unit of work.
                         .TYPE = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(DocumentType), atyp.ServiceDocForRetail.OID)
-                        .DeliveryAddress = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Address), rec.DeliveryAddress.OID)
+                        .DeliveryAddress = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Model.Address), rec.DeliveryAddress.OID)
                         .Pricelist = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Pricelist), rec.Customer.Pricelist.OID)
                     End With
                     Dim detail As AppDocs = New AppDocs(rec.Session, rec, atyp, itm)
@@ -959,7 +959,7 @@ Namespace Helpers
                         .PUBLISHED = rec.DoDate
                         .Truck = rec.Route.Truck
                         .TYPE = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(DocumentType), athg.ServiceDocForRetail.OID)
-                        .DeliveryAddress = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Address), rec.DeliveryAddress.OID)
+                        .DeliveryAddress = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Model.Address), rec.DeliveryAddress.OID)
                     End With
                     Dim detail As AppDocs = New AppDocs(rec.Session, rec, athg, itm)
                     rec.Documents.Add(detail)
@@ -974,7 +974,7 @@ Namespace Helpers
                         .PUBLISHED = rec.DoDate
                         .Truck = rec.Route.Truck
                         .TYPE = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(DocumentType), atyp.ServiceDocForRetail.OID)
-                        .DeliveryAddress = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Address), rec.DeliveryAddress.OID)
+                        .DeliveryAddress = CType(rec.Session, oUnitOfWork).GetObjectByKey(GetType(Model.Address), rec.DeliveryAddress.OID)
                     End With
                     Dim detail As AppDocs = New AppDocs(rec.Session, rec, atyp, itm)
                     rec.Documents.Add(detail)

@@ -95,7 +95,7 @@ Namespace Helpers
                         Editor.Datasource.UpdatedFrom = General.UpdatedFrom.Update
                         Editor.Datasource.Packed = Date.Now
                     End If
-                    With New Helpers.CarpetInfos(CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Carpet))
+                    With New CarpetInfos(CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Carpet))
                         ' Recalculates every task of the carpet. RefreshRows redraws the grid, and
                         ' the CurrencyManager refresh updates the bound fields.
                         .CalculateTasks(False, ServiceInfos.UpdateOption.All)
@@ -140,7 +140,7 @@ Namespace Helpers
                             ' edit does not recalculate the tasks again.
                             sender.OriginalValue = sender.EditValue
                             Editor.Datasource.UpdatedFrom = General.UpdatedFrom.Update
-                            With New Helpers.CarpetInfos(CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Carpet))
+                            With New CarpetInfos(CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Carpet))
                                 .CalculateTasks(False, ServiceInfos.UpdateOption.All)
                             End With
                         End If
@@ -216,7 +216,7 @@ Namespace Helpers
             End With
             Dim riGridUnits = New RepositoryItemGridLookUpEdit With {.Name = "ri_Units"}
             With riGridUnits
-                .DataSource = NortaVan.Data.Controler.dbHelper.EnumTable(GetType(General.Units), Enumerations.Units.ResourceManager, False, False, Nothing)
+                .DataSource = NortaVan.Data.PersistentObjects.dbHelper.EnumTable(GetType(General.Units), Enumerations.Units.ResourceManager, False, False, Nothing)
                 .ValueMember = "OID"
                 .DisplayMember = "DES"
                 .View.Columns.Add(New GridColumn With {.FieldName = "OID", .Caption = "Κλειδί", .Visible = False})
@@ -325,7 +325,7 @@ Namespace Helpers
                             ' The unit is set before pricing because CalculateTask prices the task
                             ' in the unit chosen here.
                             ThisTask.Unit = GetRowUnit(ThisTask)
-                            With New Helpers.CarpetInfos(ThisTask.Carpet)
+                            With New CarpetInfos(ThisTask.Carpet)
                                 Try
                                     .CalculateTask(ThisTask, False, Nothing, False)
                                 Catch pnx As PriceNotFound
@@ -337,7 +337,7 @@ Namespace Helpers
                         ElseIf IsNewItemRow = DoCalculate Then
                             Dim FocusedTask = CType(TasksView.GetFocusedRow, Task)
                             FocusedTask.Unit = GetRowUnit(FocusedTask)
-                            With New Helpers.CarpetInfos(FocusedTask.Carpet)
+                            With New CarpetInfos(FocusedTask.Carpet)
                                 Try
                                     .CalculateTask(FocusedTask, False, Nothing, False)
                                 Catch pnx As PriceNotFound
@@ -353,7 +353,7 @@ Namespace Helpers
                         Editor.LayoutControl.Refresh()
                     Case "Unit"
                         If Not e.RowHandle < 0 Then
-                            With New Helpers.CarpetInfos(curTask.Carpet)
+                            With New CarpetInfos(curTask.Carpet)
                                 Try
                                     .CalculateTask(curTask, False, Nothing, False)
                                 Catch pnx As PriceNotFound
@@ -363,7 +363,7 @@ Namespace Helpers
                                 End Try
                             End With
                         Else
-                            With New Helpers.CarpetInfos(curTask.Carpet)
+                            With New CarpetInfos(curTask.Carpet)
                                 Try
                                     .CalculateTask(curTask, False, Nothing, False)
                                 Catch pnx As PriceNotFound
@@ -381,7 +381,7 @@ Namespace Helpers
                             ' next, Month gives 1, not 0. Any value in this group other than Day,
                             ' Month or Year leaves QuantitySK unchanged.
                             Case 8, 9, 10
-                                With New Helpers.CarpetInfos(curTask.Carpet)
+                                With New CarpetInfos(curTask.Carpet)
                                     Select Case curTask.UnitSK
                                         Case General.Units.Day
                                             curTask.QuantitySK = DateDiff(DateInterval.Day, CType(.iReceipt, Invoice).PUBLISHED, Date.Today)
@@ -400,7 +400,7 @@ Namespace Helpers
                     Case "QuantitySK"
                         Select Case curTask.UnitSK
                             Case 8, 9, 10
-                                With New Helpers.CarpetInfos(curTask.Carpet)
+                                With New CarpetInfos(curTask.Carpet)
                                     Select Case curTask.UnitSK
                                         Case General.Units.Day
                                             curTask.QuantitySK = DateDiff(DateInterval.Day, CType(.iReceipt, Invoice).PUBLISHED, Date.Today)
@@ -640,7 +640,7 @@ Namespace Helpers
                     ' Only a toggle made by the user recalculates the tasks. Rebinding a record
                     ' does not.
                     If CType(sender, DevExpress.XtraEditors.ToggleSwitch).IsEditorActive Then
-                        With New Helpers.CarpetInfos(CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Carpet))
+                        With New CarpetInfos(CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Carpet))
                             .CalculateTasks(False, ServiceInfos.UpdateOption.All)
                         End With
                         RefreshRows()

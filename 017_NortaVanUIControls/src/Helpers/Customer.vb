@@ -83,7 +83,7 @@ Public Class Customer : Inherits NortaVan.UI.BaseObjects.RecordEditorHelper
                     Dim regex_MatchedTrue_12345678901 = System.Text.RegularExpressions.Regex.Match(oTextControl.EditValue, "([0-9]{10})")
                     If Not regex_MatchedTrue_12345678901.Success Then
                         Dim msg = $"Ο τηλεφωνικός αριθμός {oTextControl.EditValue} δεν είναι σωστός ."
-                        NortaVan.UI.UiHelper.ShowMessageBox("Ελεγχος τηλεφωνικών αριθμών", msg, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        NortaVan.UI.Controls.UiHelper.ShowMessageBox("Ελεγχος τηλεφωνικών αριθμών", msg, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         e.Cancel = True
                         Return
                     End If
@@ -102,11 +102,11 @@ Public Class Customer : Inherits NortaVan.UI.BaseObjects.RecordEditorHelper
                     Catch ex As Exception
                         ' After a query error the list stays empty, so the value is accepted
                         ' without the duplicate warning.
-                        NortaVan.UI.UiHelper.ShowMessageBox("Ειδοποίηση", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        NortaVan.UI.Controls.UiHelper.ShowMessageBox("Ειδοποίηση", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End Try
                     If (cust_Ids.Count > 0) Then
                         Dim msg = $"Θέλετε να συνεχίσετε ?" & vbNewLine & $"Το τηλέφωνο {oTextControl.Text} χρησιμοποιείται ήδη από τους παρακάτω πελάτες" & vbNewLine + String.Join(vbNewLine, cust_Ids.ToArray)
-                        Dim msgResult = NortaVan.UI.UiHelper.ShowMessageBox("Ελεγχος τηλεφωνικών αριθμών", msg, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                        Dim msgResult = NortaVan.UI.Controls.UiHelper.ShowMessageBox("Ελεγχος τηλεφωνικών αριθμών", msg, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                         If msgResult = DialogResult.Yes Then
                             e.Cancel = False
                         Else
@@ -248,7 +248,7 @@ Public Class Customer : Inherits NortaVan.UI.BaseObjects.RecordEditorHelper
                     If (Object.Equals(oItem, Nothing) OrElse Object.Equals(oItem.Pricelist, Nothing)) Then Exit Select
                     ' Only a price list with a non-empty OID triggers the prompt.
                     If (Not Object.Equals(oItem.Pricelist.OID, Guid.Empty)) Then
-                        Dim msgResult = NortaVan.UI.UiHelper.ShowMessageBox("Αλλαγή τιμοκαταλόγου", "Η αλλαγή περιοχής θα αλλάξει και τον τιμοκατάλογο του πελάτη.", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                        Dim msgResult = NortaVan.UI.Controls.UiHelper.ShowMessageBox("Αλλαγή τιμοκαταλόγου", "Η αλλαγή περιοχής θα αλλάξει και τον τιμοκατάλογο του πελάτη.", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                         If msgResult = DialogResult.Yes Then
                             ' The region stays changed whatever the answer. Only the price list
                             ' depends on Yes.

@@ -56,7 +56,7 @@ Namespace Helpers
                 .TitleOptions.Pattern = "{Title}"
                 Dim attribute As New DevExpress.XtraMap.MapItemAttribute()
                 attribute.Name = "Title"
-                attribute.Value = CType(Editor.datasource, Polygon).DESCRIPTION
+                attribute.Value = CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.Polygon).DESCRIPTION
                 .Attributes.Add(attribute)
             End With
             ' Colours follow the title so a new shape looks like loaded ones.
@@ -68,7 +68,7 @@ Namespace Helpers
         Private Sub OnMapItemEditing(ByVal sender As Object, ByVal e As DevExpress.XtraMap.MapItemEditingEventArgs)
             ' Runs on every editing step, so the record's Shape keeps the WKT of the path being
             ' edited. The hit item must be a MapPath.
-            CType(Editor.datasource, Polygon).Shape = CType(CType(e.AdditionalInfo, DevExpress.XtraMap.EditableItemHitInfo).Item, DevExpress.XtraMap.MapPath).ExportToWkt()
+            CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.Polygon).Shape = CType(CType(e.AdditionalInfo, DevExpress.XtraMap.EditableItemHitInfo).Item, DevExpress.XtraMap.MapPath).ExportToWkt()
         End Sub
 
         Private Sub OnMapItemEdited(ByVal sender As Object, ByVal e As DevExpress.XtraMap.MapItemEditedEventArgs)
@@ -86,10 +86,10 @@ Namespace Helpers
         ''' </summary>
         Private Sub ApplyColors(ByVal item As DevExpress.XtraMap.MapItem)
             If Not Equals(Editor.datasource, Nothing) Then
-                If Not Equals(CType(Editor.datasource, Polygon).COLOR, Nothing) Then
+                If Not Equals(CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.Polygon).COLOR, Nothing) Then
                     ' COLOR holds a packed ARGB integer. For example, -16776961 (&HFF0000FF) gives
                     ' opaque blue.
-                    item.Fill = System.Drawing.Color.FromArgb(CInt(CType(Editor.datasource, Polygon).COLOR))
+                    item.Fill = System.Drawing.Color.FromArgb(CInt(CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.Polygon).COLOR))
                     ' Alpha 120 of 255 gives a semi-transparent gray outline.
                     item.Stroke = System.Drawing.Color.FromArgb(120, System.Drawing.Color.Gray)
                 End If
@@ -101,12 +101,12 @@ Namespace Helpers
         ''' </summary>
         Private Sub ApplyCaption(ByVal item As DevExpress.XtraMap.MapItem)
             If Not Equals(Editor.datasource, Nothing) Then
-                If Not Equals(CType(Editor.datasource, Polygon).DESCRIPTION, Nothing) Then
+                If Not Equals(CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.Polygon).DESCRIPTION, Nothing) Then
                     With CType(item, DevExpress.XtraMap.MapShape)
                         .TitleOptions.Pattern = "{Title}"
                         Dim attribute As New DevExpress.XtraMap.MapItemAttribute()
                         attribute.Name = "Title"
-                        attribute.Value = CType(Editor.datasource, Polygon).DESCRIPTION
+                        attribute.Value = CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.Polygon).DESCRIPTION
                         .Attributes.Add(attribute)
                     End With
                 End If

@@ -271,7 +271,7 @@ Namespace Helpers
 
                 ' Lists only templates whose Query OID is Guid.Empty, read through the message's
                 ' own session.
-                For Each Template As NortaVan.Data.PersistentObjects.Model.MessageTemplate In New DevExpress.Xpo.XPQuery(Of MessageTemplate)(uow).Where(Function(t) t.Query.OID = System.Guid.Empty).ToList
+                For Each Template As NortaVan.Data.PersistentObjects.Model.MessageTemplate In New DevExpress.Xpo.XPQuery(Of Data.PersistentObjects.Model.MessageTemplate)(uow).Where(Function(t) t.Query.OID = System.Guid.Empty).ToList
                     Dim TemplateItem As New DevExpress.Utils.Menu.DXMenuItem
                     With TemplateItem
                         .Caption = Template.DESCRIPTION
@@ -316,7 +316,7 @@ Namespace Helpers
                 End If
 
 
-                For Each Template As NortaVan.Data.PersistentObjects.Model.MessageTemplate In New DevExpress.Xpo.XPQuery(Of MessageTemplate)(Me.uow).Where(Function(t) t.Query.OID = System.Guid.Empty).ToList
+                For Each Template As NortaVan.Data.PersistentObjects.Model.MessageTemplate In New DevExpress.Xpo.XPQuery(Of Data.PersistentObjects.Model.MessageTemplate)(Me.uow).Where(Function(t) t.Query.OID = System.Guid.Empty).ToList
                     Dim TemplateItem As New DevExpress.Utils.Menu.DXMenuItem
                     With TemplateItem
                         .Caption = Template.DESCRIPTION

@@ -47,7 +47,7 @@ Namespace Layers
 
                 ' Plan.Polygons holds polygon OIDs as strings, so each OID is converted to text to
                 ' match. Polygons with no Shape are left out.
-                Dim ruas = (From qi In New XPQuery(Of Polygon)(uow) Where qi.Shape IsNot Nothing AndAlso Plan.Polygons.Contains(qi.OID.ToString)).ToList()
+                Dim ruas = (From qi In New XPQuery(Of Data.PersistentObjects.Model.Polygon)(uow) Where qi.Shape IsNot Nothing AndAlso Plan.Polygons.Contains(qi.OID.ToString)).ToList()
                 For Each r In ruas
                     ' Shape is well-known text read with SRID 4326 (WGS 84). The Id is the
                     ' polygon's position in the query result.
@@ -64,8 +64,8 @@ Namespace Layers
                         ' Tag holds the Polygon object itself, so map consumers can reach it from
                         ' the item.
                         s.Attributes.Add(New DXMap.MapItemAttribute() With {.Name = "Tag", .Value = ponto.Tag})
-                        s.Attributes.Add(New DXMap.MapItemAttribute() With {.Name = "Title", .Value = CType(ponto.Tag, Polygon).DESCRIPTION})
-                        s.Attributes.Add(New DXMap.MapItemAttribute() With {.Name = "PolygonID", .Value = CType(ponto.Tag, Polygon).OID.ToString})
+                        s.Attributes.Add(New DXMap.MapItemAttribute() With {.Name = "Title", .Value = CType(ponto.Tag, Data.PersistentObjects.Model.Polygon).DESCRIPTION})
+                        s.Attributes.Add(New DXMap.MapItemAttribute() With {.Name = "PolygonID", .Value = CType(ponto.Tag, Data.PersistentObjects.Model.Polygon).OID.ToString})
                         s = Nothing
 
                     Catch ex As Exception

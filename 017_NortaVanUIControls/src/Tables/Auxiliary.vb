@@ -7,7 +7,7 @@ Namespace Tables
     <Microsoft.VisualBasic.CompilerServices.DesignerGenerated>
     <DataContract>
     Public Class Size
-        Inherits NortaVan.UI.Controls.Tables.Auxiliary
+        Inherits Auxiliary
 
         ''' <summary>
         ''' Short limits the value to -32768 through 32767.

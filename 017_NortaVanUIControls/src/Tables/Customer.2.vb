@@ -1,7 +1,6 @@
 Imports System.Runtime.Serialization
 Namespace Tables
 
-        <DataContract>
 		Partial Public Class Customer
             ''' <summary>
             ''' Only members marked DataMember are serialized, including any added in other parts of
@@ -36,8 +35,6 @@ Namespace Tables
             Public Property TaxId As String
             <DataMember>
             Public Property RegNumbers As String
-            <DataMember>
-            Public Property Email As String
             <DataMember>
             Public Property ContactPerson As String
             <DataMember>

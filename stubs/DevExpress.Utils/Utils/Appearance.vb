@@ -164,6 +164,10 @@ Namespace DevExpress.Utils
             Return g.MeasureString(If(text, ""), Font, If(width > 0, width, Integer.MaxValue))
         End Function
 
+        Public Function CalcTextSizeInt(cache As DevExpress.Utils.Drawing.GraphicsCache, text As String, width As Integer) As Size
+            Return CalcTextSizeInt(cache.Graphics, text, width)
+        End Function
+
         Public Function CalcTextSizeInt(g As Graphics, text As String, width As Integer) As Size
             Return Size.Ceiling(CalcTextSize(g, text, width))
         End Function

@@ -78,6 +78,9 @@ Namespace DevExpress.Utils.Svg
         Public Sub New(image As SvgImage)
             _image = image
         End Sub
+        Public Sub New(data As Byte())
+            _image = New SvgImage(New IO.MemoryStream(data))
+        End Sub
         Public Shared Function Create(image As SvgImage) As SvgBitmap
             Return New SvgBitmap(image)
         End Function
@@ -106,6 +109,13 @@ Namespace DevExpress.Utils
         Inherits List(Of Image)
 
         Private ReadOnly _keys As New Dictionary(Of Integer, String)
+
+        ''' Adds the image under a key and gives back its index.
+        Public Overloads Function Add(image As Image, key As String) As Integer
+            MyBase.Add(image)
+            SetKeyName(Count - 1, key)
+            Return Count - 1
+        End Function
 
         Public Sub SetKeyName(index As Integer, name As String)
             _keys(index) = name

@@ -533,6 +533,11 @@ Namespace DevExpress.Utils.Filtering
 
     Public Class FilteringUIContext
         Inherits Component
+        Public Sub New()
+        End Sub
+        Public Sub New(container As IContainer)
+            container?.Add(Me)
+        End Sub
         Public Property Control As Object
         Public Property ModelType As Type
         Public Property ParentViewModel As Object

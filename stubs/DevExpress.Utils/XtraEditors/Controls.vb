@@ -134,6 +134,20 @@ Namespace DevExpress.XtraEditors.Controls
             Me.Kind = kind
         End Sub
 
+        Public Sub New(kind As ButtonPredefines, image As Image)
+            Me.New(kind, image, Nothing)
+        End Sub
+
+        ''' The button's image (ImageOptions.Image).
+        Public Property Image As Image
+            Get
+                Return ImageOptions.Image
+            End Get
+            Set(value As Image)
+                ImageOptions.Image = value
+            End Set
+        End Property
+
         Public Sub New(kind As ButtonPredefines, image As Image, superTip As SuperToolTip)
             Me.Kind = kind
             ImageOptions.Image = image

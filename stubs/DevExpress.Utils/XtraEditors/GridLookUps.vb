@@ -11,6 +11,26 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property PopupFilterMode As Integer
         Public Property ShowAddNewButton As Boolean
 
+        ''' The popup's grid view (XtraGrid's GridView, made by name since Utils cannot reference XtraGrid).
+        Private _View As Object
+        Public Property View As Object
+            Get
+                If _View Is Nothing Then _View = Activator.CreateInstance(Type.GetType("DevExpress.XtraGrid.Views.Grid.GridView, DevExpress.XtraGrid", True))
+                Return _View
+            End Get
+            Set(value As Object)
+                _View = value
+            End Set
+        End Property
+        Public Property PopupView As Object
+            Get
+                Return View
+            End Get
+            Set(value As Object)
+                View = value
+            End Set
+        End Property
+
         ''' The grid view's columns come from the data source (the view itself is XtraGrid's).
         Public Sub PopulateViewColumns()
         End Sub

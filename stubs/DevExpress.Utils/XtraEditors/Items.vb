@@ -83,7 +83,19 @@ Namespace DevExpress.XtraEditors.Controls
             Me.New(value, description, state)
             Me.Enabled = enabled
         End Sub
+        Private _checkState As CheckState
+        ''' Raised when the state changes, so the list that holds the item shows it and raises its ItemCheck.
+        Friend Event CheckStateChanged As EventHandler
         Public Property CheckState As CheckState
+            Get
+                Return _checkState
+            End Get
+            Set(value As CheckState)
+                If value = _checkState Then Return
+                _checkState = value
+                RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property Checked As Boolean
             Get
                 Return CheckState = CheckState.Checked

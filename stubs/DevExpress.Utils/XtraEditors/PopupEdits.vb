@@ -95,22 +95,20 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
 
     Public Class RepositoryItemImageComboBox
-        Inherits RepositoryItemPopupBase
+        Inherits RepositoryItemComboBox
 
         Public Sub New()
             AddHandler Items.CollectionChanged, Sub() OwnerEdit?.OnPropertiesChanged()
         End Sub
 
-        Public ReadOnly Property Items As New ImageComboBoxItemCollection()
+        Public Shadows ReadOnly Property Items As New ImageComboBoxItemCollection()
         Public Property SmallImages As Object
         Public Property LargeImages As Object
         Public Property GlyphAlignment As HorzAlignment
-        Public Property Sorted As Boolean
-        Public Property DropDownRows As Integer = 7
 
-        Public Event SelectedIndexChanged As EventHandler
+        Public Shadows Event SelectedIndexChanged As EventHandler
 
-        Friend Sub RaiseSelectedIndexChanged(sender As Object)
+        Friend Shadows Sub RaiseSelectedIndexChanged(sender As Object)
             RaiseEvent SelectedIndexChanged(sender, EventArgs.Empty)
         End Sub
 
@@ -252,7 +250,13 @@ Namespace DevExpress.XtraEditors
         Public Overrides Sub PerformClick(button As EditorButton)
             If button IsNot Nothing AndAlso button.Enabled AndAlso (button.Kind = ButtonPredefines.Combo OrElse button.Kind = ButtonPredefines.DropDown) AndAlso
                Properties.Buttons.IndexOf(button) = 0 Then
-                If IsPopupOpen Then ClosePopup() Else ShowPopup()
+                If IsPopupOpen Then
+                    ClosePopup()
+                    Return
+                End If
+                ' The drop-down button is a button too: its click is raised first (the handler may fill the list), then the list opens.
+                MyBase.PerformClick(button)
+                If Not IsPopupOpen Then ShowPopup()
                 Return
             End If
             MyBase.PerformClick(button)

@@ -385,7 +385,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub SetItemChecked(index As Integer, value As Boolean)
             Items(index).CheckState = If(value, CheckState.Checked, CheckState.Unchecked)
-            _list.SetItemChecked(index, value)
         End Sub
 
         Public Function GetItemChecked(index As Integer) As Boolean
@@ -409,8 +408,22 @@ Namespace DevExpress.XtraEditors
             _list.Items.Clear()
             For Each it In Items
                 _list.Items.Add(it, it.CheckState)
+                RemoveHandler it.CheckStateChanged, AddressOf OnItemCheckStateChanged
+                AddHandler it.CheckStateChanged, AddressOf OnItemCheckStateChanged
             Next
             _filling = False
+        End Sub
+
+        ''' An item checked or unchecked by code: the list shows it and ItemCheck is raised, as for a click.
+        Private Sub OnItemCheckStateChanged(sender As Object, e As EventArgs)
+            If _filling Then Return
+            Dim item = CType(sender, CheckedListBoxItem)
+            Dim index = Items.IndexOf(item)
+            If index < 0 OrElse index >= _list.Items.Count Then Return
+            _filling = True
+            _list.SetItemCheckState(index, item.CheckState)
+            _filling = False
+            RaiseEvent ItemCheck(Me, New Controls.ItemCheckEventArgs(index, item.CheckState))
         End Sub
 
         Private Sub OnListItemCheck(sender As Object, e As System.Windows.Forms.ItemCheckEventArgs)
@@ -426,7 +439,9 @@ Namespace DevExpress.XtraEditors
                 e.NewValue = e.CurrentValue
                 Return
             End If
+            _filling = True
             item.CheckState = e.NewValue
+            _filling = False
             RaiseEvent ItemCheck(Me, New Controls.ItemCheckEventArgs(e.Index, e.NewValue))
         End Sub
     End Class

@@ -40,6 +40,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemTimeEdit
         Inherits RepositoryItemBaseSpinEdit
+        Public Property PopupFormSize As Size
         Public Sub New()
             DisplayFormat.FormatType = FormatType.DateTime
             DisplayFormat.FormatString = "T"
@@ -227,6 +228,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemPictureEdit
         Inherits RepositoryItem
+        Public Property Padding As Padding
         Public Property SizeMode As PictureSizeMode
         Public Property PictureStoreMode As PictureStoreMode
         Public Property PictureInterpolationMode As Drawing2D.InterpolationMode

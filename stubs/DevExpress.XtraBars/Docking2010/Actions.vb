@@ -57,9 +57,16 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         End Sub
     End Class
 
-    Public Interface IUIAction
+    Public Interface IHasCaption
         ReadOnly Property Caption As String
+    End Interface
+
+    Public Interface IHasDescription
         ReadOnly Property Description As String
+    End Interface
+
+    Public Interface IUIAction
+        Inherits IHasCaption, IHasDescription
     End Interface
 
     Public Interface IUIAction(Of T)

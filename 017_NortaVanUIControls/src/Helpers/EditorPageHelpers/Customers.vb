@@ -33,7 +33,7 @@ Public Class Customers
                     .Caption = "Λήψη"
                     ' The image resource name must match the enum name, here "New".
                     .Image = ButtonImages.ResourceManager.GetObject(d.ToString)
-                    .ImageOptions.Location = ImageLocation.AboveText
+                    .ImageOptions.Location = DevExpress.XtraBars.Docking2010.ImageLocation.AboveText
                 End With
             End If
             Return _GetFromVat
@@ -46,8 +46,8 @@ Public Class Customers
         If e.Button Is GetFromVat Then
             Try
 
-                Dim res As VATResult
-                res = SearchVat.Search("<username>", "<password>", "000000000", "000000000")
+                Dim res As ElbeZo.VATResult
+                res = ElbeZo.Search.Execute("<username>", "<password>", "000000000", "000000000")
 
 
                 If Not Object.Equals(res, Nothing) Then

@@ -54,7 +54,7 @@ Namespace Helpers.EditorPageHelpers
                             ' Each related object is fetched again through uow by its OID, because
                             ' the new line must reference an object from its own session and not
                             ' the source's. A line with no Carpet throws here.
-                            .Carpet = DirectCast(uow.GetObjectByKey(GetType(Carpet), o.Carpet.OID), Carpet)
+                            .Carpet = DirectCast(uow.GetObjectByKey(GetType(Data.PersistentObjects.Model.Carpet), o.Carpet.OID), Data.PersistentObjects.Model.Carpet)
                             .Delivery = d
                             .Discount = o.Discount
                             .DiscountRate = o.DiscountRate

@@ -198,7 +198,7 @@ Namespace Helpers.EditorPageHelpers
                         splash = SplashScreenManager.ShowOverlayForm(Editor.FindForm())
                         ' One token is fetched for all POS payments and reused for both the sale
                         ' and the session calls.
-                        Dim token = Await General.Token(dbHelper.Defaults.CurrentDevice.POS.ACQuirer.TokenPath, dbHelper.Defaults.CurrentDevice.POS.ACQuirer.UserName, dbHelper.Defaults.CurrentDevice.POS.ACQuirer.Password)
+                        Dim token = Await Utils.Viva.General.Token(dbHelper.Defaults.CurrentDevice.POS.ACQuirer.TokenPath, dbHelper.Defaults.CurrentDevice.POS.ACQuirer.UserName, dbHelper.Defaults.CurrentDevice.POS.ACQuirer.Password)
 
                         ' ToList takes a fixed list, because the loop changes each payment and
                         ' commits.
@@ -215,7 +215,7 @@ Namespace Helpers.EditorPageHelpers
                                     p.signature = mySignature.payload.authorizationSignature.signature
                                     .sessionId = p.SessionID.Value.ToString
                                     .terminalId = dbHelper.Defaults.CurrentDevice.POS.TerminalID
-                                    .cashRegisterId = CType(dbHelper.Defaults.CurrentDevice, Auxiliary).DESCRIPTION
+                                    .cashRegisterId = CType(dbHelper.Defaults.CurrentDevice, Data.PersistentObjects.Model.Auxiliary).DESCRIPTION
                                     ' The amount is taken from the fourth semicolon-separated
                                     ' field of the signed input, so the terminal receives the same
                                     ' amount text that was signed. Input with fewer than four

@@ -142,13 +142,13 @@ Namespace Helpers.EditorPageHelpers
                     ' The menu lists pricelists whose collaborator OID is Guid.Empty, plus those
                     ' of the accepter's collaborator. Lists that are not ENABLED are dropped
                     ' below.
-                    Lists = New XPQuery(Of Model.Pricelist)(dbHelper.NewUnitOfWork).Where(Function(pp) pp.Collaborator.OID = Guid.Empty OrElse pp.Collaborator.OID = CType(Editor.Datasource, Model.Delivery).ACCEPTER.Collaborator.OID).ToList
+                    Lists = New XPQuery(Of Model.Pricelist)(Data.Controler.dbHelper.NewUnitOfWork).Where(Function(pp) pp.Collaborator.OID = Guid.Empty OrElse pp.Collaborator.OID = CType(Editor.Datasource, Model.Delivery).ACCEPTER.Collaborator.OID).ToList
 
                 Else
                     ' This is reached only when there is no editor. In that case, only pricelists
                     ' with an empty collaborator OID are offered.
                     If EditorIsNull = useActionGroupObjects Then
-                        Lists = New XPQuery(Of Model.Pricelist)(dbHelper.NewUnitOfWork).Where(Function(pp) pp.Collaborator.OID = Guid.Empty).ToList
+                        Lists = New XPQuery(Of Model.Pricelist)(Data.Controler.dbHelper.NewUnitOfWork).Where(Function(pp) pp.Collaborator.OID = Guid.Empty).ToList
 
                     End If
                 End If
@@ -239,7 +239,7 @@ Namespace Helpers.EditorPageHelpers
                     .Discount = Math.Round((.GrossAmount * .DiscountRate) / 100, 2)
                     .NetAmount = .GrossAmount - .Discount
                     .PreTaxAmount = .NetAmount + .OtherCharges
-                    .Tax = Math.Round(.PreTaxAmount * dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
+                    .Tax = Math.Round(.PreTaxAmount * Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
                     .PayableAmount = .PreTaxAmount + .Tax
                     .Total = .PayableAmount - .Deposit
                 End With

@@ -26,7 +26,7 @@ Imports OsrmClient
 
 Namespace Helpers.EditorPageHelpers
 
-    <oHelperInfos(GetType(FiscalPrinter))>
+    <oHelperInfos(GetType(Data.PersistentObjects.Model.FiscalPrinter))>
     Public Class FiscalPrinters
         Inherits EditorPageHelper
 
@@ -34,7 +34,7 @@ Namespace Helpers.EditorPageHelpers
             MyBase.New(Page)
         End Sub
 
-        Private ReadOnly Property Datasource As FiscalPrinter
+        Private ReadOnly Property Datasource As Data.PersistentObjects.Model.FiscalPrinter
             Get
                 Return Page.EditorControl.Datasource
             End Get

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms.MethodInvoker
 Imports NortaVan.Data.Controler
 Imports NortaVan.Data.PersistentObjects
 Imports NortaVan.UI.BaseObjects
@@ -31,7 +30,7 @@ Namespace Helpers.EditorPageHelpers
 
             ' Only devices marked as POS listen to the scanner. A ScannerException while
             ' subscribing is shown to the user, and the page still gets its buttons.
-            If dbHelper.Defaults.CurrentDevice.UseAsPOS Then
+            If Data.Controler.dbHelper.Defaults.CurrentDevice.UseAsPOS Then
                 Try
                     AddHandler UiHelper.MyScanHelper.OnDataReceived, AddressOf Receipts_Barcode_DataReceived
                 Catch ex As ScannerException
@@ -108,7 +107,7 @@ Namespace Helpers.EditorPageHelpers
                 Dim op As CriteriaOperator = CriteriaOperator.Parse(String.Format("OID='{0}'", Invoice.OID.ToString))
                 Dim xpcs As New XPObjectSource()
                 With xpcs
-                    .ConnectionString = dbHelper.GetConnectionString(dbHelper.Defaults.CurrentProfile)
+                    .ConnectionString = Data.PersistentObjects.dbHelper.GetConnectionString(Data.PersistentObjects.dbHelper.Defaults.CurrentProfile)
                     .SetEntityType(GetType(Model.InterTrans))
                     .Filter = op
                 End With
@@ -259,7 +258,7 @@ Namespace Helpers.EditorPageHelpers
                 Dim op As CriteriaOperator = CriteriaOperator.Parse(String.Format("OID='{0}'", Invoice.OID.ToString))
                 Dim xpcs As New XPObjectSource()
                 With xpcs
-                    .ConnectionString = dbHelper.GetConnectionString(dbHelper.Defaults.CurrentProfile)
+                    .ConnectionString = Data.PersistentObjects.dbHelper.GetConnectionString(Data.PersistentObjects.dbHelper.Defaults.CurrentProfile)
                     .SetEntityType(GetType(Model.InterTrans))
                     .Filter = op
                 End With

@@ -4,7 +4,7 @@ Imports NortaVan.Data.PersistentObjects.Model
 Imports NortaVan.UI.BaseObjects
 
 Namespace Helpers.EditorPageHelpers
-    <oHelperInfos(GetType(Roll))>
+    <oHelperInfos(GetType(Data.PersistentObjects.Model.Roll))>
     Public Class Rolls
         Inherits EditorPageHelper
 
@@ -23,7 +23,7 @@ Namespace Helpers.EditorPageHelpers
             If CType(e.Button, WindowsUIButton).Tag = Buttons.Lookups Then
                 Try
                     ' A Datasource that is not a Roll throws here and is reported below.
-                    Dim oObject As Roll = Page.Datasource
+                    Dim oObject As Data.PersistentObjects.Model.Roll = Page.Datasource
                 Catch ex As Exception
                     UiHelper.ShowMessageBox("Εκτύπωση ετικετών", ex.Message)
                 End Try

@@ -8,7 +8,7 @@ Namespace Helpers.EditorPageHelpers
     ''' <summary>
     ''' Editor-page helper for SmsMessage records that adds a Send button to the page.
     ''' </summary>
-    <oHelperInfos(GetType(SmsMessage))> Public Class SmsMessages
+    <oHelperInfos(GetType(Data.PersistentObjects.Model.SmsMessage))> Public Class SmsMessages
 
 
         Inherits EditorPageHelper
@@ -119,9 +119,9 @@ Namespace Helpers.EditorPageHelpers
 
 #Region "Properties"
 
-        Private ReadOnly Property dbMessage As SmsMessage
+        Private ReadOnly Property dbMessage As Data.PersistentObjects.Model.SmsMessage
             Get
-                Return CType(Page.Datasource, SmsMessage)
+                Return CType(Page.Datasource, Data.PersistentObjects.Model.SmsMessage)
             End Get
 
         End Property

@@ -29,7 +29,7 @@ Public Class Trackings
                                                         ' The action is enabled only while at least one
                                                         ' Tracking record has Provider 2; HideWhenDisabled
                                                         ' hides it otherwise.
-                                                        Return dbHelper.NewUnitOfWork.Query(Of Model.Tracking)().Where(Function(x) x.Provider = 2).Count > 0
+                                                        Return Data.Controler.dbHelper.NewUnitOfWork.Query(Of Model.Tracking)().Where(Function(x) x.Provider = 2).Count > 0
                                                     End Function, AddressOf ExportActionFunction)
                 With _TruckIDAction
                     .Caption = "Οχήματα"

@@ -50,8 +50,8 @@ Namespace Helpers.EditorPageHelpers
 
         Public Sub OnButtonClick(sender As Object, e As ButtonEventArgs)
             If e.Button Is Edit Then
-                Dim cnxstr = dbHelper.GetConnectionString(dbHelper.Defaults.CurrentProfile)
-                Dim profile As dbProfile = dbHelper.Defaults.CurrentProfile
+                Dim cnxstr = Data.PersistentObjects.dbHelper.GetConnectionString(Data.PersistentObjects.dbHelper.Defaults.CurrentProfile)
+                Dim profile As Data.Controler.dbProfile = Data.Controler.dbHelper.Defaults.CurrentProfile
                 ' Uses Windows authentication against the current profile's server and database,
                 ' so no user name or password is passed.
                 Dim cnx As New MsSqlConnectionParameters(profile.ServerName, profile.Database, Nothing, Nothing, MsSqlAuthorizationType.Windows)
@@ -78,13 +78,13 @@ Namespace Helpers.EditorPageHelpers
             End If
         End Sub
 
-        Private Function CreateQueryBuilderRunner(dbSchema As DBSchema, sqlDataConnection As SqlDataConnection, context As QueryBuilderEditQueryContext) As QueryBuilderRunner
+        Private Function CreateQueryBuilderRunner(dbSchema As DevExpress.DataAccess.Sql.DBSchema, sqlDataConnection As SqlDataConnection, context As QueryBuilderEditQueryContext) As QueryBuilderRunner
             Return New QueryBuilderRunner(dbSchema, sqlDataConnection, context)
         End Function
 
         Public Function canEditFunction() As Boolean
             ' Editing is allowed only when QueryTxt is set.
-            Return Not Object.Equals(CType(Page.Datasource, Query).QueryTxt, Nothing)
+            Return Not Object.Equals(CType(Page.Datasource, Data.PersistentObjects.Model.Query).QueryTxt, Nothing)
 
         End Function
 

@@ -69,9 +69,9 @@ Public Class Appointment
             If [Object].Equals(_YearsPopUpAction, Nothing) Then
                 ' Both the menu and each year entry check the role every time they are evaluated,
                 ' so a role change takes effect without rebuilding the menu.
-                _YearsPopUpAction = New DelegatePopupMenuAction(Function() (dbHelper.Defaults.CurrentUser.Role = UserRole.Admin _
-                                                                              OrElse dbHelper.Defaults.CurrentUser.Role = UserRole.Manager _
-                                                                              OrElse dbHelper.Defaults.CurrentUser.Role = UserRole.SA))
+                _YearsPopUpAction = New DelegatePopupMenuAction(Function() (dbHelper.Defaults.CurrentUser.Role = NortaVan.Core.General.UserRole.Admin _
+                                                                              OrElse dbHelper.Defaults.CurrentUser.Role = NortaVan.Core.General.UserRole.Manager _
+                                                                              OrElse dbHelper.Defaults.CurrentUser.Role = NortaVan.Core.General.UserRole.SA))
                 With _YearsPopUpAction
                     .Caption = "Ετη"
                     .Behavior = ActionBehavior.HideBarOnClick Or ActionBehavior.UpdateBarOnClick
@@ -92,9 +92,9 @@ Public Class Appointment
 
 
                     For Each y In yList
-                        Dim a As New DelegateAction(Function() dbHelper.Defaults.CurrentUser.Role = UserRole.Admin _
-                                                           OrElse dbHelper.Defaults.CurrentUser.Role = UserRole.Manager _
-                                                           OrElse dbHelper.Defaults.CurrentUser.Role = UserRole.SA, _
+                        Dim a As New DelegateAction(Function() dbHelper.Defaults.CurrentUser.Role = NortaVan.Core.General.UserRole.Admin _
+                                                           OrElse dbHelper.Defaults.CurrentUser.Role = NortaVan.Core.General.UserRole.Manager _
+                                                           OrElse dbHelper.Defaults.CurrentUser.Role = NortaVan.Core.General.UserRole.SA, _
                                                            Sub()
                                                                Dim Splash As IOverlaySplashScreenHandle = Nothing
                                                                Try
@@ -219,7 +219,7 @@ Public Class Appointment
         Dim results As IList
         Try
             i.gridControl.DataSource = Nothing
-            results = Await Task.Run(Function() GetData(Seazon))
+            results = Await System.Threading.Tasks.Task.Run(Function() GetData(Seazon))
             i.gridControl.DataSource = results
         Catch ex As Exception
             Throw ex

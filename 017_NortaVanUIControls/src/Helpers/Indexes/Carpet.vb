@@ -86,7 +86,7 @@ Namespace Helpers.Indexes
                     .Caption = Captions.Buttons.ResourceManager.GetString(r.ToString)
                     .Image = Images.ButtonImages.ResourceManager.GetObject(r.ToString)
                     .Tag = r
-                    .ImageLocation = ImageLocation.Default
+                    .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.Default
                 End With
                 Index.Page.Buttons.Add(NewButton)
             Next
@@ -203,13 +203,13 @@ Namespace Helpers.Indexes
                     Try
                         Return CType(Incoming.Receipt, Data.PersistentObjects.Model.Invoice).ACCEPTER.Pricelist
                     Catch ex As Exception
-                        Return dbHelper.Defaults.GetDefaultValue(Of Data.PersistentObjects.Model.Pricelist)(Carpet.Session, "Pricelist")
+                        Return dbHelper.Defaults.GetDefaultValue(Carpet.Session, "Pricelist")
                     End Try
                 Else
-                    Return dbHelper.Defaults.GetDefaultValue(Of Data.PersistentObjects.Model.Pricelist)(Carpet.Session, "Pricelist")
+                    Return dbHelper.Defaults.GetDefaultValue(Carpet.Session, "Pricelist")
                 End If
             Else
-                Return dbHelper.Defaults.GetDefaultValue(Of Data.PersistentObjects.Model.Pricelist)(Carpet.Session, "Pricelist")
+                Return dbHelper.Defaults.GetDefaultValue(Carpet.Session, "Pricelist")
             End If
         End Function
 
@@ -262,7 +262,7 @@ Namespace Helpers.Indexes
                         .Orientation = Orientation.Vertical
                         ' 50 px per button plus 50, for example 5 seasons plus "all" gives 6 × 50
                         ' + 50 = 350.
-                        .Size = New Size(180, .Buttons.Count * 50 + 50)
+                        .Size = New System.Drawing.Size(180, .Buttons.Count * 50 + 50)
                         .WrapButtons = True
                         .ContentAlignment = Drawing.ContentAlignment.TopLeft
                         .Padding = New Padding(10)
@@ -290,7 +290,7 @@ Namespace Helpers.Indexes
         End Function
         Function canShowSeazonsAction() As Boolean
             Select Case dbHelper.Defaults.CurrentUser.Role
-                Case UserRole.Admin, UserRole.Operator, UserRole.SuperUser
+                Case NortaVan.Core.General.UserRole.Admin, NortaVan.Core.General.UserRole.Operator, NortaVan.Core.General.UserRole.SuperUser
                     Return True
                 Case Else
                     Return False

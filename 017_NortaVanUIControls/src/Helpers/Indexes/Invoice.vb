@@ -104,7 +104,7 @@ Namespace Helpers.Indexes
             Dim p1 As New WindowsUIButtonPanel
             With p1
                ' Only ExtAccApp.APP adds a button. Any other value leaves the panel empty.
-               Select Case CType(dbHelper.Defaults.CurrentDevice, Device).Branch.Company.exGaccApp
+               Select Case CType(Data.Controler.dbHelper.Defaults.CurrentDevice, Model.Device).Branch.Company.exGaccApp
                   Case ExtAccApp.APP
                      Dim ESEX As New WindowsUIButton With {.Caption = "Εσοδα έξοδα"}
                      AddHandler ESEX.Click, AddressOf Button_ExportToUnionEsEx_Click
@@ -113,7 +113,7 @@ Namespace Helpers.Indexes
                .Orientation = Orientation.Vertical
                ' The height is 50 per button plus 50, so one button gives 100 and an empty panel
                ' gives 50.
-               .Size = New Size(100, p1.Buttons.Count * 50 + 50)
+               .Size = New System.Drawing.Size(100, p1.Buttons.Count * 50 + 50)
                .WrapButtons = True
                .ContentAlignment = Drawing.ContentAlignment.TopCenter
                .Padding = New Padding(10)
@@ -149,7 +149,7 @@ Namespace Helpers.Indexes
 
          ' IIf evaluates both branches. The company sync path is used when set, otherwise the
          ' application folder.
-         Dim dname As String = CStr(IIf(Not String.IsNullOrEmpty(CType(dbHelper.Defaults.CurrentDevice, Device).Branch.Company.App_SynchPath), CType(dbHelper.Defaults.CurrentDevice, Device).Branch.Company.App_SynchPath, Application.StartupPath))
+         Dim dname As String = CStr(IIf(Not String.IsNullOrEmpty(CType(Data.Controler.dbHelper.Defaults.CurrentDevice, Model.Device).Branch.Company.App_SynchPath), CType(Data.Controler.dbHelper.Defaults.CurrentDevice, Model.Device).Branch.Company.App_SynchPath, Application.StartupPath))
          ' The name is "<folder>\Log_<first PUBLISHED>_<last PUBLISHED>.dat" in yyyyMMdd form. The
          ' writer opens with append False, so exporting the same range again overwrites the
          ' earlier file.
@@ -182,7 +182,7 @@ Namespace Helpers.Indexes
       End Sub
 
       Private Function canShowExportAction() As Boolean
-         With CType(dbHelper.Defaults.CurrentDevice, Device).Branch.Company
+         With CType(Data.Controler.dbHelper.Defaults.CurrentDevice, Model.Device).Branch.Company
             ' Any nonzero exGaccApp value enables the export action, even one for which the panel
             ' adds no button.
             Return CBool(.exGaccApp)

@@ -120,7 +120,7 @@ Namespace Helpers.Indexes
                     .Orientation = System.Windows.Forms.Orientation.Vertical
                     ' Each button gets 50 px of height plus one extra slot. For example, three
                     ' years plus "All" gives 4 * 50 + 50 = 250.
-                    .Size = New Size(180, .Buttons.Count * 50 + 50)
+                    .Size = New System.Drawing.Size(180, .Buttons.Count * 50 + 50)
                     .WrapButtons = True
                     .ContentAlignment = ContentAlignment.TopLeft
                     .Padding = New Padding(10)
@@ -147,7 +147,7 @@ Namespace Helpers.Indexes
 
         Function canShowYearsAction() As Boolean
             Select Case dbHelper.Defaults.CurrentUser.Role
-                Case UserRole.Admin, UserRole.Manager, UserRole.SuperAdmin
+                Case NortaVan.Core.General.UserRole.Admin, NortaVan.Core.General.UserRole.Manager, NortaVan.Core.General.UserRole.SuperAdmin
                     Return True
                 Case Else
                     Return False
@@ -168,9 +168,9 @@ Namespace Helpers.Indexes
             If Seazon = 0 Then
                 ' Seazon 0 loads every Carpet, and any other value loads only that season's
                 ' carpets.
-                list = uow.Query(Of Carpet)().Select(Function(c) c).ToList
+                list = uow.Query(Of Data.PersistentObjects.Model.Carpet)().Select(Function(c) c).ToList
             Else
-                list = uow.Query(Of Carpet)().Where(Function(c) c.Seazon = Seazon).Select(Function(c) c).ToList
+                list = uow.Query(Of Data.PersistentObjects.Model.Carpet)().Where(Function(c) c.Seazon = Seazon).Select(Function(c) c).ToList
             End If
 
             Return list
@@ -190,7 +190,7 @@ Namespace Helpers.Indexes
                 indexControl.GridControl.DataSource = Nothing
                 ' Only the query runs on a pool thread. The grid assignments before and after it
                 ' resume on the UI thread.
-                Dim list As IList = Await Task.Run(Function() GetData(Seazon))
+                Dim list As IList = Await System.Threading.Tasks.Task.Run(Function() GetData(Seazon))
                 indexControl.GridControl.DataSource = list
             Catch ex As Exception
                 UiHelper.ShowMessageBox("Φόρτωση δεδομένων", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -104,7 +104,7 @@ Namespace Helpers.Indexes
                 End If
             End If
 
-            UI.UiHelper.View.ActivateContainer(Page)
+            UI.Controls.UiHelper.View.ActivateContainer(Page)
         End Sub
 
         Sub IndexGrid_DoubleClick(sender As Object, e As EventArgs)
@@ -131,7 +131,7 @@ Namespace Helpers.Indexes
                 Receipt.Reload()
                 Index.GridView.RefreshRow(Index.GridView.FocusedRowHandle)
             End If
-            UI.UiHelper.View.ActivateContainer(Index.Page)
+            UI.Controls.UiHelper.View.ActivateContainer(Index.Page)
         End Sub
 
     End Class
@@ -218,10 +218,10 @@ Namespace Helpers.Indexes
             Try
 
             Catch ex As Exception
-                UI.UiHelper.Manager.ContainerControl.Cursor = Cursors.Default
-                UI.UiHelper.ShowMessageBox("Αποστολή στοιχείων", ex.Message)
+                UI.Controls.UiHelper.Manager.ContainerControl.Cursor = Cursors.Default
+                UI.Controls.UiHelper.ShowMessageBox("Αποστολή στοιχείων", ex.Message)
             Finally
-                UI.UiHelper.Manager.ContainerControl.Cursor = Cursors.Default
+                UI.Controls.UiHelper.Manager.ContainerControl.Cursor = Cursors.Default
             End Try
         End Sub
 

@@ -105,7 +105,7 @@ Namespace Helpers.Indexes
                 Dim gr As GridControl = CopyFromDialog.Controls(1)
                 Dim grv As GridView = gr.MainView
                 If Not Object.Equals(grv.GetFocusedRow, Nothing) Then
-                    Dim tmpl As MessageTemplate = grv.GetFocusedRow
+                    Dim tmpl As Data.PersistentObjects.Model.MessageTemplate = grv.GetFocusedRow
                     OnCopyButtonClick(tmpl.DESCRIPTION, tmpl.Query.QueryTxt, tmpl.Sms)
                     CopyFromDialog.Hide()
                 End If
@@ -243,7 +243,7 @@ Namespace Helpers.Indexes
 
                     End With
 
-                    _CopyFromGrid.DataSource = New DevExpress.Xpo.XPCollection(Of MessageTemplate)(dbHelper.NewUnitOfWork)
+                    _CopyFromGrid.DataSource = New DevExpress.Xpo.XPCollection(Of Data.PersistentObjects.Model.MessageTemplate)(dbHelper.NewUnitOfWork)
 
                     ' A double-click on a template does the same as picking it and pressing OK.
                     AddHandler _CopyFromGrid.DoubleClick, AddressOf CopyFromGrid_DoubleClick
@@ -260,7 +260,7 @@ Namespace Helpers.Indexes
             If (info.InRow OrElse info.InRowCell) Then
                 If Not Object.Equals(grid.GetFocusedRow, Nothing) Then
 
-                    Dim tmpl As MessageTemplate = grid.GetFocusedRow
+                    Dim tmpl As Data.PersistentObjects.Model.MessageTemplate = grid.GetFocusedRow
                     OnCopyButtonClick(tmpl.DESCRIPTION, tmpl.Query.QueryTxt, tmpl.Sms)
                     CopyFromDialog.Hide()
                 End If

@@ -84,13 +84,13 @@ Namespace Helpers.Indexes
     Public Function canShowPhotoFunction() As Boolean
         If Array.Equals(View.GetFocusedRow(), Nothing) Then Return False
 
-        Return Helpers.PhotoHelper.PhotoExists(View.GetFocusedRow())
+        Return PhotoHelper.PhotoExists(View.GetFocusedRow())
     End Function
     Public Sub ShowPhotoActionFunction()
         ' This assumes the focused row is a Delivery. canShowPhotoFunction has already rejected an
         ' empty focus.
         Dim _refDoc As Delivery = View.GetFocusedRow
-        Dim mCouple As New KeyValuePair(Of String, String)(_refDoc.PUBLISHED, Helpers.PhotoHelper.PhotoPath(View.GetFocusedRow))
+        Dim mCouple As New KeyValuePair(Of String, String)(_refDoc.PUBLISHED, PhotoHelper.PhotoPath(View.GetFocusedRow))
         UiHelper.ShowPhotoGroup(Page, mCouple)
     End Sub
 
@@ -131,7 +131,7 @@ Namespace Helpers.Indexes
                 .Orientation = Orientation.Vertical
                 ' Each button gets 50 pixels of height plus 50 extra. For "Ολα" and three years
                 ' that is 4 * 50 + 50 = 250.
-                .Size = New Size(180, .Buttons.Count * 50 + 50)
+                .Size = New System.Drawing.Size(180, .Buttons.Count * 50 + 50)
                 .WrapButtons = True
                 .ContentAlignment = System.Drawing.ContentAlignment.TopLeft
                 .Padding = New Padding(10)
@@ -216,7 +216,7 @@ Namespace Helpers.Indexes
             With _part
                 ' Only Syngrisis adds a button. canShowExportAction hides the action when no
                 ' accounting app is set.
-                Select Case CType(CurrentDevice, Device).Branch.Company.exGaccApp
+                Select Case CType(CurrentDevice, Data.PersistentObjects.Model.Device).Branch.Company.exGaccApp
                     Case Core.General.ExtAccApp.Syngrisis
                         Dim _btn = New WindowsUIButton
                         With _btn
@@ -227,7 +227,7 @@ Namespace Helpers.Indexes
                 End Select
 
                 .Orientation = Orientation.Vertical
-                .Size = New Size(100, .Buttons.Count * 50 + 50)
+                .Size = New System.Drawing.Size(100, .Buttons.Count * 50 + 50)
                 .WrapButtons = True
                 .ContentAlignment = System.Drawing.ContentAlignment.TopCenter
                 .Padding = New Padding(10)
@@ -261,8 +261,8 @@ Namespace Helpers.Indexes
                      Select o.PUBLISHED).Max
 
         '....Αρχειο Αποστολης.....
-        Dim pth As String = IIf(Not String.IsNullOrEmpty(CType(CurrentDevice, Device).Branch.Company.App_SynchPath),
-                                CType(CurrentDevice, Device).Branch.Company.App_SynchPath, Application.StartupPath)
+        Dim pth As String = IIf(Not String.IsNullOrEmpty(CType(CurrentDevice, Data.PersistentObjects.Model.Device).Branch.Company.App_SynchPath),
+                                CType(CurrentDevice, Data.PersistentObjects.Model.Device).Branch.Company.App_SynchPath, Application.StartupPath)
         ' The name has the form Log_yyyyMMdd_yyyyMMdd.dat, from the earliest and latest PUBLISHED.
         ' An export over the same range overwrites the earlier file.
         Dim file As String = String.Format("{0}\Log_{1:yyyyMMdd}_{2:yyyyMMdd}.dat", pth, start, final)
@@ -299,7 +299,7 @@ Namespace Helpers.Indexes
 
     End Sub
     Private Function canShowExportAction() As Boolean
-        Return CType(CurrentDevice, Device).Branch.Company.exGaccApp <> Core.General.ExtAccApp.Unknown
+        Return CType(CurrentDevice, Data.PersistentObjects.Model.Device).Branch.Company.exGaccApp <> Core.General.ExtAccApp.Unknown
     End Function
     Public Async Sub InitCollection(ByVal Seazon As Int16)
         Dim _index As oIndex = DirectCast(DirectCast(DirectCast(Page, DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page).Document, DevExpress.XtraBars.Docking2010.Views.BaseDocument).Control, oIndex)

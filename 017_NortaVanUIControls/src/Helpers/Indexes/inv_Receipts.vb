@@ -22,7 +22,7 @@ Namespace Helpers.Indexes
     ''' Index helper for receipts: opens the receipt editor, offers a photo action and reloads the
     ''' grid by year.
     ''' </summary>
-    <oIndexHelperInfos(GetType(Receipt))>
+    <oIndexHelperInfos(GetType(Data.PersistentObjects.Model.Receipt))>
     Public Class inv_Receipts
         Inherits IndexHelper
         Protected _YearAction As DelegatePopupControlAction
@@ -82,7 +82,7 @@ Namespace Helpers.Indexes
                         Dim btn = bbtn
                         AddHandler btn.Click, AddressOf ButtonYears_Click
                         .Buttons.Add(btn)
-                        Dim years = From c In New XPQuery(Of Receipt)(uow) Group By Key = c.PUBLISHED.Year.ToString() Into Group Select Year = Key
+                        Dim years = From c In New XPQuery(Of Data.PersistentObjects.Model.Receipt)(uow) Group By Key = c.PUBLISHED.Year.ToString() Into Group Select New With {.Year = Key}
 
                         ' Years are grouped as strings, so the sort is textual; for four-digit
                         ' years that matches numeric order. The IsNumeric filter keeps the CShort
@@ -99,7 +99,7 @@ Namespace Helpers.Indexes
                         .Orientation = System.Windows.Forms.Orientation.Vertical
                         ' Height grows with the button count, e.g. 5 buttons give 5 * 50 + 50 =
                         ' 300 pixels.
-                        .Size = New Size(180, .Buttons.Count * 50 + 50)
+                        .Size = New System.Drawing.Size(180, .Buttons.Count * 50 + 50)
                         .WrapButtons = True
                         .ContentAlignment = System.Drawing.ContentAlignment.TopLeft
                         .Padding = New Padding(10)
@@ -129,7 +129,7 @@ Namespace Helpers.Indexes
 
         Public Function canShowYearsAction() As Boolean
             Select Case dbHelper.Defaults.CurrentUser.Role
-                Case UserRole.Administrator, UserRole.QuaneviaViewer, UserRole.Distribution
+                Case NortaVan.Core.General.UserRole.Administrator, NortaVan.Core.General.UserRole.QuaneviaViewer, NortaVan.Core.General.UserRole.Distribution
                     Return True
                 Case Else
 
@@ -147,9 +147,9 @@ Namespace Helpers.Indexes
         Private Function GetData(FinYear As Short) As IList
             ' A year of 0 means no filter and loads every receipt.
             If FinYear = 0 Then
-                Return New XPQuery(Of Receipt)(uow).Select(Function(c) c).ToList
+                Return New XPQuery(Of Data.PersistentObjects.Model.Receipt)(uow).Select(Function(c) c).ToList
             Else
-                Return New XPQuery(Of Receipt)(uow).Where(Function(c) c.PUBLISHED.Year = FinYear).Select(Function(c) c).ToList
+                Return New XPQuery(Of Data.PersistentObjects.Model.Receipt)(uow).Where(Function(c) c.PUBLISHED.Year = FinYear).Select(Function(c) c).ToList
             End If
 
         End Function
@@ -178,7 +178,7 @@ Namespace Helpers.Indexes
         End Function
 
         Public Sub ShowPhotoActionFunction()
-            Dim row = CType(View.GetFocusedRow, Receipt)
+            Dim row = CType(View.GetFocusedRow, Data.PersistentObjects.Model.Receipt)
             ' Key is the published date as text, value is the photo's path.
             Dim k As New KeyValuePair(Of String, String)(CStr(row.PUBLISHED), PhotoHelper.PhotoPath(View.GetFocusedRow))
             Call UiHelper.ShowPhotoGroup(Page, k)

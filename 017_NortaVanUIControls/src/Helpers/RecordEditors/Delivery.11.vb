@@ -77,15 +77,15 @@ Partial Public Class Delivery
 
     Protected Friend Sub ImportChecked(ByVal Rows As List(Of Long))
         Dim Failed As String = ""
-        Dim iCarpets = New List(Of Carpet)
-        iCarpets = (From c As Carpet In Editor.CurrentRow.Session.Query(Of Carpet)() Where Rows.Contains(c.OID) Select c).ToList
+        Dim iCarpets = New List(Of Data.PersistentObjects.Model.Carpet)
+        iCarpets = (From c As Data.PersistentObjects.Model.Carpet In Editor.CurrentRow.Session.Query(Of Data.PersistentObjects.Model.Carpet)() Where Rows.Contains(c.OID) Select c).ToList
 
         ' All or nothing: if any requested OID has no carpet, none are imported. Each carpet is
         ' matched once, so a repeated OID in Rows also makes the counts differ and blocks the
         ' import.
         If Not iCarpets.Count = Rows.Count Then
             Dim strMessage As String = String.Format("Δεν βρέθηκαν {0} είδη", Rows.Count - iCarpets.Count)
-            UI.UiHelper.ShowMessageBox("Εισαγωγή ειδών", strMessage)
+            UI.Controls.UiHelper.ShowMessageBox("Εισαγωγή ειδών", strMessage)
         Else
             For Each aCarpet In iCarpets
                 ' A failure on one carpet shows its message and the loop moves on, so the other
@@ -102,7 +102,7 @@ Partial Public Class Delivery
                         Failed = String.Format("{0},{1}", Failed, aCarpet)
                     End If
                 Catch ex As Exception
-                    UI.UiHelper.ShowMessageBox("Εισαγωγή ειδών", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    UI.Controls.UiHelper.ShowMessageBox("Εισαγωγή ειδών", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Finally
                     Editor.Cursor = Cursors.Default
                 End Try
@@ -111,7 +111,7 @@ Partial Public Class Delivery
             ' Totals are recalculated once after the loop, even when Rows was empty.
             CalculateSums()
 
-            If Failed.Length > 0 Then UI.UiHelper.ShowMessageBox("Εισαγωγή ειδών", Failed)
+            If Failed.Length > 0 Then UI.Controls.UiHelper.ShowMessageBox("Εισαγωγή ειδών", Failed)
         End If
     End Sub
 
@@ -155,7 +155,7 @@ Partial Public Class Delivery
                                 CalculateSums()
 
                             Catch ex As Exception
-                                UI.UiHelper.ShowMessageBox("Τροποποίηση φύλαξης", ex)
+                                UI.Controls.UiHelper.ShowMessageBox("Τροποποίηση φύλαξης", ex)
                             Finally
                                 ' Runs even after an error, so the grid shows the carpets changed
                                 ' before the failure.
@@ -194,7 +194,7 @@ Partial Public Class Delivery
         End If
 
         ' Assumes Datasource is an Invoice.
-        Dim iPayment As iPayment = (From i As iPayment In CType(Datasource, Invoice).iPayments
+        Dim iPayment As iPayment = (From i As iPayment In CType(Datasource, Model.Invoice).iPayments
                                     Where i.Method.OID = iMethod.OID).FirstOrDefault
         If Equals(iPayment, Nothing) Then
             Dim posId As Guid = Guid.Empty
@@ -205,11 +205,11 @@ Partial Public Class Delivery
             ' A new payment takes the whole total. Its POS comes from the current device when that
             ' device has one.
             iPayment = New iPayment(Datasource.Session) With {.Method = iMethod, .Value = Datasource.Total, .POS = CType(Datasource.Session.GetObjectByKey(GetType(POS), posId), POS)}
-            CType(Datasource, Invoice).iPayments.Add(iPayment)
+            CType(Datasource, Model.Invoice).iPayments.Add(iPayment)
         Else
             ' The existing payment covers whatever the other positive payments leave. For example,
             ' a total of 100 with other payments of 30 and -10 gives 70.
-            Dim sum As Decimal = (From i As iPayment In CType(Datasource, Invoice).iPayments
+            Dim sum As Decimal = (From i As iPayment In CType(Datasource, Model.Invoice).iPayments
                                   Where Not i.OID = iPayment.OID AndAlso i.Value > 0).Sum(Function(z) z.Value)
             iPayment.Value = Datasource.Total - sum
         End If

@@ -77,7 +77,7 @@ Namespace Helpers.RecordEditors
         Public Sub ACCEPTER_EditValueChanging(sender As Object, e As ChangingEventArgs)
             If CType(sender, oGridLookupEdit).Focused Then
                 If CType(sender, oGridLookupEdit).IsEditorActive Then
-                    Dim selected As Customer = e.NewValue
+                    Dim selected As Data.PersistentObjects.Model.Customer = e.NewValue
                     If Not Object.Equals(selected, Nothing) Then
                         With Datasource
                             .TaxStatus = selected.TaxStatus
@@ -94,7 +94,7 @@ Namespace Helpers.RecordEditors
         Private Sub ACCEPTER_EditValueChanged(sender As Object, e As EventArgs)
             If CType(sender, oGridLookupEdit).Focused Then
                 If CType(sender, oGridLookupEdit).IsEditorActive Then
-                    Dim selected As Customer = sender.EditValue
+                    Dim selected As Data.PersistentObjects.Model.Customer = sender.EditValue
                     If Not Object.Equals(selected, Nothing) Then
                         With Datasource
                             .TaxStatus = selected.TaxStatus

@@ -81,7 +81,7 @@ Namespace Helpers.RecordEditors
                     Dim m As New DevExpress.XtraGrid.Menu.GridViewMenu(sender)
                     Dim _rm As System.Resources.ResourceManager = Core.Resources.Enumerations.Units.ResourceManager
                     ' Only enabled services of type Cleaning get a submenu.
-                    Dim sp = New XPQuery(Of Service)(CType(Me.Datasource, Invoice).Session).Where(Function(s) s.ENABLED = True AndAlso s.ServiceType = ServiceTypes.Cleaning).ToList
+                    Dim sp = New XPQuery(Of Data.PersistentObjects.Model.Service)(CType(Me.Datasource, Invoice).Session).Where(Function(s) s.ENABLED = True AndAlso s.ServiceType = ServiceTypes.Cleaning).ToList
                     For Each s In sp
                         ' A service with exactly one AllowedUnits entry is offered every nonzero
                         ' unit, not just that entry. A service whose AllowedUnits is Nothing gets
@@ -94,7 +94,7 @@ Namespace Helpers.RecordEditors
                                 i.Caption = _rm.GetString(CType(u, Units).ToString)
                                 ' The Tag pairs the chosen unit with the service, so
                                 ' OnServiceAndUnit_Click receives both from one item.
-                                i.Tag = New KeyValuePair(Of Units, Service)(CType(u, Units), s)
+                                i.Tag = New KeyValuePair(Of Units, Data.PersistentObjects.Model.Service)(CType(u, Units), s)
 
                                 Dim item As DevExpress.Utils.Menu.DXMenuItem = i
 
@@ -115,7 +115,7 @@ Namespace Helpers.RecordEditors
                                     If [Enum].TryParse(unit.Trim(), selectedunit) Then
                                         Dim i As New DXMenuItem
                                         i.Caption = _rm.GetString(selectedunit.ToString)
-                                        i.Tag = New KeyValuePair(Of Units, Service)(selectedunit, s)
+                                        i.Tag = New KeyValuePair(Of Units, Data.PersistentObjects.Model.Service)(selectedunit, s)
                                         Dim item As DevExpress.Utils.Menu.DXMenuItem = i
                                         ServiceMenu.Items.Add(item)
                                     End If
@@ -164,7 +164,7 @@ Namespace Helpers.RecordEditors
                         ' all three.
                         menByType.BeginGroup = carpetservices.ToList.IndexOf(Servicecarpettype) = 0
                         menByType.Tag = BandedView.GetRow(CType(e.HitInfo, GridHitInfo).RowHandle)
-                        Dim availableServices = New XPQuery(Of Service)(CType(Me.Datasource, Invoice).Session).Where(Function(s) s.ServiceType = Servicecarpettype AndAlso s.ENABLED = True).OrderBy(Function(x) x.DESCRIPTION).ToList
+                        Dim availableServices = New XPQuery(Of Data.PersistentObjects.Model.Service)(CType(Me.Datasource, Invoice).Session).Where(Function(s) s.ServiceType = Servicecarpettype AndAlso s.ENABLED = True).OrderBy(Function(x) x.DESCRIPTION).ToList
                         For Each Service In availableServices
                             ' A service already among the carpet's details is not offered again.
                             ' The match is by object reference.

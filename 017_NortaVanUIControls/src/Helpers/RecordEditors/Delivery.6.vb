@@ -40,7 +40,7 @@ Partial Public Class Delivery
             fAction.Commands.Add(FlyoutCommand.Cancel)
 
             Dim LayoutPath As String = String.Format("{0}\Layouts\EditorPage\EditTask\Landscape\", System.Windows.Forms.Application.StartupPath)
-            Dim recordEditor As New BaseObjects.oRecordEditor(dbHelper.ClassInfos("Task"), LayoutPath, False) With {.Name = "ChangeTask", .Height = 450}
+            Dim recordEditor As New BaseObjects.oRecordEditor(Data.Controler.dbHelper.ClassInfos("Task"), LayoutPath, False) With {.Name = "ChangeTask", .Height = 450}
             recordEditor.LayoutControl.AllowCustomization = True
             Dim flyoutDialog As New FlyoutDialog(System.Windows.Forms.Application.OpenForms(0), fAction, recordEditor)
             AddHandler flyoutDialog.Closing, AddressOf OnTaskClosing
@@ -69,7 +69,7 @@ Partial Public Class Delivery
             fAction.Commands.Add(FlyoutCommand.Cancel)
 
             Dim LayoutPath As String = String.Format("{0}\Layouts\EditorPage\EditTask\Landscape\", System.Windows.Forms.Application.StartupPath)
-            Dim recordEditor As New BaseObjects.oRecordEditor(dbHelper.ClassInfos("Task"), LayoutPath, False) With {.Name = "ChangeTask", .Height = 450}
+            Dim recordEditor As New BaseObjects.oRecordEditor(Data.Controler.dbHelper.ClassInfos("Task"), LayoutPath, False) With {.Name = "ChangeTask", .Height = 450}
             recordEditor.LayoutControl.AllowCustomization = True
             Dim flyoutDialog As New FlyoutDialog(System.Windows.Forms.Application.OpenForms(0), fAction, recordEditor)
             Dim S As Model.Service = CType(sender, DXMenuItem).Tag

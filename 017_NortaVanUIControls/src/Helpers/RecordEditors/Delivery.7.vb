@@ -20,7 +20,7 @@ Partial Public Class Delivery
     ''' <summary>
     ''' Αλλαγή υπηρεσίας και μονάδας
     ''' </summary>
-    Private Sub ChangeServiceAndUnit(ByVal Service As Service,
+    Private Sub ChangeServiceAndUnit(ByVal Service As Data.PersistentObjects.Model.Service,
                                      ByVal Unit As Core.General.Units)
         Try
             UiHelper.Manager.ContainerControl.Cursor = Cursors.WaitCursor
@@ -127,7 +127,7 @@ Partial Public Class Delivery
     ''' <summary>
     ''' Αλλαγή υπηρεσιας
     ''' </summary>
-    Private Sub ChangeService(ByVal Service As Service)
+    Private Sub ChangeService(ByVal Service As Data.PersistentObjects.Model.Service)
         Try
             UiHelper.Manager.ContainerControl.Cursor = Cursors.WaitCursor
             Dim view As GridView = DirectCast(DirectCast(Me.Editor.EditorHelper, Delivery).BandedView, GridView)

@@ -66,7 +66,7 @@ Namespace Helpers.RecordEditors
                 ' The Vat result is used as a multiplier, not divided by 100. A multiplier of 0.24
                 ' on 185.00 gives 44.40 tax, so payable is 229.40. Math.Round rounds midpoints to
                 ' even, so 0.125 becomes 0.12.
-                .Tax = Math.Round(.PreTaxAmount * dbHelper.Vat(.Branch.Company.City.Country, .TaxStatus, .PUBLISHED), 2)
+                .Tax = Math.Round(.PreTaxAmount * Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .TaxStatus, .PUBLISHED), 2)
                 .PayableAmount = .PreTaxAmount + .Tax
                 ' Deposits are subtracted only after tax, so the balance due is 229.40 minus the
                 ' sum of item advances.
@@ -101,7 +101,7 @@ Namespace Helpers.RecordEditors
                     .Discount = Math.Round(.GrossAmount * .DiscountRate / 100, 2)
                     .NetAmount = .GrossAmount - .Discount
                     .PreTaxAmount = .NetAmount + .OtherCharges
-                    .Tax = Math.Round(.PreTaxAmount * dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
+                    .Tax = Math.Round(.PreTaxAmount * Data.Controler.dbHelper.Vat(.Branch.Company.City.Country, .ACCEPTER.TaxStatus, .PUBLISHED), 2)
                     .PayableAmount = .PreTaxAmount + .Tax
                     .Deposit = .Outgoings.Sum(Function(x) x.Advance)
                     .Total = .PayableAmount - .Deposit

@@ -32,7 +32,7 @@ Namespace Helpers.RecordEditors
             End If
 
             ' Printed documents and an empty record are neither checked nor recalculated.
-            If Equals(Datasource, Nothing) OrElse CType(Datasource, Invoice).PRINTED Then
+            If Equals(Datasource, Nothing) OrElse CType(Datasource, Model.Invoice).PRINTED Then
                 Exit Sub
             End If
 
@@ -93,7 +93,7 @@ Namespace Helpers.RecordEditors
                         System.Media.SystemSounds.Asterisk.Play()
                         DirectCast(sender, oTextEdit).ErrorText = "Η αξία πρό φόρου δεν μπορεί να είναι μικρότερη του μηδενός "
                         e.Cancel = True
-                    ElseIf sender.EditValue < CType(Datasource, Invoice).OtherCharges Then
+                    ElseIf sender.EditValue < CType(Datasource, Model.Invoice).OtherCharges Then
                         System.Media.SystemSounds.Asterisk.Play()
                         DirectCast(sender, oTextEdit).ErrorText = "Η αξία πρό φόρου δεν μπορεί να είναι μικρότερη από το άθροισμα των μεταφορικών και των λοιπών χρεώσεων "
                         e.Cancel = True
@@ -144,7 +144,7 @@ Namespace Helpers.RecordEditors
 
         Private Sub oTextEditor_Validated(sender As Object, e As EventArgs)
 
-            If CType(Datasource, Invoice).PRINTED Then
+            If CType(Datasource, Model.Invoice).PRINTED Then
                 Return
             End If
 
@@ -194,7 +194,7 @@ Namespace Helpers.RecordEditors
             End If
 
 
-            Dim Customer As Guid = CType(CType(Editor.Datasource, Invoice).ACCEPTER, GuidBase).OID
+            Dim Customer As Guid = CType(CType(Editor.Datasource, Model.Invoice).ACCEPTER, GuidBase).OID
             ' Delivery addresses are limited to the document's ACCEPTER plus the fixed OID listed
             ' beside it.
             Dim FilterObject As String = String.Format("[Customer.OID] in ('00000000-0000-0000-0000-000000000000','{0}')", Customer.ToString())

@@ -25,16 +25,16 @@ Partial Public Class Receipt
         Dim Document As Model.Receipt = CType(Editor.Datasource, Model.Receipt)
         With Document
             Dim NoCategorie As Categorie = .Session.GetObjectByKey(Of Categorie)(Guid.Empty)
-            Dim DefaultService As Service = dbHelper.Defaults.GetDefaultValue(.Session, "Service")
+            Dim DefaultService As Data.PersistentObjects.Model.Service = dbHelper.Defaults.GetDefaultValue(.Session, "Service")
             For Each Row As Int64 In Rows
                 ' A failure affects only this row; the message is shown and the loop goes on with
                 ' the next row.
                 Try
                     Editor.Cursor = Cursors.WaitCursor
                     ' True reads the item from the data store instead of the session cache.
-                    Dim Carpet As Carpet = .Session.GetObjectByKey(Of Carpet)(Row, True)
+                    Dim Carpet As Data.PersistentObjects.Model.Carpet = .Session.GetObjectByKey(Of Data.PersistentObjects.Model.Carpet)(Row, True)
                     If Object.Equals(Carpet, Nothing) Then
-                        Carpet = New Carpet(.Session)
+                        Carpet = New Data.PersistentObjects.Model.Carpet(.Session)
                         With Carpet
                             .OID = Row
                             .Categorie = NoCategorie
@@ -69,7 +69,7 @@ Partial Public Class Receipt
                             ' The user is asked only when the item sits on a different receipt; No
                             ' leaves it there and adds nothing.
                             If Object.Equals(Document.OID, SameCarpet.Receipt.OID) = False Then
-                                Dim str1 As String = String.Format("Το είδος με κωδικό {0} είναι ήδη καταχωρημένο !", CType(Carpet, Carpet).OID)
+                                Dim str1 As String = String.Format("Το είδος με κωδικό {0} είναι ήδη καταχωρημένο !", CType(Carpet, Data.PersistentObjects.Model.Carpet).OID)
                                 Dim str2 As String = String.Format("{0} {1:dd/MM/yyyy} No : {2}", SameCarpet.Receipt.ACCEPTER.FullName, SameCarpet.Receipt.PUBLISHED, SameCarpet.Receipt.NUMBER)
                                 str1 = String.Format("{0}{1}{2} ", str1, vbLf, str2)
                                 str1 = String.Format("{0}{1}{2}", str1, vbLf, "Θέλετε να μεταφερθεί σε αυτό το παραστατικό ?")

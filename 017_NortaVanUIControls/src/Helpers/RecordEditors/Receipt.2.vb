@@ -163,14 +163,14 @@ Namespace Helpers.RecordEditors
                         Then
 
                     Dim cdc = CType(Editor.Datasource, Data.PersistentObjects.Model.Receipt)
-                    cdc.SetMemberValue("Pricelist", CType(edit.EditValue, Customer).Pricelist)
+                    cdc.SetMemberValue("Pricelist", CType(edit.EditValue, Data.PersistentObjects.Model.Customer).Pricelist)
                     ' The customer's own discount wins. The region discount is used only when the
                     ' customer's is not positive. If neither is positive, the receipt keeps its
                     ' current discount.
-                    If CType(edit.EditValue, Customer).Discount > 0 Then
-                        cdc.SetMemberValue("Discount", CType(edit.EditValue, Customer).Discount)
-                    ElseIf CType(edit.EditValue, Customer).Region.Discount > 0 Then
-                        cdc.SetMemberValue("Discount", CType(edit.EditValue, Customer).Region.Discount)
+                    If CType(edit.EditValue, Data.PersistentObjects.Model.Customer).Discount > 0 Then
+                        cdc.SetMemberValue("Discount", CType(edit.EditValue, Data.PersistentObjects.Model.Customer).Discount)
+                    ElseIf CType(edit.EditValue, Data.PersistentObjects.Model.Customer).Region.Discount > 0 Then
+                        cdc.SetMemberValue("Discount", CType(edit.EditValue, Data.PersistentObjects.Model.Customer).Region.Discount)
                     End If
                 End If
 

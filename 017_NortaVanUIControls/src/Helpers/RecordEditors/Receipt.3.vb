@@ -101,7 +101,7 @@ Namespace Helpers.RecordEditors
 			End If
 			' Every lookup read through hi must be materialized before End Using disposes it. The
 			' collaborator list is turned into a plain list with ToList for that reason.
-			Using hi = dbHelper.NewUnitOfWork
+			Using hi = Data.Controler.dbHelper.NewUnitOfWork
 				Dim bandedgridcoord = BandedView.Columns.AddField("Carpet.Seazon")
 				With bandedgridcoord
 					.Name = "Seazon" : .Caption = "Ετος" : .Visible = True : .MinWidth = 40 : .Width = 40 : .MaxWidth = 40
@@ -170,7 +170,7 @@ Namespace Helpers.RecordEditors
 					.OptionsColumn.AllowEdit = False
 					.OptionsColumn.ReadOnly = True
 				Dim defcl = New XPCollection(Of Color)(hi)
-				Dim xPMemberInfo As DevExpress.Xpo.Metadata.XPMemberInfo = hi.GetClassInfo(GetType(Carpet)).GetPersistentMember("Colors")
+				Dim xPMemberInfo As DevExpress.Xpo.Metadata.XPMemberInfo = hi.GetClassInfo(GetType(Data.PersistentObjects.Model.Carpet)).GetPersistentMember("Colors")
 				.ColumnEdit = New oRepositoryItemCheckedComboBoxEdit(xPMemberInfo)
 				AddHandler DirectCast(.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit).CustomDisplayText, AddressOf Colors_CustomDisplayText
 				End With
@@ -259,7 +259,7 @@ Namespace Helpers.RecordEditors
                     ' This query runs on uow, not on hi, because hi is disposed once its Using
                     ' block ends. Only enabled services of this type that are flagged ShowInLine
                     ' get a column, and the columns follow the SORT order.
-                    For Each ser In From ss In New XPQuery(Of Service)(uow) Where ss.ENABLED = True AndAlso ss.ServiceType = cde AndAlso ss.ShowInLine = True Order By ss.SORT
+                    For Each ser In From ss In New XPQuery(Of Data.PersistentObjects.Model.Service)(uow) Where ss.ENABLED = True AndAlso ss.ServiceType = cde AndAlso ss.ShowInLine = True Order By ss.SORT
                         Try
                             ' Each service tick column is keyed by the service OID, so OID 17
                             ' gives the field and name "dx_bgc_17". No persistent property has
@@ -313,7 +313,7 @@ Namespace Helpers.RecordEditors
             Next
             ' Units are listed from the enum with OID and DES columns. CleaningUnit is not
             ' editable, so this lookup only turns the stored unit into its description.
-            Dim ri_Units = New RepositoryItemGridLookUpEdit() With {.Name = "ri_Units", .DataSource = dbHelper.EnumTable(GetType(Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing), .ValueMember = "OID", .DisplayMember = "DES"}
+            Dim ri_Units = New RepositoryItemGridLookUpEdit() With {.Name = "ri_Units", .DataSource = Data.PersistentObjects.dbHelper.EnumTable(GetType(Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing), .ValueMember = "OID", .DisplayMember = "DES"}
 			ri_Units.View.Columns.Add(New GridColumn() With {.FieldName = "OID", .Caption = "Κλειδί", .Visible = False})
 			ri_Units.View.Columns.Add(New GridColumn() With {.FieldName = "DES", .Caption = "Περιγραφή", .Visible = True})
 			Dim cleaningunit = New BandedGridColumn()

@@ -61,7 +61,7 @@ Namespace Helpers.RecordEditors
 
 							Try
 								Editor.FindForm.Cursor = Cursors.WaitCursor
-								Dim svc As Service = col.Tag
+								Dim svc As Data.PersistentObjects.Model.Service = col.Tag
 								If svc.ServiceType = ServiceTypes.DryCleaning Then
 
 									Dim lst As New List(Of Task)(From c In inc.Carpet.CarpetDetails Where Not Equals(c.Service, Nothing) AndAlso c.Service.ServiceType = ServiceTypes.DryCleaning Select c)
@@ -131,7 +131,7 @@ Namespace Helpers.RecordEditors
 							Try
 								Editor.FindForm.Cursor = Cursors.WaitCursor
 
-								Dim svc As Service = col.Tag
+								Dim svc As Data.PersistentObjects.Model.Service = col.Tag
 
 								Dim tsk As New Task(inc.Session, inc.Carpet, CType(inc.Session, oUnitOfWork).GetObjectByKey(svc.ClassInfo, svc.OID))
 								' IIf evaluates both arguments, so Carpet.Categorie must be set

@@ -72,7 +72,7 @@ Namespace Helpers.RecordEditors
                     If TypeOf e.Column.Tag Is Guid Then
                         e.Value = GetTask(CType(e.Row, Incoming), CType(e.Column.Tag, Guid))
                     ElseIf TypeOf e.Column.Tag Is XPCustomObject Then
-                        e.Value = GetTask(CType(e.Row, Incoming), CType(e.Column.Tag, Service).OID)
+                        e.Value = GetTask(CType(e.Row, Incoming), CType(e.Column.Tag, Data.PersistentObjects.Model.Service).OID)
                     End If
                     CType(e.Column, BandedGridColumn).RealColumnEdit.UnLockEvents()
                 ElseIf CType(e.Column, BandedGridColumn).OwnerBand.Name = "Cleaning" Then
@@ -175,7 +175,7 @@ Namespace Helpers.RecordEditors
                             End If
                         Case "KeepingPrice"
                             If Not object.Equals(CType(e.Row, Incoming).Carpet, Nothing) AndAlso CType(e.Row, Incoming).Carpet.CarpetDetails.Count <= 0 Then
-                                e.Value = (From o In CType(e.Row, Incoming).Carpet.CarpetDetails Where CType(o.Service, Service).ServiceType = ServiceTypes.Movements Select o.PriceSK).FirstOrDefault
+                                e.Value = (From o In CType(e.Row, Incoming).Carpet.CarpetDetails Where CType(o.Service, Data.PersistentObjects.Model.Service).ServiceType = ServiceTypes.Movements Select o.PriceSK).FirstOrDefault
                             Else
                                 e.Value = 0.0D
                             End If
@@ -237,7 +237,7 @@ Namespace Helpers.RecordEditors
                     Case "Basic"
                         Dim aStorage = CType(e.Row, Incoming)
                         Dim aTask = (From o In aStorage.Carpet.CarpetDetails Where o.Service Is CType(e.Column, BandedGridColumn).Tag).FirstOrDefault
-                        Dim aService As Service = e.Column.Tag
+                        Dim aService As Data.PersistentObjects.Model.Service = e.Column.Tag
                         ' In the Basic band, unticking removes every Movements task of the carpet,
                         ' whichever service column was unticked.
                         If CBool(e.Value) = False Then
@@ -272,7 +272,7 @@ Namespace Helpers.RecordEditors
                                                 ' The service is fetched by key through the row's
                                                 ' own session, so the new task refers to an object
                                                 ' of the same unit of work as the carpet.
-                                                Dim aNew As Task = New Task(aStorage.Session, aStorage.Carpet, CType(CType(aStorage.Session, oUnitOfWork).GetObjectByKey(aService.ClassInfo, aService.OID), Service))
+                                                Dim aNew As Task = New Task(aStorage.Session, aStorage.Carpet, CType(CType(aStorage.Session, oUnitOfWork).GetObjectByKey(aService.ClassInfo, aService.OID), Data.PersistentObjects.Model.Service))
                                                 aStorage.Carpet.CarpetDetails.Add(aNew)
                                                 Dim acc = New CarpetInfos(aStorage.Carpet)
                                                 acc.CalculateTask(aNew, False, Datasource.Pricelist, False)
@@ -281,7 +281,7 @@ Namespace Helpers.RecordEditors
                                                 For i As Integer = c.Count - 1 To 0 Step -1
                                                     c.Item(i).Delete()
                                                 Next
-                                                Dim aNew As Task = New Task(aStorage.Session, aStorage.Carpet, CType(CType(aStorage.Session, oUnitOfWork).GetObjectByKey(aService.ClassInfo, aService.OID), Service))
+                                                Dim aNew As Task = New Task(aStorage.Session, aStorage.Carpet, CType(CType(aStorage.Session, oUnitOfWork).GetObjectByKey(aService.ClassInfo, aService.OID), Data.PersistentObjects.Model.Service))
                                                 aStorage.Carpet.CarpetDetails.Add(aNew)
                                                 Dim acc = New CarpetInfos(aStorage.Carpet)
                                                 acc.CalculateTask(aNew, False, Datasource.Pricelist, False)
@@ -304,7 +304,7 @@ Namespace Helpers.RecordEditors
                     Case "Body", "Border", "Extra"
                         Dim aStorage = CType(e.Row, Incoming)
                         Dim aTask = (From o In aStorage.Carpet.CarpetDetails Where o.Service Is CType(e.Column, BandedGridColumn).Tag).FirstOrDefault
-                        Dim aService As Service = e.Column.Tag
+                        Dim aService As Data.PersistentObjects.Model.Service = e.Column.Tag
                         ' In the Body, Border and Extra bands, each service column maps to at most
                         ' one task. Unticking deletes it, and ticking adds one only when none
                         ' exists, so repeated ticks add no duplicates.
@@ -313,7 +313,7 @@ Namespace Helpers.RecordEditors
                         Else
                             If CBool(e.Value) Then
                                 If object.Equals(aTask, Nothing) Then
-                                    Dim aNewService As Service = CType(aStorage.Session.GetObjectByKey(aService.ClassInfo, aService.OID), Service)
+                                    Dim aNewService As Data.PersistentObjects.Model.Service = CType(aStorage.Session.GetObjectByKey(aService.ClassInfo, aService.OID), Data.PersistentObjects.Model.Service)
                                     Dim aUnit As Units = Units.ItemCount
                                     ' The new task takes the first unit in the service's
                                     ' comma-separated AllowedUnits, with empty entries dropped. An

@@ -75,7 +75,7 @@ Namespace Helpers.RecordEditors
                                         Next
                                         recentMenu.Items.Add(qualitySubMenu)
                                     Case Else
-                                        For Each serviceItem As Service In services
+                                        For Each serviceItem As Data.PersistentObjects.Model.Service In services
                                         Next
                                 End Select
                             End If
@@ -222,7 +222,7 @@ Namespace Helpers.RecordEditors
                         Dim main As New GridViewMenu(CType(sender, GridView))
                         If e.HitInfo.RowHandle >= 0 Then
                             Dim inv = CType(CType(e.HitInfo.View, ColumnView).GetRow(e.HitInfo.RowHandle), Incoming)
-                            Dim columnService = CType(e.HitInfo.Column.Tag, Service)
+                            Dim columnService = CType(e.HitInfo.Column.Tag, Data.PersistentObjects.Model.Service)
                             Dim data As Task = (From x In inv.Carpet.CarpetDetails Where x.Service.ServiceType = columnService.ServiceType).FirstOrDefault
                             If Equals(data, Nothing) Then
 

@@ -32,7 +32,7 @@ Namespace Helpers.RecordEditors
                 Dim gridcells() As GridCell = CType(Me.BandedView, GridView).GetSelectedCells
                 For Each cell As GridCell In gridcells
                     Dim nl As Incoming = CType(Me.BandedView.GetRow(cell.RowHandle), Incoming)
-                    Dim i As Carpet = nl.Carpet
+                    Dim i As Data.PersistentObjects.Model.Carpet = nl.Carpet
                     ' The clicked menu item's Tag is stored as text in Colors.
                     i.Colors = CType(e, DevExpress.Utils.Menu.DXMenuItemEventArgs).Item.Tag.ToString
                     Me.BandedView.RefreshRow(cell.RowHandle)
@@ -130,7 +130,7 @@ Namespace Helpers.RecordEditors
             ' here.
             itemCount = CShort(CInt(GridMenuItem.Caption))
 
-            Dim query As XPQuery(Of Carpet) = New XPQuery(Of Carpet)(Me.Datasource.Session)
+            Dim query As XPQuery(Of Data.PersistentObjects.Model.Carpet) = New XPQuery(Of Data.PersistentObjects.Model.Carpet)(Me.Datasource.Session)
             ' Codes are built as a 4-digit season, a 3-digit collaborator code and a 5-digit
             ' sequence.
             Dim q2 = From i In query Where i.Seazon = Me.Datasource.PUBLISHED.Year AndAlso i.Collaborator = CategorieUser.CODE
@@ -139,7 +139,7 @@ Namespace Helpers.RecordEditors
             ' A result of 0 is taken to mean there is no carpet yet for this season and
             ' collaborator. For example, year 2024 and code 123 give a base of 202412300000.
             If lastOID = 0 Then
-                lastOID = CLng(String.Format("{0:0000}{1:000}{2:00000}", CType(Me.Datasource, Invoice).PUBLISHED.Year, CType(CategorieUser, Auxiliary).CODE, lastOID))
+                lastOID = CLng(String.Format("{0:0000}{1:000}{2:00000}", CType(Me.Datasource, Invoice).PUBLISHED.Year, CType(CategorieUser, Data.PersistentObjects.Model.Auxiliary).CODE, lastOID))
             End If
 
             ' Incomings already on this receipt may be unsaved, so their codes can be higher than
@@ -164,21 +164,21 @@ Namespace Helpers.RecordEditors
                 Dim newincoming As Incoming = New Incoming(s)
                 ' An existing carpet with this code is reused. Only a newly created one gets the
                 ' clicked category.
-                Dim Carp As Carpet = New XPQuery(Of Carpet)(s).Where(Function(oo) oo.OID = it).FirstOrDefault
+                Dim Carp As Data.PersistentObjects.Model.Carpet = New XPQuery(Of Data.PersistentObjects.Model.Carpet)(s).Where(Function(oo) oo.OID = it).FirstOrDefault
                 If Equals(Carp, Nothing) Then
-                    Carp = New Carpet(s)
+                    Carp = New Data.PersistentObjects.Model.Carpet(s)
                     Carp.OID = it
                     Carp.Categorie = c
                 End If
                 Dim serviceId As Guid
-                Dim selectedService As Service = Nothing
+                Dim selectedService As Data.PersistentObjects.Model.Service = Nothing
 
                 ' DefaultServices holds a service id as text. If it does not parse, the general
                 ' default "Service" is used.
                 If Not Guid.TryParse(c.DefaultServices, serviceId) Then
-                    selectedService = CType(dbHelper.Defaults.GetDefaultValue(s, "Service"), Service)
+                    selectedService = CType(dbHelper.Defaults.GetDefaultValue(s, "Service"), Data.PersistentObjects.Model.Service)
                 Else
-                    selectedService = CType(s.GetObjectByKey(GetType(Service), serviceId), Service)
+                    selectedService = CType(s.GetObjectByKey(GetType(Data.PersistentObjects.Model.Service), serviceId), Data.PersistentObjects.Model.Service)
                 End If
                 Dim item As Task = New Task(s)
                 item.Carpet = Carp
@@ -209,7 +209,7 @@ Namespace Helpers.RecordEditors
                     Try
                         Dim cat As Categorie = CType(CType(sender, DXMenuItem).Tag, Categorie)
                         Dim rowIncoming As Incoming = CType(Me.BandedView.GetRow(cell.RowHandle), Incoming)
-                        Dim i As Carpet = rowIncoming.Carpet
+                        Dim i As Data.PersistentObjects.Model.Carpet = rowIncoming.Carpet
                         ' A disabled row ends the whole loop, so selected cells after it are not
                         ' updated.
                         If Me.Disabled(cell.RowHandle) Then
@@ -264,7 +264,7 @@ Namespace Helpers.RecordEditors
                     ' assigned object to belong to the same session as the carpet.
                     Dim C As Color = CType(CType(Editor.Datasource.session, oUnitOfWork).GetObjectByKey(colorItem.ClassInfo, colorItem.OID), Color)
                     Dim nl As Incoming = CType(Me.BandedView.GetRow(cell.RowHandle), Incoming)
-                    Dim i As Carpet = nl.Carpet
+                    Dim i As Data.PersistentObjects.Model.Carpet = nl.Carpet
                     i.Color = C
                     Me.BandedView.RefreshRow(cell.RowHandle)
                 Next

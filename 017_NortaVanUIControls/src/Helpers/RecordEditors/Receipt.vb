@@ -197,9 +197,9 @@ Namespace Helpers.RecordEditors
 				' The default is the current year followed by eight zeros, e.g. 2024 gives
 				' 202400000000. It is kept only when FreeNums returns no numbers.
 				Dim MinFreeNum As Long = CLng(String.Format("{0}00000000", Date.Today.Year))
-				Dim freeNums As List(Of Long) = dbHelper.Tools.FreeNums(clbr, carpetIDs)
+				Dim freeNums As List(Of Long) = Data.PersistentObjects.dbHelper.Tools.FreeNums(clbr, carpetIDs)
 				' Otherwise the smallest free number returned is used.
-				If freeNums.Count > 0 Then MinFreeNum = dbHelper.Tools.FreeNums(clbr, carpetIDs).Min
+				If freeNums.Count > 0 Then MinFreeNum = Data.PersistentObjects.dbHelper.Tools.FreeNums(clbr, carpetIDs).Min
 				' A result is treated as having no free code when its characters 7 to 11 are all
 				' zero. The default below always matches, so an empty free list shows this
 				' message; e.g. 202400000000 gives "00000".

@@ -86,7 +86,7 @@ Partial Public Class Receipt
                 Try
                     Dim u As Units = CType(sender, DXMenuItem).Tag
                     Dim Incoming As Incoming = BandedView.GetRow(cell.RowHandle)
-                    Dim Carpet As Carpet = Incoming.Carpet
+                    Dim Carpet As Data.PersistentObjects.Model.Carpet = Incoming.Carpet
                     ' Rows for which Item returns True are skipped; Exit Try also skips the
                     ' RefreshRow below, so those rows are left untouched.
                     If Me.Item(cell.RowHandle) = True Then
@@ -178,7 +178,7 @@ Partial Public Class Receipt
             actTask.Commands.Add(Docking2010.Views.WindowsUI.FlyoutCommand.Cancel)
 
             Dim layoutTask As String = $"{Application.StartupPath}\Layouts\EditorPage\EditTask\Landscape\"
-            Dim TaskEditor As New oRecordEditor(dbHelper.ClassInfos("Task"), layoutTask, False) With {.Name = "ChangeTask", .Height = 450}
+            Dim TaskEditor As New oRecordEditor(Data.Controler.dbHelper.ClassInfos("Task"), layoutTask, False) With {.Name = "ChangeTask", .Height = 450}
             TaskEditor.LayoutControl.AllowCustomization = True
 
             ' The first open form is the dialog's owner.

@@ -1,0 +1,50 @@
+' Stand-in for the spreadsheet's formula bar and name box (uc_Excel): plain controls that keep the SpreadsheetControl they serve.
+Namespace DevExpress.XtraSpreadsheet
+
+    Public Class SpreadsheetFormulaBarControl
+        Inherits System.Windows.Forms.TextBox
+        Public Property SpreadsheetControl As SpreadsheetControl
+    End Class
+
+    Public Class SpreadsheetNameBoxControl
+        Inherits DevExpress.XtraEditors.ButtonEdit
+        Public Property SpreadsheetControl As SpreadsheetControl
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraSpreadsheet.UI
+
+    Partial Public Class SpreadsheetCommandBarButtonGalleryDropDownItem
+        ''' <summary>The gallery drop-down the item opens (uc_Excel's ribbon).</summary>
+        Public Property DropDownControl As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    End Class
+
+    Partial Public Class GalleryFormatAsTableItem
+        Public Property DropDownControl As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    End Class
+
+    Partial Public Class ChangeSheetTabColorItem
+        Public Property ActAsDropDown As Boolean
+    End Class
+
+End Namespace
+
+' Stand-in for the Snap report editor (uc_Preview, uc_Snap): a rich-text editor that keeps the data source it is given.
+Namespace DevExpress.Snap
+
+    Public Class SnapControl
+        Inherits DevExpress.XtraRichEdit.RichEditControl
+
+        Public Property DataSource As Object
+
+        ''' <summary>Loads a .docx document (Open XML); other files as plain text.</summary>
+        Public Overloads Sub LoadDocument(fileName As String)
+            Using s = System.IO.File.OpenRead(fileName)
+                LoadDocument(s, If(System.IO.Path.GetExtension(fileName).Equals(".docx", StringComparison.OrdinalIgnoreCase),
+                                   DevExpress.XtraRichEdit.DocumentFormat.OpenXml, DevExpress.XtraRichEdit.DocumentFormat.PlainText))
+            End Using
+        End Sub
+    End Class
+
+End Namespace
