@@ -106,7 +106,7 @@ Public Class CheckXmlCarpet
     End Property
 
 
-    Public ReadOnly Property Categorie As Data.MobilePoint.MobileData.MTRC
+    Public ReadOnly Property Categorie As Data.AlbeMex.Model.MTRC
         Get
             Return XmlCarpet.MTRC_ID
         End Get

@@ -4,7 +4,7 @@ Imports NortaVan.Data.PersistentObjects.Model
 Public Class ItemsChooser
     Inherits TileControl
     Private Source As Object
-    Public Property Datasource As Model.Receipt
+    Public Property Datasource As Data.PersistentObjects.Model.Receipt
 
     Public Sub New(ByVal Source As Object)
 

@@ -41,7 +41,7 @@ Public Class SearchInfos
     End Sub
 
 #Region "private variables & properties"
-    Private _FoundAs As FoundAs
+    Private _FoundAs As Model.FoundAs
 
     Private _Customer As Guid
     Private _Counter As Integer
@@ -74,7 +74,7 @@ Public Class SearchInfos
 
 #Region " public properties "
 
-    Public ReadOnly Property FoundedAs As FoundAs
+    Public ReadOnly Property FoundedAs As Model.FoundAs
         Get
             Return _FoundAs
         End Get

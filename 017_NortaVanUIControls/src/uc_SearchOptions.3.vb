@@ -45,7 +45,7 @@ Partial Public Class uc_SearchOptions
 
     End Sub
 
-    Private Sub dx_lcg_Criteria_CustomButtonChecked(sender As Object, e As BaseButtonEventArgs)
+    Private Sub dx_lcg_Criteria_CustomButtonChecked(sender As Object, e As DevExpress.XtraEditors.ButtonPanel.BaseButtonEventArgs)
         For Each SearchItem In SearchItems()
             ChangeSearchMethod(e.Button.IsChecked, SearchItem)
         Next

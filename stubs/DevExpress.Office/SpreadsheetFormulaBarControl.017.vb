@@ -48,3 +48,19 @@ Namespace DevExpress.Snap
     End Class
 
 End Namespace
+
+Namespace DevExpress.XtraCharts
+
+    Partial Public Class ChartControl
+        ''' <summary>The space around the chart's diagram (uc_StorageState sets its sides); only kept.</summary>
+        Public Shadows ReadOnly Property Padding As New ChartPadding
+    End Class
+
+    Public Class ChartPadding
+        Public Property Left As Integer
+        Public Property Top As Integer
+        Public Property Right As Integer
+        Public Property Bottom As Integer
+    End Class
+
+End Namespace

@@ -247,7 +247,7 @@ Namespace Helpers
             Dim formatPrice As New StyleFormatCondition()
             With formatPrice
                 .Column = TasksView.Columns.ColumnByFieldName("Price")
-                .Appearance.ForeColor = Color.Crimson
+                .Appearance.ForeColor = System.Drawing.Color.Crimson
                 .ApplyToRow = False
                 .Condition = FormatConditionEnum.Expression
                 ' Only the Price cell turns crimson, and only when the price is exactly 0.

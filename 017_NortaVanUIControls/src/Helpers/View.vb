@@ -25,7 +25,7 @@ Namespace Helpers
   ''' Editor helper for saved view records. It sets up the editable property grid and adds a
   ''' read-only preview grid to the editor's layout.
   ''' </summary>
-  <oHelperInfos(GetType(Persistent.Model.View))> Public Class View
+  <oHelperInfos(GetType(Data.PersistentObjects.Model.View))> Public Class View
     Inherits RecordEditorHelper
 
     Sub New(ByVal Editor As oRecordEditor)
@@ -47,8 +47,8 @@ Namespace Helpers
     ''' properties with the same expression still get distinct names.
     ''' </summary>
     Private Function Data() As XPView
-      Dim view As New XPView(CType(Editor.Datasource, Persistent.Model.View).Session, GetType(Persistent.Model.ViewProperty))
-      With CType(Editor.Datasource, Persistent.Model.View)
+      Dim view As New XPView(CType(Editor.Datasource, Data.PersistentObjects.Model.View).Session, GetType(Data.PersistentObjects.Model.ViewProperty))
+      With CType(Editor.Datasource, Data.PersistentObjects.Model.View)
         For Each prop In .ViewProperties.Where(Function(x) x.Enabled).OrderBy(Function(x) x.Sort)
           view.AddProperty(prop.OID.ToString, prop.Expression)
         Next
@@ -191,7 +191,7 @@ Namespace Helpers
   ''' Editor helper for VoIP account records. It configures the speaker and microphone volume
   ''' sliders.
   ''' </summary>
-  <oHelperInfos(GetType(Persistent.Model.VoipAccount))> Public Class VoipAccount
+  <oHelperInfos(GetType(Data.PersistentObjects.Model.VoipAccount))> Public Class VoipAccount
     Inherits RecordEditorHelper
 
     Public Sub New(Editor As oRecordEditor)

@@ -264,7 +264,7 @@ Namespace Helpers.Indexes
                         ' + 50 = 350.
                         .Size = New System.Drawing.Size(180, .Buttons.Count * 50 + 50)
                         .WrapButtons = True
-                        .ContentAlignment = Drawing.ContentAlignment.TopLeft
+                        .ContentAlignment = System.Drawing.ContentAlignment.TopLeft
                         .Padding = New Padding(10)
                         With .AppearanceButton
                             With .Normal
