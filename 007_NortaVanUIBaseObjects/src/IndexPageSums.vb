@@ -40,14 +40,14 @@ Public Class IndexPageSums
                     ' year. Every branch orders by ascending year, so tiles run oldest first.
                     u.AddRange(From i In dbHelper.NewUnitOfWork.Query(Of Carpet)()
                                Group By Seazon = CInt(i.Seazon) Into Group
-                               Select New Sums With {.Year = Seazon, .Items = Group.Count}
-                               Order By Year)
+                               Order By Seazon
+                               Select New Sums With {.Year = Seazon, .Items = Group.Count})
                 Case "Appointments"
-                    u.AddRange((From i In dbHelper.NewUnitOfWork.Query(Of Appointment)() Group By i.DoDate.Year Into Group Select New Sums With {.Year = Year, .Items = Group.Count} Order By Year).ToList)
+                    u.AddRange((From i In dbHelper.NewUnitOfWork.Query(Of Appointment)() Group By i.DoDate.Year Into Group Order By Year Select New Sums With {.Year = Year, .Items = Group.Count}).ToList)
                 Case Else
                     ' Any table other than Carpets or Appointments is counted from invoices whose
                     ' EntityType equals the class's full name, grouped by publish year.
-                    u.AddRange((From i In dbHelper.NewUnitOfWork.Query(Of Invoice)() Where i.EntityType = info.FullName Group By i.PUBLISHED.Year Into Group Select New Sums With {.Year = Year, .Items = Group.Count} Order By Year).ToList)
+                    u.AddRange((From i In dbHelper.NewUnitOfWork.Query(Of Invoice)() Where i.EntityType = info.FullName Group By i.PUBLISHED.Year Into Group Order By Year Select New Sums With {.Year = Year, .Items = Group.Count}).ToList)
             End Select
 
             For Each s In u

@@ -44,7 +44,7 @@ Partial Public Class InvoiceHelper
                     End If
                     ' Exempt lines are taken off the taxable base. For example, a pre-tax amount
                     ' of 100 with 20 exempt and a rate of 0.24 gives 80 × 0.24 = 19.20.
-                    Dim aVatExemptedOutgoingsSum = aDelivery.Outgoings.Where(Function(x) x.VatExemption <> VatExemption.None).Sum(Function(y) y.NetValue)
+                    Dim aVatExemptedOutgoingsSum = aDelivery.Outgoings.Where(Function(x) x.VatExemption <> NortaVan.Core.General.MyData.vatExemptionCategory.ve_0).Sum(Function(y) y.NetValue)
                     If Math.Round(aDelivery.Discount - 0.01, 2) > aDelivery.Tax - Math.Round((aDelivery.PreTaxAmount - aVatExemptedOutgoingsSum) * NortaVan.Data.Controler.dbHelper.Vat(aDelivery.Branch.Company.City.Country, aDelivery.ACCEPTER.TaxStatus, aDelivery.PUBLISHED), 2, MidpointRounding.AwayFromZero) > Math.Round(aDelivery.Discount + 0.01, 2) Then
                         lExceptions.Add(New Core.General.Exceptions.InvoiceValidationException("Πρόβλημα στον ΦΠΑ του παραστατικού", ErrorLevel, TraceEventType.Critical))
                     End If
@@ -69,7 +69,7 @@ Partial Public Class InvoiceHelper
                     If aSale.GrossAmount - aSale.Discount <> aSale.NetAmount Then
                         lExceptions.Add(New Core.General.Exceptions.InvoiceValidationException("Πρόβλημα στην καθαρή αξία του παραστατικού", ErrorLevel, TraceEventType.Critical))
                     End If
-                    Dim aVatExemptedItemsSum = aSale.SaleItems.Where(Function(x) x.vatExemptionCategory <> VatExemption.None).Sum(Function(y) y.NetValue)
+                    Dim aVatExemptedItemsSum = aSale.SaleItems.Where(Function(x) x.vatExemptionCategory <> NortaVan.Core.General.MyData.vatExemptionCategory.ve_0).Sum(Function(y) y.NetValue)
                     ' The Sale VAT check is exact, with no one-cent tolerance.
                     If aSale.Tax <> Math.Round((aSale.PreTaxAmount - aVatExemptedItemsSum) * NortaVan.Data.Controler.dbHelper.Vat(aSale.Branch.Company.City.Country, aSale.ACCEPTER.TaxStatus, aSale.PUBLISHED), 2) Then
                         lExceptions.Add(New Core.General.Exceptions.InvoiceValidationException("Πρόβλημα στον ΦΠΑ του παραστατικού", ErrorLevel, TraceEventType.Critical))

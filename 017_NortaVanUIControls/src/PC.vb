@@ -1,4 +1,3 @@
-Namespace Helpers
 Imports System
 Imports NortaVan.Data.PersistentObjects.Model
 Imports NortaVan.UI.BaseObjects
@@ -9,6 +8,7 @@ Imports DevExpress.XtraEditors.TileControl
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.LookAndFeel
+Namespace Helpers
 <NortaVan.Core.General.oHelperInfos(GetType(NortaVan.Data.PersistentObjects.Model.PC))>
 Public Class PC
     Inherits NortaVan.UI.BaseObjects.RecordEditorHelper

@@ -75,7 +75,7 @@ Partial Public Class uc_BulkPrint
                 ShowMessageBox(msgTitle, msg, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
-            If Equals(DocumentPerSerie(Delivery), Nothing) Then
+            If Equals(InvoiceHelper.DocumentPerSerie(Delivery), Nothing) Then
                 SplashScreenManager.CloseOverlayForm(splash)
                 ShowMessageBox("Εκτυπωση παραστατικού", "Δεν βρέθηκε αντιστοίχιση παραστατικού")
                 Return
@@ -141,11 +141,11 @@ Partial Public Class uc_BulkPrint
 
         'validation αρίθμησης
         Try
-            Dim docSerie = DocumentPerSerie(Delivery)
-            docNum = NextDocuNum(Delivery)
+            Dim docSerie = InvoiceHelper.DocumentPerSerie(Delivery)
+            docNum = InvoiceHelper.NextDocuNum(Delivery)
             ' If the computed number is already in use, nothing is saved and the series is left as
             ' it was.
-            If TheNextNumExists(Delivery, docNum) Then
+            If InvoiceHelper.TheNextNumExists(Delivery, docNum) Then
                 SplashScreenManager.CloseOverlayForm(splash)
                 ' Regex.Unescape turns the \n in the text into a real line break.
                 ShowMessageBox("Εκτύπωση παραστατικού", Regex.Unescape("Βρέθηκε παραστατικό με ίδια αρίθμηση.\n

@@ -44,8 +44,8 @@ Public Class uc_BulkSend
     Private ReadOnly Property MyDataCodes As List(Of MyData.invoiceType)
         Get
             Dim lst As New List(Of MyData.invoiceType)
-            If dx_tgsw_SendWholeSale.EditValue = True Then lst.AddRange(WholesaleDocs)
-            If dx_tgsw_SendRetail.EditValue = True Then lst.AddRange(RetailDocs)
+            If dx_tgsw_SendWholeSale.EditValue = True Then lst.AddRange(InvoiceHelper.WholesaleDocs)
+            If dx_tgsw_SendRetail.EditValue = True Then lst.AddRange(InvoiceHelper.RetailDocs)
             Return lst
         End Get
     End Property
@@ -67,7 +67,7 @@ Public Class uc_BulkSend
             For Each _doc In _selected
                 Try
                     ' A document with validation errors is counted as an error and skipped.
-                    Dim _errors = Errors.GetMyDataErrors(_doc)
+                    Dim _errors = InvoiceHelper.Errors.GetMyDataErrors(_doc)
                     If _errors.Count > 0 Then
                         With dx_lbl_Errors
                             ' The label text is the error counter, so it must start as a number.
@@ -79,7 +79,7 @@ Public Class uc_BulkSend
                         Application.DoEvents()
                         Continue For
                     End If
-                    Select Case InvType(_doc.TYPE.MyDataCode)
+                    Select Case InvoiceHelper.InvType(_doc.TYPE.MyDataCode)
                         Case InvoiceType.None
                             With dx_lbl_Errors
                                 .Text = CInt(dx_lbl_Errors.Text) + 1
@@ -210,11 +210,11 @@ Public Class uc_BulkSend
     Private ReadOnly Property DocTypes As List(Of MyData.invoiceType)
         Get
             If dx_tgsw_SendWholeSale.EditValue = True AndAlso dx_tgsw_SendRetail.EditValue = True Then
-                Return WholesaleDocs.Union(RetailDocs).ToList
+                Return InvoiceHelper.WholesaleDocs.Union(InvoiceHelper.RetailDocs).ToList
             ElseIf dx_tgsw_SendWholeSale.EditValue = True AndAlso dx_tgsw_SendRetail.EditValue = False Then
-                Return WholesaleDocs.ToList
+                Return InvoiceHelper.WholesaleDocs.ToList
             ElseIf dx_tgsw_SendWholeSale.EditValue = False AndAlso dx_tgsw_SendRetail.EditValue = True Then
-                Return RetailDocs.ToList
+                Return InvoiceHelper.RetailDocs.ToList
             Else
                 Return New List(Of MyData.invoiceType)
             End If

@@ -224,6 +224,11 @@ Partial Public Class uc_CustomerAnalysis
         End If
     End Sub
 
+    ''' <summary>The photos menu opens when the focused row has a receipt or an item photo to show.</summary>
+    Private Function canExCommitChanges(container As IContentContainer) As Boolean
+        Return canShowPhotoFunction() OrElse canShowCarpetPhotoFunction()
+    End Function
+
     ''' <summary>
     ''' Created on first access and then reused. The receipt photo comes first, then the item photo.
     ''' </summary>

@@ -231,7 +231,7 @@ Partial Public Class uc_Routes
     Private Function DocumentsAction() As Views.WindowsUI.DelegatePopupMenuAction
         ' Each action is built on first use, and the same instance is returned from then on.
         If Object.Equals(_DocumentsAction, Nothing) Then
-            _DocumentsAction = New DevExpress.XtraBars.Docking2010.Views.WindowsUI.DelegatePopupMenuAction(New System.Predicate(Of DevExpress.XtraBars.Docking2010.Views.WindowsUI.IContentContainer)(Function(a) canShowDocumentsAction()))
+            _DocumentsAction = New DevExpress.XtraBars.Docking2010.Views.WindowsUI.DelegatePopupMenuAction(New System.Predicate(Of DevExpress.XtraBars.Docking2010.Views.WindowsUI.IContentContainer)(Function(a) OnDocumentsActionChange()))
             With _DocumentsAction
                 .Caption = "Παραστατικά"
                 ' UpdateBarOnClick re-evaluates the bar after a click, besides hiding it.

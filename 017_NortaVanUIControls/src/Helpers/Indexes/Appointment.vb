@@ -46,7 +46,7 @@ Public Class Appointment
     Private Sub AddExtraButtons()
         Dim buttons() As Buttons = {}
 
-        buttons = {Buttons.Photo}
+        buttons = {NortaVan.Core.General.Buttons.Photo}
         For Each b As Buttons In buttons
             Dim btn As New DevExpress.XtraBars.Docking2010.WindowsUIButton
             With btn

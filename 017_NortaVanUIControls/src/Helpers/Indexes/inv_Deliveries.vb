@@ -194,7 +194,7 @@ Namespace Helpers.Indexes
     Private Function MyDataAction() As DelegateAction
         If Array.Equals(_MyDataAction, Nothing) Then
             ' This is shown only when the company sends retail documents.
-            _MyDataAction = New DelegateAction(Function() CurrentBranch.Company.SendRetailDocs <> Core.General.SendDocType.None,
+            _MyDataAction = New DelegateAction(Function() CurrentBranch.Company.SendRetailDocs <> Core.General.MyData.SendRetailDocs.Never,
                                               Function() canShowExportAction())
             With _MyDataAction
                 .Caption = "My Data"
