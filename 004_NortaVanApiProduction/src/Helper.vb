@@ -35,13 +35,19 @@ Public Class Helper
                     ' Attribute routes are registered ahead of the api/{controller}/{id}
                     ' convention route.
                     .MapHttpAttributeRoutes()
+#If WEBAPI2 Then
                     .ClientCredentialType = ServiceModel.HttpClientCredentialType.None
+#Else
+                    ' Web API 1's self-host (Mono's) has no ClientCredentialType: no credentials unless asked for.
+                    .UseWindowsAuthentication = False
+#End If
                     .Routes.MapHttpRoute(name:="Default Api", routeTemplate:="api/{controller}/{id}",
                         defaults:=New With {.id = RouteParameter.Optional})
                     ' Only NotImplementedException becomes 501. Other exceptions keep Web API's
                     ' default handling.
                     .Filters.Add(New NotImplExceptionFilterAttribute())
                     .MessageHandlers.Add(New MessageLoggingHandler())
+                    .Services.Replace(GetType(Tracing.ITraceWriter), New SimpleTracer())
                 End With
                 _Server = New HttpSelfHostServer(_Config)
                 If Not Equals(Server, Nothing) Then

@@ -37,7 +37,14 @@ Public Class ShipmentsController
 
 	<AcceptVerbs("POST", "PUT")>
 	Function Add(Data As Data.Tables.Shipment) As IHttpActionResult
-
+		' One shipment a route and day: the first call makes it, a later one replaces its items.
+		Dim uow = databaseHelper.NewUnitOfWork()
+		Dim route = uow.GetObjectByKey(Of PersistentObjects.Model.Route)(Data.Route)
+		Dim shipment = uow.FindObject(Of PersistentObjects.Model.Shipment)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Route = ? And Day = ?", route, Data.Day))
+		If shipment Is Nothing Then shipment = New PersistentObjects.Model.Shipment(uow) With {.Route = route, .Day = Data.Day}
+		shipment.Items = Data.Items
+		uow.CommitChanges()
+		Return New Results.OkNegotiatedContentResult(Of NortaVan.Data.Tables.Shipment)(ObjectFromModel(shipment), Me)
 	End Function
 
 	''' <summary>

@@ -39,8 +39,16 @@ Public Class SummariesController
         Dim list = databaseHelper.NewUnitOfWork.GetObjectsByKeyFromQuery(Infos, True, select1)
         Dim sc = From o In list
                  Select CarpetsController.CarpetFromModel(o, False, True, False)
+        Dim day = [Date].Date
+        Dim carpets = list.Cast(Of Model.ScannedCarpet)().ToList()
         With summary
             .Source = [Date]
+            ' As in Get: a carpet counts for a step that happened on this day.
+            .Packed = carpets.Where(Function(c) c.Packed.Date = day).Count()
+            .Placed = carpets.Where(Function(c) c.Placed.Date = day).Count()
+            .CheckIn = carpets.Where(Function(c) c.CheckIn.Date = day).Count()
+            .CheckOut = carpets.Where(Function(c) c.CheckOut.Date = day).Count()
+            .CheckedDocuments = carpets.Where(Function(c) c.CheckIn.Date = day).Select(Function(c) c.DocuIn).Distinct().Count()
         End With
         Return summary
     End Function

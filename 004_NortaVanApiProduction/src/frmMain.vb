@@ -56,6 +56,16 @@ Public Class frmMain
         View.ContentContainerActions.Add(customaction)
         View.ContentContainerActions.Add(customaction1)
         CreateContextMenu()
+        If My.Settings.AutoStart Then
+            ' Starts the service as a press of Start does.
+            Dim start = dx_page_dashboard.Buttons.OfType(Of WindowsUIButton).First(Function(b) CInt(b.GroupIndex) = 0)
+            start.Checked = True
+            dx_page_dashboard_ButtonChecked(dx_page_dashboard, New ButtonEventArgs(start))
+        End If
+    End Sub
+    Private Sub GroupControl_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl.CustomButtonClick
+        ' Save, the only header button: the bindings hold the typed server, database and port.
+        My.Settings.Save()
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs)
         Me.WindowState = FormWindowState.Minimized
@@ -171,6 +181,8 @@ Public Class frmMain
     End Sub
     Private Sub View_QueryControl(sender As Object, e As QueryControlEventArgs) Handles View.QueryControl
         ' Every query gets a new dashboard, whichever document asked for it.
+#If UI_CONTROLS Then
         e.Control = New Win_Dashboards.MainDashboard()
+#End If
     End Sub
 End Class

@@ -106,7 +106,7 @@ Public Class IndexPageSums
             Buttonss = New NortaVan.Core.General.Buttons(0) {}
         Else
             Select Case dbHelper.Defaults.CurrentUser.Role
-                Case UserRole.Simple, UserRole.Admin, UserRole.Dev
+                Case NortaVan.Core.General.UserRole.Simple, NortaVan.Core.General.UserRole.Admin, NortaVan.Core.General.UserRole.Dev
                     Buttonss = New NortaVan.Core.General.Buttons(0) {}
                 Case Else
                     Buttonss = New NortaVan.Core.General.Buttons(0) {}

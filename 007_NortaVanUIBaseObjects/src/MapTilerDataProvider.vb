@@ -16,6 +16,9 @@ Partial Public Class MapTilerDataProvider
 	
 	Private _server As String
 
+	''' <summary>The map style, one of the server's styles.</summary>
+	Public Property Kind As NortaVan.Core.General.MapTilerTilesKind
+
 	Public ReadOnly Property Server As String
 		Get
 			Return _server
@@ -80,6 +83,12 @@ Partial Public Class MapTilerTilesSource
 	End Function
 
 	Private Styles As String()
+
+	Public Sub New(Provider As MapTilerDataProvider)
+		MyBase.New(tileSize, tileSize)
+		Me.Provider = Provider
+		Styles = [Enum].GetNames(GetType(NortaVan.Core.General.MapTilerTilesKind))
+	End Sub
 
 	''' <summary>
 	''' Provider.Kind is used directly as an index, so it must lie within Styles.

@@ -16,6 +16,9 @@ Partial Public Class OpenMapTilesDataProvider
 
 	Private _server As String
 
+	''' <summary>The map style, one of the server's styles.</summary>
+	Public Property Kind As NortaVan.Core.General.OpenMapTilesKind
+
 	Public ReadOnly Property Server As String
 		Get
 			Return _server
@@ -81,6 +84,12 @@ Partial Public Class OpenMapTilesSource
 	End Function
 
 	Private Styles As String()
+
+	Public Sub New(Provider As OpenMapTilesDataProvider)
+		MyBase.New(tileSize, tileSize)
+		Me.Provider = Provider
+		Styles = [Enum].GetNames(GetType(NortaVan.Core.General.OpenMapTilesKind))
+	End Sub
 
 	Private ReadOnly Property KindPath As String
 		Get

@@ -79,9 +79,9 @@ Public Class UserRights
                 ' An Ordinary user without a stored row gets False, and so does any role other
                 ' than Administration or Ordinary.
                 Select Case _User.Role
-                    Case UserRole.Administration 'Διαχειριστής
+                    Case NortaVan.Core.General.UserRole.Administration 'Διαχειριστής
                         Return True
-                    Case UserRole.Ordinary 'Λειτουργός
+                    Case NortaVan.Core.General.UserRole.Ordinary 'Λειτουργός
                         If Object.Equals(_Row, Nothing) Then
                             Return False
                         Else
@@ -109,9 +109,9 @@ Public Class UserRights
         Public Property AllowEdit As Boolean
             Get
                 Select Case _User.Role
-                    Case UserRole.Administration 'Διαχειριστής
+                    Case NortaVan.Core.General.UserRole.Administration 'Διαχειριστής
                         Return True
-                    Case UserRole.Ordinary 'Λειτουργός
+                    Case NortaVan.Core.General.UserRole.Ordinary 'Λειτουργός
                         If Object.Equals(_Row, Nothing) Then
                             Return False
                         Else

@@ -52,6 +52,10 @@ Public Class frmBase
     WindowsUIView.ContentContainerActions.Add(New MinimizeApplication(Me))
 
   End Sub
+  Private Sub LookAndFeel_StyleChanged(sender As Object, e As EventArgs)
+    UIHelper.Settings("UI_Theme") = UserLookAndFeel.Default.SkinName
+    UIHelper.Settings.Save()
+  End Sub
   Dim _Controls As System.Reflection.Assembly
   Private ReadOnly Property ctrlRef As System.Reflection.Assembly
     Get

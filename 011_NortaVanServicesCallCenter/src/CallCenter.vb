@@ -127,7 +127,7 @@ Public Class CallCenter
                 ' Enabled is decided once, at creation, from IsLicensed and the Add_Call right.
                 ' The button is cached, so later changes to either do not affect it.
                 _CustomerPhonesButton = New WindowsUIButton With {.Caption = "Κλήση", .Image = My.Resources.Images.AddCall,
-                                                                  .Style = ButtonStyle.PushButton, .IsLeft = True, .Enabled = (IsLicensed) AndAlso (UserRights.Contains(VoipRights.Add_Call))}
+                                                                  .Style = ButtonStyle.PushButton, .IsLeft = True, .Enabled = (IsLicensed) AndAlso (UserRights.Contains(VoipRights.MakeCall))}
             End If
             Return _CustomerPhonesButton
         End Get
@@ -143,7 +143,7 @@ Public Class CallCenter
                 _CustomerPhonesBar.Buttons.AddRange({Button_HomePhone, Button_WorkPhone, Button_MobilePhone, Button_OtherPhone, Button_ExtraPhone1, Button_ExtraPhone2})
                 With _CustomerPhonesBar
                     .Orientation = System.Windows.Forms.Orientation.Vertical
-                    .Size = New Size(150, 230)
+                    .Size = New System.Drawing.Size(150, 230)
                     .WrapButtons = True
 
                 End With

@@ -333,7 +333,7 @@ Public Class VoipAccount
         If Not Object.Equals(l, Nothing) Then
             ' The ring tone only starts when PlayRingTone is set. The stop call in the ring-stop
             ' handler is guarded by the same flag.
-            If Parent.PlayRingTone Then StartRingTone(l.Parent)
+            If Parent.PlayRingTone Then Helper.StartRingTone(l.Parent)
             l.Status = VoipLineStatus.Ringing
             RaiseEvent OnLineStatusChanged(l, New LineStatusChangedEventArgs(VoipLineStatus.Ringing))
         End If
@@ -341,7 +341,7 @@ Public Class VoipAccount
 
     Private Sub i_VaxControl_OnIncomingCallRingingStop(ByVal CallId As String) Handles _VaxControl.OnIncomingCallRingingStop
         Dim l As VoipLine = CurrentLine(CallId)
-        If Parent.PlayRingTone AndAlso Not Object.Equals(l, Nothing) Then StopRingTone(l.Parent)
+        If Parent.PlayRingTone AndAlso Not Object.Equals(l, Nothing) Then Helper.StopRingTone(l.Parent)
         If Not Object.Equals(l, Nothing) Then
             With l
                 Try
@@ -381,7 +381,7 @@ Public Class VoipAccount
             .Status = VoipLineStatus.Connected
         End With
         ' This stops the ring tone whatever the PlayRingTone setting is.
-        StopRingTone(Me)
+        Helper.StopRingTone(Me)
 
 
         RaiseEvent OnLineStatusChanged(Lines(LineNo), New LineStatusChangedEventArgs(VoipLineStatus.Connected))
@@ -402,7 +402,7 @@ Public Class VoipAccount
             .Status = VoipLineStatus.Standby
         End With
         RaiseEvent OnLineStatusChanged(Lines(LineNo), New LineStatusChangedEventArgs(VoipLineStatus.Standby))
-        StopRingTone(Me)
+        Helper.StopRingTone(Me)
     End Sub
 
     Private Sub i_VaxControl_OnConnecting(ByVal LineNo As Integer) Handles _VaxControl.OnConnecting

@@ -314,7 +314,7 @@ Public Class uc_VoipClient
                 End With
 
                 ' Enabled is fixed when the button is first created; it is not recalculated later.
-                _Accept.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Accept)
+                _Accept.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.AcceptCall)
             End If
             Return _Accept
         End Get
@@ -331,7 +331,7 @@ Public Class uc_VoipClient
                     .Visible = False
                 End With
 
-                _Reject.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Reject)
+                _Reject.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.RejectCall)
             End If
             Return _Reject
         End Get
@@ -348,7 +348,7 @@ Public Class uc_VoipClient
                     .Visible = False
                 End With
 
-                _HungUp.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Accept) OrElse Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Dial)
+                _HungUp.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.AcceptCall) OrElse Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.MakeCall)
             End If
             Return _HungUp
         End Get
@@ -365,7 +365,7 @@ Public Class uc_VoipClient
                     .Visible = False
                 End With
 
-                _Dial.Enabled = Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Dial)
+                _Dial.Enabled = Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.MakeCall)
             End If
             Return _Dial
         End Get
@@ -398,7 +398,7 @@ Public Class uc_VoipClient
                     .Visible = False
                 End With
 
-                _Hold.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Accept) OrElse Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Dial)
+                _Hold.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.AcceptCall) OrElse Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.MakeCall)
             End If
             Return _Hold
         End Get
@@ -415,7 +415,7 @@ Public Class uc_VoipClient
                     .Visible = False
                 End With
 
-                _UnHold.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Accept) OrElse Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.Dial)
+                _UnHold.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.AcceptCall) OrElse Me.Enabled = Me.CallCenter.UserRights.Contains(VoipRights.MakeCall)
             End If
             Return _UnHold
         End Get

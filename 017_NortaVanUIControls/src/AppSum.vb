@@ -61,7 +61,7 @@ Public Class AppSum
 
 
         _Day = Day
-        Dim ooo As New TileBarDropDownContainer With {.Size = New Drawing.Size(200, 250)}
+        Dim ooo As New TileBarDropDownContainer With {.Size = New System.Drawing.Size(200, 250)}
 
         ' Past-day tiles get a drop-down calendar for picking another past date. Tiles for today
         ' and later get the timer and status frames instead, so each tile has only one of the two.
@@ -431,7 +431,7 @@ Public Class AppSum
                                 .ImageAlignment = TileItemContentAlignment.MiddleLeft
                                 .ImageToTextAlignment = TileControlImageToTextAlignment.Top
                                 .SvgImage = Parent.DownArrow
-                                .ImageSize = New Drawing.Size(16, 16)
+                                .ImageSize = New System.Drawing.Size(16, 16)
                                 .ImageScaleMode = TileItemImageScaleMode.ZoomInside
                             End With
                             With .Appearance
@@ -449,7 +449,7 @@ Public Class AppSum
                                 .ImageAlignment = TileItemContentAlignment.MiddleLeft
                                 .ImageToTextAlignment = TileControlImageToTextAlignment.Top
                                 .SvgImage = Parent.DownArrow
-                                .ImageSize = New Drawing.Size(16, 16)
+                                .ImageSize = New System.Drawing.Size(16, 16)
                                 .ImageScaleMode = TileItemImageScaleMode.ZoomInside
                             End With
                             With .Appearance
@@ -474,7 +474,7 @@ Public Class AppSum
                         .ImageAlignment = TileItemContentAlignment.MiddleRight
                         .ImageToTextAlignment = TileControlImageToTextAlignment.Right
                         .SvgImage = Parent.UpArrow
-                        .ImageSize = New Drawing.Size(16, 16)
+                        .ImageSize = New System.Drawing.Size(16, 16)
                         .ImageScaleMode = TileItemImageScaleMode.ZoomInside
                     End With
                     With .Appearance
@@ -512,7 +512,7 @@ Public Class AppSum
                         ' this frame and index 1 for the Updated frame.
                         .SvgImage = Parent.SvgImageCollection.Item(0)
                         .ImageAlignment = TileItemContentAlignment.MiddleCenter
-                        .SvgImageSize = New Drawing.Size(42, 42)
+                        .SvgImageSize = New System.Drawing.Size(42, 42)
                         .ImageToTextAlignment = TileControlImageToTextAlignment.Left
                     End With
                     With .Appearance
@@ -562,7 +562,7 @@ Public Class AppSum
                     With .ImageOptions
                         .SvgImage = Parent.SvgImageCollection.Item(1)
                         .ImageAlignment = TileItemContentAlignment.MiddleCenter
-                        .SvgImageSize = New Drawing.Size(42, 42)
+                        .SvgImageSize = New System.Drawing.Size(42, 42)
                         .ImageToTextAlignment = TileControlImageToTextAlignment.Left
                     End With
                     With .Appearance
@@ -599,7 +599,7 @@ Public Class AppSum
                     With .ImageOptions
                         .ImageAlignment = TileItemContentAlignment.BottomRight
                         .ImageToTextAlignment = TileControlImageToTextAlignment.Right
-                        .ImageSize = New Drawing.Size(18, 18)
+                        .ImageSize = New System.Drawing.Size(18, 18)
                         .ImageScaleMode = TileItemImageScaleMode.ZoomInside
                     End With
                     With .Appearance
@@ -978,7 +978,7 @@ Public Class AppSum
     ''' database.
     ''' </summary>
     Private Async Sub timer_Tick(sender As Object, e As EventArgs)
-        Dim r As Drawing.Rectangle = DirectCast(Me, DevExpress.Utils.VisualEffects.ISupportAdornerElement).Bounds
+        Dim r As System.Drawing.Rectangle = DirectCast(Me, DevExpress.Utils.VisualEffects.ISupportAdornerElement).Bounds
         SetContent(FrameRefresh, True)
         Await Task.Delay(1000)
         If Changed Then

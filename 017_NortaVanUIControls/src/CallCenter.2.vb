@@ -352,6 +352,25 @@ Partial Public Class CallCenter
     ''' Pushes the current device's map, layer and refresh settings onto the controls. The map
     ''' provider is reloaded because the render mode changed.
     ''' </summary>
+    Private Sub OnAfterChangeUser(ByRef Row As Object)
+        UiHelper.View.ActivateContainer(Me)
+    End Sub
+    Private Sub OnAfterChangePhone(ByRef Row As Object)
+        UiHelper.View.ActivateContainer(Me)
+    End Sub
+    ''' <summary>
+    ''' The device holds the map settings: they are applied once it is saved.
+    ''' </summary>
+    Private Sub OnAfterChangeDevice(ByRef Row As Object)
+        ApplyMapSettings()
+    End Sub
+    Private Sub OnAfterChangeBranch(ByRef Row As Object)
+        UiHelper.View.ActivateContainer(Me)
+    End Sub
+    Private Sub OnAfterChangeCompany(ByRef Row As Object)
+        UiHelper.View.ActivateContainer(Me)
+    End Sub
+
     Private Sub ApplyMapSettings()
 
         With NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice

@@ -30,7 +30,7 @@ Partial Public Class CallCenter
 
                 ' Exports the selected day's non-canceled appointments to a new workbook,
                 ' saves it and opens it.
-                Dim WhatToDO As DelegateAction = New DelegateAction(Function() True, New Action(Sub()
+                Dim WhatToDO As DelegateAction = New DelegateAction(Function() True, New System.Action(Sub()
                                                                                                     Dim num = 0
 
                                                                                                     ' The export covers only the day selected in
@@ -148,7 +148,7 @@ Partial Public Class CallCenter
                     .ImageOptions.Image = Global.NortaVan.Core.Resources.Images.ButtonImages.ExportToXLSX
                 End With
 
-                Dim WhatToFix As DelegateAction = New DelegateAction(Function() True, New Action(AddressOf ImportMily))
+                Dim WhatToFix As DelegateAction = New DelegateAction(Function() True, New System.Action(AddressOf ImportMily))
                 With WhatToFix
                     .Caption = "Ενημέρωση"
                     .ImageOptions.Image = Global.NortaVan.Core.Resources.Images.ButtonImages.Download
@@ -322,6 +322,26 @@ Partial Public Class CallCenter
         ElseIf Object.Equals(Target.CurrentCustomer.OID, Guid.Empty) Then
             UiHelper.ShowMessageBox("Νέα σημείωση", "Η εγγραφή δεν επιτρέπεται να μεταβληθεί", MessageBoxButtons.OK, MessageBoxIcon.None)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Editor callbacks: the saved customer, or the customer of the saved note, becomes the current one.
+    ''' </summary>
+    Private Sub Customer_NewDone(ByRef Row As Object)
+        UpdateView(CType(Row, DevExpress.Xpo.XPCustomObject))
+    End Sub
+    Private Sub Customer_EditDone(ByRef Row As Object)
+        UpdateView(CType(Row, DevExpress.Xpo.XPCustomObject))
+    End Sub
+    Private Sub Customer_NoteDone(ByRef Row As Object)
+        UpdateView(CType(Row, DevExpress.Xpo.XPCustomObject))
+    End Sub
+    ''' <summary>
+    ''' Editor callback after the current customer is deleted: no customer is current any more.
+    ''' </summary>
+    Private Sub selectCustomer(ByRef Row As Object)
+        Target.SetCurrentCustomer(Guid.Empty, True, False)
+        UiHelper.View.ActivateContainer(Me)
     End Sub
 #End Region
 

@@ -203,6 +203,12 @@ Partial Public Class CallCenter
     Public Sub RefreshRelated(ByRef Row As Object)
         UiHelper.View.ActivateContainer(UiHelper.View.ContentContainers("CallCenter"))
     End Sub
+    ''' <summary>
+    ''' Editor callback of the SMS and address editors: the customer of the saved row becomes the current one.
+    ''' </summary>
+    Private Sub AfterSave(ByRef Row As Object)
+        UpdateView(CType(Row, DevExpress.Xpo.XPCustomObject))
+    End Sub
     Private ReadOnly Property HasMobilePhones As Boolean
         Get
             If Equals(Target.CurrentCustomer, Nothing) Then Return False

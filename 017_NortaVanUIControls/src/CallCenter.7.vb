@@ -44,8 +44,8 @@ Partial Public Class CallCenter
                 ' Only items tagged with an Appointment on the matching route change. Every other
                 ' item keeps its current visibility.
                 For Each appMapItem In CType(_callCenter.Map.AppointmentsLayer, VectorItemsLayer).Data.Items
-                    If TypeOf appMapItem.Tag Is Appointment Then
-                        With CType(appMapItem.Tag, Appointment)
+                    If TypeOf appMapItem.Tag Is NortaVan.Data.PersistentObjects.Model.Appointment Then
+                        With CType(appMapItem.Tag, NortaVan.Data.PersistentObjects.Model.Appointment)
                             If .Route.Oid = _target.ID Then
                                 appMapItem.Visible = _target.Checked
                             End If
@@ -60,8 +60,8 @@ Partial Public Class CallCenter
                 End With
                 Dim _callCenter As uc_CallCenter = CType(Me.Document.Control, uc_CallCenter)
                 For Each appMapItem In CType(_callCenter.Map.AppointmentsLayer, VectorItemsLayer).Data.Items
-                    If TypeOf appMapItem.Tag Is Appointment Then
-                        With CType(appMapItem.Tag, Appointment)
+                    If TypeOf appMapItem.Tag Is NortaVan.Data.PersistentObjects.Model.Appointment Then
+                        With CType(appMapItem.Tag, NortaVan.Data.PersistentObjects.Model.Appointment)
                             ' Matches on both hour group and route, so a cell affects only that
                             ' route's appointments in that hour. Route titles and hour cells both
                             ' set Visible directly, so the later click wins for any appointment
@@ -92,7 +92,7 @@ Partial Public Class CallCenter
             Using _geoDS As DataSet = New DataSet
                 ' The request uses the Google API key of the company that owns the current
                 ' device's branch.
-                _geoDS.ReadXml(NortaVan.UI.BaseObjects.Google.GetStream(_geoPoint, CType(Defaults.CurrentDevice, Device).Branch.Company.GIS_Google_Api_Key), XmlReadMode.Auto)
+                _geoDS.ReadXml(NortaVan.UI.BaseObjects.Google.GetStream(_geoPoint, CType(NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice, Device).Branch.Company.GIS_Google_Api_Key), XmlReadMode.Auto)
                 _geocode.Clear()
                 _geocode.Merge(_geoDS.Tables("GeocodeResponse"))
                 Dim _status As String = _geocode.GeocodeResponse.Rows(0)("status").ToString

@@ -32,9 +32,9 @@ Public Class DayApps
 #End Region
 
 #Region "Colors"
-    Private ColorEnabled As Color = System.Drawing.Color.Orange
-    Private ColorDisabled As Color = System.Drawing.Color.FromArgb(255, 128, 128, 128)
-    Private ColorSelected As Color = System.Drawing.Color.Crimson
+    Private ColorEnabled As System.Drawing.Color = System.Drawing.Color.Orange
+    Private ColorDisabled As System.Drawing.Color = System.Drawing.Color.FromArgb(255, 128, 128, 128)
+    Private ColorSelected As System.Drawing.Color = System.Drawing.Color.Crimson
 #End Region
 
     ''' <summary>
@@ -281,16 +281,16 @@ Public Class DayApps
         End Get
     End Property
 
-    Private ReadOnly Property DayColor As Color
+    Private ReadOnly Property DayColor As System.Drawing.Color
         Get
             Return If(Not Allowed, _
                       System.Drawing.Color.Gray, _
                       Me.AppearanceItem.Normal.BackColor)
         End Get
     End Property
-    Private ReadOnly Property RegionColor As Color
+    Private ReadOnly Property RegionColor As System.Drawing.Color
         Get
-            Dim c As Color
+            Dim c As System.Drawing.Color
             Return c
         End Get
     End Property
@@ -331,14 +331,14 @@ Public Class DayApps
     ''' Default property, so tile(True) returns the selected back colour. Unselected gives orange
     ''' when Allowed is True and grey when False. Selected is always crimson.
     ''' </summary>
-    Public Default ReadOnly Property BackColor(ByVal Selected As Boolean) As Color
+    Public Default ReadOnly Property BackColor(ByVal Selected As Boolean) As System.Drawing.Color
         Get
             Const ENABLED As Boolean = False
             Const DISABLED As Boolean = True
             Const UNSELSECTED As Boolean = False
             Const SELSECTED As Boolean = True
 
-            Dim c As Color = System.Drawing.Color.Transparent
+            Dim c As System.Drawing.Color = System.Drawing.Color.Transparent
             Select Case Selected
                 Case UNSELSECTED
                     Select Case Allowed
@@ -357,13 +357,13 @@ Public Class DayApps
     ''' Unselected text is always dark grey (51, 51, 51). Selected text is orange when Allowed is
     ''' True and grey when False.
     ''' </summary>
-    Public ReadOnly Property ForeColor(ByVal Selected As Boolean) As Color
+    Public ReadOnly Property ForeColor(ByVal Selected As Boolean) As System.Drawing.Color
         Get
             Const ENABLED As Boolean = False
             Const DISABLED As Boolean = True
             Const UNSELSECTED As Boolean = False
             Const SELSECTED As Boolean = True
-            Dim c As Color = System.Drawing.Color.Transparent
+            Dim c As System.Drawing.Color = System.Drawing.Color.Transparent
             Select Case Selected
                 Case UNSELSECTED
                     c = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))

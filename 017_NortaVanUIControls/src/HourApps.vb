@@ -15,12 +15,12 @@ Public Class HourApps
     Private _dx_tle_Finish As TileItemElement
     Private _dx_tle_Apps As TileItemElement
     Private _ParentTile As DayApps
-    Private ColorEnabled As Color = System.Drawing.Color.Orange
+    Private ColorEnabled As System.Drawing.Color = System.Drawing.Color.Orange
     ''' <summary>
     ''' Opaque gray, with alpha FF and red, green and blue each 128.
     ''' </summary>
-    Private ColorDisabled As Color = System.Drawing.Color.FromArgb(&HFF808080)
-    Private ColorSelected As Color = System.Drawing.Color.Crimson
+    Private ColorDisabled As System.Drawing.Color = System.Drawing.Color.FromArgb(&HFF808080)
+    Private ColorSelected As System.Drawing.Color = System.Drawing.Color.Crimson
     Private ZeroDate As Date = New Date(1900, 1, 1, 0, 0, 0)
 
     ''' <summary>
@@ -64,7 +64,7 @@ Public Class HourApps
                         With .Normal
                             ' The last argument is the GDI character set. Every element passes
                             ' the same value.
-                            .Font = New Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -72,7 +72,7 @@ Public Class HourApps
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -98,7 +98,7 @@ Public Class HourApps
                 With _dx_tle_Start
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -106,7 +106,7 @@ Public Class HourApps
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -132,7 +132,7 @@ Public Class HourApps
                 With _dx_tle_Finish
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -140,7 +140,7 @@ Public Class HourApps
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -165,7 +165,7 @@ Public Class HourApps
                 With _dx_tle_Apps
                     With .Appearance
                         With .Normal
-                            .Font = New Drawing.Font("Segoe UI", 32.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 32.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -173,7 +173,7 @@ Public Class HourApps
                             .TextOptions.Trimming = Trimming.EllipsisCharacter
                         End With
                         With .Selected
-                            .Font = New Drawing.Font("Segoe UI", 32.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
+                            .Font = New System.Drawing.Font("Segoe UI", 32.0!, FontStyle.Regular, GraphicsUnit.Point, CType(161, Byte))
                             .Options.UseFont = True
                             .Options.UseTextOptions = True
                             .TextOptions.HAlignment = HorzAlignment.Far
@@ -292,7 +292,7 @@ Public Class HourApps
         End Get
     End Property
 
-    Private ReadOnly Property GroupColor As Color
+    Private ReadOnly Property GroupColor As System.Drawing.Color
         Get
             If Allowed = False Then
                 Return System.Drawing.Color.Gray
@@ -306,7 +306,7 @@ Public Class HourApps
     ''' This is the default property, so Me(True) gives the selected color. Unselected tiles are
     ''' Orange, selected ones Crimson.
     ''' </summary>
-    Default ReadOnly Property BackColor(Selected As Boolean) As Color
+    Default ReadOnly Property BackColor(Selected As Boolean) As System.Drawing.Color
         Get
             Select Case Selected
                 Case False
@@ -326,7 +326,7 @@ Public Class HourApps
     ''' <summary>
     ''' Selected text uses the enabled color, which puts Orange text on a Crimson tile.
     ''' </summary>
-    ReadOnly Property ForeColor(Selected As Boolean) As Color
+    ReadOnly Property ForeColor(Selected As Boolean) As System.Drawing.Color
         Get
             Select Case Selected
                 Case False

@@ -27,7 +27,7 @@ Public Class HourChooser
         Dim res As AppearanceObject = New AppearanceObject()
         Dim skin As Skin = MetroUISkins.GetSkin(DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveLookAndFeel)
         Dim element As SkinElement = skin(MetroUISkins.SkinActionsBar)
-        Dim backColor As Color = element.Color.GetBackColor()
+        Dim backColor As System.Drawing.Color = element.Color.GetBackColor()
         Dim family As String = WindowsUIViewPainter.DefaultFont.FontFamily.Name
         With res
             .Options.UseBackColor = True

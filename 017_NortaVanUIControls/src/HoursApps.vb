@@ -315,13 +315,13 @@ Public Class HoursApps
             Return True
         End Get
     End Property
-    Private ReadOnly Property GroupColor As Color
+    Private ReadOnly Property GroupColor As System.Drawing.Color
         Get
             If Not Allowed Then Return System.Drawing.Color.Gray
             Return AppearanceItem.Normal.BackColor
         End Get
     End Property
-    Default Public ReadOnly Property BackColor(Selected As Boolean) As Color
+    Default Public ReadOnly Property BackColor(Selected As Boolean) As System.Drawing.Color
         Get
             ' Selected is a Boolean, so one of the cases below always replaces this default.
             BackColor = System.Drawing.Color.Transparent
@@ -339,7 +339,7 @@ Public Class HoursApps
             End Select
         End Get
     End Property
-    Public ReadOnly Property ForeColor(Selected As Boolean) As Color
+    Public ReadOnly Property ForeColor(Selected As Boolean) As System.Drawing.Color
         Get
             ForeColor = System.Drawing.Color.Transparent
             Select Case Selected
@@ -357,9 +357,9 @@ Public Class HoursApps
             End Select
         End Get
     End Property
-    Private ColorEnabled As Color = System.Drawing.Color.Orange
-    Private ColorDisabled As Color = System.Drawing.Color.FromArgb(&HFF, &H80, &H80, &H80)
-    Private ColorSelected As Color = System.Drawing.Color.Crimson
+    Private ColorEnabled As System.Drawing.Color = System.Drawing.Color.Orange
+    Private ColorDisabled As System.Drawing.Color = System.Drawing.Color.FromArgb(&HFF, &H80, &H80, &H80)
+    Private ColorSelected As System.Drawing.Color = System.Drawing.Color.Crimson
     Private ZeroDate As Date = New Date(1900, 1, 1, 0, 0, 0)
     Public Sub Refresh()
         ' The integer count becomes the text, for example 3 shows as "3".

@@ -341,7 +341,7 @@ Public Class ImportHelper
                 End Using
             Case 2
                 Using uow As UnitOfWork = Data.Controler.dbHelper.NewUnitOfWork
-                    For Each app In _apps
+                    For Each app As Data.UltraMobile.Model.Appointment In _apps
                         Try
                             RaiseEvent OnNewRow(app.Customer)
                             ' This mode writes nothing. An appointment with no main service is
@@ -368,7 +368,7 @@ Public Class ImportHelper
                 End Using
             Case 3
                 Using uow As UnitOfWork = Data.Controler.dbHelper.NewUnitOfWork
-                    For Each app In _apps
+                    For Each app As Data.UltraMobile.Model.Appointment In _apps
                         Try
                             RaiseEvent OnNewRow(app.Customer)
                             ' This mode only updates customers that already exist; missing ones

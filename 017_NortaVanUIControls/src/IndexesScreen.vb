@@ -77,7 +77,7 @@ Public Class IndexesScreen
                     .Appearances.Normal.BackColor = System.Drawing.Color.WhiteSmoke
                     .Appearances.Normal.ForeColor = System.Drawing.Color.Black
                     .Appearances.Normal.BorderColor = System.Drawing.Color.WhiteSmoke
-                    .Properties.ItemSize = TileItemSize.Medium
+                    .Properties.ItemSize = DevExpress.XtraEditors.TileItemSize.Medium
                     .Elements.Add(
                         New DevExpress.XtraEditors.TileItemElement With {
                             .Text = TileCaption(classinfo)})

@@ -166,7 +166,7 @@ Public Class ItemsWizard
         .Caption = Captions.Buttons.ResourceManager.GetString(btn.ToString())
         .Image = ButtonImages.ResourceManager.GetObject(btn.ToString())
         .Tag = btn
-        .ImageLocation = ImageLocation.BeforeText
+        .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.BeforeText
       End With
       Buttons.Add(obj)
     Next
@@ -390,7 +390,7 @@ Public Class ItemsWizard
   End Sub
 
   Private Function TileCaption(ByVal Type As System.Type) As String
-    Return UIHelper.LocalizedSubTitle(Infos(Type).TableName)
+    Return UIHelper.LocalizedSubTitle(Infos(Type).TableName, 0)
   End Function
 
   Private Function Infos(ByVal Type As System.Type) As XPClassInfo
@@ -428,7 +428,7 @@ Public Class ItemsWizard
           .Properties.VerticalContentAlignment = VertAlignment.Top
           .Properties.IndentBetweenGroups = 35
           .Caption = "NortaVan .net 2025"
-          .Subtitle = $"Επιλογή : {UiHelper.LocalizedSubTitle(t.Name)}"
+          .Subtitle = $"Επιλογή : {UiHelper.LocalizedSubTitle(t.Name, 0)}"
         End With
         index.Items.Clear()
         ' Loads every row of the referenced type through the receipt's own session, so the

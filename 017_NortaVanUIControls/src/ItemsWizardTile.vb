@@ -248,7 +248,7 @@ Public Class ItemsWizardTile
                     .Appearance.Pressed.Options.UseForeColor = True
                     .ImageOptions.ImageAlignment = DevExpress.XtraEditors.TileItemContentAlignment.BottomRight
                     .ImageOptions.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.Squeeze
-                    .ImageOptions.ImageSize = New Size(24, 24)
+                    .ImageOptions.ImageSize = New System.Drawing.Size(24, 24)
                     .ImageOptions.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Right
 
                     .ImageOptions.Image = Images.ButtonImages.Add
@@ -281,7 +281,7 @@ Public Class ItemsWizardTile
                     .Appearance.Pressed.Options.UseForeColor = True
                     .ImageOptions.ImageAlignment = DevExpress.XtraEditors.TileItemContentAlignment.BottomLeft
                     .ImageOptions.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.Squeeze
-                    .ImageOptions.ImageSize = New Size(24, 24)
+                    .ImageOptions.ImageSize = New System.Drawing.Size(24, 24)
                     .ImageOptions.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Left
                     .ImageOptions.Image = Images.ButtonImages.Delete
                     .Text = ""
@@ -380,7 +380,7 @@ Public Class ItemsWizardTile
                     .Appearance.Pressed.Options.UseForeColor = True
                     .ImageOptions.ImageAlignment = DevExpress.XtraEditors.TileItemContentAlignment.MiddleCenter
                     .ImageOptions.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.Squeeze
-                    .ImageOptions.ImageSize = New Size(72, 72)
+                    .ImageOptions.ImageSize = New System.Drawing.Size(72, 72)
                     .ImageOptions.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Right
                     .ImageOptions.Image = Images.ButtonImages.Add
                     .Text = ""

@@ -148,14 +148,14 @@ Public Class LicenseManager : Inherits DevExpress.XtraBars.Docking2010.Views.Win
     Private _Images As System.Resources.ResourceManager
 
     ''' <summary>
-    ''' Both resource managers are built once per instance against UiHelper.Resources.gfn. The base
+    ''' Both resource managers are built once per instance against UiHelper.Resources.ResourceAssembly. The base
     ''' name must match the embedded resource name exactly.
     ''' </summary>
     Private ReadOnly Property Captions As System.Resources.ResourceManager
         Get
             If Equals(_Captions, Nothing) Then
                 Dim rsName As String = "NortaVan.Core.Resources.Features"
-                _Captions = New System.Resources.ResourceManager(rsName, UiHelper.Resources.gfn)
+                _Captions = New System.Resources.ResourceManager(rsName, UiHelper.Resources.ResourceAssembly)
             End If
             Return _Captions
         End Get
@@ -164,7 +164,7 @@ Public Class LicenseManager : Inherits DevExpress.XtraBars.Docking2010.Views.Win
         Get
             If Equals(_Images, Nothing) Then
                 Dim rsName As String = "NortaVan.Core.Resources.FeaturesImages"
-                _Images = New System.Resources.ResourceManager(rsName, UiHelper.Resources.gfn)
+                _Images = New System.Resources.ResourceManager(rsName, UiHelper.Resources.ResourceAssembly)
             End If
             Return _Images
         End Get

@@ -15,7 +15,7 @@ Public Class Messurements
     Public Sub New()
         ' Built on the shared manager's container rather than a new one.
         MyBase.New(UiHelper.Manager.Container)
-        Document = View.AddDocument("Messurements", "uc_Messurements")
+        Document = UiHelper.View.AddDocument("Messurements", "uc_Messurements")
         ' Registered with the shared view's content containers, separately from adding the
         ' document.
         UiHelper.View.ContentContainers.Add(Me)

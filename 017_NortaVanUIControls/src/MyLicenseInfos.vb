@@ -42,7 +42,7 @@ Public Class MyLicenseInfos
                 Dim scn As String = "NortaVan.Core.Resources.Features"
                 ' This is created once per control, on first use. The constructor does not open
                 ' the resource set, so a wrong base name fails only at the first lookup.
-                _Captions = New System.Resources.ResourceManager(scn, UiHelper.Resources.gfn)
+                _Captions = New System.Resources.ResourceManager(scn, UiHelper.Resources.ResourceAssembly)
             End If
             Return _Captions
         End Get
@@ -52,7 +52,7 @@ Public Class MyLicenseInfos
         Get
             If Object.Equals(_Images, Nothing) = True Then
                 Dim scn As String = "NortaVan.Core.Resources.FeaturesImages"
-                _Images = New System.Resources.ResourceManager(scn, UiHelper.Resources.gfn)
+                _Images = New System.Resources.ResourceManager(scn, UiHelper.Resources.ResourceAssembly)
             End If
             Return _Images
         End Get
@@ -62,7 +62,7 @@ Public Class MyLicenseInfos
         Get
             If Object.Equals(_Descriptions, Nothing) = True Then
                 Dim scn As String = "NortaVan.Core.Resources.FeaturesDescriptions"
-                _Descriptions = New System.Resources.ResourceManager(scn, UiHelper.Resources.gfn)
+                _Descriptions = New System.Resources.ResourceManager(scn, UiHelper.Resources.ResourceAssembly)
             End If
             Return _Descriptions
         End Get

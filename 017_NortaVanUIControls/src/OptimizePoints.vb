@@ -48,9 +48,9 @@ Public Class OptimizePoints
             ' Custs always starts with the start point, because OptimizeShape inserts it at index
             ' 0, so it is the first coordinate sent. Lat and Lon are kept as strings with a comma
             ' decimal separator, and CDbl parses them with the current culture.
-            Dim waypoints As List(Of Location) = Custs.Select(Function(c) New Location(CDbl(c.Lat), CDbl(c.Lon))).ToList()
-            Dim wayps As New List(Of Location)
-            Dim rear As New List(Of Location)
+            Dim waypoints As List(Of Osrm.Client.Location) = Custs.Select(Function(c) New Location(CDbl(c.Lat), CDbl(c.Lon))).ToList()
+            Dim wayps As New List(Of Osrm.Client.Location)
+            Dim rear As New List(Of Osrm.Client.Location)
 
             rear.AddRange(waypoints)
 

@@ -279,10 +279,10 @@ Public Class PlanLayer
     ''' <summary>
     ''' COLOR holds a packed ARGB integer, so its top byte is the alpha.
     ''' </summary>
-    Private Function atColor(Route As Route) As Color
+    Private Function atColor(Route As Route) As System.Drawing.Color
         Return System.Drawing.Color.FromArgb(CInt(Route.COLOR))
     End Function
-    Private Function HourColor(Hour As Global.NortaVan.Data.PersistentObjects.Model.HourGroup) As Color
+    Private Function HourColor(Hour As Global.NortaVan.Data.PersistentObjects.Model.HourGroup) As System.Drawing.Color
         Return System.Drawing.Color.FromArgb(CInt(Hour.COLOR))
     End Function
 
@@ -291,7 +291,7 @@ Public Class PlanLayer
 
         Dim iBmp As Bitmap = Nothing
         Dim font As Font = Nothing
-        Dim textColor As Color = New Color
+        Dim textColor As System.Drawing.Color = New System.Drawing.Color
         Dim gfx As Graphics = Nothing
         Dim bmp As Bitmap = Nothing
 
@@ -328,13 +328,13 @@ Public Class PlanLayer
 
                 Dim rect As New Rectangle(0, 0, bmp.Width, bmp.Height)
 
-                Dim backcolor As Color = System.Drawing.Color.LightBlue
-                Dim bordercolor As Color = System.Drawing.Color.DarkBlue
+                Dim backcolor As System.Drawing.Color = System.Drawing.Color.LightBlue
+                Dim bordercolor As System.Drawing.Color = System.Drawing.Color.DarkBlue
 
                 ' topColor (the route colour) fills the lower strip and bottomColor (the hour
                 ' colour) fills the upper block.
-                Dim topColor As Color = atColor(row.Route)
-                Dim bottomColor As Color = HourColor(row.HourGroup)
+                Dim topColor As System.Drawing.Color = atColor(row.Route)
+                Dim bottomColor As System.Drawing.Color = HourColor(row.HourGroup)
 
                 gfx.FillRectangle(Brushes.Transparent, rect)
 
@@ -392,8 +392,8 @@ Public Class PlanLayer
     ''' <summary>
     ''' Example: Sort 5 and Color.Blue give "&lt;route guid&gt;|5|-16776961".
     ''' </summary>
-    Public Function IconName(Route As Guid, Counter As Integer, Color As Color) As String
-        Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, System.Drawing.Color.ToArgb)
+    Public Function IconName(Route As Guid, Counter As Integer, Color As System.Drawing.Color) As String
+        Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, Color.ToArgb)
     End Function
 
     ''' <summary>
@@ -833,7 +833,7 @@ Public Class PlanLayer
     ''' Redraws one group's pins at the size of the current zoom band.
     ''' </summary>
     Protected Friend Sub ReloadIcons(HourGroup As HourGroup)
-        For Each app In HourGroup.Appointments
+        For Each app As NortaVan.Data.PersistentObjects.Model.Appointment In HourGroup.Appointments
 
             ' A failure on one pin is skipped so the rest are still redrawn.
             Try
@@ -951,25 +951,25 @@ Public Class PlanLayer
         End Set
     End Property
 
-    Protected Friend ReadOnly Property IconSize As Size
+    Protected Friend ReadOnly Property IconSize As System.Drawing.Size
         Get
             Select Case ZoomLevel(Zoom)
                 Case MapSize.xxs
-                    Return New Size(12, 12)
+                    Return New System.Drawing.Size(12, 12)
                 Case MapSize.xs
-                    Return New Size(16, 16)
+                    Return New System.Drawing.Size(16, 16)
                 Case MapSize.s
-                    Return New Size(20, 20)
+                    Return New System.Drawing.Size(20, 20)
                 Case MapSize.m
-                    Return New Size(24, 24)
+                    Return New System.Drawing.Size(24, 24)
                 Case MapSize.l
-                    Return New Size(32, 32)
+                    Return New System.Drawing.Size(32, 32)
                 Case MapSize.xl
-                    Return New Size(38, 38)
+                    Return New System.Drawing.Size(38, 38)
                 Case MapSize.xxl
-                    Return New Size(48, 48)
+                    Return New System.Drawing.Size(48, 48)
                 Case Else
-                    Return New Size(96, 96)
+                    Return New System.Drawing.Size(96, 96)
             End Select
         End Get
     End Property
@@ -1176,7 +1176,7 @@ Public Class PlanLayer
                 If Object.Equals(_tiles, Nothing) Then
                     _tiles = New List(Of AppTile)
 
-                    For Each app In Appointments
+                    For Each app As NortaVan.Data.PersistentObjects.Model.Appointment In Appointments
                         _tiles.AddRange({New AppTile(Me, app)})
 
                     Next
@@ -1276,7 +1276,7 @@ Public Class PlanLayer
         Public ReadOnly Property WayPoints As String
             Get
                 Dim rString As String = ""
-                For Each app In Appointments
+                For Each app As NortaVan.Data.PersistentObjects.Model.Appointment In Appointments
                     If Not app.DotLat.StartsWith("0") Then
                         ' Each geocoded appointment adds "|lat,lon" with dot decimals, so the
                         ' result starts with a pipe.
@@ -1501,7 +1501,7 @@ Public Class PlanLayer
         ''' </summary>
         Protected Friend Sub Clear()
             _ds = Nothing
-            For Each app In Route.Appointments
+            For Each app As NortaVan.Data.PersistentObjects.Model.Appointment In Route.Appointments
                 With app
                     .Sort = 0
                     .Distance = 0
@@ -1529,10 +1529,10 @@ Public Class PlanLayer
             End Get
         End Property
 
-        Private Function atColor(Route As Route) As Color
+        Private Function atColor(Route As Route) As System.Drawing.Color
             Return System.Drawing.Color.FromArgb(CInt(Route.COLOR))
         End Function
-        Private Function HourColor(Hour As Global.NortaVan.Data.PersistentObjects.Model.HourGroup) As Color
+        Private Function HourColor(Hour As Global.NortaVan.Data.PersistentObjects.Model.HourGroup) As System.Drawing.Color
             Return System.Drawing.Color.FromArgb(CInt(Hour.COLOR))
         End Function
 
@@ -1541,7 +1541,7 @@ Public Class PlanLayer
 
             Dim iBmp As Bitmap = Nothing
             Dim font As Font = Nothing
-            Dim textColor As Color = New Color
+            Dim textColor As System.Drawing.Color = New System.Drawing.Color
             Dim gfx As Graphics = Nothing
             Dim bmp As Bitmap = Nothing
 
@@ -1577,11 +1577,11 @@ Public Class PlanLayer
 
                     Dim rect As New Rectangle(0, 0, bmp.Width, bmp.Height)
 
-                    Dim backcolor As Color = System.Drawing.Color.LightBlue
-                    Dim bordercolor As Color = System.Drawing.Color.DarkBlue
+                    Dim backcolor As System.Drawing.Color = System.Drawing.Color.LightBlue
+                    Dim bordercolor As System.Drawing.Color = System.Drawing.Color.DarkBlue
 
-                    Dim topColor As Color = atColor(row.Route)
-                    Dim bottomColor As Color = HourColor(row.HourGroup)
+                    Dim topColor As System.Drawing.Color = atColor(row.Route)
+                    Dim bottomColor As System.Drawing.Color = HourColor(row.HourGroup)
 
                     gfx.FillRectangle(Brushes.Transparent, rect)
 
@@ -1630,13 +1630,13 @@ Public Class PlanLayer
 
         End Function
 
-        Public Function IconName(Route As Guid, Counter As Integer, Color As Color) As String
-            Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, System.Drawing.Color.ToArgb)
+        Public Function IconName(Route As Guid, Counter As Integer, Color As System.Drawing.Color) As String
+            Return String.Format("{0}|{1}|{2}", Route.ToString, Counter, Color.ToArgb)
         End Function
         Protected Friend Sub ReloadIcons()
 
             Try
-                For Each app In Appointments
+                For Each app As NortaVan.Data.PersistentObjects.Model.Appointment In Appointments
 
                     ' Pins are matched to appointments through the "Tag" attribute, which
                     ' holds the appointment object. The first failure ends the loop without a
@@ -1736,7 +1736,7 @@ Public Class PlanLayer
 
         End Sub
 
-        Private ReadOnly Property TileBackColor As Color
+        Private ReadOnly Property TileBackColor As System.Drawing.Color
             Get
                 ' Red for ungeocoded stops, OrangeRed for a missing start or end stop, Orange
                 ' for more than 8, Gold for unsequenced geocoded stops.
@@ -1900,7 +1900,7 @@ Public Class PlanLayer
             End With
 
         End Sub
-        Private ReadOnly Property TileBackColor As Color
+        Private ReadOnly Property TileBackColor As System.Drawing.Color
             Get
                 If Appointment.DotLat.StartsWith("0") Then Return System.Drawing.Color.Red
                 Return Nothing

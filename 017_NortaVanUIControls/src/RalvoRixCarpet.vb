@@ -4,14 +4,12 @@ Namespace Global.NortaVan.Data.RalvoRix.Model
 ''' <summary>
 ''' A carpet as the RalvoRix production line records it, in its own database (the importers of pg_RalvoRix,
 ''' tc_RalvoRix and pg_UltraMobile fill it from the line's CSV files; CheckCarpet compares it with the program's
-''' carpet). The OID is the carpet's barcode: season, collaborator and code, as in ScannedCarpet.
+''' carpet). The OID (IntBase) is the carpet's barcode: season, collaborator and code, as in ScannedCarpet.
 ''' </summary>
 <Persistent("Carpets")>
 Public Class Carpet
-    Inherits XPLiteObject
+    Inherits NortaVan.Data.BaseObjects.Model.IntBase
 
-    Private fOID As Long
-    Private fCreated As DateTime
     Private fLength As Decimal
     Private fWidth As Decimal
     Private fCategorie As Integer
@@ -36,32 +34,8 @@ Public Class Carpet
     End Sub
 
     Public Sub New(ByVal session As Session, ByVal OID As Long, ByVal Created As DateTime)
-        MyBase.New(session)
-        fOID = OID
-        fCreated = Created
+        MyBase.New(session, OID, Created)
     End Sub
-
-    <Key(False)>
-    Public Property OID() As Long
-        Get
-            Return fOID
-        End Get
-        Set(ByVal value As Long)
-            SetPropertyValue(NameOf(OID), fOID, value)
-        End Set
-    End Property
-
-    ''' <summary>
-    ''' When the line scanned the carpet.
-    ''' </summary>
-    Public Property Created() As DateTime
-        Get
-            Return fCreated
-        End Get
-        Set(ByVal value As DateTime)
-            SetPropertyValue(NameOf(Created), fCreated, value)
-        End Set
-    End Property
 
     ''' <summary>
     ''' mhkos, the measured length

@@ -110,19 +110,19 @@ Public Class SearchInfos
     Public ReadOnly Property Caption As String
         Get
             Select Case FoundedAs
-                Case FoundAs.Code
+                Case Model.FoundAs.Code
                     Return "1. " & "Κωδικός πελάτη"
 
-                Case FoundAs.Customer
+                Case Model.FoundAs.Customer
                     Return "2. " & "Στοιχεία πελάτη"
 
-                Case FoundAs.Carpet
+                Case Model.FoundAs.Carpet
                     Return "3. " & "Κωδικός είδους"
 
-                Case FoundAs.Receipt
+                Case Model.FoundAs.Receipt
                     Return "4. " & "Δελτίο παραλαβής"
 
-                Case FoundAs.Delivery
+                Case Model.FoundAs.Delivery
                     Return "5. " & "Δελτίο παράδοσης"
 
                 Case Else

@@ -365,7 +365,7 @@ Public Class StoreScreen
 
 
 	Protected Friend Sub Customer_Create()
-		UiHelper.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Customer(CType(dbHelper _
+		UiHelper.Editors.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Customer(CType(dbHelper _
 		.Session, DevExpress.Xpo.Session).BeginNestedUnitOfWork),
 	AddressOf UpdateView,
 	AddressOf DropNewCustomer, Nothing, True, False, True, False)
@@ -373,7 +373,7 @@ Public Class StoreScreen
 
 	Protected Friend Sub Customer_New(Optional ByVal FullName As String = "Αγνωστος", Optional ByVal _
 								  Phone As String = Nothing)
-		UiHelper.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Customer(CType(dbHelper _
+		UiHelper.Editors.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Customer(CType(dbHelper _
 		 .Session, DevExpress.Xpo.Session).BeginNestedUnitOfWork) _
   With {
 .LastName = FullName _
@@ -388,7 +388,7 @@ Public Class StoreScreen
 			Target.CurrentCustomer.Reload()
 
 			Dim nwu = Target.CurrentCustomer.Session.BeginNestedUnitOfWork
-			UiHelper.ShowEditor(Me, Target.CurrentCustomer, AddressOf UpdateView, Nothing, Nothing, True, False, False, False)
+			UiHelper.Editors.ShowEditor(Me, Target.CurrentCustomer, AddressOf UpdateView, Nothing, Nothing, True, False, False, False)
 
 		Else
 			If Equals(Target.CurrentCustomer, Nothing) Then
@@ -409,7 +409,7 @@ Public Class StoreScreen
 		If Not Equals(Target.CurrentCustomer, Nothing) Then
 
 			Dim nwu = Target.CurrentCustomer.Session.BeginNestedUnitOfWork
-			UiHelper.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Note(CType(nwu, DevExpress.Xpo.Session)) _
+			UiHelper.Editors.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Note(CType(nwu, DevExpress.Xpo.Session)) _
 			   With {
 				.Customer = nwu.GetNestedObject(Of NortaVan.Data.PersistentObjects.Model.Customer)(Target.CurrentCustomer) _
 				   , .Type = Core.General.NoteType.CallCustomer

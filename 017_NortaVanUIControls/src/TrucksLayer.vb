@@ -23,7 +23,7 @@ Public Class TrucksLayer
         Private _bearing As Double
         Private _speed As Double
         Private _created As DateTime
-        Private _color As Color
+        Private _color As System.Drawing.Color
         Private _Plate As String
 
         Public Sub New()
@@ -128,11 +128,11 @@ Public Class TrucksLayer
             End Set
         End Property
 
-        Public Property Color As Color
+        Public Property Color As System.Drawing.Color
             Get
                 Return _color
             End Get
-            Set(value As Color)
+            Set(value As System.Drawing.Color)
                 _color = value
             End Set
         End Property
@@ -249,7 +249,7 @@ Public Class TrucksLayer
     ''' <summary>
     ''' Creates / Recreate and Add a MapPolyline to the Paths layer
     ''' </summary>
-    Private Function RoutePath(ID As Guid, Color As Color, Title As String, Route As Osrm.Client.Models.Route, Optional ByVal ExcludeLast As Boolean = False) As MapPolyline
+    Private Function RoutePath(ID As Guid, Color As System.Drawing.Color, Title As String, Route As Osrm.Client.Models.Route, Optional ByVal ExcludeLast As Boolean = False) As MapPolyline
         If Object.Equals(RoutePaths, Nothing) Then
             RoutePaths = New Dictionary(Of Guid, MapPolyline)
         End If

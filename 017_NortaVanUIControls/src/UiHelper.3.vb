@@ -101,9 +101,9 @@ Partial Public Class UiHelper
                 ' xIT is declared As Object, so .Session is late-bound here. The plain Session
                 ' check must stay the last ElseIf, because TypeOf also matches derived session
                 ' types.
-                If TypeOf xIT Is IntBase AndAlso TypeOf xIT.Session Is DevExpress.Xpo.NestedUnitOfWork Then
+                If TypeOf xIT Is NortaVan.Data.BaseObjects.Model.IntBase AndAlso TypeOf xIT.Session Is DevExpress.Xpo.NestedUnitOfWork Then
 
-                    Dim xX = CType(CType(xp.Datasource, IntBase).Session, DevExpress.Xpo.NestedUnitOfWork)
+                    Dim xX = CType(CType(xp.Datasource, NortaVan.Data.BaseObjects.Model.IntBase).Session, DevExpress.Xpo.NestedUnitOfWork)
                     If xX.GetObjectsToSave.Count > 0 Then
                         Dim xDR As DialogResult = ShowMessageBox("Αποθήκευση αλλαγών", "Θέλετε να αποθηκευτούν οι αλλαγές ?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         If xDR = Windows.Forms.DialogResult.Yes Then
@@ -128,7 +128,7 @@ Partial Public Class UiHelper
 
                         ' Every grid row must be an IntBase, or the typed loop variable throws.
                         ' Each row is reloaded, one reload per row.
-                        For Each row As IntBase In xi.IndexControl.GridControl.DataSource
+                        For Each row As NortaVan.Data.BaseObjects.Model.IntBase In xi.IndexControl.GridControl.DataSource
                             row.Reload()
                         Next
 

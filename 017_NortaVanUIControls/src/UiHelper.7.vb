@@ -84,7 +84,7 @@ Public Shared Sub ConnectAndView(Profile As dbProfile)
                 ' The overlay is closed before the editor opens so it does not sit over
                 ' the modal registration dialog.
                 SplashScreenManager.CloseOverlayForm(Overlay)
-                Dim unit As oUnitOfWork = dbHelper.NewUnitOfWork
+                Dim unit As oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
                 ' The new workstation starts on the branch stored under the Guid.Empty
                 ' key, and the user can change it in the editor.
                 Dim BrHere As Branch = unit.GetObjectByKey(Of Branch)(Guid.Empty)
@@ -103,7 +103,7 @@ Public Shared Sub ConnectAndView(Profile As dbProfile)
             Case 1
 
                 Dim loginUsers As XPQuery(Of User) = New XPQuery(Of User)(NortaVan.Data.Controler.dbHelper.NewUnitOfWork())
-                Dim login As User = loginUsers.FirstOrDefault(Function(i) i.Enabled = True AndAlso i.Role = UserRoles.Admin)
+                Dim login As User = loginUsers.FirstOrDefault(Function(i) i.Enabled = True AndAlso i.Role = NortaVan.Core.General.UserRole.Admin)
                 ' Auto sign-in happens only when exactly one user is enabled and that user
                 ' is an enabled admin. With any other combination of users, the login
                 ' screen is shown.
@@ -203,14 +203,14 @@ Public Shared Sub ConnectAndView(Format As dbFormat, ConnectionString As String,
     Try
         ' The CheckForSchema flag is what can raise SchemaCorrectionNeededException, which
         ' then offers the upgrade below.
-        NortaVan.Data.PersistentObjects.dbHelper.Connect(Format, ConnectionString, UseThreadSafe, CheckForSchema, "NortaVan")
+        NortaVan.Data.PersistentObjects.dbHelper.Connect(Format, ConnectionString, UseThreadSafe, CheckForSchema)
         Dim Pcs = New XPQuery(Of Device)(NortaVan.Data.Controler.dbHelper.NewUnitOfWork()).Where(
      Function(d) d.DESCRIPTION = My.Computer.Name).ToList
 
         Select Case Pcs.Count
             Case 0
 
-                Dim unit = dbHelper.NewUnitOfWork
+                Dim unit = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
                 Dim BrHere As Branch = unit.GetObjectByKey(Of Branch)(Guid.Empty)
 
                 Editors.ShowEditor(Databases(), New Device(unit) With {.Branch = BrHere, .DESCRIPTION = My.Computer.Name}, Sub()

@@ -36,7 +36,7 @@ Private Sub InitializeTiles()
     Items.Clear()
 
     ' A new unit of work on each load lets a refresh read current rows.
-    For Each qr In (From q In New DevExpress.Xpo.XPQuery(Of NortaVan.Data.PersistentObjects.Model.Query)(dbHelper.NewUnitOfWork) Where q.QueryTarget = QueryTarget.Reports Select q).OrderBy(Function(s) s.SORT).ToList
+    For Each qr In (From q In New DevExpress.Xpo.XPQuery(Of NortaVan.Data.PersistentObjects.Model.Query)(dbHelper.NewUnitOfWork) Where q.QueryTarget = NortaVan.Core.General.QueryTarget.Reports Select q).OrderBy(Function(s) s.SORT).ToList
         Dim tile = New DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile()
         ' Strips the model namespace so the group key is the bare type name plus "s", e.g.
         ' "...Model.Customer" gives "Customers"; reports on the same table share a group.

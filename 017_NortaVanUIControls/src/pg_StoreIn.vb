@@ -349,7 +349,7 @@ Public Class pg_StoreIn
                 ' a save, and CancelChanges just returns to this page. A click on any other
                 ' ItemTile clears the details group.
                 If e.Item.Group Is DetailsGroup Then
-                    UiHelper.ShowEditor(Me, CType(e.Item, ItemTile).Carpet, AddressOf RefreshValue, AddressOf CancelChanges, Nothing, True, False, False, False)
+                    UiHelper.Editors.ShowEditor(Me, CType(e.Item, ItemTile).Carpet, AddressOf RefreshValue, AddressOf CancelChanges, Nothing, True, False, False, False)
                 Else
                     DetailsGroup.Items.Clear()
                     DetailsGroup.Text = " "
@@ -705,10 +705,10 @@ Public Class pg_StoreIn
                     If Object.Equals(dps, Nothing) Then
                         UiHelper.ShowMessageBox(Title, "Δεν έχει γίνει αντιστοίχιση παραστατικού", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Else
-                        If Object.Equals(Receipt.TYPE.ReportFile, Nothing) Then
+                        If Object.Equals(InvoiceHelper.Matching.ReportFile(Receipt.ClassInfo.FullName, Receipt.TYPE), Nothing) Then
                             UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν έχετε ορίσει αρχείο εκτύπωσης", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Else
-                            Dim rfl = New FileInfo(Receipt.TYPE.ReportFile)
+                            Dim rfl = New FileInfo(InvoiceHelper.Matching.ReportFile(Receipt.ClassInfo.FullName, Receipt.TYPE))
                             If Not rfl.Exists Then
                                 UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν βρέθηκε το αρχείο εκτύπωσης", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Else
@@ -750,10 +750,10 @@ Public Class pg_StoreIn
             If Object.Equals(dps, Nothing) Then
                 UiHelper.ShowMessageBox(Title, "Δεν έχει γίνει αντιστοίχιση παραστατικού", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
-                If Object.Equals(Receipt.TYPE.ReportFile, Nothing) Then
+                If Object.Equals(InvoiceHelper.Matching.ReportFile(Receipt.ClassInfo.FullName, Receipt.TYPE), Nothing) Then
                     UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν έχετε ορίσει αρχείο εκτύπωσης", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
-                    Dim rfl = New FileInfo(Receipt.TYPE.ReportFile)
+                    Dim rfl = New FileInfo(InvoiceHelper.Matching.ReportFile(Receipt.ClassInfo.FullName, Receipt.TYPE))
                     If Not rfl.Exists Then
                         UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν βρέθηκε το αρχείο εκτύπωσης", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Else
@@ -792,7 +792,7 @@ Public Class pg_StoreIn
                             ' DocumentCopies is a comma-separated list. Each entry is trimmed
                             ' and converted to a DocumentCopies value, so entries must be
                             ' numeric values of that enum; other text raises a cast error.
-                            Dim copies = CType(ad(0), Model.Invoice).TYPE.DocumentCopies.Split(","c)
+                            Dim copies = InvoiceHelper.Matching.Copies(CType(ad(0), Model.Invoice).ClassInfo.FullName, CType(ad(0), Model.Invoice).TYPE).Split(","c)
 
                             If copies.Count = 0 Then
                                 Dim newReport = New XtraReport()
@@ -824,7 +824,7 @@ Public Class pg_StoreIn
                                 End Try
                                 For Each copy In copies
                                     Dim cpv = CType(copy.Trim, DocumentCopies).ToString
-                                    Dim ct As String = UiHelper.GetResourceText(mngr, cpv, -1)
+                                    Dim ct As String = UiHelper.Resources.GetResourceText(mngr, cpv, -1)
                                     ' Only the Original copy is exported to PDF and stored
                                     ' when the type has SaveToDB. Other copies are only
                                     ' printed with their own caption.
@@ -864,7 +864,7 @@ Public Class pg_StoreIn
                                                     If Object.Equals(newCopyReport.Parameters("CopyValue"), Nothing) Then
                                                         newCopyReport.Parameters.Add(New DevExpress.XtraReports.Parameters.Parameter() With {.Name = "CopyValue", .Type = GetType(String), .Visible = False})
                                                     End If
-                                                    Dim cpyvl As String = UiHelper.GetResourceText(mngr, copy.Trim, -1)
+                                                    Dim cpyvl As String = UiHelper.Resources.GetResourceText(mngr, copy.Trim, -1)
                                                     newCopyReport.Parameters("CopyValue").Value = ct
                                                     .ShowPrintStatusDialog = False
                                                     .ShowPrintMarginsWarning = False
@@ -901,10 +901,10 @@ Public Class pg_StoreIn
             Exit Sub
         End If
         Dim dps = (From o In New XPQuery(Of Model.DocsPerSerie)(Receipt.Session) Where o.Type.OID = Receipt.TYPE.OID AndAlso o.Serie.OID = Receipt.SERIE.OID Select o).FirstOrDefault
-        If Object.Equals(Receipt.TYPE.LabelsFile, Nothing) Then
+        If Object.Equals(InvoiceHelper.Matching.Labels(Receipt.ClassInfo.FullName, Receipt.TYPE), Nothing) Then
             UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν έχετε ορίσει αρχείο εκτύπωσης", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
-            Dim rfl = New FileInfo(Receipt.TYPE.LabelsFile)
+            Dim rfl = New FileInfo(InvoiceHelper.Matching.Labels(Receipt.ClassInfo.FullName, Receipt.TYPE))
             If Not rfl.Exists Then
                 UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν βρέθηκε το αρχείο εκτύπωσης", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else

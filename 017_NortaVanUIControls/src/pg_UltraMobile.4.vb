@@ -64,7 +64,7 @@ Partial Public Class pg_UltraMobile
         buttonImage = CreateButtonImage()
         hotButtonImage = CreateHotButtonImage()
         overlayLabel = New OverlayTextPainter()
-        overlayButton = New OverlayImagePainter(buttonImage, hotButtonImage, New Action(AddressOf OnCancelButtonClick))
+        overlayButton = New OverlayImagePainter(buttonImage, hotButtonImage, New System.Action(AddressOf OnCancelButtonClick))
         Dim maxYear As String = System.DateTime.Today.Year.ToString
         Dim maxTag As String = "000"
         Dim hndl As IOverlaySplashScreenHandle = Nothing

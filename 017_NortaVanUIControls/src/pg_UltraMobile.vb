@@ -78,7 +78,7 @@ End Property
 Private ReadOnly Property uow As oUnitOfWork
 Get
 ' The unit of work is created on first use and reused for the life of the page.
-If _uow Is Nothing Then _uow = dbHelper.NewUnitOfWork
+If _uow Is Nothing Then _uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
 Return _uow
 End Get
 End Property
@@ -281,13 +281,13 @@ With CType(.GridControl.MainView, BandedGridView)
 			' The shelf stored under the Guid.Empty key is what cleared records
 			' point to. If no such shelf exists, no record is changed and only the
 			' message is shown.
-			Dim _O = uow.GetObjectByKey(GetType(Shelf), Guid.Empty)
+			Dim _O = uow.GetObjectByKey(GetType(NortaVan.Data.PersistentObjects.Model.Shelf), Guid.Empty)
 			If Not _O Is Nothing Then
 				For Each i In _Selected
 					' The record is fetched again through this page's own unit of
 					' work by OID, so the change is made and committed there, not
 					' in the session behind the grid row.
-					Dim _U = uow.GetObjectByKey(GetType(ScannedCarpet), CType(.GetRow(i), CheckUltraCarpet).UltraCarpet.OID)
+					Dim _U = uow.GetObjectByKey(GetType(NortaVan.Data.PersistentObjects.Model.ScannedCarpet), CType(.GetRow(i), CheckUltraCarpet).UltraCarpet.OID)
 					_U.Shelf = _O
 					_U.Placed = Nothing
 					' Committed per record, so a failure part way leaves the

@@ -187,7 +187,7 @@ Public Class sg_Receipts
                 ' Carpets can be edited only while their receipt is not yet printed.
                 If Not CType(Row.Receipt, Invoice).PRINTED Then
                     Dim tmp As Carpet = Row.Carpet
-                    UiHelper.ShowEditor(Me, tmp, AddressOf UpdateView, Nothing, Nothing, False, True, False, False)
+                    UiHelper.Editors.ShowEditor(Me, tmp, AddressOf UpdateView, Nothing, Nothing, False, True, False, False)
                 End If
             End If
         End If
@@ -294,10 +294,10 @@ Public Class sg_Receipts
             Case Buttons.PrintPreview
                 If Not Equals(Editor.Datasource, Nothing) Then
                     With CType(Editor.Datasource, Receipt)
-                        If Equals(.TYPE.ReportFile, Nothing) Then
+                        If Equals(InvoiceHelper.Matching.ReportFile(.ClassInfo.FullName, .TYPE), Nothing) Then
                             UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν έχετε ορίσει αρχείο εκτύπωσης", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                         Else
-                            Dim file As New FileInfo(.TYPE.ReportFile)
+                            Dim file As New FileInfo(InvoiceHelper.Matching.ReportFile(.ClassInfo.FullName, .TYPE))
                             If Not file.Exists Then
                                 UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Δεν βρέθηκε το αρχείο εκτύπωσης", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                             Else
@@ -607,7 +607,7 @@ Public Class sg_Receipts
 
             End Try
             If Not Equals(rmngr, Nothing) Then
-                Dim tmptxt As String = UiHelper.GetResourceText(rmngr, Copy.ToString, -1)
+                Dim tmptxt As String = UiHelper.Resources.GetResourceText(rmngr, Copy.ToString, -1)
                 ' A parameter is added when the layout does not define it, so any layout can be
                 ' printed without failing on a missing name.
                 If Equals(Report.Parameters("CopyValue"), Nothing) Then

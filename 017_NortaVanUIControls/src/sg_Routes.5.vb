@@ -143,7 +143,7 @@ Partial Public Class sg_Routes
     ''' The 64x64 bitmap is filled with one colour. It is only semi-transparent if that colour's
     ''' alpha is below 255.
     ''' </summary>
-    Private Function GetSemiTransparentImage(ByVal Color As Color) As Image
+    Private Function GetSemiTransparentImage(ByVal Color As System.Drawing.Color) As Image
         Dim BitmapResult As New Bitmap(64, 64)
         For i As Integer = 0 To BitmapResult.Width - 1
             For j As Integer = 0 To BitmapResult.Height - 1

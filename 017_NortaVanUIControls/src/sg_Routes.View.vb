@@ -235,4 +235,72 @@ Partial Public Class sg_Routes
 
     End Sub
 
+    ''' <summary>
+    ''' The documents of the selected routes' appointments of the day whose type is the button's Tag (Delivery,
+    ''' Receipt, Sale or InterTrans), previewed through the reports of RoutePlanning\&lt;type name&gt;.
+    ''' </summary>
+    Private Sub Timologisi_Click(sender As Object, e As EventArgs)
+        Try
+            Dim docType As Type = CType(CType(sender, WindowsUIButton).Tag, Type)
+            Dim rep_path As String = String.Format("{0}\Layouts\Reports\RoutePlanning\{1}", Application.StartupPath, docType.Name)
+            Dim docs As New List(Of Object)
+            For Each appoint As NortaVan.Data.PersistentObjects.Model.Appointment In SelectedRoutesAppointments()
+                For Each dc As AppDocs In appoint.Documents
+                    If docType.IsInstanceOfType(dc.Document) Then docs.Add(dc.Document)
+                Next
+            Next
+            Dim params() As Parameter = {New Parameter With {.Name = "RouteDay", .Type = GetType(Date), .Value = CurrentDay, .Visible = False}}
+            ShowPreviewGroup(CType(Me, BaseContentContainer), New ObjectReportTag With {.DataSource = docs, .Dir = New DirectoryInfo(rep_path), .Parameters = params}, False)
+        Catch ex As Exception
+            ShowMessageBox("Παραστατικά", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub InterTrans_Click(sender As Object, e As EventArgs)
+        Timologisi_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' One label a carpet delivered on the selected routes of the day, previewed through the reports of
+    ''' RoutePlanning\Labels.
+    ''' </summary>
+    Private Sub Button_Labels_Click(sender As Object, e As EventArgs)
+        Try
+            Dim rep_path As String = String.Format("{0}\Layouts\Reports\RoutePlanning\Labels", Application.StartupPath)
+            Dim labels As New List(Of Object)
+            For Each appoint As NortaVan.Data.PersistentObjects.Model.Appointment In SelectedRoutesAppointments()
+                For Each dc As AppDocs In appoint.Documents
+                    If TypeOf dc.Document Is Delivery Then
+                        For Each ot As Outgoing In CType(dc.Document, Delivery).Outgoings
+                            labels.Add(New With {.Sort = appoint.Sort, .Route = appoint.Route, .Customer = CType(dc.Document, Delivery).ACCEPTER, .Carpet = ot.Carpet, .Number = ot.Delivery.NUMBER})
+                        Next
+                    End If
+                Next
+            Next
+            Dim params() As Parameter = {New Parameter With {.Name = "RouteDay", .Type = GetType(Date), .Value = CurrentDay, .Visible = False}}
+            ShowPreviewGroup(CType(Me, BaseContentContainer), New ObjectReportTag With {.DataSource = labels, .Dir = New DirectoryInfo(rep_path), .Parameters = params}, False)
+        Catch ex As Exception
+            ShowMessageBox("Ετικέτες", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The appointments of the current day on the routes selected in the grid.
+    ''' </summary>
+    Private Function SelectedRoutesAppointments() As XPCollection(Of NortaVan.Data.PersistentObjects.Model.Appointment)
+        Dim ls_routes_oids As New List(Of Guid)
+        For Each selectedIndex In Routes.dx_views_main.GetSelectedRows
+            ls_routes_oids.Add(CType(Routes.dx_views_main.GetRow(selectedIndex), NortaVan.Data.PersistentObjects.Model.Route).OID)
+        Next
+        Dim groupOperator As New GroupOperator(GroupOperatorType.And, {New BinaryOperator("DoDate", CurrentDay, BinaryOperatorType.Equal), New InOperator("Route", ls_routes_oids.ToArray)})
+        Return New XPCollection(Of NortaVan.Data.PersistentObjects.Model.Appointment)(dbHelper.NewUnitOfWork, groupOperator)
+    End Function
+
+    ''' <summary>
+    ''' Editor callback of a route row: the route's documents and layer follow the saved row.
+    ''' </summary>
+    Private Sub RefreshRow(ByRef Row As Object)
+        UpdateView(CType(Row, DevExpress.Xpo.XPCustomObject))
+    End Sub
+
 End Class

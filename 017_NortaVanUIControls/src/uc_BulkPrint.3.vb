@@ -190,7 +190,7 @@ Partial Public Class uc_BulkPrint
             ' Only Delivery documents are checked, so a selection of receipts never requires a
             ' terminal.
             If TypeOf Bulkdoc.Document Is Delivery Then
-                If Bulkdoc.Document.iPayments.Where(Function(x) x.Method.MyDataCode = paymentMethod.CRCARD).Count > 0 Then
+                If Bulkdoc.Document.iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.CRCARD).Count > 0 Then
                     HasCrCards = True
                     ' One card payment is enough, so the scan stops at the first match.
                     Exit For

@@ -206,7 +206,7 @@ Partial Public Class uc_BulkPrint
         rm = Nothing
         If CType(Data, Invoice).TYPE.FiscalCode = 0 Then
             Try
-                rm = New System.Resources.ResourceManager(cNames, UiHelper.Resources.gfn)
+                rm = New System.Resources.ResourceManager(cNames, UiHelper.Resources.ResourceAssembly)
             Catch ex As Exception
             End Try
             If Not Object.Equals(rm, Nothing) Then

@@ -66,7 +66,7 @@ Partial Public Class uc_BulkPrint
             Dim sResourceLocator As String = "NortaVan.Core.Resources.DocumentCopies"
             Dim oResourceManager As System.Resources.ResourceManager = Nothing
             Try
-                oResourceManager = New System.Resources.ResourceManager(sResourceLocator, UiHelper.Resources.gfn)
+                oResourceManager = New System.Resources.ResourceManager(sResourceLocator, UiHelper.Resources.ResourceAssembly)
             Catch ex As Exception
             End Try
             ' If the resource manager cannot be created, CopyValue is left unset and printing

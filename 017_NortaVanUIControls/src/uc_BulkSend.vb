@@ -80,13 +80,13 @@ Public Class uc_BulkSend
                         Continue For
                     End If
                     Select Case InvoiceHelper.InvType(_doc.TYPE.MyDataCode)
-                        Case InvoiceType.None
+                        Case InvoiceHelper.Errors.InvoiceType.None
                             With dx_lbl_Errors
                                 .Text = CInt(dx_lbl_Errors.Text) + 1
                                 .Refresh()
                             End With
                             Application.DoEvents()
-                        Case InvoiceType.Delivery, InvoiceType.Sale
+                        Case InvoiceHelper.Errors.InvoiceType.Delivery, InvoiceHelper.Errors.InvoiceType.Sale
                     End Select
                 Catch ex As Exception
                     With dx_lbl_Errors
@@ -230,7 +230,7 @@ Public Class uc_BulkSend
                 ' Only numbered, printed documents with no TaxMark, from the company send date to
                 ' today, are loaded.
                 _docs = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.Query(Of Invoice)().
-                    Where(Function(d) (d.PUBLISHED >= dbHelper.Defaults.CurrentBranch.Company.SendDate.Date AndAlso
+                    Where(Function(d) (d.PUBLISHED >= NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.SendDate.Date AndAlso
                     d.PUBLISHED <= Date.Today.Date) AndAlso
                     d.NUMBER > 0 AndAlso d.PRINTED = True AndAlso
                     DocTypes.Contains(d.TYPE.MyDataCode) AndAlso String.IsNullOrEmpty(d.TaxMark)).

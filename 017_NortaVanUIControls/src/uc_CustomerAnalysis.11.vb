@@ -198,7 +198,7 @@ Partial Public Class uc_CustomerAnalysis
             End If
             ' The carpet's projection is rebuilt and put back at the same index, keeping the
             ' row's place in the list.
-            obj.cpm = dbHelper.GetXtraInfos(DirectCast(Row, Carpet).OID)
+            obj.cpm = NortaVan.Data.PersistentObjects.dbHelper.GetXtraInfos(DirectCast(Row, Carpet).OID)
             With CType(CurrentView.GridControl.DataSource, List(Of xtraInfo))
                 Dim idx As Integer = .IndexOf(.ToArray.Where(AddressOf obj.cpn).FirstOrDefault)
                 .RemoveAt(idx)

@@ -17,4 +17,14 @@ Partial Public Class uc_CustomerAnalysis
         RelatedCustomers
 
     End Enum
+
+    ''' <summary>
+    ''' The tab group's buttons by their Tag (dx_pg_Main_ButtonClick): 0 closes, 1 reloads, 2 prints, 3 adds.
+    ''' </summary>
+    Public Enum Category As Short
+        [Exit]
+        Refresh
+        Print
+        Add
+    End Enum
 End Class

@@ -114,7 +114,7 @@ Partial Public Class uc_CustomerAnalysis
         Select Case e.Document.ControlName
             Case "Carpets" : e.Control = idx_Carpets
             Case "uc_Carpet"
-                e.Control = New oRecordEditor(dbHelper.ClassInfos("Carpet"), Nothing, False)
+                e.Control = New oRecordEditor(NortaVan.Data.Controler.dbHelper.ClassInfos("Carpet"), Nothing, False)
                 CType(e.Control, oRecordEditor).EditorHelper = New Carpet(e.Control)
             Case Else : e.Control = GetGrid(CType(WindowsUIView.ActiveDocument.Tag, View))
         End Select

@@ -34,30 +34,30 @@ Partial Public Class uc_CustomerAnalysis
 
         CalculateCredit = 0D
 
-        If Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Credit Then
+        If InvoiceHelper.Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Credit Then
             Select Case Row.GetType.Name
                 Case NameOf(Receipt)
                 Case NameOf(Delivery)
                     With CType(Row, Delivery)
-                        CalculateCredit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
                 Case NameOf(Sale)
                     With CType(Row, Sale)
-                        CalculateCredit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
                 Case NameOf(Payment)
                     With CType(Row, Payment)
-                        CalculateCredit = .Amount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = .Amount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
                 Case NameOf(Purchase)
                     With CType(Row, Purchase)
-                        CalculateCredit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
             End Select
 
-        ElseIf Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Debit Then
+        ElseIf InvoiceHelper.Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Debit Then
             ' For a debit-column Delivery or Sale, credit is only the part paid by credit-column
             ' methods. Example: payments of 30 (credit method) and 20 (debit method) with sign 1
             ' give 30.
@@ -65,19 +65,19 @@ Partial Public Class uc_CustomerAnalysis
                 Case NameOf(Receipt)
                 Case NameOf(Delivery)
                     With CType(Row, Delivery)
-                        CalculateCredit = (From x In .iPayments Where x.Method.BalanceColumn = BalanceColumn.Credit).Sum(Function(y) y.Value) * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = (From x In .iPayments Where x.Method.BalanceColumn = BalanceColumn.Credit).Sum(Function(y) y.Value) * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
                 Case NameOf(Sale)
                     With CType(Row, Sale)
-                        CalculateCredit = (From x In .iPayments Where x.Method.BalanceColumn = BalanceColumn.Credit).Sum(Function(y) y.Value) * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = (From x In .iPayments Where x.Method.BalanceColumn = BalanceColumn.Credit).Sum(Function(y) y.Value) * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
                 Case NameOf(Payment)
                     With CType(Row, Payment)
-                        CalculateCredit = .Amount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = .Amount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
                 Case NameOf(Purchase)
                     With CType(Row, Purchase)
-                        CalculateCredit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateCredit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
             End Select
@@ -94,45 +94,45 @@ Partial Public Class uc_CustomerAnalysis
         CalculateDebit = 0D
 
 
-        If Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Debit Then
+        If InvoiceHelper.Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Debit Then
             Select Case Row.GetType.Name
                 Case NameOf(Receipt)
 
                 Case NameOf(Delivery)
                     With CType(Row, Delivery)
-                        CalculateDebit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
                 Case NameOf(Sale)
                     With CType(Row, Sale)
-                        CalculateDebit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
                 Case NameOf(Payment)
                     With CType(Row, Payment)
-                        CalculateDebit = .Amount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .Amount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
                 Case NameOf(Purchase)
                     With CType(Row, Purchase)
-                        CalculateDebit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
             End Select
 
-        ElseIf Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Credit Then
+        ElseIf InvoiceHelper.Matching.BalanceColumn(Row.ClassInfo.FullName, Row.TYPE) = BalanceColumn.Credit Then
 
             Select Case Row.GetType.Name
                 Case NameOf(Receipt)
 
                 Case NameOf(Delivery)
                     With CType(Row, Delivery)
-                        CalculateDebit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
                 Case NameOf(Sale)
                     With CType(Row, Sale)
-                        CalculateDebit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
                 ' A credit-column Payment adds nothing to debit, unlike the other credit-column
@@ -144,7 +144,7 @@ Partial Public Class uc_CustomerAnalysis
 
                 Case NameOf(Purchase)
                     With CType(Row, Purchase)
-                        CalculateDebit = .PayableAmount * Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
+                        CalculateDebit = .PayableAmount * InvoiceHelper.Matching.ValueSign(Row.ClassInfo.FullName, Row.TYPE)
                     End With
 
 

@@ -648,8 +648,8 @@ Public Class uc_FullInfos
         ' A call is placed only when a call center exists, its account is active, the user may
         ' make calls and the number validates. In every other case the text is copied to the
         ' clipboard.
-        If (Not Object.Equals(UiHelper.CallCenter, Nothing) AndAlso UiHelper.CallCenter.Account.Status = VaxStatus.Active AndAlso
-            UiHelper.CallCenter.UserRights.Contains(VoipRights.MakeCalls) AndAlso Cc.IsPhoneValid(s)) _
+        If (Not Object.Equals(UiHelper.CallCenter, Nothing) AndAlso UiHelper.CallCenter.Account.Status = NortaVan.Services.CallCenter.VaxStatus.Registered AndAlso
+            UiHelper.CallCenter.UserRights.Contains(NortaVan.Services.CallCenter.VoipRights.MakeCall) AndAlso Cc.IsPhoneValid(s)) _
             Then
             If Not Object.Equals(UiHelper.CallCenter, Nothing) Then UiHelper.CallCenter.MakeCall(s, Customer.OID)
         Else
@@ -742,5 +742,14 @@ Public Class uc_FullInfos
     ''' resource set is loaded.
     ''' </summary>
     Private Captions As String = String.Format("NortaVan.Core.Resources.{0}", NameOf(CarpetStates))
-    Private ca As Object = New ResourceManager(Captions, UiHelper.Resources.gfn)
+    Private ca As Object = New ResourceManager(Captions, UiHelper.Resources.ResourceAssembly)
+    ''' <summary>
+    ''' The main service unit of a basket row (xtraInfo.MainUnit), which holds a Units value.
+    ''' </summary>
+    Private Enum eMainUnit As Short
+        Meter = Units.Meter
+        Square = Units.SquareMeter
+        Square_OUT = Units.Square
+        KGR = Units.Kilogram
+    End Enum
 End Class

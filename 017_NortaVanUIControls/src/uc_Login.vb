@@ -158,7 +158,7 @@ Public Class uc_Login
         checkEdit.ImageOptions.SvgImageChecked= imWarning
     End Sub
     Private Function GetSkinColor(ByVal skinColorName As String) As String
-        Dim skinColor As Color = DXSkinColorHelper.GetDXSkinColor(ColorCreator.Create("@HighlightAlternate"), LookAndFeel)
+        Dim skinColor As System.Drawing.Color = DXSkinColorHelper.GetDXSkinColor(ColorCreator.Create("@HighlightAlternate"), LookAndFeel)
         Return ColorTranslator.ToHtml(skinColor)
     End Function
 

@@ -38,7 +38,7 @@ Public Class uc_Receipts
     Private _Receipts As XPQuery(Of Data.PersistentObjects.Model.Receipt)
 
     Public Sub New()
-        MyBase.New(ClassInfos("Receipt"), Nothing, False)
+        MyBase.New(NortaVan.Data.Controler.dbHelper.ClassInfos("Receipt"), Nothing, False)
 
         ' Καθαρισμός Συσκευής
         ' ----------------------------------------------------------------

@@ -328,14 +328,14 @@ Partial Public Class uc_Routes
             ' out of MyRoute.Appointments, which would shift the indices still to be visited.
             For i As Integer = MyRoute.Appointments.Count - 1 To 0 Step -1
                 Dim MyAppointment As Appointment = CType(MyRoute.Appointments(i), Appointment)
-                If CType(MyAppointment, GuidBase).IsLocked Then
+                If CType(MyAppointment, NortaVan.Data.BaseObjects.Model.GuidBase).IsLocked Then
                     CType(MyAppointment, XPBaseObject).Reload()
                 End If
                 Try
                     MyAppointment.Route = FromRow
 
                     For Each Document As AppDocs In MyAppointment.Documents
-                        If CType(Document.Document, GuidBase).IsLocked Then CType(Document.Document, XPBaseObject).Reload()
+                        If CType(Document.Document, NortaVan.Data.BaseObjects.Model.GuidBase).IsLocked Then CType(Document.Document, XPBaseObject).Reload()
                         If Document.Document.PRINTED = False Then
                             Document.Document.Truck = FromRow.Truck
                             ' Keeps the document's published day and takes hour and minute from
@@ -422,7 +422,7 @@ Partial Public Class uc_Routes
                     ' Route is already ToRoute at this point, so the shipment time below comes
                     ' from the new route's start time.
                     For Each Document As AppDocs In MyAppointment.Documents
-                        If CType(Document, GuidBase).IsLocked Then CType(Document, XPBaseObject).Reload()
+                        If CType(Document, NortaVan.Data.BaseObjects.Model.GuidBase).IsLocked Then CType(Document, XPBaseObject).Reload()
                         If Document.Document.PRINTED = False Then
                             Document.Document.Truck = ToRoute.Truck
                             Document.Document.ShipmentStartTime = New Date _

@@ -397,14 +397,14 @@ Partial Public Class uc_Store
             ' A new query is created on each call instead of using the cached iIncomings.
             Dim intermediary1 As XPQuery(Of Incoming) = New XPQuery(Of Incoming)(dbHelper.Session)
             Dim filtered1 As IQueryable(Of Incoming) = intermediary1.Where(Function(i) i.Receipt.ACCEPTER.OID = Me.Customer.OID AndAlso i.Carpet.Finalized = False)
-            Dim intermediary2 = filtered1.Select(Function(i) New With {i.Carpet, New CarpetHelper(i.Carpet, Nothing).infos})
+            Dim intermediary2 = filtered1.Select(Function(i) New With {i.Carpet, New NortaVan.Data.Controler.CarpetHelper(i.Carpet, Nothing).infos})
             Dim filtered2 = intermediary2.OrderByDescending(Function(i) i.Carpet.Seazon).ThenBy(Function(i) i.Carpet.Code)
             Result = filtered2.ToList
         Else
 
             Dim intermediary1 As XPQuery(Of Incoming) = New XPQuery(Of Incoming)(dbHelper.Session)
             Dim filtered1 As IQueryable(Of Incoming) = intermediary1.Where(Function(i) i.Receipt.ACCEPTER.OID = Me.Customer.OID AndAlso i.Carpet.Seazon = Year)
-            Dim intermediary2 = filtered1.Select(Function(i) New With {i.Carpet, New CarpetHelper(i.Carpet, Nothing).infos})
+            Dim intermediary2 = filtered1.Select(Function(i) New With {i.Carpet, New NortaVan.Data.Controler.CarpetHelper(i.Carpet, Nothing).infos})
             Dim filtered2 = intermediary2.OrderByDescending(Function(i) i.Carpet.Seazon).ThenBy(Function(i) i.Carpet.Code)
             Result = filtered2.ToList
         End If

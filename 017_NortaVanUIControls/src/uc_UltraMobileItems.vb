@@ -35,10 +35,10 @@ Public Class uc_UltraMobileItems
         ' Values are read by position, so these indexes must follow the SELECT column order. Index
         ' 5 (Color) is selected but not mapped. CStr, CInt and CBool throw on a NULL column value,
         ' so every mapped column must be non-NULL.
-        Dim collection As List(Of UltraMobile.Model.Incoming) =
-                (From m As DB.SelectStatementResultRow In result.ResultSet(1).Rows Select New UltraMobile.Model.Incoming(uow) With {
+        Dim collection As List(Of NortaVan.Data.UltraMobile.Model.Incoming) =
+                (From m As DB.SelectStatementResultRow In result.ResultSet(1).Rows Select New NortaVan.Data.UltraMobile.Model.Incoming(uow) With {
                   .OID = New Guid(m.Values(0).ToString),
-                  .Appointment = uow.GetObjectByKey(GetType(UltraMobile.Model.Appointment), New Guid(m.Values(1).ToString)),
+                  .Appointment = uow.GetObjectByKey(GetType(NortaVan.Data.UltraMobile.Model.Appointment), New Guid(m.Values(1).ToString)),
                   .Carpet = dbHelper.Tools.FixID(CStr(m.Values(2)), "000"),
                   .Service = New Guid(m.Values(3).ToString),
                   .Category = New Guid(m.Values(4).ToString),

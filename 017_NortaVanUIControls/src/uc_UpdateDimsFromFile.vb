@@ -46,7 +46,7 @@ Public Class uc_UpdateDimsFromFile
         End If
     End Sub
 
-    Public Property Plc() As PLC
+    Public Property Plc() As NortaVan.Data.PersistentObjects.Model.PLC
 
 
 #Region " Update  integer dims from file"
@@ -98,12 +98,12 @@ Public Class uc_UpdateDimsFromFile
                         Me.Cursor = Cursors.WaitCursor
                         Dim packed As DateTime = Nothing
 
-                        If Plc.PLC_Fields.Where(Function(x) x.FieldSource = PlcField.code).Count = 0 Then
+                        If Plc.PLC_Fields.Where(Function(x) x.FieldSource = NortaVan.Core.General.PlcField.code).Count = 0 Then
                             dx_sb_Update.Enabled = False
                             Exit Sub
                         End If
 
-                        If Plc.PLC_Fields.Where(Function(x) x.FieldSource = PlcField.Created).Count = 0 Then
+                        If Plc.PLC_Fields.Where(Function(x) x.FieldSource = NortaVan.Core.General.PlcField.Created).Count = 0 Then
                             If Not DateTime.TryParse(FileData.Name.Replace(FileData.Extension, Nothing), packed) Then
                                 DateTime.TryParse(FileData.CreationTime, packed)
                             End If
@@ -115,7 +115,7 @@ Public Class uc_UpdateDimsFromFile
                             Case FieldDelimiter.None
                                 Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(item)
                                     MyReader.TextFieldType = FileIO.FieldType.FixedWidth
-                                    MyReader.FieldWidths = Plc.PLC_Fields.OrderBy(Function(x) x.Sort).Select(Function(x) x.Length).ToArray
+                                    MyReader.FieldWidths = Plc.PLC_Fields.OrderBy(Function(x) x.Sort).Select(Function(x) CInt(x.Length)).ToArray
                                     While Not MyReader.EndOfData
                                         ' Malformed lines are skipped without a log entry.
                                         Try

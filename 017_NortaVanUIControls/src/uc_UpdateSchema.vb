@@ -13,6 +13,8 @@ Public Class uc_UpdateSchema
 
     Private _Profile As dbProfile
     Private _ConnectionString As String
+    ' A new database is created by the update itself; an existing one is only brought up to date.
+    Private _CreateOption As AutoCreateOption = AutoCreateOption.None
 
     Public Sub New()
         InitializeComponent()
@@ -31,6 +33,7 @@ Public Class uc_UpdateSchema
         Select Case Reason
 
             Case UpdateReason.Create
+                _CreateOption = AutoCreateOption.DatabaseAndSchema
                 dx_lbl_Auxiliary_Caption.Enabled = True
                 dx_lbl_DemoData_Caption.Enabled = True
                 dx_rg_Cities.Enabled = True
@@ -56,6 +59,7 @@ Public Class uc_UpdateSchema
         Select Case Reason
 
             Case UpdateReason.Create
+                _CreateOption = AutoCreateOption.DatabaseAndSchema
                 dx_lbl_Auxiliary_Caption.Enabled = True
                 dx_lbl_DemoData_Caption.Enabled = True
                 dx_rg_Cities.Enabled = True
@@ -77,9 +81,9 @@ Public Class uc_UpdateSchema
             Me.FindForm().Cursor = Cursors.WaitCursor
 
             If Object.Equals(_Profile, Nothing) Then
-                _DataLayer = ConnectionHelper.CreateDataLayer(_ConnectionString, DevExpress.Xpo.DB.AutoCreateOption.None, False)
+                _DataLayer = ConnectionHelper.CreateDataLayer(_ConnectionString, _CreateOption, False)
             Else
-                _DataLayer = ConnectionHelper.CreateDataLayer(AutoCreateOption.None, False)
+                _DataLayer = ConnectionHelper.CreateDataLayer(_CreateOption, False)
 
             End If
             _Session = New Session(_DataLayer)

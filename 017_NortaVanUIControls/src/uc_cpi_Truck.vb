@@ -51,11 +51,11 @@ Partial Public Class uc_cpi_Truck
 
         ' idx must be inside Items, and every entry must be a MapItem.
         Dim mi = CType(Items.Item(idx), DevExpress.XtraMap.MapItem)
-        Dim _o As FleetData = mi.Tag
+        Dim _o As FleetLayer.FleetData = mi.Tag
 
-        If Not Object.Equals(_o, Nothing) AndAlso TypeOf _o Is FleetData Then
+        If Not Object.Equals(_o, Nothing) AndAlso TypeOf _o Is FleetLayer.FleetData Then
 
-            Dim l As New List(Of FleetData)
+            Dim l As New List(Of FleetLayer.FleetData)
             l.Add(_o)
 
             Me.DataContext = Nothing

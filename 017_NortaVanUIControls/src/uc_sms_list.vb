@@ -199,7 +199,7 @@ Public Class uc_sms_list
             Dim index As Integer = -1
             For Each row As SelectStatementResultRow In XpoValue.Rows
                 index = index + 1
-                Dim column As Columns.GridColumn = GridView.Columns.ColumnByName(row.Values(0))
+                Dim column As DevExpress.XtraGrid.Columns.GridColumn = GridView.Columns.ColumnByName(row.Values(0))
                 ' Columns were cleared above, so an existing column is found only when the query
                 ' returns the same name twice. The later position then wins.
                 If column Is Nothing Then
@@ -212,7 +212,7 @@ Public Class uc_sms_list
                         ' match is case sensitive.
                         .Visible = Not exclude.Contains(row.Values(0))
                         .OptionsColumn.AllowEdit = False
-                        .OptionsFilter.FilterPopupMode = Columns.FilterPopupMode.CheckedList
+                        .OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
                     End With
                 Else
                     column.Tag = New xtraColumnInfo(index, row)

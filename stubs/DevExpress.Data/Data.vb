@@ -33,9 +33,11 @@ Namespace DevExpress.Data
         Finalize
     End Enum
 
-    Public Enum AsyncDownloadPolicy
-        SuppressAll
-    End Enum
+    ''' <summary>Nothing is downloaded in the background here, so there is nothing to suppress.</summary>
+    Public NotInheritable Class AsyncDownloadPolicy
+        Public Shared Sub SuppressAll()
+        End Sub
+    End Class
 
     Public Class CustomSummaryEventArgs
         Inherits EventArgs

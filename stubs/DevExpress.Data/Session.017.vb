@@ -1,4 +1,4 @@
-' Stand-in for XPO's Session: the statements whose parameters are named by position (@p0, @p1…), as uc_CleanAudits sends them.
+' Stand-in for XPO's Session: the statements whose parameters are named by position (@p0, @p1…), as the 017 screens send them, given as plain values, and CommitChanges called on an object's Session.
 Namespace DevExpress.Xpo
 
     Partial Public Class Session
@@ -9,6 +9,11 @@ Namespace DevExpress.Xpo
 
         Public Function ExecuteNonQuery(sql As String, parameterValues As DevExpress.Xpo.DB.QueryParameterCollection) As Integer
             Return ExecuteNonQuery(sql, Nothing, parameterValues)
+        End Function
+
+        ''' <summary>The values as plain objects, by the given names (uc_sms_list).</summary>
+        Public Function ExecuteQueryWithMetadata(sql As String, parameterNames As String(), parameterValues As IEnumerable(Of Object)) As DevExpress.Xpo.DB.SelectedData
+            Return ExecuteQueryWithMetadata(sql, parameterNames, New DevExpress.Xpo.DB.QueryParameterCollection(parameterValues.Select(Function(v) New DevExpress.Data.Filtering.OperandValue(v)).ToArray))
         End Function
 
     End Class

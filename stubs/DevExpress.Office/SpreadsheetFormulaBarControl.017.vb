@@ -1,4 +1,4 @@
-' Stand-in for the spreadsheet's formula bar and name box (uc_Excel): plain controls that keep the SpreadsheetControl they serve.
+' Stand-in for DevExpress Spreadsheet, Snap and Charts members the uc_ screens of 017 use: formula bar and name box, ribbon drop-downs, the Snap editor (a rich-text editor keeping its data source), the chart's padding; they keep their settings.
 Namespace DevExpress.XtraSpreadsheet
 
     Public Class SpreadsheetFormulaBarControl

@@ -1,4 +1,4 @@
-' Stand-in for DevExpress editors: members the uc_ screens of 017 call (locked repository events, the clicked item's index, a beak form shown for another owner).
+' Stand-in for DevExpress editors: members the uc_ screens of 017 call (locked repository events, the label look of advanced mode, the clicked item's index, a beak form shown for another owner, a group's tab close button).
 Namespace DevExpress.XtraEditors.Repository
 
     Partial Public Class RepositoryItem
@@ -16,6 +16,11 @@ Namespace DevExpress.XtraEditors.Repository
         Private _EventsLock As Integer
     End Class
 
+    Partial Public Class AdvancedModeOptions
+        ''' <summary>The look of the editor's label (uc_SearchOptions); kept.</summary>
+        Public ReadOnly Property LabelAppearance As New DevExpress.Utils.AppearanceObject()
+    End Class
+
     Partial Public Class ItemEventArgs
         ''' <summary>The zero-based index of the clicked item (a rating's star).</summary>
         Public Property Index As Integer
@@ -31,6 +36,15 @@ Namespace DevExpress.Utils
             OwnerControl = owner
             Return ShowBeakForm(New Point(location.X + offset.X, location.Y + offset.Y), immediate)
         End Function
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraLayout
+
+    Partial Public Class LayoutControlGroup
+        ''' <summary>Whether tab pages show a close button (uc_copy_prices sets it on its root group); kept.</summary>
+        Public Property ShowTabPageCloseButton As Boolean
     End Class
 
 End Namespace

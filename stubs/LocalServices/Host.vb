@@ -8,6 +8,7 @@ Public Class Host
     ''' </summary>
     Public Shared ReadOnly Services As New List(Of LocalService) From {
         New NavixyService,
+        New GeocodingService,
         New OsrmService,
         New VivaService,
         New SupportService,

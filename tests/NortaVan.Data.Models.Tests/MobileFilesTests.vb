@@ -8,7 +8,7 @@ Imports Xunit
 
 Public Class MobileFilesTests
 
-    <Fact(Skip:="Waits on the XPO stand-in: ToList of an XPCollection(Of T) recurses through CopyTo (issue13-stubs.diff).")>
+    <Fact>
     Public Sub UltraMobileFile_GivesAppointmentsWithCustomerAndIncomings_AndCarpetNumbersDecode()
         Dim dbFile = Path.Combine(Path.GetTempPath(), "nortavan-ultra-" & Guid.NewGuid().ToString("N") & ".db3")
         Dim connectionString = SQLiteConnectionProvider.GetConnectionString(dbFile)

@@ -1,12 +1,17 @@
+Imports System.Drawing
 Imports System.Net
-Imports Osrm.Client
-Imports Osrm.Client.Models
-Imports Osrm.Client.v5
+Imports System.Threading
+Imports DevExpress.XtraMap
+Imports NortaVan.UI.BaseObjects.UIHelper
+Imports Location = Osrm.Client.Location
+Imports MatchRequest = Osrm.Client.Models.MatchRequest
+Imports RouteRequest = Osrm.Client.Models.RouteRequest
+Imports TableRequest = Osrm.Client.Models.TableRequest
 
 ''' <summary>
-''' The route jobs of the screens (trip order, travel-time table, truck trace matching) through the
-''' Osrm.Client calls they make, against the local OSRM replacement. The client is built as 007's UIHelper
-''' builds it, on the code's own default address; the setting sends it to this machine.
+''' The route jobs (trip order, travel-time table, truck trace matching) through 007's OSRM client, built
+''' by UIHelper from the company's route server on the code's own default address, which the setting sends
+''' to the local replacement.
 ''' </summary>
 Public Class RoutingTests
     Implements IClassFixture(Of RouteServer)
@@ -16,36 +21,47 @@ Public Class RoutingTests
     Private Shared ReadOnly Piraeus As New Location(37.942, 23.6465)
     Private Shared ReadOnly Patras As New Location(38.2466, 21.7346)
 
-    Private ReadOnly osrm As Osrm5x
-
     Public Sub New(server As RouteServer)
-        osrm = New Osrm5x(New Uri("http://routing.example:5101").ToString, "v1", "driving")
     End Sub
 
     <Fact>
-    Public Sub Trip_OrdersTheStopsFromTheStartAndGivesEachItsPlace()
-        ' As sg_Routes' "first/last" optimisation: start, then the stops; the last stop stays last.
-        Dim snapped = osrm.Nearest(Athens)
-        Dim result = osrm.Trip(New TripRequest With {.Coordinates = {Athens, Thessaloniki, Piraeus, Patras},
-            .Steps = True, .Overview = "full", .Annotate = True, .RoundTrip = True, .Source = "first", .Destination = "last"})
+    Public Sub AppointmentsLayer_DrawsTheRouteThroughItsStopsInTripOrder()
+        Dim route As Route
+        Using uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
+            route = New Route(uow) With {.DESCRIPTION = "Route 1", .COLOR = CStr(Color.Blue.ToArgb()), .DrawPath = True, .AppDay = Date.Today.AddDays(1),
+                .StartPoint_Lat = "37.9838", .StartPoint_Lon = "23.7275", .EndPoint_Lat = "37.9838", .EndPoint_Lon = "23.7275"}
+            For Each stop_ In {Thessaloniki, Piraeus, Patras}
+                Dim lat = stop_.Latitude.ToString(Globalization.CultureInfo.InvariantCulture)
+                Dim lon = stop_.Longitude.ToString(Globalization.CultureInfo.InvariantCulture)
+                Dim customer As New Customer(uow) With {.LastName = "Stop", .Lat = lat, .Lon = lon}
+                Dim app As New Appointment(uow) With {.Customer = customer, .Route = route, .DoDate = route.AppDay,
+                    .DeliveryAddress = New Address(uow) With {.Customer = customer, .Lat = lat, .Lon = lon}}
+            Next
+            uow.CommitChanges()
+        End Using
+        Dim apps = New XPQuery(Of Appointment)(NortaVan.Data.PersistentObjects.dbHelper.Session).Where(Function(a) a.Route.OID = route.OID).ToList()
 
-        Dim waypoints = result.Waypoints.ToList()
-        Assert.Equal({0, 2, 1, 3}, waypoints.Select(Function(w) w.WaypointIndex))
-        ' The screens find the start among the waypoints by the snapped location.
-        Assert.Equal(0, waypoints.FindIndex(Function(w) w.Location.Equals(snapped.Waypoints(0).Location)))
+        Dim map As New NortaVan.UI.BaseObjects.oMapControl
+        Dim layer = map.AppointmentsLayer
+        Dim drawn As New ManualResetEventSlim
+        AddHandler layer.RoutesLoaded, Sub(sender) drawn.Set()
+        Dim adapter = CType(layer.Data, ListSourceDataAdapter)
+        ' The layer reads its items as custom elements.
+        adapter.DefaultMapItemType = MapItemType.Custom
+        adapter.DataSource = apps
+        Assert.True(drawn.Wait(TimeSpan.FromSeconds(20)))
 
-        Dim trip = result.Trips.Item(0)
-        Assert.Equal(4, trip.Legs.Count)
-        Assert.Equal({Athens, Piraeus, Thessaloniki, Patras, Athens}, trip.Geometry)
-        Assert.Equal(trip.Geometry.Take(2), trip.Legs(0).Steps(0).Geometry)
+        ' Nearest neighbour from the start, and back to it.
+        Dim path = CType(layer.Path.Data, MapItemStorage).Items.OfType(Of MapPolyline)().Single()
+        Assert.Equal({Athens, Piraeus, Patras, Thessaloniki, Athens}, path.Points.Cast(Of GeoPoint)().Select(Function(p) New Location(p.Latitude, p.Longitude)))
+        Assert.Equal(Color.Blue.ToArgb(), path.Stroke.ToArgb())
     End Sub
 
     <Fact>
     Public Sub Table_GivesTheTravelSecondsBetweenEveryTwoPoints()
-        ' As PlanLayer.Matrix: the route start first, then the appointments.
-        Dim table = osrm.Table(New TableRequest With {.Coordinates = {Athens, Thessaloniki, Piraeus}})
+        ' As the plan layer's matrix: the route start first, then the appointments.
+        Dim durations As Double()() = osrm.Table(New TableRequest With {.Coordinates = {Athens, Thessaloniki, Piraeus}}).Durations
 
-        Dim durations As Double()() = table.Durations
         Assert.Equal(3, durations.Length)
         Assert.All(durations, Sub(row) Assert.Equal(3, row.Length))
         Assert.Equal({0.0, 0.0, 0.0}, Enumerable.Range(0, 3).Select(Function(i) durations(i)(i)))
@@ -57,21 +73,20 @@ Public Class RoutingTests
 
     <Fact>
     Public Sub Match_FollowsTheTruckTraceLegByLeg()
-        ' As TrucksLayer.GetMatches: the day's GPS points of one truck, in time order.
+        ' As the trucks layer: the day's GPS points of one truck, in time order.
         Dim trace = {New Location(40.6401, 22.9444), New Location(40.6425, 22.9461), New Location(40.6452, 22.9489), New Location(40.6488, 22.9502)}
-        Dim result = osrm.Match(New MatchRequest With {.Coordinates = trace, .Steps = True, .Overview = "full"})
+        Dim matching = osrm.Match(New MatchRequest With {.Coordinates = trace, .Steps = True, .Overview = "full"}).Matchings(0)
 
-        Dim matching = result.Matchings(0)
         Assert.Equal(trace, matching.Geometry)
         Assert.Equal(3, matching.Legs.Count)
-        ' TrucksLayer draws every leg but the last from the steps' geometry.
+        ' The trucks layer draws every leg but the last from the steps' geometry.
         Dim drawn = matching.Legs.Take(2).SelectMany(Function(l) l.Steps).SelectMany(Function(s) s.Geometry).Distinct()
         Assert.Equal(trace.Take(3), drawn)
     End Sub
 
     <Fact>
     Public Sub Route_RefusedByTheServer_ComesAsWebException()
-        ' PlanLayer and TrucksLayer catch a WebException and go on without a path.
+        ' The plan and trucks layers catch a WebException and go on without a path.
         Assert.Throws(Of WebException)(Sub() osrm.Route(New RouteRequest With {.Coordinates = {Athens}, .Steps = True, .Overview = "full"}))
     End Sub
 

@@ -1,4 +1,4 @@
-Imports NortaVan.Core.Localization
+Imports NortaVan.UI.BaseObjects
 
 Namespace My
 

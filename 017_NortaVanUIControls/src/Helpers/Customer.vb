@@ -96,7 +96,7 @@ Public Class Customer : Inherits NortaVan.UI.BaseObjects.RecordEditorHelper
                         ' This excludes the record being edited by OID and matches Text exactly
                         ' against all six phone fields of every other customer.
                         Dim customers = uow.Query(Of NortaVan.Data.PersistentObjects.Model.Customer).[Where](Function(x) Not Object.Equals(x.OID, CType(Editor.Datasource, NortaVan.Data.PersistentObjects.Model.Customer).OID) AndAlso (x.HomePhone = oTextControl.Text Or x.WorkPhone = oTextControl.Text Or x.MobilePhone = oTextControl.Text Or x.OtherPhone = oTextControl.Text Or x.ExtraPhone1 = oTextControl.Text Or x.ExtraPhone2 = oTextControl.Text))
-                        customers.ForEach(Sub(c As NortaVan.Data.PersistentObjects.Model.Customer)
+                        customers.ToList.ForEach(Sub(c As NortaVan.Data.PersistentObjects.Model.Customer)
                                               cust_Ids.Add($"({c.Counter}) {c.FullName}.")
                                           End Sub)
                     Catch ex As Exception

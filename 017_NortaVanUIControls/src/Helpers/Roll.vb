@@ -10,7 +10,7 @@ Namespace Helpers
     ''' </summary>
     <oHelperInfos(GetType(Model.Roll))>
     Public Class Roll
-        Inherits RecordEditorHelper
+        Inherits BaseObjects.RecordEditorHelper
 
         Public Sub New(ByVal Editor As BaseObjects.oRecordEditor)
             MyBase.New(Editor)

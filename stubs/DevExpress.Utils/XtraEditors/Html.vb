@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress HTML content controls: a template is shown as plain text with its ${Field} bindings filled from
-' DataContext; each element with an id becomes a link that raises ElementMouseClick with that element.
+' DataContext; each element with an id becomes a link that raises ElementMouseClick with that element; each <input> an
+' editor made from the repository item of its name, bound to its ${Field}.
 Imports System.Drawing
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
@@ -56,10 +57,13 @@ Namespace DevExpress.Utils.Html
             Return Regex.Replace(text, "\$\{?([A-Za-z_][\w.]*)\}?", Function(m) Convert.ToString(XtraEditors.Repository.DataSourceReaderAccess.GetValue(dataContext, m.Groups(1).Value)))
         End Function
 
-        Public Shared Sub Render(target As Control, template As HtmlTemplate, dataContext As Object, onClick As Action(Of DxHtmlElement, MouseEventArgs))
+        Public Shared Sub Render(target As Control, template As HtmlTemplate, dataContext As Object, onClick As Action(Of DxHtmlElement, MouseEventArgs),
+                                 Optional host As XtraEditors.HtmlContentControl = Nothing)
             target.Controls.Clear()
             Dim flow As New FlowLayoutPanel() With {.Dock = DockStyle.Fill, .FlowDirection = FlowDirection.TopDown, .AutoScroll = True, .WrapContents = False}
-            Dim html = Fill(If(template?.Template, ""), dataContext)
+            Dim html = If(template?.Template, "")
+            If host IsNot Nothing Then html = AddInputs(flow, html, dataContext, host)
+            html = Fill(html, dataContext)
             Dim pos = 0
             For Each m As Match In Regex.Matches(html, "<(\w+)[^>]*\bid\s*=\s*[""']([^""']+)[""'][^>]*>(.*?)</\1>", RegexOptions.Singleline)
                 AddText(flow, html.Substring(pos, m.Index - pos))
@@ -72,6 +76,31 @@ Namespace DevExpress.Utils.Html
             AddText(flow, html.Substring(pos))
             target.Controls.Add(flow)
         End Sub
+
+        ''' Puts an editor for each <input name="…" value="${Field}"/> of the template before the rest, and returns the rest.
+        ''' The editor is made from the host's repository item of that name and writes what the user types back to Field.
+        Private Shared Function AddInputs(flow As FlowLayoutPanel, html As String, dataContext As Object, host As XtraEditors.HtmlContentControl) As String
+            For Each m As Match In Regex.Matches(html, "<input\b[^>]*>", RegexOptions.IgnoreCase)
+                Dim name = Regex.Match(m.Value, "\bname\s*=\s*[""']([^""']*)[""']").Groups(1).Value
+                Dim field = Regex.Match(m.Value, "\bvalue\s*=\s*[""']\$\{?([\w.]+)\}?[""']").Groups(1).Value
+                Dim item = host.RepositoryItems.FirstOrDefault(Function(i) i.Name = name)
+                Dim editor = If(item?.CreateEditor(), New XtraEditors.TextEdit())
+                editor.Name = name
+                editor.Width = 300
+                Dim textItem = TryCast(item, XtraEditors.Repository.RepositoryItemTextEdit), textEditor = TryCast(editor, XtraEditors.TextEdit)
+                If textItem IsNot Nothing AndAlso textEditor IsNot Nothing Then textEditor.Properties.UseSystemPasswordChar = textItem.UseSystemPasswordChar
+                Dim row = If(TryCast(dataContext, BindingSource)?.Current, dataContext)
+                If field <> "" Then editor.EditValue = XtraEditors.Repository.DataSourceReaderAccess.GetValue(row, field)
+                AddHandler editor.EditValueChanged, Sub()
+                                                        Dim pd = If(row Is Nothing OrElse field = "", Nothing, TypeDescriptor.GetProperties(row).Find(field, True))
+                                                        If pd IsNot Nothing AndAlso Not pd.IsReadOnly Then pd.SetValue(row, editor.EditValue)
+                                                    End Sub
+                If item IsNot Nothing Then AddHandler editor.Validating, Sub(s, e) item.RaiseValidating(s, e)
+                AddHandler editor.Enter, Sub() host.OnEditorShown(editor)
+                flow.Controls.Add(editor)
+            Next
+            Return Regex.Replace(html, "<input\b[^>]*>", "", RegexOptions.IgnoreCase)
+        End Function
 
         Private Shared Sub AddText(flow As FlowLayoutPanel, html As String)
             Dim t = StripTags(html).Trim()
@@ -159,7 +188,12 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Sub RefreshDataContext()
-            PlainHtml.Render(Me, HtmlTemplate, _dataContext, Sub(el, e) RaiseEvent ElementMouseClick(Me, New DxHtmlElementMouseEventArgs(el, e)))
+            PlainHtml.Render(Me, HtmlTemplate, _dataContext, Sub(el, e) RaiseEvent ElementMouseClick(Me, New DxHtmlElementMouseEventArgs(el, e)), Me)
+        End Sub
+
+        Friend Sub OnEditorShown(editor As BaseEdit)
+            ActiveEditor = editor
+            RaiseEvent ShownEditor(Me, EventArgs.Empty)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

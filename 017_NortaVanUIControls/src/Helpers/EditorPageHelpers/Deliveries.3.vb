@@ -191,7 +191,7 @@ Namespace Helpers.EditorPageHelpers
                 ' POS charging runs after the note is already numbered and saved as printed.
                 ' Declining here exits without printing or submitting, and a later attempt is
                 ' refused by the already-printed check.
-                If CType(Datasource, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = paymentMethod.pos).Count > 0 Then
+                If CType(Datasource, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.pos).Count > 0 Then
                     SplashScreenManager.CloseOverlayForm(splash)
 
                     If ShowMessageBox("Επιβεβαίωση τρόπου πληρωμής", "Εχετε επιλέξει τρόπο πληρωμής POS . Θέλετε να συνεχίσετε ?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -202,7 +202,7 @@ Namespace Helpers.EditorPageHelpers
 
                         ' ToList takes a fixed list, because the loop changes each payment and
                         ' commits.
-                        For Each p In CType(Datasource, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = paymentMethod.pos).ToList
+                        For Each p In CType(Datasource, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.pos).ToList
                             Try
                                 Dim mySignature = Await SignatureHelper.GetPaymentSignature(delivery, p.POS.TerminalID, p.Value)
 
@@ -289,7 +289,7 @@ Namespace Helpers.EditorPageHelpers
                         ' The sessions are queried only after the user confirms the card was
                         ' presented at the terminal.
                         If ShowMessageBox("Χρέωση κάρτας", msg, MessageBoxButtons.OK, MessageBoxIcon.Exclamation) = DialogResult.OK Then
-                            For Each p In CType(Datasource, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = paymentMethod.pos).ToList
+                            For Each p In CType(Datasource, Invoice).iPayments.Where(Function(x) x.Method.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.pos).ToList
                                 ' This relies on the SessionID set during the sale step. Value
                                 ' throws if the payment has none.
                                 Dim lnk = $"{dbHelper.Defaults.CurrentDevice.POS.ACQuirer.SessionsPath}/{p.SessionID.Value}"

@@ -361,7 +361,7 @@ Namespace Helpers.EditorPageHelpers
                 ' Only codes classified as internal warehouse codes are handled. Any other source
                 ' is ignored without a message.
                 Select Case ScanHelper.CodeSource(e.Data)
-                    Case CodeSources.InternalWH
+                    Case NortaVan.Core.General.BarCodeSource.Item
                         ' The first four characters must equal the current year. Codes that fail
                         ' this test are dropped silently.
                         If CType(e.Data.Substring(0, 4), Short) = Today.Year Then

@@ -52,7 +52,7 @@ Namespace Helpers.FlyoutHelpers
             ' Customer is set.
             Dim xp As XPCollection = CType(CType(Contact, GridLookUpEdit).Properties, RepositoryItemLookUpEditBase).DataSource
             If Not Equals(Editor.datasource, Nothing) Then
-                xp.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("OID='{0}'", CType(CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.SmsMessage).Customer, GuidBase).OID.ToString))
+                xp.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("OID='{0}'", CType(CType(Editor.datasource, NortaVan.Data.PersistentObjects.Model.SmsMessage).Customer, Data.BaseObjects.Model.GuidBase).OID.ToString))
             Else
                 xp.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("OID='{0}'", Guid.Empty.ToString))
             End If

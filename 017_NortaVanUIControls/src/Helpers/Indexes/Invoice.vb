@@ -25,6 +25,25 @@ Namespace Helpers.Indexes
    Public Class Invoice
       Inherits IndexHelper
 
+      ''' <summary>
+      ''' Takes over the page's toolbar clicks and the grid's double-click, so each is handled once,
+      ''' here, and adds the photo, export and cancel actions.
+      ''' </summary>
+      Public Sub New(ByVal Index As oIndex)
+         MyBase.New(Index)
+         If TypeOf Index.Page Is IndexPage Then
+            With DirectCast(Index.Page, IndexPage)
+               RemoveHandler .ButtonClick, AddressOf .IndexPage_ButtonClick
+               AddHandler .ButtonClick, AddressOf IndexPage_ButtonClick
+               RemoveHandler Index.GridControl.DoubleClick, AddressOf .IndexGrid_DoubleClick
+               AddHandler Index.GridControl.DoubleClick, AddressOf IndexGrid_DoubleClick
+               .Actions.Add(ShowPhotoAction)
+               .Actions.Add(ExportAction())
+               .Actions.Add(CancelDocumentAction)
+            End With
+         End If
+      End Sub
+
       Public Sub IndexPage_ButtonClick(sender As Object, e As ButtonEventArgs)
          Dim button As WindowsUIButton = CType(e.Button, WindowsUIButton)
          If TypeOf button.Tag Is XPClassInfo Then

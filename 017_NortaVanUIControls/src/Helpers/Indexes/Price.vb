@@ -108,7 +108,7 @@ Namespace Helpers.Indexes
                                                              .Tag = "0000"}
                     AddHandler btn.Click, AddressOf ButtonYears_Click
                     .Buttons.Add(btn)
-                    For Each year In years
+                    For Each year As Object In years
 
                         btn = New WindowsUIButton With {.Caption = year.Year,
                                                              .Tag = year.Year}

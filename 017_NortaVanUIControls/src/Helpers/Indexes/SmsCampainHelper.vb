@@ -125,7 +125,7 @@ Namespace Helpers.Indexes
                 .Query = Query
                 .Message = Message
             End With
-            ShowEditor(Page, c, AddressOf Page.ApplyValue)
+            UiHelper.Editors.ShowEditor(Page, c, AddressOf Page.ApplyValue, Nothing, True, False)
 
         End Sub
 
@@ -150,7 +150,7 @@ Namespace Helpers.Indexes
                         End If
                         With DirectCast(br, RouteCampain)
                             If Not Object.Equals(Id, Guid.Empty) Then
-                                ShowSmsGrid(MyBase.Index.Page, Id, New dbHelper.Structures.ParamPair("Route", .Route.OID), New dbHelper.Structures.ParamPair("DoDate", .DoDate))
+                                ShowSmsGrid(MyBase.Index.Page, Id, {New dbHelper.Structures.ParamPair("Route", .Route.OID), New dbHelper.Structures.ParamPair("DoDate", .DoDate)})
                             Else
                                 ShowMessageBox("Καμπάνιες", "Προβλημα στον εντοπισμό προτύπου")
                             End If

@@ -185,7 +185,7 @@ Partial Public Class Delivery
         ' The check method is the default. A DocuTypeMatch for this document type and class
         ' overrides it.
         Dim iMethod = (From x As PaymentMethod In Datasource.Session.Query(Of PaymentMethod)()
-                       Where x.MyDataCode = PaymentMethods.Check).FirstOrDefault
+                       Where x.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_4).FirstOrDefault
 
         Dim iMatch = (From x As DocuTypeMatch In New XPQuery(Of DocuTypeMatch)(Datasource.Session)
                       Where x.DocumentType.OID = Datasource.TYPE.OID AndAlso x.Owner = Datasource.ClassInfo.FullName).FirstOrDefault
@@ -194,7 +194,7 @@ Partial Public Class Delivery
         End If
 
         ' Assumes Datasource is an Invoice.
-        Dim iPayment As iPayment = (From i As iPayment In CType(Datasource, Model.Invoice).iPayments
+        Dim iPayment As iPayment = (From i As iPayment In CType(Datasource, Data.PersistentObjects.Model.Invoice).iPayments
                                     Where i.Method.OID = iMethod.OID).FirstOrDefault
         If Equals(iPayment, Nothing) Then
             Dim posId As Guid = Guid.Empty
@@ -205,11 +205,11 @@ Partial Public Class Delivery
             ' A new payment takes the whole total. Its POS comes from the current device when that
             ' device has one.
             iPayment = New iPayment(Datasource.Session) With {.Method = iMethod, .Value = Datasource.Total, .POS = CType(Datasource.Session.GetObjectByKey(GetType(POS), posId), POS)}
-            CType(Datasource, Model.Invoice).iPayments.Add(iPayment)
+            CType(Datasource, Data.PersistentObjects.Model.Invoice).iPayments.Add(iPayment)
         Else
             ' The existing payment covers whatever the other positive payments leave. For example,
             ' a total of 100 with other payments of 30 and -10 gives 70.
-            Dim sum As Decimal = (From i As iPayment In CType(Datasource, Model.Invoice).iPayments
+            Dim sum As Decimal = (From i As iPayment In CType(Datasource, Data.PersistentObjects.Model.Invoice).iPayments
                                   Where Not i.OID = iPayment.OID AndAlso i.Value > 0).Sum(Function(z) z.Value)
             iPayment.Value = Datasource.Total - sum
         End If

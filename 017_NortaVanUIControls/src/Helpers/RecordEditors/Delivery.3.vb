@@ -293,7 +293,7 @@ Namespace Helpers.RecordEditors
             Dim rupose_cleaning_units As New DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit With {.Name = "ri_Units"}
             ' Units come from an enum table. OID is the stored key and DES is the text shown. The
             ' OID column is kept hidden in the dropdown so the user sees only descriptions.
-            rupose_cleaning_units.DataSource = dbHelper.EnumTable(GetType(NortaVan.Core.General.Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing)
+            rupose_cleaning_units.DataSource = Data.PersistentObjects.dbHelper.EnumTable(GetType(NortaVan.Core.General.Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing)
             rupose_cleaning_units.ValueMember = "OID"
             rupose_cleaning_units.DisplayMember = "DES"
             rupose_cleaning_units.View.Columns.Add(New GridColumn With {.FieldName = "OID", .Caption = "Κλειδί", .Visible = False})
@@ -668,8 +668,8 @@ Namespace Helpers.RecordEditors
                 ' [NetValue] from each row.
                 Dim rupose_sfk_nv As New DevExpress.XtraGrid.GridFormatRule With {.Column = BandedView.Columns("NetValue"), .ColumnApplyTo = BandedView.Columns("NetValue"), .Name = "NetValue", .ApplyToRow = True}
                 Dim formatConditionRule_sfk_nv As New FormatConditionRuleExpression()
-                formatConditionRule_sfk_nv.Appearance.BackColor = Color.Red
-                formatConditionRule_sfk_nv.Appearance.ForeColor = Color.White
+                formatConditionRule_sfk_nv.Appearance.BackColor = System.Drawing.Color.Red
+                formatConditionRule_sfk_nv.Appearance.ForeColor = System.Drawing.Color.White
                 ' The colors above take effect only while these Use flags are True. Without them
                 ' the rule leaves the row's default appearance.
                 formatConditionRule_sfk_nv.Appearance.Options.UseBackColor = True

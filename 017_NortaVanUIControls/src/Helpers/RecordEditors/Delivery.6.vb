@@ -106,7 +106,7 @@ Partial Public Class Delivery
             ' member's name is used as the key.
             Dim resourceBaseName As String = String.Format("NortaVan.Core.Resources.{0}", "CategoryTypes")
             Dim resources As System.Resources.ResourceManager = Nothing
-            resources = New System.Resources.ResourceManager(resourceBaseName, UiHelper.Resources.gfn)
+            resources = New System.Resources.ResourceManager(resourceBaseName, UiHelper.Resources.ResourceAssembly)
             result = resources.GetString(c.ToString)
 
 

@@ -127,7 +127,7 @@ Partial Public Class Delivery
     ''' <summary>
     ''' Αλλαγή υπηρεσιας
     ''' </summary>
-    Private Sub ChangeService(ByVal Service As Data.PersistentObjects.Model.Service)
+    Friend Sub ChangeService(ByVal Service As Data.PersistentObjects.Model.Service)
         Try
             UiHelper.Manager.ContainerControl.Cursor = Cursors.WaitCursor
             Dim view As GridView = DirectCast(DirectCast(Me.Editor.EditorHelper, Delivery).BandedView, GridView)

@@ -52,7 +52,7 @@ Namespace Helpers.RecordEditors
         End Sub
 
 
-        Private Sub CalculateSums()
+        Friend Sub CalculateSums()
 
             Dim Record = CType(Editor.Datasource, Model.Delivery)
 
@@ -178,8 +178,8 @@ Namespace Helpers.RecordEditors
         ''' </summary>
         Private Function ControlName(FieldName As String) As String
             Dim Item As DevExpress.XtraLayout.BaseLayoutItem = CType(MyBase.Layout, DevExpress.XtraLayout.LayoutControl).Root.Items.Where(Function(x) Not Object.Equals(x, Nothing) AndAlso Not Object.Equals(CType(x, DevExpress.XtraLayout.LayoutControlItem).Control, Nothing) AndAlso
-                                                        Not Object.Equals(CType(x, DevExpress.XtraLayout.LayoutControlItem).Control.DataBindings, Nothing) AndAlso Not Object.Equals(CType(x, DevExpress.XtraLayout.LayoutControlItem).Control.DataBindings(0).BindingMember, Nothing) AndAlso
-                                                        CType(x, DevExpress.XtraLayout.LayoutControlItem).Control.DataBindings(0).BindingMember.Equals(FieldName)).FirstOrDefault()
+                                                        Not Object.Equals(CType(x, DevExpress.XtraLayout.LayoutControlItem).Control.DataBindings, Nothing) AndAlso Not Object.Equals(CType(x, DevExpress.XtraLayout.LayoutControlItem).Control.DataBindings(0).BindingMemberInfo.BindingMember, Nothing) AndAlso
+                                                        CType(x, DevExpress.XtraLayout.LayoutControlItem).Control.DataBindings(0).BindingMemberInfo.BindingMember.Equals(FieldName)).FirstOrDefault()
 
             If Not Object.Equals(Item, Nothing) Then
                 Return CType(Item, DevExpress.XtraLayout.LayoutControlItem).Control.Name

@@ -194,7 +194,7 @@ Namespace Helpers.RecordEditors
             End If
 
 
-            Dim Customer As Guid = CType(CType(Editor.Datasource, Model.Invoice).ACCEPTER, GuidBase).OID
+            Dim Customer As Guid = CType(CType(Editor.Datasource, Model.Invoice).ACCEPTER, Data.BaseObjects.Model.GuidBase).OID
             ' Delivery addresses are limited to the document's ACCEPTER plus the fixed OID listed
             ' beside it.
             Dim FilterObject As String = String.Format("[Customer.OID] in ('00000000-0000-0000-0000-000000000000','{0}')", Customer.ToString())

@@ -198,7 +198,7 @@ Namespace Helpers.RecordEditors
                     ' Only document types mapped to this record's full class name are allowed.
                     ' Distinct drops repeated mappings before the list goes into the In operator.
                     Dim mq As System.Linq.IQueryable(Of Data.PersistentObjects.Model.DocuTypeMatch) = From x In MyBase.uow.Query(Of Data.PersistentObjects.Model.DocuTypeMatch)() Where x.Owner = Datasource.ClassInfo.FullName
-                    Dim types = (From y In mq Select y.DocumentType.OID.ToString).Distinct
+                    Dim types = (From y In mq Select Id = y.DocumentType.OID.ToString).Distinct
                     Dim insub As New InOperator("OID", types)
                     _TypeCriteria.Operands.Add(New BinaryOperator("OID", Guid.Empty.ToString))
                     _TypeCriteria.Operands.Add(insub)

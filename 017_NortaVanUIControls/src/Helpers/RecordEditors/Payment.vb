@@ -144,7 +144,7 @@ Namespace Helpers.RecordEditors
                ' each editor class gets its own list of allowed types.
                Dim subc = (From x As DocuTypeMatch In MyBase.uow.Query(Of DocuTypeMatch)()
                            Where x.Owner = DirectCast(Datasource, Model.Payment).ClassInfo.FullName
-                           Select x.DocumentType.Oid.ToString() Distinct)
+                           Select Id = x.DocumentType.Oid.ToString() Distinct)
 
                Dim c As InOperator = New InOperator("OID", subc)
 

@@ -140,7 +140,7 @@ Public Class Purchase
                 ' Matches are keyed on the exact full class name of the record, so each subclass
                 ' needs its own DocuTypeMatch rows.
                 Dim Matches = (From x As DocuTypeMatch In MyBase.uow.Query(Of DocuTypeMatch)() Where x.Owner = CType(Me.Datasource, Invoice).ClassInfo.FullName)
-                Dim GuardTypes = (From x As DocuTypeMatch In Matches Select x.DocumentType.OID.ToString).Distinct
+                Dim GuardTypes = (From x As DocuTypeMatch In Matches Select Id = x.DocumentType.OID.ToString).Distinct
                 Dim mka As New InOperator("OID", GuardTypes)
 
                 _TypeCriteria.Operands.Add(New BinaryOperator("OID", Guid.Empty.ToString))
@@ -234,7 +234,7 @@ Public Class Purchase
 
         With ri_vat
             .Name = "ri_vec"
-            .DataSource = EnumTable(GetType(vatExemptionCategory), Enumerations.vatExemptionCategory.ResourceManager, False, False, Nothing)
+            .DataSource = Data.PersistentObjects.dbHelper.EnumTable(GetType(vatExemptionCategory), Enumerations.vatExemptionCategory.ResourceManager, False, False, Nothing)
             .ValueMember = "OID"
             .DisplayMember = "DES"
             With .View
@@ -266,7 +266,7 @@ Public Class Purchase
         Dim ru As New RepositoryItemGridLookUpEdit
         With ru
             .Name = "ri_Units"
-            .DataSource = EnumTable(GetType(Units), Enumerations.Units.ResourceManager, False, False, Nothing)
+            .DataSource = Data.PersistentObjects.dbHelper.EnumTable(GetType(Units), Enumerations.Units.ResourceManager, False, False, Nothing)
             .ValueMember = "OID"
             .DisplayMember = "DES"
             .View.Columns.Add(New DevExpress.XtraGrid.Columns.GridColumn With {.FieldName = "OID", .Caption = "Κλειδί", .Visible = False})

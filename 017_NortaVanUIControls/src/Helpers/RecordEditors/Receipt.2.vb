@@ -140,8 +140,8 @@ Namespace Helpers.RecordEditors
                 .SuspendLayout()
                 ' The popup matches the editor's width and is 200 pixels high. Because the minimum
                 ' size is the same, it cannot be shrunk below that.
-                CType(.Properties, RepositoryItemGridLookUpEdit).PopupFormMinSize = New Size(.Width, 200)
-                CType(.Properties, RepositoryItemGridLookUpEdit).PopupFormSize = New Size(.Width, 200)
+                CType(.Properties, RepositoryItemGridLookUpEdit).PopupFormMinSize = New System.Drawing.Size(.Width, 200)
+                CType(.Properties, RepositoryItemGridLookUpEdit).PopupFormSize = New System.Drawing.Size(.Width, 200)
                 ' The display column is shown first in the popup grid.
                 CType(.Properties.View, DevExpress.XtraGrid.Views.Base.ColumnView).Columns.ColumnByFieldName(.GetDisplayMember()).VisibleIndex = 0
                 .ResumeLayout()
@@ -243,6 +243,16 @@ Namespace Helpers.RecordEditors
             End Get
         End Property
 
+
+        ''' <summary>
+        ''' The carpets' grid of the receipt: the layout's control named Incomings, or Nothing when the
+        ''' layout has none.
+        ''' </summary>
+        Private ReadOnly Property IncomingsGrid As DevExpress.XtraGrid.GridControl
+            Get
+                Return TryCast(Editor.LayoutControl.Controls("Incomings"), DevExpress.XtraGrid.GridControl)
+            End Get
+        End Property
 
         Private ReadOnly Property te_Number As TextEdit
             Get

@@ -245,13 +245,13 @@ Namespace Helpers.RecordEditors
             ' "NortaVan.Core.Resources.ServiceTypes". Band captions are then looked up by each
             ' enum member's name.
             Dim resName = String.Format("NortaVan.Core.Resources.{0}", GetType(ServiceTypes).Name)
-            RM = New System.Resources.ResourceManager(resName, UIHelper.Resources)
+            RM = New System.Resources.ResourceManager(resName, NortaVan.UI.BaseObjects.UIHelper.Resources)
 
             For Each s In [Enum].GetValues(GetType(ServiceTypes))
                 Try
                     Dim cde As ServiceTypes = s
                     Dim uicaption As String = Nothing
-                    If RM IsNot Nothing Then uicaption = UIHelper.GetResourceText(RM, cde.ToString, -1)
+                    If RM IsNot Nothing Then uicaption = NortaVan.UI.BaseObjects.UIHelper.GetResourceText(RM, cde.ToString, -1)
                     ' The band's Tag holds the ServiceTypes value, so code handling the band can
                     ' find its type without parsing Name.
                     Dim bnd As New DevExpress.XtraGrid.Views.BandedGrid.GridBand() With {.Name = cde.ToString, .Caption = uicaption, .Tag = cde}

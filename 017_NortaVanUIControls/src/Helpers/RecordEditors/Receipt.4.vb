@@ -109,7 +109,7 @@ Namespace Helpers.RecordEditors
 
 							Try
 								Editor.FindForm.Cursor = Cursors.WaitCursor
-								Dim t As Task = (From tsk In inc.Carpet.CarpetDetails Where CBool(tsk.Carpet.Repair) = True Select tsk).FirstOrDefault
+								Dim t As Task = (From tsk In inc.Carpet.CarpetDetails Where tsk.Repairing = True Select tsk).FirstOrDefault
 
 								If Not Equals(t, Nothing) Then
 									t.Delete()

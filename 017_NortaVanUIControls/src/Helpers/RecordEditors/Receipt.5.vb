@@ -243,7 +243,7 @@ Namespace Helpers.RecordEditors
                         If CBool(e.Value) = False Then
                             'βγάζει το tick απο το service
                             Try
-                                CType(Me.Editor, RecordEditor).FindForm().Cursor = Cursors.WaitCursor
+                                CType(Me.Editor, BaseObjects.oRecordEditor).FindForm().Cursor = Cursors.WaitCursor
                                 ' The tasks are first copied with ToList, so deleting them does
                                 ' not alter the sequence being walked.
                                 Dim c = (From t In aStorage.Carpet.CarpetDetails Where Not Object.Equals(t.Service, Nothing) AndAlso t.Service.ServiceType = ServiceTypes.Movements Select t).ToList
@@ -253,14 +253,14 @@ Namespace Helpers.RecordEditors
                             Catch ex As Exception
                                 UiHelper.ShowMessageBox("Επιλογή εργασίας", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Finally
-                                CType(Me.Editor, RecordEditor).FindForm().Cursor = Cursors.Default
+                                CType(Me.Editor, BaseObjects.oRecordEditor).FindForm().Cursor = Cursors.Default
                             End Try
 
                         Else
                             If CBool(e.Value) Then
                                 'πατάει το tick στο service
                                 Try
-                                    CType(Me.Editor, RecordEditor).FindForm().Cursor = Cursors.WaitCursor
+                                    CType(Me.Editor, BaseObjects.oRecordEditor).FindForm().Cursor = Cursors.WaitCursor
                                     ' Ticking acts only for Movements services. Any existing
                                     ' Movements tasks are deleted first, so the carpet keeps at
                                     ' most one cleaning task, newly priced from the price list.
@@ -295,7 +295,7 @@ Namespace Helpers.RecordEditors
                                 Catch ex As Exception
                                     UiHelper.ShowMessageBox("Επιλογή εργασίας", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Finally
-                                    CType(Me.Editor, RecordEditor).FindForm().Cursor = Cursors.Default
+                                    CType(Me.Editor, BaseObjects.oRecordEditor).FindForm().Cursor = Cursors.Default
                                 End Try
 
                             End If

@@ -16,7 +16,7 @@ Partial Public Class Receipt
     Dim _result As String = c.ToString
     Try
       Dim _resourcePath As String = String.Format("NortaVan.Core.Resources.{0}", "CategoryTypes")
-      Dim _manager As New System.Resources.ResourceManager(_resourcePath, UiHelper.Resources.gfn)
+      Dim _manager As New System.Resources.ResourceManager(_resourcePath, UiHelper.Resources.ResourceAssembly)
       ' Resource keys must match the enum member names exactly.
       _result = _manager.GetString(c.ToString)
 

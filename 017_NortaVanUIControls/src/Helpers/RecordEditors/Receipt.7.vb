@@ -213,7 +213,7 @@ Namespace Helpers.RecordEditors
                         e.Menu = main
                     ElseIf CType(e.HitInfo, BandedGridHitInfo).InRowCell AndAlso e.HitInfo.Column.Name = "CleaningUnit" Then
                         Dim main As New GridViewMenu(CType(sender, GridView))
-                        For Each dr As DataRow In dbHelper.EnumTable(GetType(Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing).Rows
+                        For Each dr As DataRow In Data.PersistentObjects.dbHelper.EnumTable(GetType(Units), NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing).Rows
                             Dim des As New DXMenuItem(CType(dr("DES"), String), AddressOf OnUnitClick) With {.Tag = dr("OID")}
                             main.Items.Add(des)
                         Next

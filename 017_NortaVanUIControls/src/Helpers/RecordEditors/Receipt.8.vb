@@ -99,8 +99,8 @@ Namespace Helpers.RecordEditors
                 ' This is the fallback code: the year followed by eight zeros, for example 2024
                 ' gives 202400000000.
                 newCode = CLng(String.Format("{0}00000000", Date.Today.Year))
-                Dim freeCodes = dbHelper.Tools.FreeNums(user, al)
-                If freeCodes.Count > 0 Then newCode = dbHelper.Tools.FreeNums(user, al).Min
+                Dim freeCodes = Data.PersistentObjects.dbHelper.Tools.FreeNums(user, al)
+                If freeCodes.Count > 0 Then newCode = Data.PersistentObjects.dbHelper.Tools.FreeNums(user, al).Min
                 ' The last five digits are "00000" only when no free number replaced the fallback.
                 ' For example, 202400000000 stops here, while 202400100012 gives "00012" and goes
                 ' on.

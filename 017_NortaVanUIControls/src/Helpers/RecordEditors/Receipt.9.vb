@@ -144,10 +144,10 @@ Partial Public Class Receipt
         Dim c1 As GridColumn = New GridColumn() With {.FieldName = NameOf(NortaVan.Data.PersistentObjects.Model.Carpet.Code),
                                                           .Visible = True,
                                                           .Caption = "Κωδικός", .VisibleIndex = 0, .Width = 60}
-        Dim c2 As GridColumn = New GridColumn() With {.FieldName = NameOf(NortaVan.Data.PersistentObjects.Model.Task.CheckIn), .Caption = "Καταχωρήθηκε", .Visible = True,
+        Dim c2 As GridColumn = New GridColumn() With {.FieldName = NameOf(NortaVan.Data.PersistentObjects.Model.ScannedCarpet.CheckIn), .Caption = "Καταχωρήθηκε", .Visible = True,
                                                    .VisibleIndex = 1}
 
-        Dim c3 As GridColumn = New GridColumn() With {.FieldName = NameOf(NortaVan.Data.PersistentObjects.Model.Incoming.DocuIn),
+        Dim c3 As GridColumn = New GridColumn() With {.FieldName = NameOf(NortaVan.Data.PersistentObjects.Model.ScannedCarpet.DocuIn),
                                                       .Caption = "Δελτίο", .Visible = True,
                                                       .VisibleIndex = 2}
         Dim c4 As GridColumn = New GridColumn() With {.FieldName = "Dummy", .Caption = " ", .Visible = True,

@@ -56,7 +56,7 @@ Namespace Helpers.RecordEditors
 
                 ' True only when exactly one detail has this service type. Zero or several matches
                 ' give False.
-                result = (Row.Carpet.CarpetDetails.Where(Function(t) t.Type.Oid = Service).Select(Function(t) t).Count = 1)
+                result = (Row.Carpet.CarpetDetails.Where(Function(t) t.Service.Oid = Service).Select(Function(t) t).Count = 1)
 
             End If
 

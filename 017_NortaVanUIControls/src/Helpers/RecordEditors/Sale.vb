@@ -176,7 +176,7 @@ Namespace Helpers.RecordEditors
                     Dim guid As Guid = CType(Editor.Datasource, Data.PersistentObjects.Model.Sale).OID
                     ' Distinct drops repeated types when several matches point at the same
                     ' document type.
-                    Dim o1 As System.Collections.Generic.IEnumerable(Of System.String) = (From x As Data.PersistentObjects.Model.DocuTypeMatch In uow.Query(Of Data.PersistentObjects.Model.DocuTypeMatch)() Where x.Owner = Datasource.ClassInfo.FullName Select x.DocumentType.OID.ToString).Distinct
+                    Dim o1 As System.Collections.Generic.IEnumerable(Of System.String) = (From x As Data.PersistentObjects.Model.DocuTypeMatch In uow.Query(Of Data.PersistentObjects.Model.DocuTypeMatch)() Where x.Owner = Datasource.ClassInfo.FullName Select Id = x.DocumentType.OID.ToString).Distinct
                     Dim Criteria2 As New DevExpress.Data.Filtering.InOperator("OID", o1)
                     _TypeCriteria.Operands.Add(New DevExpress.Data.Filtering.BinaryOperator("OID", System.Guid.Empty.ToString))
                     _TypeCriteria.Operands.Add(Criteria2)
@@ -523,7 +523,7 @@ Namespace Helpers.RecordEditors
             ' Buffered firing with a 100 ms delay raises the change only after input pauses.
             Dim ec = New DevExpress.XtraEditors.Repository.RepositoryItemSearchLookUpEdit() With {
                 .Name = "ri_vec",
-                .DataSource = NortaVan.Data.Controler.dbHelper.EnumTable(GetType(Global.NortaVan.Core.General.MyData.vatExemptionCategory), Global.NortaVan.Core.Resources.Enumerations.vatExemptionCategory.ResourceManager, False, False, Nothing),
+                .DataSource = Data.PersistentObjects.dbHelper.EnumTable(GetType(Global.NortaVan.Core.General.MyData.vatExemptionCategory), Global.NortaVan.Core.Resources.Enumerations.vatExemptionCategory.ResourceManager, False, False, Nothing),
                 .ValueMember = "OID",
                 .DisplayMember = "DES",
                 .UseAdvancedMode = DevExpress.Utils.DefaultBoolean.True,
@@ -557,7 +557,7 @@ Namespace Helpers.RecordEditors
             With rx
 
                 .Name = "ri_Units"
-                .DataSource = NortaVan.Data.Controler.dbHelper.EnumTable(GetType(Global.NortaVan.Core.General.Units), Global.NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing)
+                .DataSource = Data.PersistentObjects.dbHelper.EnumTable(GetType(Global.NortaVan.Core.General.Units), Global.NortaVan.Core.Resources.Enumerations.Units.ResourceManager, False, False, Nothing)
                 .ValueMember = "OID"
                 .DisplayMember = "DES"
 

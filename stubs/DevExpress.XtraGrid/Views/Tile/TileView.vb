@@ -87,7 +87,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
     Public Class TileViewOptionsTiles
         Public Property ColumnCount As Integer
         Public Property RowCount As Integer
-        Public Property GroupTextPadding As Integer
+        Public Property GroupTextPadding As Padding
         Public Property IndentBetweenGroups As Integer
         Public Property IndentBetweenItems As Integer
         Public Property HorizontalContentAlignment As HorzAlignment
