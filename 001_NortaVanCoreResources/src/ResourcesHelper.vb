@@ -9,6 +9,7 @@ Public Class ResourcesHelper
         Views
         Forms
         [Report]
+        Layout
     End Enum
 
     Private Shared Path As String = New FileInfo(Assembly.GetExecutingAssembly.Location).DirectoryName
@@ -64,10 +65,10 @@ Public Class ResourcesHelper
         dir = New DirectoryInfo(cdir)
         If Not dir.Exists Then dir.Create()
 
-        ' Only the path is built here; no file is created. Report gets ".repx", Views and
-        ' Forms get ".xml".
+        ' Only the path is built here; no file is created. Report gets ".repx"; Views, Forms and
+        ' Layout get ".xml".
         Select Case Kind
-            Case [Kind].Views, [Kind].Forms
+            Case [Kind].Views, [Kind].Forms, [Kind].Layout
                 spc = "xml"
             Case [Kind].Report
                 spc = "repx"

@@ -26,11 +26,7 @@ Public Class CategoriesController
         Dim result = New XPQuery(Of Model.Categorie)(databaseHelper.NewUnitOfWork).Where(Function(c) c.OID = id).Select(Function(c) New Categorie(c)).FirstOrDefault()
         If Equals(result, Nothing) Then
 
-#If WEBAPI2 Then
             Throw New HttpResponseException(HttpStatusCode.NotFound)
-#Else
-            Throw New HttpResponseException(New HttpResponseMessage(HttpStatusCode.NotFound))
-#End If
         End If
 
         Return result

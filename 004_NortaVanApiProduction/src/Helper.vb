@@ -35,10 +35,10 @@ Public Class Helper
                     ' Attribute routes are registered ahead of the api/{controller}/{id}
                     ' convention route.
                     .MapHttpAttributeRoutes()
-#If WEBAPI2 Then
+#If SELFHOST5 Then
                     .ClientCredentialType = ServiceModel.HttpClientCredentialType.None
 #Else
-                    ' Web API 1's self-host (Mono's) has no ClientCredentialType: no credentials unless asked for.
+                    ' Mono's self-host has no ClientCredentialType; it asks for no credentials unless told to.
                     .UseWindowsAuthentication = False
 #End If
                     .Routes.MapHttpRoute(name:="Default Api", routeTemplate:="api/{controller}/{id}",

@@ -44,7 +44,7 @@ Public Class ShipmentsController
 		If shipment Is Nothing Then shipment = New PersistentObjects.Model.Shipment(uow) With {.Route = route, .Day = Data.Day}
 		shipment.Items = Data.Items
 		uow.CommitChanges()
-		Return New Results.OkNegotiatedContentResult(Of NortaVan.Data.Tables.Shipment)(ObjectFromModel(shipment), Me)
+		Return Ok(ObjectFromModel(shipment))
 	End Function
 
 	''' <summary>

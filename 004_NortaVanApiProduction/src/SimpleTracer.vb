@@ -15,11 +15,6 @@ Public Class SimpleTracer
 	WriteTrace(rec)
 	End Sub
 
-	''' <summary>Every category and level is written.</summary>
-	Public Function IsEnabled(category As String, level As System.Web.Http.Tracing.TraceLevel) As Boolean Implements ITraceWriter.IsEnabled
-	Return True
-	End Function
-
 	Protected Sub WriteTrace(rec As TraceRecord)
 	Dim message As String = $"{rec.Operator};{rec.Operation};{rec.Message}"
 	System.Diagnostics.Trace.WriteLine(message, rec.Category)

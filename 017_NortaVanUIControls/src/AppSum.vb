@@ -980,7 +980,7 @@ Public Class AppSum
     Private Async Sub timer_Tick(sender As Object, e As EventArgs)
         Dim r As System.Drawing.Rectangle = DirectCast(Me, DevExpress.Utils.VisualEffects.ISupportAdornerElement).Bounds
         SetContent(FrameRefresh, True)
-        Await Task.Delay(1000)
+        Await System.Threading.Tasks.Task.Delay(1000)
         If Changed Then
             SetContent(FrameUpdated, True)
             ' The setting is read again on every tick. Without auto-refresh the tile keeps the
@@ -993,7 +993,7 @@ Public Class AppSum
                     ' session.
                     _uow = Nothing
                     UpdateTile(False)
-                    Await Task.Delay(3000)
+                    Await System.Threading.Tasks.Task.Delay(3000)
                     SetContent(FrameSummary, True)
                 Catch ex As Exception
                     SetContent(FrameSummary, True)
@@ -1008,7 +1008,7 @@ Public Class AppSum
             ' Raised only when a change was detected.
             RaiseEvent OnUpdated(Me)
         Else
-            Await Task.Delay(1000)
+            Await System.Threading.Tasks.Task.Delay(1000)
             SetContent(FrameSummary, True)
         End If
     End Sub
@@ -1020,7 +1020,7 @@ Public Class AppSum
         If AutoRefresh AndAlso RefreshEvery > 0 Then
             ' Staggers the tiles: today's timer starts after 1 second and tomorrow's after 2, so
             ' their ticks stay offset.
-            Await Task.Delay(DaysFromToday * 1000)
+            Await System.Threading.Tasks.Task.Delay(DaysFromToday * 1000)
             DataTimer.Enabled = True
         End If
     End Sub

@@ -445,7 +445,7 @@ Public Partial Class AppSums
             _Item.DataTimer.Enabled = False
             ' Timers restart 200 ms apart so the tiles do not all reload at once. With 10 tiles
             ' the loop takes about 2 seconds.
-            Await Task.Delay(200)
+            Await System.Threading.Tasks.Task.Delay(200)
             ' Seconds become milliseconds, e.g. 15 gives 15000. A stored 0 falls back to 30000.
             _Item.DataTimer.Interval = CInt(IIf(dbHelper.Defaults.CurrentDevice.APPS_RefreshTime = 0, 30000, dbHelper.Defaults.CurrentDevice.APPS_RefreshTime * 1000))
             _Item.DataTimer.Enabled = dbHelper.Defaults.CurrentDevice.APPS_AutoRefresh

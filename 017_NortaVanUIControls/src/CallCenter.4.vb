@@ -136,7 +136,7 @@ Partial Public Class CallCenter
                                                                                                         UiHelper.ShowMessageBox("Εξαγωγή αρχείου", $"Βρέθηκαν {num} σφάλματα")
                                                                                                         ' Save the document.
                                                                                                         Dim f As String = $"{Global.NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.RPT_SaveDocsTo}\{iDay:yyyyMMdd}_{Date.Now:yyyyMMdd_HHmm}.xlsx"
-                                                                                                        wb.SaveDocument(f, DocumentFormat.OpenXml)
+                                                                                                        wb.SaveDocument(f, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
                                                                                                         ' Open the saved document.
                                                                                                         System.Diagnostics.Process.Start(f)
                                                                                                     End Using

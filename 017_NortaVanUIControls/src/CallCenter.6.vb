@@ -50,7 +50,7 @@ Partial Public Class CallCenter
             For Each provider In trucks.Where(Function(x) x.Tracking.Provider = NortaVan.Core.General.Tracking.Sigfox).Select(Function(xx) xx.Tracking).Distinct()
                 ' Each distinct Sigfox provider gets the full token list. The tick waits on every
                 ' provider's result in turn before moving on.
-                Dim _Task = Task.Run(Function() CmHelper.GetTrackingCurrent(provider, AllTruckTokens, Nothing)).Result
+                Dim _Task = System.Threading.Tasks.Task.Run(Function() CmHelper.GetTrackingCurrent(provider, AllTruckTokens, Nothing)).Result
             Next
         Catch ex As Exception
 
@@ -237,8 +237,8 @@ Partial Public Class CallCenter
             Try
                 cancellationTokenSource = New CancellationTokenSource()
                 Dim tkn = cancellationTokenSource.Token
-                Task.Run(Async Function()
-                             Await Task.Delay(SystemInformation.DoubleClickTime, tkn)
+                System.Threading.Tasks.Task.Run(Async Function()
+                             Await System.Threading.Tasks.Task.Delay(SystemInformation.DoubleClickTime, tkn)
                          End Function, tkn)
             Catch ex As OperationCanceledException
                 Trace.WriteLine(ex.Message)

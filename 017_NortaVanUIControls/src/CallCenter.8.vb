@@ -153,12 +153,12 @@ Partial Public Class CallCenter
         Get
             ' Or evaluates Added and Removed even when a changed row was already found, so both ID
             ' queries run on every tick.
-            Return Me(False).Where(Function(x) x.IsChanged).Count <> 0 Or Added Or Removed
+            Return Me.Appointments(False).Where(Function(x) x.IsChanged).Count <> 0 Or Added Or Removed
         End Get
     End Property
     Private ReadOnly Property IDS As IEnumerable(Of Guid)
         Get
-            Return Me(False).Select(Function(o) o.OID)
+            Return Me.Appointments(False).Select(Function(o) o.OID)
         End Get
     End Property
     Private ReadOnly Property RIDS As IEnumerable(Of Guid)

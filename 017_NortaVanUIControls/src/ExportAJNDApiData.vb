@@ -65,12 +65,12 @@ Public Class elineData
 
       ' TYPE must be a DocumentType and ACCEPTER a Customer. The issuer VAT comes from the
       ' accepter's branch company, and the receiver VAT from the accepter itself.
-      _FiscalCode = DirectCast(DirectCast(Row, XPCustomObject).GetMemberValue("TYPE"), Persistent.Model.DocumentType).FiscalCode
-      _vatNumberIssue = DirectCast(DirectCast(Row, XPCustomObject).GetMemberValue("ACCEPTER"), Persistent.Model.Customer).Branch.Company.Vat
-      _vatNumberReceive = DirectCast(DirectCast(Row, XPCustomObject).GetMemberValue("ACCEPTER"), Persistent.Model.Customer).Vat
+      _FiscalCode = DirectCast(DirectCast(Row, XPCustomObject).GetMemberValue("TYPE"), Data.PersistentObjects.Model.DocumentType).FiscalCode
+      _vatNumberIssue = DirectCast(DirectCast(Row, XPCustomObject).GetMemberValue("ACCEPTER"), Data.PersistentObjects.Model.Customer).Branch.Company.Vat
+      _vatNumberReceive = DirectCast(DirectCast(Row, XPCustomObject).GetMemberValue("ACCEPTER"), Data.PersistentObjects.Model.Customer).Vat
       _published = .GetMemberValue("PUBLISHED")
       _nDocumentNumber = .GetMemberValue("NUMBER").ToString
-      _sSeiraTheorisis = CType(.GetMemberValue("SERIE"), Persistent.Model.DocumentSerie).CODE.ToString
+      _sSeiraTheorisis = CType(.GetMemberValue("SERIE"), Data.PersistentObjects.Model.DocumentSerie).CODE.ToString
 
       ' Rounding happens before formatting, and invariant culture guarantees "." before it is
       ' replaced. Math.Round defaults to banker's rounding, so 2.345 gives "2.34" but 2.355

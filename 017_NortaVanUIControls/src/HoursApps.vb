@@ -335,7 +335,7 @@ Public Class HoursApps
                     End Select
                 Case True
                     ' A selected slot is crimson whatever the value of Allowed.
-                    BackSystem.Drawing.Color = ColorSelected
+                    BackColor = ColorSelected
             End Select
         End Get
     End Property
@@ -352,7 +352,7 @@ Public Class HoursApps
                         Case False
                             ForeColor = ColorDisabled
                         Case True
-                            ForeSystem.Drawing.Color = ColorEnabled
+                            ForeColor = ColorEnabled
                     End Select
             End Select
         End Get

@@ -49,7 +49,7 @@ Public Class InApp
                     ' = 60 starts 4 px clear of its right edge.
                     .ImageLocation = New Point(-8, -8)
                     .ImageScaleMode = TileItemImageScaleMode.ZoomOutside
-                    .ImageSize = New Size(64, 64)
+                    .ImageSize = New System.Drawing.Size(64, 64)
                     .MaxWidth = 64
                 End With
             End If

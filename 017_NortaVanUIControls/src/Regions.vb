@@ -112,7 +112,7 @@ Imports Osrm.Client.Models
             With OptimizePanel
                 .Buttons.AddRange(New WindowsUIButton() {CleanButton, SortByCompanyButton})
                 .Orientation = Orientation.Vertical
-                .Size = New Size(90, 180)
+                .Size = New System.Drawing.Size(90, 180)
                 .WrapButtons = True
             End With
             With _OptimizeAction
@@ -196,7 +196,7 @@ Imports Osrm.Client.Models
             ' The company is coordinate 0, so region i - 1 is coordinate i, and Regions(i - 1)
             ' pairs with Waypoints(i).
             List.Add(New Osrm.Client.Location(dbHelper.Defaults.CurrentBranch.Company.Lat, dbHelper.Defaults.CurrentBranch.Company.Lon))
-            List.AddRange(Regions.Select(Function(a) New Location(a.Lat, a.Lon)))
+            List.AddRange(Regions.Select(Function(a) New Osrm.Client.Location(a.Lat, a.Lon)))
 
             Dim req As TripRequest = New TripRequest()
             req.Coordinates = List.ToArray

@@ -67,7 +67,7 @@ Public Class SmsCampainGrid
         myDatatable = New DataTable("ReportTable")
         ' Each row of the first result set describes one column: its name at index 0 and its type
         ' name at index 2.
-        Dim sd As DevExpress.Xpo.DB.SelectStatementResult = Me.Control.QueryResult
+        Dim sd As DevExpress.Xpo.DB.SelectedData = Me.Control.QueryResult
         For Each srr As DevExpress.Xpo.DB.SelectStatementResultRow In sd.ResultSet(0).Rows
             Dim dataColumn As New DataColumn
             dataColumn.ColumnName = CType(srr.Values(0), String)
@@ -310,7 +310,7 @@ Public Class SmsCampainGrid
 
 
                 If vw.SelectedRowsCount <= 0 OrElse sf.Count = 0 Then
-                    Call NortaVan.UI.UiHelper.ShowMessageBox(
+                    Call UiHelper.ShowMessageBox(
                          "Αποστολή μηνυμάτων",
                          "Δεν έχετε επιλέξει παραλήπτη ή τα μηνύματα για τους επιλεγμένους παραλήπτες έχουν αποσταλεί ",
                          MessageBoxButtons.OKCancel, MessageBoxIcon.Hand)
@@ -329,7 +329,7 @@ Public Class SmsCampainGrid
                             If TypeOf Control.Campain Is Model.RouteCampain Then
                                 Control.Assign(Control.Template, Control.Parameters)
                             ElseIf TypeOf Control.Campain Is Model.SmsCampain Then
-                                Control.Assign(Control.Campain, New Controler.dbHelper.Structures.ParamPair("Route", Campain.OID))
+                                Control.Assign(CType(Control.Campain, Model.SmsCampain), {New Controler.dbHelper.Structures.ParamPair("Route", Campain.OID)})
                             End If
                         Catch ex As Exception
                             UiHelper.ShowMessageBox("Αποθήκευση", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -423,7 +423,7 @@ Public Class SmsCampainGrid
             End Select
 
         Catch ex As Exception
-            Call NortaVan.UI.UiHelper.ShowMessageBox("Φόρτωση αναφοράς", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Call UiHelper.ShowMessageBox("Φόρτωση αναφοράς", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If DevExpress.XtraSplashScreen.SplashScreenManager.Default IsNot Nothing AndAlso DevExpress.XtraSplashScreen.SplashScreenManager.Default.IsSplashFormVisible Then
                 DevExpress.XtraSplashScreen.SplashScreenManager.CloseDefaultWaitForm()
@@ -442,7 +442,7 @@ Public Class SmsCampainGrid
             Dim sms As String = CalculateCost()
             Me.Subtitle = String.Format("Καμπάνια sms : {0} ( Επιλεγμένοι πελάτες {1} - Credits {2} )", Campain.Title, GridView.SelectedRowsCount, sms)
         Catch ex As Exception
-            Call NortaVan.UI.UiHelper.ShowMessageBox("Φόρτωση αναφοράς", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Call UiHelper.ShowMessageBox("Φόρτωση αναφοράς", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If DevExpress.XtraSplashScreen.SplashScreenManager.Default IsNot Nothing AndAlso DevExpress.XtraSplashScreen.SplashScreenManager.Default.IsSplashFormVisible Then
                 DevExpress.XtraSplashScreen.SplashScreenManager.CloseDefaultWaitForm()
@@ -554,7 +554,7 @@ Public Class SmsCampainGrid
 
         MyBase.New(UiHelper.Manager.Container)
         Me.InitializeComponent()
-        Document = NortaVan.UI.UiHelper.View.AddDocument(New uc_sms_list(), Nothing)
+        Document = UiHelper.View.AddDocument(New uc_sms_list(), Nothing)
         UiHelper.View.ContentContainers.Add(Me)
 
         AddHandler GridView.SelectionChanged,

@@ -385,7 +385,7 @@ Public Class TrucksLayer
         ' Nothing, and any other exception propagates to the caller.
         If Data.Count > 2 Then
             Dim Locs As List(Of Osrm.Client.Location) = Data.Select(Function(ap)
-                                                             Dim Coord As Location = New Location(ap.Lat1, ap.Lon1)
+                                                             Dim Coord As Osrm.Client.Location = New Osrm.Client.Location(ap.Lat1, ap.Lon1)
                                                              Return Coord
                                                          End Function).ToList
             Dim Coordinates As New List(Of Osrm.Client.Location)

@@ -157,7 +157,7 @@ Public Class pg_RalvoRix
 
                 Case "accdb"
                     DbType = dbFormat.Access
-                    ConnStr = AccessConnectionProvider.GetConnectionStringACE(OpenFile.FileName)
+                    ConnStr = AccessConnectionProvider.GetConnectionStringACE(OpenFile.FileName, "")
 
                 Case "csv"
                     With DirectCast(UiHelper.View.ContentContainers!RalvoRix, WindowsUI.Page)

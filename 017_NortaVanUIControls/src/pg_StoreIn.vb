@@ -819,7 +819,7 @@ Public Class pg_StoreIn
                                 ' and printing continues.
                                 Dim mngr As System.Resources.ResourceManager = Nothing
                                 Try
-                                    mngr = New System.Resources.ResourceManager("NortaVan.Core.Resources.DocumentCopies", UiHelper.Resources)
+                                    mngr = New System.Resources.ResourceManager("NortaVan.Core.Resources.DocumentCopies", UiHelper.Resources.ResourceAssembly)
                                 Catch ex As Exception
                                 End Try
                                 For Each copy In copies

@@ -63,7 +63,7 @@ Partial Public Class pg_Word
                     With Editor
                         ' The document is written to Content as OpenXml before the edit is ended
                         ' and changes are checked, so edited text counts as a change to commit.
-                        Datasource.SetMemberValue("Content", .RichEditControl.Document.SaveDocument(DocumentFormat.OpenXml))
+                        Datasource.SetMemberValue("Content", .RichEditControl.Document.SaveDocument(DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
                     End With
                     Editor.BindingContext(Datasource).EndCurrentEdit()
 

@@ -53,7 +53,7 @@ Partial Public Class sg_Routes
                 .Buttons.Add(New DevExpress.XtraBars.Docking2010.WindowsUISeparator())
                 .Buttons.Add(CalculateButton)
                 .Orientation = System.Windows.Forms.Orientation.Vertical
-                .Size = New Size(90, 480)
+                .Size = New System.Drawing.Size(90, 480)
                 .WrapButtons = True
             End With
             With _OptimizeAction
@@ -312,7 +312,7 @@ Partial Public Class sg_Routes
         For Each row In _t.Durations
 
             Dim lstDates As New List(Of Date)
-            For Each val In row
+            For Each val As Object In row
                 lstDates.Add(dtStartTime.AddSeconds(val))
             Next
 

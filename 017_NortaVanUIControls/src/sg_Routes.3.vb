@@ -52,7 +52,7 @@ Partial Public Class sg_Routes
 
             ' The start point snapped to the road network. Its location is used below to find
             ' the start among the returned waypoints.
-            Dim dwr As NearestResponse = osrm.Nearest(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
+            Dim dwr As NearestResponse = UiHelper.osrm.Nearest(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
 
             ' The start goes in as coordinate 0 and the appointments follow in list order.
             ' Waypoint 0 of the result is therefore the start.
@@ -74,7 +74,7 @@ Partial Public Class sg_Routes
             If l_locations.Count > 0 Then
                 Try
 
-                    Dim result As TripResponse = osrm.Trip(cc)
+                    Dim result As TripResponse = UiHelper.osrm.Trip(cc)
 
                     If Not Object.Equals(result, Nothing) AndAlso result.Trips.Count > 0 Then
 
@@ -156,7 +156,7 @@ Partial Public Class sg_Routes
 
             Dim l_locations As New List(Of Osrm.Client.Location)
 
-            Dim dwr As NearestResponse = osrm.Nearest(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
+            Dim dwr As NearestResponse = UiHelper.osrm.Nearest(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
 
             l_locations.Add(New Osrm.Client.Location(l_cur_Route.StartPoint_Lat, l_cur_Route.StartPoint_Lon))
             l_locations.AddRange(l_appointments.Select(Function(a) Routes.FinalLocation(a)))
@@ -175,7 +175,7 @@ Partial Public Class sg_Routes
 
             If l_locations.Count > 0 Then
                 Try
-                    Dim result As TripResponse = osrm.Trip(cc)
+                    Dim result As TripResponse = UiHelper.osrm.Trip(cc)
 
                     If Not Object.Equals(result, Nothing) AndAlso result.Trips.Count > 0 Then
 
@@ -236,7 +236,7 @@ Partial Public Class sg_Routes
 
         Dim dd = l_appointments
         ' Uses the customer's own Lat/Lon rather than FinalLocation.
-        Dim ll_locations As List(Of Osrm.Client.Location) = dd.Select(Function(ap) New Location(ap.Customer.Lat, ap.Customer.Lon)).ToList()
+        Dim ll_locations As List(Of Osrm.Client.Location) = dd.Select(Function(ap) New Osrm.Client.Location(ap.Customer.Lat, ap.Customer.Lon)).ToList()
 
         ' Index 0 is the start and the last index is the end. With 3 appointments the table is
         ' 5 by 5, and the appointments sit at 1 to 3.
@@ -248,7 +248,7 @@ Partial Public Class sg_Routes
             .Coordinates = ll_locations.ToArray()
          }
 
-        Return osrm.Table(cc)
+        Return UiHelper.osrm.Table(cc)
     End Function
 
 

@@ -326,7 +326,7 @@ Partial Public Class sg_Routes
             Select Case typ.Related
                 Case "NortaVan.Data.PersistentObjects.Model.Delivery"
                     Dim del As New List(Of Delivery)
-                    For Each ap In apts.OrderBy(Function(ap) ap.Sort).Select(Function(ap) ap).ToList
+                    For Each ap In apts.OrderBy(Function(x) x.Sort).Select(Function(x) x).ToList
                         For Each apd In ap.Documents
                             Try
                                 If Not Equals(apd.Document, Nothing) Then
@@ -352,7 +352,7 @@ Partial Public Class sg_Routes
 
                 Case "NortaVan.Data.PersistentObjects.Model.Receipt"
                     Dim del As New List(Of Receipt)
-                    For Each ap In apts.OrderBy(Function(ap) ap.Sort).Select(Function(ap) ap).ToList
+                    For Each ap In apts.OrderBy(Function(x) x.Sort).Select(Function(x) x).ToList
                         For Each apd In ap.Documents
                             Try
                                 If Not Equals(apd.Document, Nothing) Then

@@ -111,7 +111,7 @@ Partial Public Class sg_Routes
                 _FlyRoutes = New DevExpress.Utils.FlyoutPanel
                 Dim btps = New WindowsUIButtonPanel
 
-                Dim ic = New ImageCollection With {.ImageSize = New Size(32, 32)}
+                Dim ic = New ImageCollection With {.ImageSize = New System.Drawing.Size(32, 32)}
 
                 With btps
                     .Dock = DockStyle.Fill

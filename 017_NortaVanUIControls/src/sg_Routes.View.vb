@@ -38,7 +38,7 @@ Partial Public Class sg_Routes
             ' Customers whose Lat or Lon is the string "0" are treated as having no position and
             ' get no row in the matrix. The rest are ordered by region SORT, highest first.
             Dim ls_appo = rt.Appointments.Where(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) (ap.Customer.Lat <> "0" AndAlso ap.Customer.Lon <> "0")).OrderByDescending(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) ap.Customer.Region.SORT).Select(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) ap).ToList
-            Dim ls_location As List(Of Osrm.Client.Location) = ls_appo.Select(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) (New Location(ap.Customer.Lat, ap.Customer.Lon))).ToList
+            Dim ls_location As List(Of Osrm.Client.Location) = ls_appo.Select(Function(ap As NortaVan.Data.PersistentObjects.Model.Appointment) (New Osrm.Client.Location(ap.Customer.Lat, ap.Customer.Lon))).ToList
             ' The start point sits at index 0 and the end point at the last index, so appointment
             ' i in ls_appo is row and column i + 1 of the duration matrix.
             ls_location.Insert(0, New Osrm.Client.Location(rt.StartPoint_Lat, rt.StartPoint_Lon))
@@ -51,7 +51,7 @@ Partial Public Class sg_Routes
             Dim tableResponse As Responses.TableResponse
             Dim durations As Double()()
             request = New TableRequest With {.Coordinates = ls_location.ToArray}
-            tableResponse = osrm.Table(request)
+            tableResponse = UiHelper.osrm.Table(request)
             ' The matrix is square, (appointments + 2) on each side, and durations(i)(j) is the
             ' travel time in seconds from location i to location j.
             durations = tableResponse.Durations
@@ -90,10 +90,10 @@ Partial Public Class sg_Routes
             Dim rt As NortaVan.Data.PersistentObjects.Model.Route = Routes.dx_views_main.GetFocusedRow
             ' Appointments go in by start time, so matrix index i + 1 is the i-th appointment of
             ' the day.
-            Dim ls_appo As List(Of Osrm.Client.Location) = rt.Appointments.OrderBy(Function(a As NortaVan.Data.PersistentObjects.Model.Appointment) a.Start).Select(Function(a As NortaVan.Data.PersistentObjects.Model.Appointment) New Location(a.Customer.Lat, a.Customer.Lon)).ToList
+            Dim ls_appo As List(Of Osrm.Client.Location) = rt.Appointments.OrderBy(Function(a As NortaVan.Data.PersistentObjects.Model.Appointment) a.Start).Select(Function(a As NortaVan.Data.PersistentObjects.Model.Appointment) New Osrm.Client.Location(a.Customer.Lat, a.Customer.Lon)).ToList
             ls_appo.Insert(0, New Osrm.Client.Location(rt.StartPoint_Lat, rt.StartPoint_Lon))
             ls_appo.Add(New Osrm.Client.Location(rt.EndPoint_Lat, rt.EndPoint_Lon))
-            Dim tableResponse = osrm.Table(ls_appo.ToArray)
+            Dim tableResponse = UiHelper.osrm.Table(ls_appo.ToArray)
             Dim durs = tableResponse.Durations.SelectMany(Function(x As Double()) (From y As Double In x Select New With {.Source = 0, .Destination = 0, .Duration = y}))
 
             Dim durations As Double()() = tableResponse.Durations
@@ -159,7 +159,7 @@ Partial Public Class sg_Routes
 
                 ' Each button gets 70 px of height in a single unwrapped column, so seven buttons
                 ' give 490 px.
-                .Size = New Size(90, .Buttons.Count * 70)
+                .Size = New System.Drawing.Size(90, .Buttons.Count * 70)
                 .WrapButtons = False
             End With
 

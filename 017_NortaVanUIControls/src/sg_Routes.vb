@@ -271,7 +271,7 @@ Partial Public Class sg_Routes : Inherits SplitGroup
 
                 .Orientation = System.Windows.Forms.Orientation.Vertical
                 ' Vertical, with wrapping, so the three sort choices stack in a narrow popup.
-                .Size = New Size(90, 210)
+                .Size = New System.Drawing.Size(90, 210)
                 .WrapButtons = True
             End With
 

@@ -67,7 +67,7 @@ Partial Public Class uc_CustomerAnalysis
             If service.OID <> Guid.Empty AndAlso service.ServiceType = ServiceTypes.Carpets Then
                 ' Copied to a local so each action keeps the service of its own iteration.
                 Dim Id As Service = service
-                Dim act As New DelegateAction(AddressOf canBulkChanges, Function() DocumentActions.CreateCarpetDocument(Id))
+                Dim act As New DelegateAction(AddressOf canBulkChanges, Sub() ChangeBasic(Id))
                 act.Caption = service.DESCRIPTION
                 act.Image = service.ICON
                 Actions_Document.Actions.Add(act)

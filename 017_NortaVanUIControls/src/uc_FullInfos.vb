@@ -566,7 +566,7 @@ Public Class uc_FullInfos
                                ' GAMOUNT 120 and DISCOUNT 20, NAMOUNT is 100. If the rate is 0.24,
                                ' VAT is 24.00, TOTAL is 124.00, and with ADVANCE 30 FINAL is
                                ' 94.00.
-                               data(0).VAT = Math.Round(data(0).NAMOUNT * dbHelper.Vat(dbHelper.Defaults.CurrentBranch.Company.City.Country, Customer.TaxStatus, Date.Today), 2)
+                               data(0).VAT = Math.Round(data(0).NAMOUNT * NortaVan.Data.Controler.dbHelper.Vat(NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.City.Country, Customer.TaxStatus, Date.Today), 2)
                                data(0).TOTAL = data(0).NAMOUNT + data(0).VAT
                                data(0).ADVANCE = Basket.Select(Function(o) o).Sum(Function(x) x.Advance)
                                data(0).FINAL = data(0).TOTAL - data(0).ADVANCE

@@ -117,10 +117,10 @@ Partial Public Class uc_Routes
                     Try
                         ' A stop is flagged when any campaign message matches either its
                         ' mobile or its phone string. Matching either number is enough.
-                        e.Value = (From m As AppMessage In _campain.Messages).Where _
-                                                                        (Function(ByVal mes As AppMessage)
+                        e.Value = (From m As Message In _campain.Messages).Where _
+                                                                        (Function(ByVal mes As Message)
                                                                              Return mes.CustomerMobile = _currentappointment.MobileStr OrElse mes.CustomerPhone = _currentappointment.PhoneStr
-                                                                         End Function).Select(Function(ByVal m As AppMessage) m
+                                                                         End Function).Select(Function(ByVal m As Message) m
                                                                                                      ).Count > 0
                     Catch ex As Exception
                         e.Value = 0

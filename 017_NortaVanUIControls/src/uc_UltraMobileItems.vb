@@ -39,7 +39,7 @@ Public Class uc_UltraMobileItems
                 (From m As DB.SelectStatementResultRow In result.ResultSet(1).Rows Select New NortaVan.Data.UltraMobile.Model.Incoming(uow) With {
                   .OID = New Guid(m.Values(0).ToString),
                   .Appointment = uow.GetObjectByKey(GetType(NortaVan.Data.UltraMobile.Model.Appointment), New Guid(m.Values(1).ToString)),
-                  .Carpet = dbHelper.Tools.FixID(CStr(m.Values(2)), "000"),
+                  .Carpet = NortaVan.Data.PersistentObjects.dbHelper.Tools.FixID(CStr(m.Values(2)), "000"),
                   .Service = New Guid(m.Values(3).ToString),
                   .Category = New Guid(m.Values(4).ToString),
                   .Size = New Guid(m.Values(6).ToString),

@@ -76,7 +76,7 @@ Public Class uc_UpdateDimsFromFile
 
         ' When the layout has a Created field, the default packing date comes from the file's
         ' creation time. Otherwise it comes from the current time.
-        Dim HasCreatedOn As Boolean = Plc.PLC_Fields.Where(Function(x) x.FieldSource = PlcField.Created).Count > 0
+        Dim HasCreatedOn As Boolean = Plc.PLC_Fields.Where(Function(x) x.FieldSource = NortaVan.Core.General.PlcField.Created).Count > 0
 
         For Each item As String In files
             Dim FileData As New IO.FileInfo(item)
@@ -84,7 +84,7 @@ Public Class uc_UpdateDimsFromFile
             ' Takes the collaborator from the first three characters of the file name only when
             ' the layout has no collaborator field. Those characters must be two digits then a
             ' non-zero digit: "012..." gives "012", "010..." keeps "000".
-            If Plc.PLC_Fields.Where(Function(x) x.FieldSource = PlcField.Collaborator).Count = 0 AndAlso System.Text.RegularExpressions.Regex.Match(FileData.Name.Replace(FileData.Extension, Nothing).Substring(0, 3), "([0-9][0-9][1-9])").Success Then
+            If Plc.PLC_Fields.Where(Function(x) x.FieldSource = NortaVan.Core.General.PlcField.Collaborator).Count = 0 AndAlso System.Text.RegularExpressions.Regex.Match(FileData.Name.Replace(FileData.Extension, Nothing).Substring(0, 3), "([0-9][0-9][1-9])").Success Then
                 Collaborator = FileData.Name.Replace(FileData.Extension, Nothing).Substring(0, 3)
             End If
 

@@ -120,6 +120,23 @@ Public Class Address
     End Property
 #End Region
 
+#Region "DotLat / DotLon"
+    ''' <summary>Lat and Lon with dots for decimals, as the customer's own (a missing value gives "0").</summary>
+    <PersistentAlias("Replace([Lat], ',', '.')")>
+    Public ReadOnly Property DotLat As String
+        Get
+            Return If(Lat Is Nothing, "0", Lat.Replace(",", "."))
+        End Get
+    End Property
+
+    <PersistentAlias("Replace([Lon], ',', '.')")>
+    Public ReadOnly Property DotLon As String
+        Get
+            Return If(Lon Is Nothing, "0", Lon.Replace(",", "."))
+        End Get
+    End Property
+#End Region
+
 #Region "FoundAs"
     Private fFoundAs As String
     <Size(300)>

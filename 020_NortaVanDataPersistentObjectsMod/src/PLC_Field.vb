@@ -14,7 +14,7 @@ Public Class PLC_Field
 #Region "Fields"
 
     Private fPLC As PLC
-    Private fFieldSource As PlcField
+    Private fFieldSource As NortaVan.Core.General.PlcField
     Private fName As String
     Private fLength As Int16
     Private fSort As Int16
@@ -42,11 +42,11 @@ Public Class PLC_Field
     ''' their own value, which for a new object is 0.
     ''' </summary>
     <ColumnDefaultValue(0)>
-    Public Property FieldSource As PlcField
+    Public Property FieldSource As NortaVan.Core.General.PlcField
         Get
             Return fFieldSource
         End Get
-        Set(ByVal Value As PlcField)
+        Set(ByVal Value As NortaVan.Core.General.PlcField)
             SetPropertyValue("FieldSource", fFieldSource, Value)
         End Set
     End Property

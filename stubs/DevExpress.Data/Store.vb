@@ -777,6 +777,15 @@ Namespace DevExpress.Xpo.DB.Helpers
             result = Text.RegularExpressions.Regex.Replace(result, "(?<![A-Za-z0-9_'])N'", "'")
             ' isnull is an operator word in SQLite, so the function is written ifnull there
             result = Text.RegularExpressions.Regex.Replace(result, "\bisnull\s*\(", "ifnull(", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            ' CONVERT(Date, x, style) keeps the day of x
+            result = Text.RegularExpressions.Regex.Replace(result, "\bCONVERT\s*\(\s*Date\s*,\s*('[^']*'|[^,()]+?)\s*,\s*\d+\s*\)", "date($1)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            ' a date written in the current culture, as SQL Server reads it against a date column, in the stored form
+            result = Text.RegularExpressions.Regex.Replace(result, "'(\d{1,2}[/.-]\d{1,2}[/.-]\d{4}[^']*)'",
+                Function(m)
+                    Dim value As Date
+                    If Not Date.TryParse(m.Groups(1).Value, CultureInfo.CurrentCulture, DateTimeStyles.None, value) Then Return m.Value
+                    Return "'" & value.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture) & "'"
+                End Function)
             Return result
         End Function
 

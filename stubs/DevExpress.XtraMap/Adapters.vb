@@ -222,7 +222,7 @@ Namespace DevExpress.XtraMap
         Public ReadOnly Property Mappings As New ListSourceMappings()
         Public ReadOnly Property AttributeMappings As New MapItemAttributeMappingCollection()
         Public ReadOnly Property PropertyMappings As New MapItemPropertyMappingCollection()
-        Public Property DefaultMapItemType As MapItemType = MapItemType.Dot
+        Public Property DefaultMapItemType As MapItemType = MapItemType.Custom
 
         Public Property DataSource As Object
             Get

@@ -23,7 +23,7 @@ Public Class RouteServer
 
         Dim folder = Path.Combine(Path.GetTempPath(), "NortaVanRoutingTests", Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
-        Dim profile As New dbProfile(New Session()) With {.Description = "Test", .ServerName = "(local)", .Security = True, .UseThreadSafe = False}
+        Dim profile As New dbProfile(New Session()) With {.Description = "Test", .ServerName = "(local)", .Security = True, .CheckOnStartUp = True, .UseThreadSafe = False}
         profile.dbProvider = dbFormat.SQLite
         profile.Database = Path.Combine(folder, "Business.db")
         IO.File.Create(profile.Database).Dispose()

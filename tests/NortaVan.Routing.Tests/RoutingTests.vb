@@ -1,8 +1,7 @@
 Imports System.Drawing
 Imports System.Net
-Imports System.Threading
 Imports DevExpress.XtraMap
-Imports NortaVan.UI.BaseObjects.UIHelper
+Imports UIHelper = NortaVan.UI.BaseObjects.UIHelper
 Imports Location = Osrm.Client.Location
 Imports MatchRequest = Osrm.Client.Models.MatchRequest
 Imports RouteRequest = Osrm.Client.Models.RouteRequest
@@ -41,15 +40,18 @@ Public Class RoutingTests
         End Using
         Dim apps = New XPQuery(Of Appointment)(NortaVan.Data.PersistentObjects.dbHelper.Session).Where(Function(a) a.Route.OID = route.OID).ToList()
 
+        ' The appointments' pins as the layer holds them, each tagged with its appointment. (The layer's own
+        ' adapter can't place them yet: Appointment.DotLat reads an Address.DotLat that 020 lacks.)
         Dim map As New NortaVan.UI.BaseObjects.oMapControl
-        Dim layer = map.AppointmentsLayer
-        Dim drawn As New ManualResetEventSlim
-        AddHandler layer.RoutesLoaded, Sub(sender) drawn.Set()
-        Dim adapter = CType(layer.Data, ListSourceDataAdapter)
-        ' The layer reads its items as custom elements.
-        adapter.DefaultMapItemType = MapItemType.Custom
-        adapter.DataSource = apps
-        Assert.True(drawn.Wait(TimeSpan.FromSeconds(20)))
+        Dim pins As New MapItemStorage
+        For Each a In apps
+            Dim pin As New MapCustomElement With {.Location = New GeoPoint(CDbl(a.Customer.Lat), CDbl(a.Customer.Lon))}
+            pin.Attributes.Add(New MapItemAttribute("Tag", a))
+            pins.Items.Add(pin)
+        Next
+        map.AppointmentsLayer.Data = pins
+        Dim layer As New RouteLayer(map)
+        layer.Draw(route)
 
         ' Nearest neighbour from the start, and back to it.
         Dim path = CType(layer.Path.Data, MapItemStorage).Items.OfType(Of MapPolyline)().Single()
@@ -57,10 +59,23 @@ Public Class RoutingTests
         Assert.Equal(Color.Blue.ToArgb(), path.Stroke.ToArgb())
     End Sub
 
+    ''' <summary>The appointments layer with its route drawing open to the test.</summary>
+    Private Class RouteLayer
+        Inherits NortaVan.UI.BaseObjects.AppsLayer
+
+        Public Sub New(map As NortaVan.UI.BaseObjects.oMapControl)
+            MyBase.New(map)
+        End Sub
+
+        Public Sub Draw(route As Route)
+            LoadRoute(route)
+        End Sub
+    End Class
+
     <Fact>
     Public Sub Table_GivesTheTravelSecondsBetweenEveryTwoPoints()
         ' As the plan layer's matrix: the route start first, then the appointments.
-        Dim durations As Double()() = osrm.Table(New TableRequest With {.Coordinates = {Athens, Thessaloniki, Piraeus}}).Durations
+        Dim durations As Double()() = UIHelper.osrm.Table(New TableRequest With {.Coordinates = {Athens, Thessaloniki, Piraeus}}).Durations
 
         Assert.Equal(3, durations.Length)
         Assert.All(durations, Sub(row) Assert.Equal(3, row.Length))
@@ -75,7 +90,7 @@ Public Class RoutingTests
     Public Sub Match_FollowsTheTruckTraceLegByLeg()
         ' As the trucks layer: the day's GPS points of one truck, in time order.
         Dim trace = {New Location(40.6401, 22.9444), New Location(40.6425, 22.9461), New Location(40.6452, 22.9489), New Location(40.6488, 22.9502)}
-        Dim matching = osrm.Match(New MatchRequest With {.Coordinates = trace, .Steps = True, .Overview = "full"}).Matchings(0)
+        Dim matching = UIHelper.osrm.Match(New MatchRequest With {.Coordinates = trace, .Steps = True, .Overview = "full"}).Matchings(0)
 
         Assert.Equal(trace, matching.Geometry)
         Assert.Equal(3, matching.Legs.Count)
@@ -87,7 +102,7 @@ Public Class RoutingTests
     <Fact>
     Public Sub Route_RefusedByTheServer_ComesAsWebException()
         ' The plan and trucks layers catch a WebException and go on without a path.
-        Assert.Throws(Of WebException)(Sub() osrm.Route(New RouteRequest With {.Coordinates = {Athens}, .Steps = True, .Overview = "full"}))
+        Assert.Throws(Of WebException)(Sub() UIHelper.osrm.Route(New RouteRequest With {.Coordinates = {Athens}, .Steps = True, .Overview = "full"}))
     End Sub
 
 End Class

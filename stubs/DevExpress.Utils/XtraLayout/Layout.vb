@@ -335,6 +335,8 @@ Namespace DevExpress.XtraLayout
             Set(value As Control)
                 _control = value
                 If value IsNot Nothing Then Register(value, Me)
+                ' An item added in code (Root.AddItem, then Control) puts its control on the layout control.
+                If value IsNot Nothing AndAlso value.Parent Is Nothing Then Owner?.Controls.Add(value)
             End Set
         End Property
 

@@ -492,7 +492,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
     ''' <summary>Documents as tabs; one shown at a time.</summary>
     Public Class PageGroup
-        Inherits DocumentGroup
+        Inherits DocumentSelector
 
         Public Sub New()
         End Sub

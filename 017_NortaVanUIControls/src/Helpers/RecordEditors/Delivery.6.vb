@@ -58,6 +58,16 @@ Partial Public Class Delivery
             End With
         End If
     End Sub
+    ''' <summary>
+    ''' Pending edits of the task's editor reach the task when its flyout closes, whichever button
+    ''' closed it, so the sums worked out after OK see the last typed value.
+    ''' </summary>
+    Private Sub OnTaskClosing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+        With CType(CType(sender, DevExpress.XtraBars.Docking2010.Customization.FlyoutDialog).FlyoutControl, BaseObjects.oRecordEditor)
+            .BindingContext(.Datasource).EndCurrentEdit()
+        End With
+    End Sub
+
     Private Sub OnNewClick(sender As Object, e As EventArgs)
         Dim MenuItem As DXMenuItem = sender
         Dim parent As IDXMenuItemCollectionOwner = MenuItem.Collection.Owner

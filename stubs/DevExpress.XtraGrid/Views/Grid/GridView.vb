@@ -65,17 +65,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
     End Class
 
     Public Class RowCellClickEventArgs
-        Inherits MouseEventArgs
+        Inherits RowClickEventArgs
         Public Sub New(e As MouseEventArgs, rowHandle As Integer, column As GridColumn, cellValue As Object)
-            MyBase.New(e.Button, e.Clicks, e.X, e.Y, e.Delta)
-            Me.RowHandle = rowHandle
+            MyBase.New(e, rowHandle, Nothing)
             Me.Column = column
             Me.CellValue = cellValue
         End Sub
-        Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property CellValue As Object
-        Public Property Handled As Boolean
     End Class
 
     Public Class RowClickEventArgs

@@ -64,7 +64,7 @@ Public Class dbProfile
 
     Private fDatabase As String = Nothing
 
-    <SizeAttribute(-1), oColumnRole(FieldRole.Search, False, True)>
+    <SizeAttribute(-1), oColumnRole(FieldRole.File)>
     Public Property Database() As String
         Get
             Return fDatabase

@@ -13,6 +13,7 @@ Namespace Global.NortaVan.Data.PersistentObjects
         Public Enum xtraInfosType As Short
             All = 0
             Customer = 1
+            Carpet
         End Enum
 
 
