@@ -10,6 +10,7 @@ Public Class ResourcesHelper
         Forms
         [Report]
         Layout
+        LocalUserData
     End Enum
 
     Private Shared Path As String = New FileInfo(Assembly.GetExecutingAssembly.Location).DirectoryName

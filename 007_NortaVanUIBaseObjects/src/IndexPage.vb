@@ -195,7 +195,7 @@ Public Class IndexPage
             .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.BeforeText}
     End Function
 
-    Private Sub IndexPage_ButtonClick(sender As Object, e As ButtonEventArgs) Handles Me.ButtonClick
+    Public Sub IndexPage_ButtonClick(sender As Object, e As ButtonEventArgs) Handles Me.ButtonClick
         If Not TypeOf CType(e.Button, WindowsUIButton).Tag Is NortaVan.Core.General.Buttons Then Exit Sub
         Select Case CType(CType(e.Button, WindowsUIButton).Tag, NortaVan.Core.General.Buttons)
             Case NortaVan.Core.General.Buttons.Add

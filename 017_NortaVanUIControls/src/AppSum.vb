@@ -823,7 +823,7 @@ Public Class AppSum
     ''' MapPath found. Without a map, a location or a path, it returns the Polygon stored under the
     ''' empty Guid key. After an error is reported, it returns Nothing.
     ''' </summary>
-    Private ReadOnly Property Polygon As Polygon
+    Private ReadOnly Property Polygon As NortaVan.Data.PersistentObjects.Model.Polygon
         Get
             If Not Object.Equals(Map, Nothing) AndAlso Not Object.Equals(Parent.CurrentLocation, Nothing) Then
                 Try
@@ -835,13 +835,13 @@ Public Class AppSum
                         Dim attr = at.Where(Function(a) a.Name = "Tag").FirstOrDefault
                         Return attr.Value
                     Else
-                        Return uow.GetObjectByKey(GetType(Polygon), Guid.Empty, True)
+                        Return uow.GetObjectByKey(GetType(NortaVan.Data.PersistentObjects.Model.Polygon), Guid.Empty, True)
                     End If
                 Catch ex As Exception
                     UiHelper.SendError("Φόρτωση πολυγόνων", ex)
                 End Try
             Else
-                Return uow.GetObjectByKey(GetType(Polygon), Guid.Empty, True)
+                Return uow.GetObjectByKey(GetType(NortaVan.Data.PersistentObjects.Model.Polygon), Guid.Empty, True)
             End If
         End Get
     End Property

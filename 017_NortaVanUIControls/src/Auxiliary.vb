@@ -1,4 +1,5 @@
 Imports System.Runtime.Serialization
+Namespace Tables
 
 ''' <summary>
 ''' Lookup entry; it is serialized together with the inherited GuidBase members because both
@@ -20,3 +21,4 @@ Public MustInherit Class Auxiliary
     Public Property SORT As Short
 
 End Class
+End Namespace

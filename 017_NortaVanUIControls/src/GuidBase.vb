@@ -1,4 +1,5 @@
 Imports System.Runtime.Serialization
+Namespace Tables
 
 ''' <summary>
 ''' Must be inherited; under DataContract only members marked DataMember are serialized.
@@ -16,3 +17,4 @@ Public MustInherit Class GuidBase
     Public Property Updated As Date
 
 End Class
+End Namespace

@@ -1,4 +1,5 @@
 Imports System.Runtime.Serialization
+Namespace Tables
 ''' <summary>
 ''' Like GuidBase but keyed by a Long OID, without Counter, and instantiable.
 ''' </summary>
@@ -11,3 +12,4 @@ Public Class IntBase
     <DataMember()>
     Public Property Updated As Date
 End Class
+End Namespace

@@ -195,7 +195,7 @@ Public Class pg_DesignRoutes
 
             ' The "Tag" attribute holds the Polygon itself. The "Title" attribute added below
             ' feeds the {Title} pattern.
-            Dim planPolygon As Polygon = PolygonShape.Attributes.Where(Function(a) a.Name = "Tag").Select(Function(a) a.Value).FirstOrDefault
+            Dim planPolygon As NortaVan.Data.PersistentObjects.Model.Polygon = PolygonShape.Attributes.Where(Function(a) a.Name = "Tag").Select(Function(a) a.Value).FirstOrDefault
             PolygonShape.Fill = System.Drawing.Color.FromArgb(120, System.Drawing.Color.Gray)
             PolygonShape.Stroke = System.Drawing.Color.FromArgb(120, System.Drawing.Color.DarkGray)
             PolygonShape.TitleOptions.Pattern = "{Title}"
@@ -247,7 +247,7 @@ Public Class pg_DesignRoutes
             Dim Found = Guid.Empty
             Dim polygn = item.Attributes.Where(Function(a) a.Name = "Tag").Select(Function(a) a).FirstOrDefault
             If Not Object.Equals(polygn, Nothing) Then
-                Found = CType(polygn.Value, Polygon).OID
+                Found = CType(polygn.Value, NortaVan.Data.PersistentObjects.Model.Polygon).OID
             End If
             Dim plandet = CurrentPlan.RoutePlanDetails.Where(Function(pd) pd.DayOfWeek = WeekDay AndAlso pd.Polygon.OID = Found).Select(Function(pd) pd).FirstOrDefault
             If Not Object.Equals(plandet, Nothing) Then
@@ -276,7 +276,7 @@ Public Class pg_DesignRoutes
             Dim pPolygonID = e.Item.Attributes.Where(Function(a) a.Name = "Tag").FirstOrDefault
             Dim pHourGroup As HourGroup = Nothing
             Dim day = SelectedDay
-            Dim Polygn As Polygon = If(Not Object.Equals(pPolygonID, Nothing), pPolygonID.Value, Nothing)
+            Dim Polygn As NortaVan.Data.PersistentObjects.Model.Polygon = If(Not Object.Equals(pPolygonID, Nothing), pPolygonID.Value, Nothing)
 
 
             If Not Object.Equals(HoursOverlay.SelectedHourGroup, Nothing) Then

@@ -118,4 +118,22 @@ Partial Public Class pg_Status : Inherits DevExpress.XtraBars.Docking2010.Views.
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Loads into the grid the scanned carpets checked in during the given year, on a pool thread.
+    ''' </summary>
+    Private Async Sub InitCollection(Year As Short)
+        Try
+            DevExpress.XtraSplashScreen.SplashScreenManager.ShowDefaultWaitForm(Me.FindForm, True, True, "Φόρτωση στοιχείων ", "Παρακαλώ περιμένετε...")
+            Grid.DataSource = Nothing
+            Dim list As IList = Await System.Threading.Tasks.Task.Run(Function() uow.Query(Of Data.PersistentObjects.Model.ScannedCarpet)().Where(Function(c) c.CheckIn.Year = Year).ToList)
+            Grid.DataSource = list
+        Catch ex As Exception
+            UiHelper.ShowMessageBox("Φόρτωση δεδομένων", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If DevExpress.XtraSplashScreen.SplashScreenManager.Default IsNot Nothing AndAlso DevExpress.XtraSplashScreen.SplashScreenManager.Default.IsSplashFormVisible Then
+                DevExpress.XtraSplashScreen.SplashScreenManager.CloseDefaultWaitForm()
+            End If
+        End Try
+    End Sub
+
 End Class

@@ -104,7 +104,7 @@ Partial Public Class sg_Routes
             With _CalculateButton
                 ' The tag is the resource key for both caption and image. A key missing from
                 ' either resource leaves that value Nothing.
-                .Tag = Buttons.CalculateButton
+                .Tag = Core.General.Buttons.CalculateButton
                 .Caption = Captions.Buttons.ResourceManager.GetString(.Tag.ToString())
                 .Image = CType(Images.ButtonImages.ResourceManager.GetObject(.Tag.ToString()), Image)
             End With

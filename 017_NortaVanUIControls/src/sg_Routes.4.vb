@@ -378,5 +378,70 @@ Partial Public Class sg_Routes
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The route tools: lock the documents, finalize the carpets, renumber and print the receipts of
+    ''' the focused route. Built once and cached in the field, like CommunicationAction.
+    ''' </summary>
+    Private Function ToolsAction() As DelegatePopupControlAction
+        If Equals(_ToolsAction, Nothing) Then
+            _ToolsAction = New DelegatePopupControlAction(AddressOf CanShowMainActions)
+            Dim panel As New WindowsUIButtonPanel()
+            With panel
+                Dim btn_lock = New WindowsUIButton With {.Caption = "Κλείδωμα"}
+                Dim btn_lockCarpets = New WindowsUIButton With {.Caption = "Κλείδωμα χαλιών"}
+                Dim btn_renumber = New WindowsUIButton With {.Caption = "Αρίθμηση"}
+                Dim btn_print = New WindowsUIButton With {.Caption = "Εκτύπωση αποδείξεων"}
+                AddHandler btn_lock.Click, AddressOf Button_Lock_Click
+                AddHandler btn_lockCarpets.Click, AddressOf Button_LockCarpets_Click
+                AddHandler btn_renumber.Click, AddressOf Button_RenumberInc_Click
+                AddHandler btn_print.Click, AddressOf Button_BulkPrintReceipts_Click
+                .Buttons.AddRange(New WindowsUIButton() {btn_lock, btn_lockCarpets, btn_renumber, btn_print})
+                .Orientation = Orientation.Vertical
+                .Size = New System.Drawing.Size(90, 300)
+                .WrapButtons = False
+            End With
+            With _ToolsAction
+                .Caption = "Εργαλεία"
+                .Type = ActionType.Navigation
+                .Edge = ActionEdge.Right
+                .Behavior = ActionBehavior.Default
+                .Image = ButtonImages.tools
+                .Control = panel
+            End With
+        End If
+        Return _ToolsAction
+    End Function
+
+    ''' <summary>
+    ''' The routes' file: exports the routes grid to an Excel file that the user chooses.
+    ''' </summary>
+    Private Function FilesAction() As DelegatePopupControlAction
+        If Equals(_FilesAction, Nothing) Then
+            _FilesAction = New DelegatePopupControlAction(AddressOf CanShowFilesActions)
+            Dim panel As New WindowsUIButtonPanel()
+            With panel
+                Dim btn_export = New WindowsUIButton With {.Caption = "Εξαγωγή", .Image = ButtonImages.ExportToXLSX}
+                AddHandler btn_export.Click, Sub()
+                                                 Using dlg As New SaveFileDialog With {.Filter = "Excel (*.xlsx)|*.xlsx", .FileName = "Δρομολόγια.xlsx"}
+                                                     If dlg.ShowDialog() = DialogResult.OK Then Grid.ExportToXlsx(dlg.FileName)
+                                                 End Using
+                                             End Sub
+                .Buttons.Add(btn_export)
+                .Orientation = Orientation.Vertical
+                .Size = New System.Drawing.Size(90, 90)
+                .WrapButtons = False
+            End With
+            With _FilesAction
+                .Caption = "Αρχεία"
+                .Type = ActionType.Navigation
+                .Edge = ActionEdge.Right
+                .Behavior = ActionBehavior.Default
+                .Image = ButtonImages.ExportToXLSX
+                .Control = panel
+            End With
+        End If
+        Return _FilesAction
+    End Function
+
 
 End Class

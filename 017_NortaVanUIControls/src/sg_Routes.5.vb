@@ -184,7 +184,7 @@ Partial Public Class sg_Routes
                                 Dim cm = msg.Clone(Routes.uow)
                                 cm.Query = msg.Query.Clone(Routes.uow)
                                 cm.Query.Sort = rt.Sort
-                                row.SendSMS(cm, User.CurrentUser)
+                                row.SendSMS(cm, NortaVan.Data.Controler.dbHelper.Defaults.CurrentUser)
                                 arr.Add(row.OID)
                             Next
                             ' The OIDs of all appointments sent an SMS are passed together after

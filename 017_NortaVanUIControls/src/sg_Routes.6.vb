@@ -247,7 +247,7 @@ Partial Public Class sg_Routes
 	Private Sub SG_Routes_ButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.ButtonEventArgs) Handles Me.ButtonClick
 		Dim bTag As Buttons = CType(e.Button, WindowsUIButton).Tag
 		Select Case bTag
-			Case Buttons.Refresh
+			Case Core.General.Buttons.Refresh
 				Routes.ReloadData()
 			Case Else
 

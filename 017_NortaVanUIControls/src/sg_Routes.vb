@@ -39,7 +39,7 @@ Partial Public Class sg_Routes : Inherits SplitGroup
 
         ' The first member of General.Buttons. Its name is the key used to look up both the
         ' caption and the image, and Tag carries the enum value to whatever handles the click.
-        Dim Button As General.Buttons = 0
+        Dim Button As Core.General.Buttons = 0
         Dim NewButton As New WindowsUIButton
         With NewButton
             .Caption = Resources.Captions.Buttons.ResourceManager.GetString(Button.ToString)

@@ -7,7 +7,7 @@ Imports NortaVan.Data.BaseObjects.Model
 ''' </summary>
 <Persistent("AppMessages")>
 Public Class AppMessage
-    Inherits GuidBase
+    Inherits SmsMessage
 
 #Region "Constructors"
     Public Sub New(session As Session)

@@ -798,7 +798,7 @@ Namespace DevExpress.Xpo
         Implements IListSource
         Private _entityType As Type
         Public Property ConnectionString As String
-        Public Property Filter As String
+        Public Property Filter As CriteriaOperator
         Public Sub SetEntityType(entityType As Type)
             _entityType = entityType
         End Sub
@@ -810,7 +810,7 @@ Namespace DevExpress.Xpo
         Public Function GetList() As IList Implements IListSource.GetList
             Dim session As New Session()
             If Not String.IsNullOrEmpty(ConnectionString) Then session.ConnectionString = ConnectionString
-            Return New XPCollection(session, _entityType, CriteriaOperator.Parse(Filter))
+            Return New XPCollection(session, _entityType, Filter)
         End Function
     End Class
 

@@ -425,11 +425,13 @@ Namespace DevExpress.Xpo.Metadata
                 If _table IsNot Nothing Then Return _table
                 Dim t As New DBTable(TableName)
                 For Each m In Members.Where(Function(x) x.IsPersistent)
-                    Dim col As New DBColumn(m.MappingField, m.IsKey, m.MappingFieldDBType, m.MappingFieldSize, m.IsIdentity)
-                    col.DbTypeName = m.DbTypeName
-                    col.DbDefaultValue = m.DbDefaultValue
-                    If t.GetColumn(col.Name) Is Nothing Then t.Columns.Add(col)
-                    If m.IsKey Then t.PrimaryKey = New DBPrimaryKey(New String() {col.Name})
+                    For Each c In m.Columns
+                        Dim col As New DBColumn(c.MappingField, m.IsKey, c.MappingFieldDBType, c.MappingFieldSize, c.IsIdentity)
+                        col.DbTypeName = c.DbTypeName
+                        col.DbDefaultValue = c.DbDefaultValue
+                        If t.GetColumn(col.Name) Is Nothing Then t.Columns.Add(col)
+                    Next
+                    If m.IsKey Then t.PrimaryKey = New DBPrimaryKey(m.Columns.Select(Function(c) c.MappingField))
                 Next
                 _table = t
                 Return t
@@ -642,6 +644,49 @@ Namespace DevExpress.Xpo.Metadata
             End Get
         End Property
 
+        Private _parts As List(Of XPMemberInfo)
+
+        ''' <summary>The members of a Structure-typed member, each stored in a column of its own; Nothing for any other member.</summary>
+        Friend ReadOnly Property Parts As List(Of XPMemberInfo)
+            Get
+                If _parts Is Nothing Then
+                    Dim t = MemberType
+                    If Not t.IsValueType OrElse Nullable.GetUnderlyingType(t) IsNot Nothing OrElse IsStorable() Then
+                        _parts = New List(Of XPMemberInfo)
+                    Else
+                        _parts = XPStructPartInfo.Collect(Me)
+                    End If
+                End If
+                Return If(_parts.Count = 0, Nothing, _parts)
+            End Get
+        End Property
+
+        ''' <summary>The members whose values fill the columns: the parts of a Structure, else the member itself.</summary>
+        Friend ReadOnly Property Columns As List(Of XPMemberInfo)
+            Get
+                Return If(Parts, New List(Of XPMemberInfo) From {Me})
+            End Get
+        End Property
+
+        ''' <summary>A Structure value made from its parts' stored values, in the order of Parts.</summary>
+        Friend Function FromParts(stored As IEnumerable(Of Object)) As Object
+            ' typed ValueType, not Object: VB copies a boxed Structure on each assignment of an Object
+            Dim box = DirectCast(Activator.CreateInstance(MemberType), ValueType)
+            Dim values = stored.ToList()
+            For i = 0 To Parts.Count - 1
+                Dim part = DirectCast(Parts(i), XPStructPartInfo)
+                Dim value = DevExpress.Xpo.DB.Helpers.SqliteStore.ConvertTo(values(i), part.MemberType)
+                If value IsNot Nothing Then part.WriteTo(box, value)
+            Next
+            Return box
+        End Function
+
+        ''' <summary>The values of a Structure's parts (the member's own value for any other member).</summary>
+        Friend Function PartValues(value As Object) As Object()
+            If Parts Is Nothing Then Return New Object() {value}
+            Return Parts.Select(Function(p) DirectCast(p, XPStructPartInfo).ReadFrom(value)).ToArray()
+        End Function
+
         Public ReadOnly Property MappingFieldSize As Integer
             Get
                 Dim s = Attr(Of SizeAttribute)()
@@ -790,6 +835,77 @@ Namespace DevExpress.Xpo.Metadata
                 Next
                 t = t.BaseType
             End While
+            Return result
+        End Function
+    End Class
+
+    ''' <summary>A field or property of a Structure-typed member: its column is named by its Persistent attribute, else by the member's name and its own.</summary>
+    Friend Class XPStructPartInfo
+        Inherits XPMemberInfo
+        Private ReadOnly _parent As XPMemberInfo
+        Private ReadOnly _member As MemberInfo
+
+        Private Sub New(parent As XPMemberInfo, member As MemberInfo)
+            MyBase.New(parent.Owner, parent.Name & member.Name, If(TypeOf member Is PropertyInfo, DirectCast(member, PropertyInfo).PropertyType, DirectCast(member, FieldInfo).FieldType))
+            _parent = parent
+            _member = member
+        End Sub
+
+        Protected Overrides Function NativeAttributes() As IEnumerable(Of Attribute)
+            Return _member.GetCustomAttributes(True).OfType(Of Attribute)()
+        End Function
+
+        Public Overrides ReadOnly Property IsReadOnly As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property IsPersistent As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+
+        Friend Function ReadFrom(structValue As Object) As Object
+            If structValue Is Nothing Then Return Nothing
+            If TypeOf _member Is PropertyInfo Then Return DirectCast(_member, PropertyInfo).GetValue(structValue, Nothing)
+            Return DirectCast(_member, FieldInfo).GetValue(structValue)
+        End Function
+
+        ''' <summary>Writes into a boxed Structure.</summary>
+        Friend Sub WriteTo(box As ValueType, value As Object)
+            If TypeOf _member Is PropertyInfo Then
+                DirectCast(_member, PropertyInfo).SetValue(box, value, Nothing)
+            Else
+                DirectCast(_member, FieldInfo).SetValue(box, value)
+            End If
+        End Sub
+
+        Public Overrides Function GetValue(theObject As Object) As Object
+            Return ReadFrom(_parent.GetValue(theObject))
+        End Function
+
+        Public Overrides Sub SetValue(theObject As Object, theValue As Object)
+            Dim box = DirectCast(If(_parent.GetValue(theObject), Activator.CreateInstance(_parent.MemberType)), ValueType)
+            WriteTo(box, DevExpress.Xpo.DB.Helpers.SqliteStore.ConvertTo(theValue, MemberType))
+            _parent.SetValue(theObject, box)
+        End Sub
+
+        ''' <summary>The Structure's public fields and properties, and those marked Persistent, less those marked NonPersistent.</summary>
+        Friend Shared Function Collect(parent As XPMemberInfo) As List(Of XPMemberInfo)
+            Dim flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+            Dim result As New List(Of XPMemberInfo)
+            For Each f In parent.MemberType.GetFields(flags)
+                If f.IsDefined(GetType(NonPersistentAttribute), True) OrElse Not (f.IsPublic OrElse f.IsDefined(GetType(PersistentAttribute), True)) Then Continue For
+                result.Add(New XPStructPartInfo(parent, f))
+            Next
+            For Each p In parent.MemberType.GetProperties(flags)
+                Dim getter = p.GetGetMethod(True)
+                If p.GetIndexParameters().Length > 0 OrElse getter Is Nothing OrElse p.GetSetMethod(True) Is Nothing OrElse p.IsDefined(GetType(NonPersistentAttribute), True) Then Continue For
+                If Not (getter.IsPublic OrElse p.IsDefined(GetType(PersistentAttribute), True)) Then Continue For
+                result.Add(New XPStructPartInfo(parent, p))
+            Next
             Return result
         End Function
     End Class

@@ -489,7 +489,8 @@ Namespace DevExpress.Xpo
                 index(names(i)) = i
             Next
             Dim key As Object = Nothing
-            If keyMember IsNot Nothing AndAlso index.ContainsKey(keyMember.MappingField) Then key = NormalizeKey(info, row(index(keyMember.MappingField)))
+            Dim stored As Object = Nothing
+            If keyMember IsNot Nothing AndAlso TryRowValue(keyMember, index, row, stored) Then key = NormalizeKey(info, stored)
             If key IsNot Nothing Then
                 Dim existing = FindInIdentityMap(info, key)
                 If existing IsNot Nothing Then Return existing
@@ -517,9 +518,8 @@ Namespace DevExpress.Xpo
 
         Private Sub AssignRow(obj As PersistentBase, index As Dictionary(Of String, Integer), row As Object())
             For Each m As XPMemberInfo In obj.ClassInfo.PersistentProperties
-                Dim i As Integer
-                If Not index.TryGetValue(m.MappingField, i) Then Continue For
-                Dim stored = row(i)
+                Dim stored As Object = Nothing
+                If Not TryRowValue(m, index, row, stored) Then Continue For
                 Dim value As Object
                 Dim refInfo = m.ReferenceType
                 If refInfo IsNot Nothing Then
@@ -534,11 +534,30 @@ Namespace DevExpress.Xpo
             Next
         End Sub
 
+        ''' <summary>A member's stored value in a row: its column's, or for a Structure the value made from its parts' columns.</summary>
+        Private Shared Function TryRowValue(m As XPMemberInfo, index As Dictionary(Of String, Integer), row As Object(), ByRef stored As Object) As Boolean
+            Dim parts = m.Parts
+            If parts Is Nothing Then
+                Dim i As Integer
+                If Not index.TryGetValue(m.MappingField, i) Then Return False
+                stored = row(i)
+                Return True
+            End If
+            If Not parts.All(Function(c) index.ContainsKey(c.MappingField)) Then Return False
+            stored = m.FromParts(parts.Select(Function(c) row(index(c.MappingField))))
+            Return True
+        End Function
+
+        ''' <summary>"col = @pN" for each column of the key, numbered from the given parameter.</summary>
+        Private Shared Function KeyCondition(info As XPClassInfo, firstParameter As Integer) As String
+            Return String.Join(" AND ", info.KeyProperty.Columns.Select(Function(c, i) SqliteStore.Quote(c.MappingField) & " = @p" & (firstParameter + i).ToString()))
+        End Function
+
         Private Function SelectSql(info As XPClassInfo, Optional byKey As Boolean = False) As String
             Dim sql = "SELECT * FROM " & SqliteStore.Quote(info.TableName)
             Dim conditions As New List(Of String)
             If info.DeferredDeletion Then conditions.Add(SqliteStore.Quote(XPServiceMemberInfo.GCRecordName) & " IS NULL")
-            If byKey Then conditions.Add(SqliteStore.Quote(info.KeyProperty.MappingField) & " = @p0")
+            If byKey Then conditions.Add(KeyCondition(info, 0))
             If conditions.Count > 0 Then sql &= " WHERE " & String.Join(" AND ", conditions)
             Return sql
         End Function
@@ -554,7 +573,7 @@ Namespace DevExpress.Xpo
         Protected Friend Overridable Function LoadByKey(info As XPClassInfo, key As Object) As PersistentBase
             If Not info.IsPersistent OrElse info.KeyProperty Is Nothing Then Return Nothing
             Layer.EnsureClass(info)
-            Dim result = Layer.Store.Query(SelectSql(info, True), New Object() {key})
+            Dim result = Layer.Store.Query(SelectSql(info, True), info.KeyProperty.PartValues(key))
             If result.Rows.Count = 0 Then Return Nothing
             Return Materialize(info, result.Names, result.Rows(0))
         End Function
@@ -711,7 +730,7 @@ Namespace DevExpress.Xpo
 
         Protected Friend Overridable Sub ReloadFromSource(obj As PersistentBase)
             Dim info = obj.ClassInfo
-            Dim result = Layer.Store.Query(SelectSql(info, True), New Object() {KeyOf(obj)})
+            Dim result = Layer.Store.Query(SelectSql(info, True), info.KeyProperty.PartValues(KeyOf(obj)))
             If result.Rows.Count = 0 Then Return
             Dim index As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
             For i = 0 To result.Names.Length - 1
@@ -881,9 +900,11 @@ Namespace DevExpress.Xpo
                 Dim values As New List(Of Object)
                 For Each m As XPMemberInfo In info.PersistentProperties
                     If identity AndAlso m Is keyMember Then Continue For
-                    If columns.Contains(m.MappingField, StringComparer.OrdinalIgnoreCase) Then Continue For
-                    columns.Add(m.MappingField)
-                    values.Add(StoredValue(m, obj))
+                    For Each c In m.Columns
+                        If columns.Contains(c.MappingField, StringComparer.OrdinalIgnoreCase) Then Continue For
+                        columns.Add(c.MappingField)
+                        values.Add(StoredValue(c, obj))
+                    Next
                 Next
                 Dim sql = "INSERT INTO " & table & " (" & String.Join(", ", columns.Select(Function(c) SqliteStore.Quote(c))) & ") VALUES (" &
                     String.Join(", ", Enumerable.Range(0, values.Count).Select(Function(i) "@p" & i.ToString())) & ")"
@@ -902,13 +923,15 @@ Namespace DevExpress.Xpo
                 End If
                 For Each m As XPMemberInfo In info.PersistentProperties
                     If m Is keyMember Then Continue For
-                    If sets.Any(Function(s) s.StartsWith(SqliteStore.Quote(m.MappingField) & " ", StringComparison.OrdinalIgnoreCase)) Then Continue For
-                    sets.Add(SqliteStore.Quote(m.MappingField) & " = @p" & values.Count.ToString())
-                    values.Add(StoredValue(m, obj))
+                    For Each c In m.Columns
+                        If sets.Any(Function(s) s.StartsWith(SqliteStore.Quote(c.MappingField) & " ", StringComparison.OrdinalIgnoreCase)) Then Continue For
+                        sets.Add(SqliteStore.Quote(c.MappingField) & " = @p" & values.Count.ToString())
+                        values.Add(StoredValue(c, obj))
+                    Next
                 Next
                 If sets.Count = 0 OrElse keyMember Is Nothing Then Return
-                Dim sql = "UPDATE " & table & " SET " & String.Join(", ", sets) & " WHERE " & SqliteStore.Quote(keyMember.MappingField) & " = @p" & values.Count.ToString()
-                values.Add(SqliteStore.ToDb(KeyOf(obj)))
+                Dim sql = "UPDATE " & table & " SET " & String.Join(", ", sets) & " WHERE " & KeyCondition(info, values.Count)
+                values.AddRange(keyMember.PartValues(KeyOf(obj)).Select(Function(v) SqliteStore.ToDb(v)))
                 If lockMember IsNot Nothing AndAlso LockingOption = LockingOption.Optimistic Then
                     If oldLock Is Nothing Then
                         sql &= " AND " & SqliteStore.Quote(lockMember.MappingField) & " IS NULL"
@@ -930,12 +953,12 @@ Namespace DevExpress.Xpo
             If keyMember Is Nothing OrElse Not info.IsPersistent Then Return
             Layer.EnsureClass(info)
             Dim table = SqliteStore.Quote(info.TableName)
-            Dim where = " WHERE " & SqliteStore.Quote(keyMember.MappingField) & " = @p0"
-            Dim key = SqliteStore.ToDb(KeyOf(obj))
+            Dim where = " WHERE " & KeyCondition(info, 0)
+            Dim key = keyMember.PartValues(KeyOf(obj)).Select(Function(v) SqliteStore.ToDb(v)).ToList()
             If info.DeferredDeletion Then
-                Layer.Store.Execute("UPDATE " & table & " SET " & SqliteStore.Quote(XPServiceMemberInfo.GCRecordName) & " = @p1" & where, New Object() {key, New Random().Next(1, Integer.MaxValue)})
+                Layer.Store.Execute("UPDATE " & table & " SET " & SqliteStore.Quote(XPServiceMemberInfo.GCRecordName) & " = @p" & key.Count.ToString() & where, key.Concat(New Object() {New Random().Next(1, Integer.MaxValue)}).ToList())
             Else
-                Layer.Store.Execute("DELETE FROM " & table & where, New Object() {key})
+                Layer.Store.Execute("DELETE FROM " & table & where, key)
             End If
             MapOf(info).Remove(KeyOf(obj))
         End Sub

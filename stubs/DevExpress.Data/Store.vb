@@ -197,10 +197,12 @@ Namespace DevExpress.Xpo.DB
 
         Friend ReadOnly Store As Helpers.SqliteStore
         Private ReadOnly _autoCreateOption As AutoCreateOption
+        Private ReadOnly _connection As IDbConnection
 
         Friend Sub New(store As Helpers.SqliteStore, autoCreateOption As AutoCreateOption)
             Me.Store = store
             _autoCreateOption = autoCreateOption
+            _connection = New Helpers.NamedConnection(store.Connection, Path.GetFileNameWithoutExtension(If(store.XmlFile, store.FilePath)))
         End Sub
 
         Public Sub New(connection As IDbConnection, autoCreateOption As AutoCreateOption)
@@ -215,7 +217,7 @@ Namespace DevExpress.Xpo.DB
 
         Public ReadOnly Property Connection As IDbConnection Implements ISqlDataStore.Connection
             Get
-                Return Store.Connection
+                Return _connection
             End Get
         End Property
 
@@ -446,6 +448,73 @@ Namespace DevExpress.Xpo.DB.Helpers
         End Function
     End Class
 
+    ''' <summary>The store's SQLite connection, naming as its database the one the connection string gave (the SQLite file's name), where SQLite names it "main".</summary>
+    Friend NotInheritable Class NamedConnection
+        Implements IDbConnection
+        Private ReadOnly _inner As SqliteConnection
+        Private ReadOnly _database As String
+
+        Friend Sub New(inner As SqliteConnection, database As String)
+            _inner = inner
+            _database = database
+        End Sub
+
+        Public ReadOnly Property Database As String Implements IDbConnection.Database
+            Get
+                Return _database
+            End Get
+        End Property
+
+        Public Property ConnectionString As String Implements IDbConnection.ConnectionString
+            Get
+                Return _inner.ConnectionString
+            End Get
+            Set(value As String)
+                _inner.ConnectionString = value
+            End Set
+        End Property
+
+        Public ReadOnly Property ConnectionTimeout As Integer Implements IDbConnection.ConnectionTimeout
+            Get
+                Return _inner.ConnectionTimeout
+            End Get
+        End Property
+
+        Public ReadOnly Property State As ConnectionState Implements IDbConnection.State
+            Get
+                Return _inner.State
+            End Get
+        End Property
+
+        Public Function BeginTransaction() As IDbTransaction Implements IDbConnection.BeginTransaction
+            Return _inner.BeginTransaction()
+        End Function
+
+        Public Function BeginTransaction(il As IsolationLevel) As IDbTransaction Implements IDbConnection.BeginTransaction
+            Return _inner.BeginTransaction(il)
+        End Function
+
+        Public Sub ChangeDatabase(databaseName As String) Implements IDbConnection.ChangeDatabase
+            _inner.ChangeDatabase(databaseName)
+        End Sub
+
+        Public Sub Close() Implements IDbConnection.Close
+            _inner.Close()
+        End Sub
+
+        Public Function CreateCommand() As IDbCommand Implements IDbConnection.CreateCommand
+            Return _inner.CreateCommand()
+        End Function
+
+        Public Sub Open() Implements IDbConnection.Open
+            _inner.Open()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _inner.Dispose()
+        End Sub
+    End Class
+
     ''' <summary>One SQLite file: tables made from class metadata, rows read and written with parameters.</summary>
     Public Class SqliteStore
         Private Shared ReadOnly Stores As New Dictionary(Of String, SqliteStore)(StringComparer.Ordinal)
@@ -629,13 +698,16 @@ Namespace DevExpress.Xpo.DB.Helpers
                 Try
                     If cols.Count = 0 Then
                         Dim defs As New List(Of String)
+                        Dim keys = table.Columns.Where(Function(c) c.IsKey).ToList()
                         For Each c In table.Columns
                             If c.IsIdentity Then
                                 defs.Add(Quote(c.Name) & " INTEGER PRIMARY KEY AUTOINCREMENT")
                             Else
-                                defs.Add(Quote(c.Name) & " " & SqlType(c) & If(c.IsKey, " PRIMARY KEY", "") & DefaultClause(c))
+                                defs.Add(Quote(c.Name) & " " & SqlType(c) & If(c.IsKey AndAlso keys.Count = 1, " PRIMARY KEY", "") & DefaultClause(c))
                             End If
                         Next
+                        ' a key of several columns (a Structure's parts) is one table constraint
+                        If keys.Count > 1 Then defs.Add("PRIMARY KEY (" & String.Join(", ", keys.Select(Function(c) Quote(c.Name))) & ")")
                         Execute("CREATE TABLE " & Quote(table.Name) & " (" & String.Join(", ", defs) & ")", Nothing)
                     Else
                         For Each c In missing

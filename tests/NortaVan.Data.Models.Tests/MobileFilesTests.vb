@@ -43,7 +43,7 @@ Public Class MobileFilesTests
         End Try
     End Sub
 
-    <Fact(Skip:="Waits on the XPO stand-in: struct members such as the CarpetID key are stored as one text column and not read back.")>
+    <Fact>
     Public Sub MobilePointFile_GivesMeasuredCarpetsWithTheirShelf()
         Dim dbFile = Path.Combine(Path.GetTempPath(), "nortavan-mobilepoint-" & Guid.NewGuid().ToString("N") & ".db")
         Dim connectionString = SQLiteConnectionProvider.GetConnectionString(dbFile)

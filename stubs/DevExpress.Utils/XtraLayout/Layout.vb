@@ -335,8 +335,19 @@ Namespace DevExpress.XtraLayout
             Set(value As Control)
                 _control = value
                 If value IsNot Nothing Then Register(value, Me)
-                ' An item added in code (Root.AddItem, then Control) puts its control on the layout control.
-                If value IsNot Nothing AndAlso value.Parent Is Nothing Then Owner?.Controls.Add(value)
+                ' An item added in code (Root.AddItem, then Control) puts its control on the layout control, under the
+                ' controls already there, leaving room for its caption on the left.
+                Dim layout = Owner
+                If value IsNot Nothing AndAlso value.Parent Is Nothing AndAlso layout IsNot Nothing Then
+                    Dim top = 8
+                    For Each c As Control In layout.Controls
+                        top = Math.Max(top, c.Bottom + 8)
+                    Next
+                    value.Location = New Point(240, top)
+                    value.Width = Math.Max(value.Width, 360)
+                    layout.AutoScroll = True
+                    layout.Controls.Add(value)
+                End If
             End Set
         End Property
 
