@@ -285,7 +285,7 @@ Public Class AppsLayer
         Try
             policaA = New Font("Segoe UI", 12, FontStyle.Bold, GraphicsUnit.Pixel)
 
-            newBitmap = New Bitmap(boxSize, boxSize, Imaging.PixelFormat.Format64bppPArgb)
+            newBitmap = New Bitmap(boxSize, boxSize, Imaging.PixelFormat.Format32bppPArgb)
             g = Graphics.FromImage(newBitmap)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 

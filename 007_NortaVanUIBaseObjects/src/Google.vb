@@ -3,13 +3,13 @@ Imports DevExpress.XtraMap
 
 ''' <summary>
 ''' The Google geocoding calls and the coordinate parsing the maps share. The service address can be
-''' pointed elsewhere with the appSettings key "GIS_Google_Geocoding".
+''' pointed elsewhere with "GIS_Google_Geocoding" (environment variable or appSettings key).
 ''' </summary>
 Public Module Google
 
     Private ReadOnly Property ServiceUrl As String
         Get
-            Dim configured As String = Configuration.ConfigurationManager.AppSettings("GIS_Google_Geocoding")
+            Dim configured As String = If(Environment.GetEnvironmentVariable("GIS_Google_Geocoding"), Configuration.ConfigurationManager.AppSettings("GIS_Google_Geocoding"))
             Return If(String.IsNullOrEmpty(configured), "https://maps.googleapis.com/maps/api/geocode/xml", configured)
         End Get
     End Property

@@ -94,7 +94,7 @@ Public Class RouteLayer
 
             font = New Font("Segoe UI", 11, FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
 
-            bm = New Bitmap(width, height, PixelFormat.Format64bppPArgb)
+            bm = New Bitmap(width, height, PixelFormat.Format32bppPArgb)
             g = Graphics.FromImage(bm)
 
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality

@@ -1179,6 +1179,7 @@ Public Class oRecordEditor
 
                     Next
                 End If
+                XpBS.DataSource = _Datasource
             End If
 
 

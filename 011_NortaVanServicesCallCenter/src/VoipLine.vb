@@ -181,9 +181,9 @@ Public Class VoipLine
   End Function
 
   Private Function GetPC() As Object
-    ' Looks up the CallLog record whose key is the account's pc Guid. When none exists, Nothing
+    ' Looks up the PC record whose key is the account's pc Guid. When none exists, Nothing
     ' is stored in the row.
-    Return Session.GetObjectByKey(Session.GetClassInfo(DataAssemply.GetType("NortaVan.Data.PersistentObjects.Model.CallLog")), pc)
+    Return Session.GetObjectByKey(Session.GetClassInfo(DataAssemply.GetType("NortaVan.Data.PersistentObjects.Model.PC")), pc)
   End Function
 
   Private Function GetCaller(ByVal Number As String) As XPCustomObject

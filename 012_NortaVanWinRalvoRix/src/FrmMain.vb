@@ -181,6 +181,8 @@ Public Class FrmMain
                 e.Control = New uc_Production
             Case "uc_Connect"
                 e.Control = New uc_Connect
+            Case "uc_Config"
+                e.Control = New uc_Config
         End Select
     End Sub
 
@@ -582,7 +584,7 @@ Public Class FrmMain
                 Return mydescription
             End Get
         End Property
-        Public ReadOnly Property Image() As System.Drawing.Image Implements IUIAction(Of IContentContainer).Image
+        Public ReadOnly Property Image() As System.Drawing.Image
             Get
                 Return myimage
             End Get

@@ -39,7 +39,8 @@ Public Class Helper
 				If FileBased = False Then
 					'database is on a file
 					Try
-						Dim file As String = $"{Application.StartupPath}\Data\Carpets.db"
+						' DB_Local is a full path (the file picker) or, as its default "\Data\Carpets.db", one under the program's folder.
+						Dim file As String = If(My.Settings.DB_Local.StartsWith("\"), $"{Application.StartupPath}{My.Settings.DB_Local}", My.Settings.DB_Local)
 
 						Dim connectionstring As String = Nothing
 						connectionstring = DevExpress.Xpo.DB.SQLiteConnectionProvider.GetConnectionString(file)

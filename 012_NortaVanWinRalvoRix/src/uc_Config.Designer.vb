@@ -169,7 +169,7 @@ Partial Class uc_Config
         '
         'dx_spe_Channel
         '
-        Me.dx_spe_Channel.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", My.MySettings.Default, "Channel", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.dx_spe_Channel.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", My.MySettings.Default, "Channels", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.dx_spe_Channel.EditValue = My.MySettings.Default.Channels
         Me.dx_spe_Channel.Location = New System.Drawing.Point(122, 162)
         Me.dx_spe_Channel.Name = "dx_spe_Channel"

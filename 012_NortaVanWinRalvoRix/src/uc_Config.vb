@@ -47,7 +47,7 @@ Public Class uc_Config
     Private Sub dx_be_DB_Database_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles DatabasePathEdit.ButtonClick
         ' CheckFileExists only accepts a file that already exists.
         Dim _db As New XtraOpenFileDialog With {
-            .FileName = SettingsAccessor.Settings.DB_Local,
+            .FileName = My.Settings.DB_Local,
             .Filter = "Sqlitem (*.db3)|*.db3",
             .ValidateNames = True,
             .CheckFileExists = True,
@@ -64,7 +64,7 @@ Public Class uc_Config
     Private Sub dx_be_FaconFile_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles dx_be_FaconFile.ButtonClick
 
         Dim _db As New XtraOpenFileDialog With {
-            .FileName = SettingsAccessor.Settings.FaconFile,
+            .FileName = My.Settings.FaconFile,
             .Filter = "Αρχεία ρυθμίσεων facon server (*.fcs)|*.fcs",
             .ValidateNames = True,
             .CheckFileExists = True,

@@ -87,9 +87,9 @@ Public Class MyCategoryTile : Inherits BaseItemsWizardTile
                 ' zeros, a 12-digit value.
                 Dim newID As Long = String.Format("{0}00000000", Date.Today.Year)
 
-                Dim freIDs As List(Of Long) = Data.Controler.dbHelper.Tools.FreeNums(lotCollaborator, RecLotIDs)
+                Dim freIDs As List(Of Long) = Data.PersistentObjects.dbHelper.Tools.FreeNums(lotCollaborator, RecLotIDs)
                 ' The smallest free number is used, so numbering fills gaps before growing.
-                If freIDs.Count > 0 Then newID = Data.Controler.dbHelper.Tools.FreeNums(lotCollaborator, RecLotIDs).Min
+                If freIDs.Count > 0 Then newID = Data.PersistentObjects.dbHelper.Tools.FreeNums(lotCollaborator, RecLotIDs).Min
                 ' Positions 8 to 12 of the number are checked. The year-plus-zeros fallback always
                 ' matches, so reaching this line with no free number stops the add. Any number
                 ' whose last five of those digits are zero is also treated as unavailable.

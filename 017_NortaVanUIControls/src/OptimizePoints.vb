@@ -48,7 +48,7 @@ Public Class OptimizePoints
             ' Custs always starts with the start point, because OptimizeShape inserts it at index
             ' 0, so it is the first coordinate sent. Lat and Lon are kept as strings with a comma
             ' decimal separator, and CDbl parses them with the current culture.
-            Dim waypoints As List(Of Osrm.Client.Location) = Custs.Select(Function(c) New Location(CDbl(c.Lat), CDbl(c.Lon))).ToList()
+            Dim waypoints As List(Of Osrm.Client.Location) = Custs.Select(Function(c) New Osrm.Client.Location(CDbl(c.Lat), CDbl(c.Lon))).ToList()
             Dim wayps As New List(Of Osrm.Client.Location)
             Dim rear As New List(Of Osrm.Client.Location)
 
@@ -438,7 +438,7 @@ Public Class OptimizePoints
         Dim fp As FindPolygons = CType(sender, FindPolygons)
 
         Select Case CType(CInt(CType(e.Button, WindowsUIButton).Tag), AppButtons)
-            Case AppButtons.Accept
+            Case AppButtons.EpilogiPoligonwn
                 If Object.Equals(fp.ShapeFile(), Nothing) Then
                     UiHelper.ShowMessageBox("Επιλογή πολυγώνων", "Δεν έχετε επιλέξει κανένα πολύγωνο", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Else
@@ -460,7 +460,7 @@ Public Class OptimizePoints
                         End Try
                     Next
                 End If
-            Case AppButtons.Cancel
+            Case AppButtons.Kleise
 
         End Select
     End Sub

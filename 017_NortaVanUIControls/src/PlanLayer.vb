@@ -353,8 +353,8 @@ Public Class PlanLayer
 
                 Dim s1 As New SizeF
                 Dim s2 As New SizeF
-                s1 = gfx.MeasureString(CStr(row.Sort), font, New PointF(0, 0))
-                s2 = gfx.MeasureString(CStr(row.Group), font, New PointF(0, 0))
+                s1 = gfx.MeasureString(CStr(row.Sort), font)
+                s2 = gfx.MeasureString(CStr(row.Group), font)
 
                 ' Centres the Sort text in the upper block. Example: a text width of 10 gives
                 ' CInt(14 - 5) + 2 = 11.
@@ -503,7 +503,7 @@ Public Class PlanLayer
         Dim lst As List(Of Osrm.Client.Location) = Route.Appointments _
                 .Where(Function(ap) Not ap.Customer.Location = "0,0" AndAlso ap.Sort > 0) _
                 .OrderBy(Function(ap) ap.Sort) _
-                .Select(Function(ap) New Location(CDbl(ap.DotLat.Replace(".", ",")), CDbl(ap.DotLon.Replace(".", ",")))).ToList()
+                .Select(Function(ap) New Osrm.Client.Location(CDbl(ap.DotLat.Replace(".", ",")), CDbl(ap.DotLon.Replace(".", ",")))).ToList()
 
         Dim waypoints As New List(Of Osrm.Client.Location)
 
@@ -549,7 +549,7 @@ Public Class PlanLayer
         Dim lst As List(Of Osrm.Client.Location) = Route.Appointments _
                 .Where(Function(ap) Not ap.Customer.Location = "0,0" AndAlso ap.Sort > 0) _
                 .OrderBy(Function(ap) ap.Sort) _
-                .Select(Function(ap) New Location(CDbl(ap.DotLat.Replace(".", ",")), CDbl(ap.DotLon.Replace(".", ",")))).ToList()
+                .Select(Function(ap) New Osrm.Client.Location(CDbl(ap.DotLat.Replace(".", ",")), CDbl(ap.DotLon.Replace(".", ",")))).ToList()
 
         ' When the path is not drawn, this makes the next Calculate ask the server again.
         If ReloadData Then _Response = Nothing
@@ -1008,7 +1008,7 @@ Public Class PlanLayer
                 .Select(Function(ap) ap).ToList
 
         Dim locations As List(Of Osrm.Client.Location) = appList _
-                .Select(Function(ap) New Location(CDbl(ap.Customer.Lat), CDbl(ap.Customer.Lon))).ToList
+                .Select(Function(ap) New Osrm.Client.Location(CDbl(ap.Customer.Lat), CDbl(ap.Customer.Lon))).ToList
 
         ' The start point is inserted at index 0, so table row and column i match appList(i -
         ' 1).
@@ -1597,8 +1597,8 @@ Public Class PlanLayer
 
                     Dim s1 As New SizeF
                     Dim s2 As New SizeF
-                    s1 = gfx.MeasureString(CStr(row.Sort), font, New PointF(0, 0))
-                    s2 = gfx.MeasureString(CStr(row.Group), font, New PointF(0, 0))
+                    s1 = gfx.MeasureString(CStr(row.Sort), font)
+                    s2 = gfx.MeasureString(CStr(row.Group), font)
 
                     Dim x1 As Double = CInt((rect1.Width / 2) - (s1.Width / 2)) + border
                     Dim y1 As Double = CInt((rect1.Height / 2) - (s1.Height / 2)) + border

@@ -427,7 +427,7 @@ Public Class TilesReceipt
             If Equals(_CarpetFly, Nothing) Then
                 _CarpetFly = New DevExpress.Utils.FlyoutPanel()
                 With _CarpetFly
-                    .Size = New Size(300, 100)
+                    .Size = New System.Drawing.Size(300, 100)
                     .OwnerControl = Application.OpenForms(0)
                     ' The panel is the only control of the flyout, and handlers reach it
                     ' through Controls(0).
@@ -455,7 +455,7 @@ Public Class TilesReceipt
             If Equals(_AdvanceFly, Nothing) Then
                 _AdvanceFly = New DevExpress.Utils.FlyoutPanel()
                 With _AdvanceFly
-                    .Size = New Size(300, 200)
+                    .Size = New System.Drawing.Size(300, 200)
                     .OwnerControl = Application.OpenForms(0)
                     Dim FlyPanel As New WindowsUIButtonPanel With {.Width = 400, .Height = 200, .ContentAlignment = ContentAlignment.MiddleLeft, .Padding = New System.Windows.Forms.Padding(10), .WrapButtons = True}
                     ' This adds 20 amount buttons, 5, 10 and so on up to 100, each with its

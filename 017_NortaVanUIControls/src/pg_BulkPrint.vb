@@ -21,19 +21,19 @@ Public Class pg_BulkPrint
         MyBase.New()
         Name = "BulkPrint"
         Subtitle = "Μαζική εκτύπωση παραστατικών"
-        Document = View.AddDocument(New uc_BulkPrint(), Nothing)
+        Document = UiHelper.View.AddDocument(New uc_BulkPrint(), Nothing)
         InitializeButtons()
     End Sub
     Private Sub InitializeButtons()
         Dim Commands() As Buttons = {}
         ' Captions and images are looked up by enum name. A value with no matching resource
         ' key gets a Nothing caption and image.
-        Commands = {Buttons.Assign_Driver, Buttons.ShowHide}
+        Commands = {Core.General.Buttons.Assign_Driver, Core.General.Buttons.ShowHide}
         For Each cmd As Buttons In Commands
             Dim wb As New WindowsUIButton
             With wb
-                .Caption = Resources.Captions.Buttons.ResourceManager.GetString(cmd.ToString)
-                .Image = Resources.Images.ButtonImages.ResourceManager.GetObject(cmd.ToString)
+                .Caption = NortaVan.Core.Resources.Captions.Buttons.ResourceManager.GetString(cmd.ToString)
+                .Image = NortaVan.Core.Resources.Images.ButtonImages.ResourceManager.GetObject(cmd.ToString)
                 ' The Tag holds the enum value that the ButtonClick handler casts back.
                 .Tag = cmd
                 .ImageLocation = DevExpress.XtraBars.Docking2010.ImageLocation.AboveText
@@ -117,7 +117,7 @@ Public Class pg_BulkPrint
         End If
         Dim Action As Buttons = CType(CType(e.Button, WindowsUIButton).Tag, Buttons)
         Select Case Action
-            Case Buttons.Assign_Driver
+            Case Core.General.Buttons.Assign_Driver
                 ' Reloads the stored day with the same True argument that Assign uses.
                 ctrl.Assign(Me.Day, True)
         End Select

@@ -123,7 +123,7 @@ Partial Public Class pg_Status : Inherits DevExpress.XtraBars.Docking2010.Views.
     ''' </summary>
     Private Async Sub InitCollection(Year As Short)
         Try
-            DevExpress.XtraSplashScreen.SplashScreenManager.ShowDefaultWaitForm(Me.FindForm, True, True, "Φόρτωση στοιχείων ", "Παρακαλώ περιμένετε...")
+            DevExpress.XtraSplashScreen.SplashScreenManager.ShowDefaultWaitForm(Grid.FindForm, True, True, "Φόρτωση στοιχείων ", "Παρακαλώ περιμένετε...")
             Grid.DataSource = Nothing
             Dim list As IList = Await System.Threading.Tasks.Task.Run(Function() uow.Query(Of Data.PersistentObjects.Model.ScannedCarpet)().Where(Function(c) c.CheckIn.Year = Year).ToList)
             Grid.DataSource = list

@@ -98,8 +98,8 @@ Start:
                                           New OverlayWindowCompositePainter(overlayLabel, overlayButton))
                         Dim records As List(Of UltraRecord) = ReadCSV(openfile.FileName)
 
-                        Dim ImportCategories As Boolean = CurrentBranch.Company.UM_ImportCategories
-                        Dim ImportServices As Boolean = CurrentBranch.Company.UM_ImportServices
+                        Dim ImportCategories As Boolean = NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.UM_ImportCategories
+                        Dim ImportServices As Boolean = NortaVan.Data.Controler.dbHelper.Defaults.CurrentBranch.Company.UM_ImportServices
 
                         Dim categoryCounts = (From o In records
                                               Group o By [Key] = o.eidos Into Group

@@ -40,7 +40,7 @@ Partial Public Class pg_UltraMobile
             ' the same file name in the same folder.
             _FileName = String.Format("{0}\{1}_{2:yyyyMMdd_HHmm}.xlsx", _Path, "ScannedCarpets", DateTime.Now)
 
-            Dim _Page As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page = View.ContentContainers("UltraMobile")
+            Dim _Page As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page = UiHelper.View.ContentContainers("UltraMobile")
             Dim _Document As BaseDocument = _Page.Document
             Dim _Control As UC_UltraMobile = _Document.Control
             Dim _Grid As DevExpress.XtraGrid.GridControl = _Control.GridControl
@@ -107,7 +107,7 @@ Partial Public Class pg_UltraMobile
 
     Public Sub RefreshValue(ByRef Row As Object)
 
-        View.ActivateContainer(View.ContentContainers("UltraMobile"))
+        UiHelper.View.ActivateContainer(UiHelper.View.ContentContainers("UltraMobile"))
 
         ' Assumes a row is still focused. It reloads that row's carpet so the grid shows the
         ' values saved in the editor.
@@ -122,7 +122,7 @@ Partial Public Class pg_UltraMobile
 
     Public Sub CancelChanges(ByRef Row As Object)
 
-        View.ActivateContainer(View.ContentContainers("UltraMobile"))
+        UiHelper.View.ActivateContainer(UiHelper.View.ContentContainers("UltraMobile"))
 
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class pg_UltraMobile
         Try
 
             Dim _ScannedCarpets As New List(Of NortaVan.Data.PersistentObjects.Model.ScannedCarpet)
-            Dim _Page As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page = View.ContentContainers("UltraMobile")
+            Dim _Page As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page = UiHelper.View.ContentContainers("UltraMobile")
             Dim _Document As DevExpress.XtraBars.Docking2010.Views.BaseDocument = _Page.Document
             Dim _Control As uc_UltraMobile = _Document.Control
             Dim _Grid As DevExpress.XtraGrid.GridControl = _Control.GridControl

@@ -268,7 +268,7 @@ Partial Public Class sg_Stats
                     .Width = 320
 
                     .OwnerControl = UiHelper.Manager.ContainerControl
-                    .Options.AnchorType = PopupToolWindowAnchor.TopRight
+                    .Options.AnchorType = DevExpress.Utils.Win.PopupToolWindowAnchor.TopRight
                     ' The panel closes when the user clicks outside it.
                     .Options.CloseOnOuterClick = True
 
@@ -290,7 +290,7 @@ Partial Public Class sg_Stats
                 _Fly_Props = New fp_PivotProperties
                 With _Fly_Props
                     .OwnerControl = UiHelper.Manager.ContainerControl
-                    .Options.AnchorType = PopupToolWindowAnchor.TopRight
+                    .Options.AnchorType = DevExpress.Utils.Win.PopupToolWindowAnchor.TopRight
                     .Options.CloseOnOuterClick = True
                     ' On first creation this binds to whatever Query holds at that moment. The
                     ' Query setter binds again for every new query.
@@ -344,7 +344,7 @@ Partial Public Class sg_Stats
         ' Table holds a full type name, and the namespace prefix is stripped to get the resource
         ' key. For example, NortaVan.Data.PersistentObjects.Model.Carpet becomes Carpet. A missing
         ' key leaves that part of the subtitle empty.
-        Dim Table As String = Tables.ResourceManager.GetString(Query.Table.Replace("NortaVan.Data.PersistentObjects.Model.", ""))
+        Dim Table As String = NortaVan.Core.Resources.Tables.ResourceManager.GetString(Query.Table.Replace("NortaVan.Data.PersistentObjects.Model.", ""))
 
         Dim ViewName As String = Nothing
         If Not Equals(View, Nothing) Then

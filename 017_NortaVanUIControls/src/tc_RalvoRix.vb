@@ -234,7 +234,7 @@ Public Class tc_RalvoRix
                                                    x.Created.Month,
                                                    x.Created.Day
                               Into group = Group
-                              Select .Day = New Date(Year, Month, Day), .Count = CInt(group.Count())).ToList
+                              Select New With {.Day = New Date(Year, Month, Day), .Count = CInt(group.Count())}).ToList
 
 
         Dim Days = groupedCarpets.OrderByDescending(Function(i) i.Day).ToList

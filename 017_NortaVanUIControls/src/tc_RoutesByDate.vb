@@ -231,7 +231,7 @@ Public Class tc_RoutesByDate
                                 .StartPoint_Lon = "23,7275388",
                                 .EndPoint_Lon = "23,7275388",
                                 .COLOR = RandomColors.RandomRGBColor.ToArgb,
-                                .ForeColor = Color.White.ToArgb}
+                                .ForeColor = System.Drawing.Color.White.ToArgb}
                         End If
 
                         If Object.Equals(cAP, Nothing) Then

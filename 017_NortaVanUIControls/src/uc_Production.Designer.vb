@@ -27,6 +27,9 @@ Partial Class uc_Production
         Me.ri_Reli = New DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit()
         Me.ri_Krosi = New DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit()
         Me.GridControl = New DevExpress.XtraGrid.GridControl()
+        Me.ItemBar = New DevExpress.XtraBars.Navigation.TileBar()
+        Me.ItemGroup = New DevExpress.XtraEditors.TileGroup()
+        Me.TodayItem = New DevExpress.XtraBars.Navigation.TileBarItem()
         Me.GridView = New DevExpress.XtraGrid.Views.BandedGrid.AdvBandedGridView()
         Me.dx_gb_Carpet = New DevExpress.XtraGrid.Views.BandedGrid.GridBand()
         Me.colState = New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn()
@@ -598,6 +601,23 @@ Partial Class uc_Production
         Me.RepositoryItemGridLookUpEdit1View.OptionsSelection.EnableAppearanceFocusedCell = False
         Me.RepositoryItemGridLookUpEdit1View.OptionsView.ShowGroupPanel = False
         '
+        'ItemBar
+        '
+        Me.ItemBar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ItemBar.Groups.Add(Me.ItemGroup)
+        Me.ItemBar.Name = "ItemBar"
+        Me.ItemBar.Size = New System.Drawing.Size(1221, 90)
+        '
+        'ItemGroup
+        '
+        Me.ItemGroup.Items.Add(Me.TodayItem)
+        Me.ItemGroup.Name = "ItemGroup"
+        '
+        'TodayItem
+        '
+        Me.TodayItem.Name = "TodayItem"
+        Me.TodayItem.Text = "Σήμερα"
+        '
         'uc_Production
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -605,6 +625,7 @@ Partial Class uc_Production
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "uc_Production"
         Me.Size = New System.Drawing.Size(1221, 502)
+        Me.Controls.Add(Me.ItemBar)
         CType(Me.LayoutControl, System.ComponentModel.ISupportInitialize).EndInit()
         Me.LayoutControl.ResumeLayout(False)
         CType(Me.LayoutControlGroup, System.ComponentModel.ISupportInitialize).EndInit()
@@ -625,6 +646,9 @@ Partial Class uc_Production
 
     End Sub
 
+    Public WithEvents ItemBar As DevExpress.XtraBars.Navigation.TileBar
+    Friend WithEvents ItemGroup As DevExpress.XtraEditors.TileGroup
+    Public WithEvents TodayItem As DevExpress.XtraBars.Navigation.TileBarItem
     Friend WithEvents GridControl As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView As DevExpress.XtraGrid.Views.BandedGrid.AdvBandedGridView
     Friend WithEvents colOID As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn

@@ -33,6 +33,27 @@ Public Class uc_Production
         InitializeComponent()
 
     End Sub
+
+    ''' <summary>The production grid and its view, as the programs that host this control bind them.</summary>
+    Public ReadOnly Property MainGrid As DevExpress.XtraGrid.GridControl
+        Get
+            Return GridControl
+        End Get
+    End Property
+    Public ReadOnly Property MainView As DevExpress.XtraGrid.Views.BandedGrid.AdvBandedGridView
+        Get
+            Return GridView
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Shows on the today tile how many of the grid's carpets were packed today.
+    ''' </summary>
+    Public Sub UpdateTodayTile()
+        Dim rows = TryCast(GridControl.DataSource, IEnumerable)
+        Dim today As Integer = If(rows Is Nothing, 0, rows.OfType(Of Data.PersistentObjects.Model.ScannedCarpet)().Count(Function(c) c.Packed.Date = Date.Today))
+        TodayItem.Text = $"Σήμερα: {today}"
+    End Sub
     Private Sub uc_Production_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Lookups are filled on Load rather than in the constructor, so no database query runs
         ' until the control loads.

@@ -89,6 +89,7 @@ Namespace DevExpress.Xpo
             End Sub
 
             Public Overrides Sub SetValue(component As Object, value As Object)
+                If TypeOf value Is DBNull Then value = Nothing
                 _field.SetValue(component, value)
                 OnValueChanged(component, EventArgs.Empty)
             End Sub

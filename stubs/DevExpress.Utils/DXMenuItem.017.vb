@@ -1,4 +1,4 @@
-' Stand-in for DevExpress menus: the owner of a menu item, which the receipt editor's grid menu (017) asks for.
+' Stand-in for the UI library's menu items: the owner of a menu item, which the receipt editor's grid menu (017) asks for.
 Namespace DevExpress.Utils.Menu
 
     Partial Public Class DXMenuItem

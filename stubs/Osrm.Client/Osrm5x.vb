@@ -91,6 +91,7 @@ Namespace Osrm.Client.v5
             Return New Route With {
                 .Geometry = Decode(CStr(json("geometry"))),
                 .Legs = json("legs").Select(Function(leg) New RouteLeg With {
+                    .Distance = If(leg("distance") IsNot Nothing, CDbl(leg("distance")), 0), .Duration = If(leg("duration") IsNot Nothing, CDbl(leg("duration")), 0),
                     .Steps = If(leg("steps"), New JArray()).Select(Function([step]) New RouteStep With {.Geometry = Decode(CStr([step]("geometry")))}).ToArray()}).ToArray()}
         End Function
 

@@ -25,7 +25,6 @@ Public Class IndexTests
     <Fact>
     Public Sub IndexPage_ListsTheClassRecordsWithColumnsByTheirRoles()
         Db.Connect()
-        TwoPartTables.Install()
         ShipIndexLayout(Of Item)("Items")
         Using uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
             Dim a As New Item(uow) With {.DESCRIPTION = "Wash", .Price = 12.5D}

@@ -5,31 +5,22 @@ Public Class RecordEditorTests
     <Fact>
     Public Sub RecordEditor_SavesAnEditedValueThroughItsBindings()
         Db.Connect()
+        Dim info = NortaVan.Data.PersistentObjects.dbHelper.Session.GetClassInfo(GetType(Item))
         Dim oid As Guid
-        Using uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
-            Dim item As New Item(uow) With {.DESCRIPTION = "Wash", .Price = 12.5D}
-            uow.CommitChanges()
-            oid = item.OID
-        End Using
-        Dim record = NortaVan.Data.Controler.dbHelper.NewUnitOfWork.GetObjectByKey(Of Item)(oid)
-        Dim info = record.ClassInfo
-
-        ' The form layout of the table as the layout server hands it out, kept where the editor looks first.
-        Using shipped As New oRecordEditor(info)
-            Directory.CreateDirectory(Path.GetDirectoryName(shipped.LayoutFile))
-            shipped.LayoutControl.SaveLayoutToXml(shipped.LayoutFile)
-        End Using
 
         Using form As New System.Windows.Forms.Form(), editor As New oRecordEditor(info)
             form.Controls.Add(editor)
-            form.CreateControl()
-            editor.AssignDataSource(record)
+            ' A new record made by the editor, prefilled as a caller hands its values in.
+            editor.AssignDataSource(Nothing, {New oRecordEditor.FieldValue("DESCRIPTION", "Wash")})
             Dim description = editor.LayoutControl.Controls.OfType(Of BaseEdit)().Single(Function(c) Equals(c.Tag, "DESCRIPTION"))
+            ' Bindings move values once the editor has a window handle, as it has on screen.
+            Dim handle = description.Handle
             Assert.Equal("Wash", description.EditValue)
             description.EditValue = "Wash and dry"
             Dim saved As Boolean
             editor.SaveRecord(Sub() saved = True)
             Assert.True(saved)
+            oid = CType(editor.Datasource, Item).OID
         End Using
 
         Using uow = NortaVan.Data.Controler.dbHelper.NewUnitOfWork

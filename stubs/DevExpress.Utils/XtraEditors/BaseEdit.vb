@@ -54,6 +54,13 @@ Namespace DevExpress.XtraEditors
             _properties.OwnerEdit = Me
             SetStyle(ControlStyles.Selectable, True)
             Size = New Size(100, 20)
+            AddHandler DataBindings.CollectionChanged, AddressOf OnDataBindingsChanged
+        End Sub
+
+        ''' A binding added while the editor is already on a shown form shows its value at once (Mono waits for the next move).
+        Private Sub OnDataBindingsChanged(sender As Object, e As CollectionChangeEventArgs)
+            Dim b = TryCast(e.Element, Binding)
+            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing AndAlso b.IsBinding Then b.ReadValue()
         End Sub
 
         Protected Overridable Function CreateRepositoryItem() As RepositoryItem

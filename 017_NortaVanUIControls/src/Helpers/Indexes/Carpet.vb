@@ -144,7 +144,7 @@ Namespace Helpers.Indexes
                 Exit Sub
             End Try
             Try
-                Dim Content = Response.Content.ReadAsAsync(Of IEnumerable(Of ScannedCarpet)).Result.ToList
+                Dim Content = Response.Content.ReadAsAsync(Of IEnumerable(Of Data.Tables.ScannedCarpet)).Result.ToList
                 For Each item In Content
                     ' The True argument makes XPO read the object from the database rather than
                     ' reuse a cached copy.
