@@ -29,7 +29,11 @@ Public Shared Function PlaySound(ByVal pszSound() As Byte, ByVal hmod As IntPtr,
         ' The flag is kept per account, so a second StartRingTone call does not restart the
         ' looping sound from the beginning.
         If Account.m_bPlayingRingTone Then Exit Sub
-        PlaySound(RingTone, System.IntPtr.Zero, SoundFlags.SND_ASYNC Or SoundFlags.SND_MEMORY Or SoundFlags.SND_LOOP)
+        Try
+            PlaySound(RingTone, System.IntPtr.Zero, SoundFlags.SND_ASYNC Or SoundFlags.SND_MEMORY Or SoundFlags.SND_LOOP)
+        Catch ex As DllNotFoundException
+            ' Where winmm.dll is absent (not Windows) the ring tone plays nothing.
+        End Try
         Account.m_bPlayingRingTone = True
     End Sub
     Public Shared ReadOnly Property RingTone() As Byte()
@@ -54,7 +58,10 @@ Public Shared Function PlaySound(ByVal pszSound() As Byte, ByVal hmod As IntPtr,
         Dim l As String = Nothing
         ' A null sound name with no flags stops whatever PlaySound is playing in the process, not
         ' only this account's ringtone.
-        PlaySound(l, IntPtr.Zero, 0)
+        Try
+            PlaySound(l, IntPtr.Zero, 0)
+        Catch ex As DllNotFoundException
+        End Try
         Account.m_bPlayingRingTone = False
     End Sub
 End Class

@@ -85,7 +85,7 @@ Partial Public Class UiHelper
             Case e.Document.ControlName = "uc_Routes"
                 e.Control = New uc_Routes()
             Case e.Document.ControlName = "LicenseInfos"
-                e.Control = New UC_LicenseInfos
+                e.Control = New MyLicenseInfos
             Case e.Document.ControlName = "HistoryGrid"
                 e.Control = New DevExpress.XtraGrid.GridControl With {.Name = "HistoryGrid"}
             Case e.Document.ControlName = "Themes"

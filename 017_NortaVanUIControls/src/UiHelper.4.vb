@@ -1,4 +1,4 @@
-﻿Imports System.Text
+Imports System.Text
 Imports System.ComponentModel
 
 Imports DevExpress.LookAndFeel
@@ -60,14 +60,11 @@ Partial Public Class UiHelper
             End If
             Try
                 Dim cp = DocumentOwner(e.Control)
-                Console.WriteLine("DBG shown " & If(e.Control Is Nothing, "-", e.Control.GetType.Name) & " owner=" & If(cp Is Nothing, "-", cp.GetType.Name))
                 If Not Object.Equals(cp, Nothing) Then
                     If TypeOf cp Is EditorPage Then
                         If Not Object.Equals(e.Control, Nothing) Then
                             With CType(e.Control, oRecordEditor)
-                                Console.WriteLine("DBG ds=" & If(CType(cp, EditorPage).Datasource Is Nothing, "-", CType(cp, EditorPage).Datasource.ToString))
                                 .AssignDataSource(CType(cp, EditorPage).Datasource, Nothing)
-                                Console.WriteLine("DBG desc=" & CType(.LayoutControl.Controls("dbProfile_Description"), DevExpress.XtraEditors.BaseEdit).EditValue & " n=" & .LayoutControl.Controls("dbProfile_Description").DataBindings.Count & " isb=" & If(.LayoutControl.Controls("dbProfile_Description").DataBindings.Count > 0, .LayoutControl.Controls("dbProfile_Description").DataBindings(0).IsBinding.ToString, "-") & " ctx=" & (.LayoutControl.Controls("dbProfile_Description").BindingContext IsNot Nothing) & " created=" & .LayoutControl.Controls("dbProfile_Description").IsHandleCreated)
                                 .Select()
                                 .LayoutControl.Select()
                                 .LayoutControl.Focus()

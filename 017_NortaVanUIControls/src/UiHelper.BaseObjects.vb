@@ -190,7 +190,7 @@ Partial Public Class UiHelper
                 ' The receipts index page is built once from the Receipt class info, with
                 ' ReceiptsQE as its associated editor type.
                 _idx_Receipts = New IndexPage(Manager,
-                                              NortaVan.Data.Controler.dbHelper.ClassInfos(GetType(Receipt)),
+                                              NortaVan.Data.Controler.dbHelper.ClassInfos(GetType(NortaVan.Data.PersistentObjects.Model.Receipt)),
                                               GetType(ReceiptsQE), True, True)
             End If
             Return _idx_Receipts

@@ -115,7 +115,7 @@ Partial Public Class pg_UltraMobile
                     End With
                     ' Tasks whose service has this fixed all-nines OID are left out of the
                     ' price recalculation. ToList takes a snapshot before recalculating.
-                    For Each detail In _carpet.CarpetDetails.Where(Of Task)(Function(tsk) tsk.Service.OID <> New Guid("99999999-9999-9999-9999-999999999999")).ToList
+                    For Each detail In _carpet.CarpetDetails.Where(Function(tsk) tsk.Service.OID <> New Guid("99999999-9999-9999-9999-999999999999")).ToList
                         Dim info As ServiceInfos
                         ' Prices are recalculated against the row's own price list, loaded
                         ' through uow like the other related objects.

@@ -134,7 +134,7 @@ Partial Public Class sg_Routes
 		If TypeOf e.Item Is MapCustomElement AndAlso Not Object.Equals(e.Item.Attributes("Tag"), Nothing) Then
 			' Only a Tag attribute holding an Appointment is used. Other Tag values leave
 			' nothing to select.
-			Dim _tg = e.Item.Attributes.Where(Of DevExpress.XtraMap.MapItemAttribute)(Function(o) o.Name = "Tag" AndAlso TypeOf o.Value Is Appointment).Select(Function(o) o).FirstOrDefault
+			Dim _tg = e.Item.Attributes.Where(Function(o) o.Name = "Tag" AndAlso TypeOf o.Value Is Appointment).Select(Function(o) o).FirstOrDefault
 			Dim ap As Appointment = _tg.Value
 			Dim rt As Route = ap.Route
 

@@ -39,6 +39,9 @@ Public Class uc_CallCenter
     Private ReadOnly _CallsPanel As New PanelControl With {.Dock = DockStyle.Fill, .Name = "Calls"}
     Private ReadOnly _Calls As New CallHistory With {.Dock = DockStyle.Fill}
     Friend ReadOnly AdornerUIManager As New AdornerUIManager
+    ''' <summary>The call centre's buttons (status, call history, call and one per voice line), left of the search bar.</summary>
+    Friend WithEvents CallCenterButtons As New DevExpress.XtraBars.Docking2010.WindowsUIButtonPanel With {.Dock = DockStyle.Left, .Width = 420}
+    Friend ReadOnly dx_Grid_Calls As New GridControl With {.Dock = DockStyle.Bottom, .Height = 200, .Name = "dx_Grid_Calls"}
 
     ''' <summary>The items picked for the current customer (scans and the customer analysis), summed in FullInfos.</summary>
     Public ReadOnly Property Basket As List(Of xtraInfo)
@@ -74,6 +77,17 @@ Public Class uc_CallCenter
         Next
         PanelControl.Controls.Add(dx_te_Search)
         PanelControl.Controls.Add(StepProgressBar)
+        PanelControl.Controls.Add(CallCenterButtons)
+        _CallsPanel.Controls.Add(dx_Grid_Calls)
+        ' The VoIP account of this device runs the call centre on this screen's button panel.
+        Dim device = dbHelper.Defaults.CurrentDevice
+        If Not Object.Equals(device, Nothing) AndAlso Not Object.Equals(device.VoipAccount, Nothing) Then
+            Dim account = uow.GetObjectByKey(Of NortaVan.Data.PersistentObjects.Model.VoipAccount)(device.VoipAccount.Oid)
+            dx_Grid_Calls.DataSource = New XPCollection(Of NortaVan.Data.PersistentObjects.Model.CallLog)(uow, New DevExpress.Data.Filtering.BinaryOperator("Account", account))
+            UiHelper.CallCenter = New NortaVan.Services.CallCenter.CallCenter(CallCenterButtons, account, dx_Grid_Calls, device.Oid, Babel.Licensing.BabelLicenseManager.IsLicensed(UiHelper.Manager.ContainerControl.GetType))
+            AddHandler UiHelper.CallCenter.Account.OnLineStatusChanged, AddressOf CallCenter_OnLineStatusChanged
+            AddHandler UiHelper.CallCenter.CustomerPhonesBar.ButtonClick, AddressOf CustomerPhonesBar_ButtonClick
+        End If
         Controls.Add(dx_tc_Basic)
         Controls.Add(AppSums)
         Controls.Add(FullInfos)
@@ -131,7 +145,7 @@ Public Class uc_CallCenter
     ''' Makes the customer of the key current (none for Guid.Empty or an unknown key) and shows its
     ''' details; Refresh reloads the current view, ClearBasket empties the basket.
     ''' </summary>
-    Public Sub SetCurrentCustomer(CustomerID As Guid, Refresh As Boolean, ClearBasket As Boolean)
+    Public Sub SetCurrentCustomer(CustomerID As Guid, Optional Refresh As Boolean = True, Optional ClearBasket As Boolean = True)
         _CurrentCustomer = If(CustomerID = Guid.Empty, Nothing, uow.GetObjectByKey(Of Customer)(CustomerID, True))
         If ClearBasket Then Basket.Clear()
         FullInfos.Initialize()
@@ -188,6 +202,51 @@ Public Class uc_CallCenter
             [Enum].TryParse(CType(e, DevExpress.Utils.Html.DxHtmlElementMouseEventArgs).Element.Id, view) Then
             ShowView(view)
         End If
+    End Sub
+
+    ''' <summary>A ringing line shows its call window (the known callers and accept/reject) under its button.</summary>
+    Private Sub CallCenter_OnLineStatusChanged(Sender As NortaVan.Services.CallCenter.VoipLine, e As NortaVan.Services.CallCenter.LineStatusChangedEventArgs)
+        If Object.Equals(Sender, Nothing) OrElse Sender.Status <> NortaVan.Services.CallCenter.VoipLineStatus.Ringing Then Return
+        UiHelper.CallCenter.VoipClient.Assign(Sender)
+        CallCenterButtons.ShowPeekForm(Sender.Button)
+    End Sub
+
+    ''' <summary>A line button opens its call window, the status button the VoIP settings, the call button the customer's phones.</summary>
+    Private Sub CallCenterButtons_ButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.ButtonEventArgs) Handles CallCenterButtons.ButtonClick
+        Dim cc = UiHelper.CallCenter
+        If Object.Equals(cc, Nothing) Then Return
+        If TypeOf e.Button Is NortaVan.Services.CallCenter.LineButton Then
+            cc.VoipClient.Assign(CType(e.Button, NortaVan.Services.CallCenter.LineButton).Line)
+        ElseIf e.Button Is cc.ConnectButton Then
+            cc.VoipSettings.Initialize()
+        ElseIf e.Button Is cc.CallHistoryButton Then
+            ShowView(CallCenterView.Calls)
+            Return
+        ElseIf Not e.Button Is cc.CustomerPhonesButton Then
+            Return
+        End If
+        CallCenterButtons.ShowPeekForm(e.Button)
+    End Sub
+
+    Private Sub CallCenterButtons_QueryPeekFormContent(sender As Object, e As DevExpress.XtraBars.Docking2010.QueryPeekFormContentEventArgs) Handles CallCenterButtons.QueryPeekFormContent
+        Dim cc = UiHelper.CallCenter
+        If Object.Equals(cc, Nothing) Then Return
+        If TypeOf e.Button Is NortaVan.Services.CallCenter.LineButton Then
+            e.Control = cc.VoipClient
+        ElseIf e.Button Is cc.ConnectButton Then
+            e.Control = cc.VoipSettings
+        ElseIf e.Button Is cc.CustomerPhonesButton Then
+            e.Control = cc.CustomerPhonesBar
+        End If
+    End Sub
+
+    ''' <summary>The phone buttons (Tag 0 to 5: home, work, mobile, other, extra 1 and 2) call that phone of the current customer.</summary>
+    Private Sub CustomerPhonesBar_ButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.ButtonEventArgs)
+        If Object.Equals(_CurrentCustomer, Nothing) Then Return
+        Dim phones = {_CurrentCustomer.HomePhone, _CurrentCustomer.WorkPhone, _CurrentCustomer.MobilePhone, _CurrentCustomer.OtherPhone, _CurrentCustomer.ExtraPhone1, _CurrentCustomer.ExtraPhone2}
+        Dim phone = phones(CInt(e.Button.Tag))
+        CallCenterButtons.HidePeekForm()
+        If IsPhoneValid(phone) Then UiHelper.CallCenter.MakeCall(phone, _CurrentCustomer.Oid)
     End Sub
 
     ''' <summary>A number to call: ten digits, spaces and dashes aside.</summary>

@@ -49,7 +49,7 @@ Public Class InvoiceHelperTests
             ' The most severe errors come first.
             Assert.Equal(errors.OrderBy(Function(x) x.EventType).ToList, errors)
 
-            sale.iPayments.Add(New iPayment(uow) With {.Method = New PaymentMethod(uow) With {.MyDataCode = paymentMethod.paymentMethod_3}, .Value = 49.6D})
+            sale.iPayments.Add(New iPayment(uow) With {.Method = New PaymentMethod(uow) With {.MyDataCode = NortaVan.Core.General.MyData.paymentMethod.paymentMethod_3}, .Value = 49.6D})
             Assert.DoesNotContain(InvoiceHelper.Errors.GetErrors(sale, False), Function(x) x.Message = Missing)
         End Using
     End Sub

@@ -60,7 +60,8 @@ Namespace DevExpress.XtraEditors
         ''' A binding added while the editor is already on a shown form shows its value at once (Mono waits for the next move).
         Private Sub OnDataBindingsChanged(sender As Object, e As CollectionChangeEventArgs)
             Dim b = TryCast(e.Element, Binding)
-            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing AndAlso b.IsBinding Then b.ReadValue()
+            If e.Action <> CollectionChangeAction.Add OrElse b Is Nothing OrElse Not IsHandleCreated Then Return
+            BeginInvoke(New MethodInvoker(Sub() If b.IsBinding Then b.ReadValue()))
         End Sub
 
         Protected Overridable Function CreateRepositoryItem() As RepositoryItem
