@@ -399,4 +399,15 @@ Public Class VoipAccount
         MyBase.AfterConstruction()
         ' Place here your initialization code.
     End Sub
+
+    Private fNewOnUnknown As Boolean
+    ''' <summary>A call from an unknown number creates a new customer with that number.</summary>
+    Public Property NewOnUnknown As Boolean
+        Get
+            Return fNewOnUnknown
+        End Get
+        Set(value As Boolean)
+            SetPropertyValue(NameOf(NewOnUnknown), fNewOnUnknown, value)
+        End Set
+    End Property
 End Class

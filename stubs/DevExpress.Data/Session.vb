@@ -1029,9 +1029,11 @@ Namespace DevExpress.Xpo
             Return Layer.Store.Execute(NamedSql(sql, parameterNames), Values(parameterValues))
         End Function
 
-        ''' <summary>Objects whose keys a query returns in its first column.</summary>
+        ''' <summary>Objects whose keys a query returns: in the key's column where the query has it (select *), else in its first column.</summary>
         Public Function GetObjectsByKeyFromQuery(classInfo As XPClassInfo, alwaysGoToDataStore As Boolean, sql As String) As ICollection
-            Return ExecuteQuery(sql).ResultSet(0).Rows.Select(Function(r) GetObjectByKey(classInfo, r.Values(0), alwaysGoToDataStore)).Where(Function(o) o IsNot Nothing).ToList()
+            Dim result = Layer.Store.Query(SqliteStore.FromTSql(sql), Nothing)
+            Dim key = Math.Max(0, Array.FindIndex(result.Names, Function(n) String.Equals(n, classInfo.KeyProperty.MappingField, StringComparison.OrdinalIgnoreCase)))
+            Return result.Rows.Select(Function(r) GetObjectByKey(classInfo, r(key), alwaysGoToDataStore)).Where(Function(o) o IsNot Nothing).ToList()
         End Function
 
         ''' <summary>Objects filled from the columns of a query, matched to members by order.</summary>

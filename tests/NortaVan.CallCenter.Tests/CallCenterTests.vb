@@ -77,7 +77,7 @@ Public Class CallCenterTests
         End Using
     End Sub
 
-    <Fact(Skip:="Needs TileView to implement ISupportInitialize in the XtraGrid stand-in: uc_VoipClient's designer casts it.")>
+    <Fact>
     Public Sub RingingCall_FromAKnownCustomer_IsLoggedWithThatCustomerAndTheDevice()
         Db.Connect()
         Dim pcOid As Guid
@@ -110,7 +110,7 @@ Public Class CallCenterTests
         End Using
     End Sub
 
-    <Fact(Skip:="Needs TileView to implement ISupportInitialize in the XtraGrid stand-in: uc_VoipClient's designer casts it.")>
+    <Fact>
     Public Sub RingingCall_FromANumberOfTwoCustomers_LinksNone()
         Db.Connect()
         Using uow = Db.NewUnitOfWork()

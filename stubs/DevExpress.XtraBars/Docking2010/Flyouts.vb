@@ -252,7 +252,6 @@ Namespace DevExpress.XtraBars.Docking2010.Customization
                 Dim sz = _FlyoutControl.Size
                 If sz.Width < 50 OrElse sz.Height < 20 Then sz = New Size(Math.Max(sz.Width, 400), Math.Max(sz.Height, 200))
                 _FlyoutControl.Dock = DockStyle.Fill
-                layout.Controls.Add(_FlyoutControl, 0, 2)
                 width = Math.Max(width, sz.Width + 48)
                 height += sz.Height
             End If
@@ -268,10 +267,19 @@ Namespace DevExpress.XtraBars.Docking2010.Customization
                                           End Sub
                     bar.Controls.Add(btn)
                 Next
-                layout.Controls.Add(bar, 0, 3)
+                If _FlyoutControl Is Nothing Then layout.Controls.Add(bar, 0, 3) Else bar.Dock = DockStyle.Bottom : Controls.Add(bar)
+            End If
+            If _FlyoutControl IsNot Nothing Then
+                ' The control sits on the dialog itself, under the caption: its Parent is the dialog, as the code that
+                ' hides the dialog from inside the control expects.
+                Padding = New Padding(24, 0, 24, 24)
+                layout.Padding = New Padding(0, 24, 0, 0)
+                Controls.Add(_FlyoutControl)
+                _FlyoutControl.BringToFront()
+                layout.Dock = DockStyle.Top
             End If
             Controls.Add(layout)
-            If Size = _InitialSize Then ClientSize = New Size(width, height)
+            If Size = _InitialSize Then ClientSize = New Size(width, height) Else ClientSize = New Size(Math.Max(ClientSize.Width, width), Math.Max(ClientSize.Height, height))
             ResumeLayout()
         End Sub
     End Class

@@ -114,6 +114,11 @@ Namespace DevExpress.XtraGrid.Views.Tile
     ''' Rows as tiles; the stand-in keeps the tile template and shows each row as a line of its columns.
     Public Class TileView
         Inherits ColumnView
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Public ReadOnly Property TileTemplate As New TileViewItemElementCollection()
         Public ReadOnly Property TileColumns As New TileViewColumnDefinitions()
