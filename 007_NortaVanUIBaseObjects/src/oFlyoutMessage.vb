@@ -9,6 +9,7 @@ Partial Public Class oFlyoutMessage
         Message
         ProgressBar
         ProgressPanel
+        Localized
     End Enum
     Private Opacity As Double = 1.0
     ''' <summary>
@@ -88,7 +89,7 @@ Partial Public Class oFlyoutMessage
     ''' </summary>
     Private Sub ApplyType(Kind As Kind)
         Select Case Kind
-            Case Kind.Message
+            Case Kind.Message, Kind.Localized
                 Title.Visible = True
                 Message.Visible = True
                 ProgressBarControl.Visible = False

@@ -567,7 +567,7 @@ Public Class oRecordEditor
                                                     .Language = Language.SQL,
                                                     .BackColor = System.Drawing.Color.LightGray,
                                                     .ForeColor = System.Drawing.Color.Black, .Multiline = True}
-            Case FieldRole.Number, FieldRole.Value
+            Case FieldRole.Number, FieldRole.Numeric, FieldRole.Value
                 ctrl = New oTrackBar(Field)
 
             Case FieldRole.LookUp, FieldRole.DropDown, FieldRole.Select
@@ -575,7 +575,7 @@ Public Class oRecordEditor
             Case FieldRole.ImageBox
                 ctrl = New oComboBoxEdit(Field)
 
-            Case FieldRole.Style
+            Case FieldRole.Style, FieldRole.FontName
                 ctrl = New oFontEdit(Field)
             Case FieldRole.Location, FieldRole.Distance, FieldRole.MashUp
                 ctrl = New oButtonEdit(Field)

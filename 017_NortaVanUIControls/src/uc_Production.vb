@@ -34,12 +34,19 @@ Public Class uc_Production
 
     End Sub
 
-    ''' <summary>The production grid and its view, as the programs that host this control bind them.</summary>
+    ''' <summary>
+    ''' The production grid as a program takes it that binds the scanned carpets themselves, not
+    ''' CheckCarpet rows: the columns then read the carpet's own fields.
+    ''' </summary>
     Public ReadOnly Property MainGrid As DevExpress.XtraGrid.GridControl
         Get
+            For Each column As DevExpress.XtraGrid.Columns.GridColumn In GridView.Columns
+                column.FieldName = column.FieldName.Replace("PlcCarpet.", "")
+            Next
             Return GridControl
         End Get
     End Property
+    ''' <summary>The production grid's view.</summary>
     Public ReadOnly Property MainView As DevExpress.XtraGrid.Views.BandedGrid.AdvBandedGridView
         Get
             Return GridView

@@ -187,6 +187,18 @@ Namespace DevExpress.XtraPrinting
         ''' <summary>Sends the pages to a printer (the default one when none is named), as far as the platform's printing goes.</summary>
         Public Sub Print(Optional printerName As String = Nothing)
             EnsurePages()
+            ' A printer this machine does not have gets the pages as a text file instead, in NORTAVAN_PRINT_FOLDER
+            ' (environment variable or appSettings key; by default the temporary folder's NortaVan/Printed).
+            If Not PrinterSettings.InstalledPrinters.Cast(Of String)().Any(Function(p) String.IsNullOrEmpty(printerName) OrElse p = printerName) Then
+                Dim folder = If(Environment.GetEnvironmentVariable("NORTAVAN_PRINT_FOLDER"), Configuration.ConfigurationManager.AppSettings("NORTAVAN_PRINT_FOLDER"))
+                If String.IsNullOrEmpty(folder) Then folder = Path.Combine(Path.GetTempPath(), "NortaVan", "Printed")
+                Directory.CreateDirectory(folder)
+                Dim name = String.Concat(If(String.IsNullOrEmpty(printerName), "default", printerName).Select(Function(c) If(Path.GetInvalidFileNameChars().Contains(c), "_"c, c)))
+                Using s = File.Create(Path.Combine(folder, $"{name}-{Date.Now:yyyyMMdd-HHmmss-fff}.txt"))
+                    ExportToText(s, ExportOptions.Text)
+                End Using
+                Return
+            End If
             Using pd As New PrintDocument()
                 If Not String.IsNullOrEmpty(printerName) Then pd.PrinterSettings.PrinterName = printerName
                 pd.DefaultPageSettings.Landscape = Landscape

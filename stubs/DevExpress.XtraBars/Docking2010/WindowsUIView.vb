@@ -486,6 +486,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                 page = New Page() With {.Caption = doc.Caption, .Parent = parent}
                 page.Document = doc
                 _ContentContainers.Add(page)
+            ElseIf page.Parent Is Nothing AndAlso parent IsNot Nothing Then
+                ' A page of its own that a tile opens goes back to the tiles.
+                page.Parent = parent
             End If
             ActivateContainer(page)
         End Sub
