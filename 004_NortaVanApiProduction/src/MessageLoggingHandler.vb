@@ -76,6 +76,7 @@ Public MustInherit Class MessageHandler
 				If My.Settings.LogResults Then .Result = System.Text.Encoding.UTF8.GetString(responseMessage)
 				.Save()
 			End With
+			uow.CommitChanges()
 		End If
 
 		Return response

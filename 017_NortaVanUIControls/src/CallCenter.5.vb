@@ -192,7 +192,7 @@ Partial Public Class CallCenter
                 oMethod.Assign(iEditor)
                 UiHelper.View.ActivateContainer(oMethod)
             Else
-                UiHelper.Editors.ShowEditor(UiHelper.View.ActiveContentContainer, iEditor, AddressOf RefreshRelated)
+                UiHelper.Editors.ShowEditor(UiHelper.View.ActiveContentContainer, iEditor, AddressOf RefreshRelated, Nothing, False, False)
             End If
         End With
 

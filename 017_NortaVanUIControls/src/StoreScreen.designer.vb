@@ -368,7 +368,7 @@ Public Class StoreScreen
 		UiHelper.Editors.ShowEditor(Me, New NortaVan.Data.PersistentObjects.Model.Customer(CType(dbHelper _
 		.Session, DevExpress.Xpo.Session).BeginNestedUnitOfWork),
 	AddressOf UpdateView,
-	AddressOf DropNewCustomer, Nothing, True, False, True, False)
+	AddressOf DropNewCustomer, True, False, True, False)
 	End Sub
 
 	Protected Friend Sub Customer_New(Optional ByVal FullName As String = "Αγνωστος", Optional ByVal _
@@ -380,7 +380,7 @@ Public Class StoreScreen
 , .HomePhone = Phone
   },
 	AddressOf UpdateView,
-	AddressOf DropNewCustomer, Nothing, True, False, True, False)
+	AddressOf DropNewCustomer, True, False, True, False)
 	End Sub
 
 	Public Sub Customer_Edit()
@@ -388,7 +388,7 @@ Public Class StoreScreen
 			Target.CurrentCustomer.Reload()
 
 			Dim nwu = Target.CurrentCustomer.Session.BeginNestedUnitOfWork
-			UiHelper.Editors.ShowEditor(Me, Target.CurrentCustomer, AddressOf UpdateView, Nothing, Nothing, True, False, False, False)
+			UiHelper.Editors.ShowEditor(Me, Target.CurrentCustomer, AddressOf UpdateView, Nothing, True, False, False, False)
 
 		Else
 			If Equals(Target.CurrentCustomer, Nothing) Then
@@ -415,7 +415,7 @@ Public Class StoreScreen
 				   , .Type = Core.General.NoteType.CallCustomer
 			   },
 	AddressOf UpdateView,
-	AddressOf DropNewCustomer, Nothing, True, False, True, False)
+	AddressOf DropNewCustomer, True, False, True, False)
 		Else
 			If Equals(Target.CurrentCustomer, Nothing) Then
 				UiHelper.ShowMessageBox("Νέα σημείωση", "Δεν έχετε επιλέξει πελάτη", MessageBoxButtons.OK,

@@ -76,7 +76,7 @@ Public Class pg_StatsPerCategorie
         ' The new query lives in a nested unit of work on dbHelper.Session, and its Table is
         ' preset so it belongs to the current category.
         Dim NewQuery As New Query(dbHelper.Session.BeginNestedUnitOfWork) With {.Table = ClassInfos.FullName}
-        UiHelper.Editors.ShowEditor(Me, NewQuery, AddressOf ApplyValue, Nothing, Nothing, True, False, False, False)
+        UiHelper.Editors.ShowEditor(Me, NewQuery, AddressOf ApplyValue, Nothing, True, False, False, False)
     End Sub
     Public Sub ApplyValue(ByRef Row As Object)
 
@@ -90,7 +90,7 @@ Public Class pg_StatsPerCategorie
     Public Sub EditActionFunction()
         ' This runs only when exactly one tile is checked, so element 0 exists.
         Dim SelectedQuery As Query = Me.CheckedTiles.ElementAtOrDefault(0).Tag
-        UiHelper.Editors.ShowEditor(Me, SelectedQuery, Nothing, Nothing, Nothing, True, False, False, False)
+        UiHelper.Editors.ShowEditor(Me, SelectedQuery, Nothing, Nothing, True, False, False, False)
     End Sub
 #End Region
 End Class

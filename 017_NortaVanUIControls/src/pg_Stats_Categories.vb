@@ -90,7 +90,7 @@ Public Class pg_Stats_Categories
     Public Sub AddActionFunction()
         ' Unlike on the category page, the new query starts with no Table set.
         Dim NewQuery As New Query(dbHelper.Session.BeginNestedUnitOfWork)
-        UiHelper.Editors.ShowEditor(Me, NewQuery, AddressOf ApplyValue, Nothing, Nothing, True, False, False, False)
+        UiHelper.Editors.ShowEditor(Me, NewQuery, AddressOf ApplyValue, Nothing, True, False, False, False)
     End Sub
     Public Sub ApplyValue(ByRef Row As Object)
 
@@ -103,7 +103,7 @@ Public Class pg_Stats_Categories
     End Function
     Public Sub EditActionFunction()
         Dim SelectedQuery As Query = Me.CheckedTiles.ElementAtOrDefault(0).Tag
-        UiHelper.Editors.ShowEditor(Me, SelectedQuery, Nothing, Nothing, Nothing, True, False, False, False)
+        UiHelper.Editors.ShowEditor(Me, SelectedQuery, Nothing, Nothing, True, False, False, False)
     End Sub
 #End Region
 End Class

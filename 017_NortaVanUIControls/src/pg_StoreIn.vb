@@ -349,7 +349,7 @@ Public Class pg_StoreIn
                 ' a save, and CancelChanges just returns to this page. A click on any other
                 ' ItemTile clears the details group.
                 If e.Item.Group Is DetailsGroup Then
-                    UiHelper.Editors.ShowEditor(Me, CType(e.Item, ItemTile).Carpet, AddressOf RefreshValue, AddressOf CancelChanges, Nothing, True, False, False, False)
+                    UiHelper.Editors.ShowEditor(Me, CType(e.Item, ItemTile).Carpet, AddressOf RefreshValue, AddressOf CancelChanges, True, False, False, False)
                 Else
                     DetailsGroup.Items.Clear()
                     DetailsGroup.Text = " "

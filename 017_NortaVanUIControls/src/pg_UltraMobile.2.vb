@@ -164,12 +164,12 @@ Partial Public Class pg_UltraMobile
                                                                                ' The tables must exist before the first Save. The
                                                                                ' types come from ConnectionHelper, so data1 must be
                                                                                ' among them.
-                                                                               WUOW.UpdateSchema(NortaVan.Data.Controler.ConnectionHelper.GetPersistentTypes)
+                                                                               WUOW.UpdateSchema(NortaVan.Data.PersistentObjects.Model.ConnectionHelper.GetPersistentTypes)
                                                                                ' Records are written in ascending Packed order,
                                                                                ' whatever order the grid shows.
                                                                                For Each ScC In UltraList.OrderBy(Function(x) x.Packed).ToList
                                                                                    Try
-                                                                                       Dim Rec As New data1(WUOW)
+                                                                                       Dim Rec As New NortaVan.Data.Melrivio.Model.data1(WUOW)
                                                                                        With Rec
                                                                                            ' The OID string must be at least 12 characters
                                                                                            ' long. Otherwise Substring throws and that carpet

@@ -47,7 +47,7 @@ Partial Public Class pg_UltraMobile
     Private Function Actions_Import_ComLog() As DelegateAction
         ' Built on first request and cached, so every later call returns the same action.
         If Equals(_Action_Import_ComLogFile, Nothing) Then
-            _Action_Import_ComLogFile = New DelegateAction(Function() True, New Action(Sub()
+            _Action_Import_ComLogFile = New DelegateAction(Function() True, New System.Action(Sub()
 
                                                                                         Try
                                                                                             ' The same update-from-file dialog is opened here
@@ -75,7 +75,7 @@ Partial Public Class pg_UltraMobile
         ' Created once. Later calls return the cached action with its caption and image already
         ' set.
         If Equals(_ItemsFromFile, Nothing) Then
-            _ItemsFromFile = New DelegateAction(Function() True, New Action(Sub()
+            _ItemsFromFile = New DelegateAction(Function() True, New System.Action(Sub()
 
                                                                             Try
                                                                                 Call OpenFilterFile()
@@ -179,7 +179,7 @@ Partial Public Class pg_UltraMobile
     Private Function Actions_CodesFromFile() As DelegateAction
         ' Built on first request and cached like the other actions.
         If Equals(_CodesFile, Nothing) Then
-            _CodesFile = New DelegateAction(Function() True, New Action(Sub()
+            _CodesFile = New DelegateAction(Function() True, New System.Action(Sub()
 
                                                                         Try
                                                                             Call UpdateDimsFromFile.ShowDialog

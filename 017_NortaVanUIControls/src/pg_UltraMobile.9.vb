@@ -44,7 +44,7 @@ Partial Public Class pg_UltraMobile
     buttonImage = CreateButtonImage()
     hotButtonImage = CreateHotButtonImage()
     overlayLabel = New DevExpress.XtraSplashScreen.OverlayTextPainter()
-    overlayButton = New DevExpress.XtraSplashScreen.OverlayImagePainter(buttonImage, hotButtonImage, New Action(AddressOf OnCancelButtonClick))
+    overlayButton = New DevExpress.XtraSplashScreen.OverlayImagePainter(buttonImage, hotButtonImage, New System.Action(AddressOf OnCancelButtonClick))
 
     ' csel starts as the current year and is declared outside the file loop. A file without '#'
     ' therefore uses the year set by the last coded file in the same selection, or the current
@@ -194,7 +194,7 @@ Partial Public Class pg_UltraMobile
         ' Only data1 is mapped into this dictionary. The other layouts are read with raw SQL
         ' through the same session and need no persistent class.
         Dim dict As New DevExpress.Xpo.Metadata.ReflectionDictionary()
-        dict.GetDataStoreSchema(GetType(data1))
+        dict.GetDataStoreSchema(GetType(NortaVan.Data.Melrivio.Model.data1))
         Dim dl As IDataLayer = New SimpleDataLayer(dict, xProvider)
         ' sess only reads the source file, while all writes go through uow to the business
         ' database.
@@ -210,7 +210,7 @@ Partial Public Class pg_UltraMobile
           'Εισαγωγή csv με δομή  Siore
 
           Dim sInputMethod As InputMethod = InputMethod.siore
-          Dim xoSiore As New XPCollection(Of data1)(sess)
+          Dim xoSiore As New XPCollection(Of NortaVan.Data.Melrivio.Model.data1)(sess)
           Dim countInserts As Integer = 0
           Dim countUpdates As Integer = 0
           Try
@@ -229,7 +229,7 @@ Partial Public Class pg_UltraMobile
             Dim initPercent As Integer = 0
 
             ' Enumerating the collection loads every data1 row from the source file.
-            For Each siore As data1 In xoSiore
+            For Each siore As NortaVan.Data.Melrivio.Model.data1 In xoSiore
 
               ' Each record is committed on its own. A failure drops only that record's pending
               ' changes, and the loop moves on without reporting it.

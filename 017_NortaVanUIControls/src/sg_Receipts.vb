@@ -187,7 +187,7 @@ Public Class sg_Receipts
                 ' Carpets can be edited only while their receipt is not yet printed.
                 If Not CType(Row.Receipt, Invoice).PRINTED Then
                     Dim tmp As Carpet = Row.Carpet
-                    UiHelper.Editors.ShowEditor(Me, tmp, AddressOf UpdateView, Nothing, Nothing, False, True, False, False)
+                    UiHelper.Editors.ShowEditor(Me, tmp, AddressOf UpdateView, Nothing, False, True, False, False)
                 End If
             End If
         End If

@@ -345,7 +345,7 @@ Namespace DevExpress.XtraMap
 
     Public Class MapPath
         Inherits MapShape
-        Public ReadOnly Property Segments As New MapPathSegmentCollection()
+        Public Property Segments As New MapPathSegmentCollection()
 
         Public Overrides Function GetPoints() As IEnumerable(Of CoordPoint)
             Return Segments.SelectMany(Function(s) s.Points)

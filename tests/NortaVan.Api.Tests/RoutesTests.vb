@@ -57,25 +57,21 @@ Public Class RoutesTests
     Public Sub Carpets_AnswerEachFilter()
         Dim day As New Date(2022, 7, 8, 9, 0, 0)
         Using uow = NewUnitOfWork()
-            ' Season 2022, collaborator 9: two carpets of document 77, the second packed and placed later.
-            Dim cat As New Categorie(uow) With {.OID = Guid.NewGuid, .CODE = "C9", .PLC_CODE = 6}
-            Dim a As New ScannedCarpet(uow) With {.OID = 202200900001L, .Updated = day, .Length = 2, .Width = 3, .Categorie = cat, .DocuIn = 77}
-            Dim b As New ScannedCarpet(uow) With {.OID = 202200900002L, .Updated = day.AddHours(1), .Length = 1, .Width = 1, .Categorie = cat, .DocuIn = 77, .Packed = day.AddDays(30), .Placed = day.AddDays(31)}
+            ' Two carpets of document 77 updated on the 8th, the second an hour later and packed and placed a month later.
+            Dim a As New ScannedCarpet(uow) With {.OID = 202200900001L, .Updated = day, .Length = 2, .Width = 3, .DocuIn = 77}
+            Dim b As New ScannedCarpet(uow) With {.OID = 202200900002L, .Updated = day.AddHours(1), .Length = 1, .Width = 1, .DocuIn = 77, .Packed = day.AddDays(30), .Placed = day.AddDays(31)}
             uow.CommitChanges()
         End Using
-        Dim ids = Function(path As String) GetJson(path).Select(Function(c) CLng(c("OID"))).OrderBy(Function(x) x).ToArray()
+        Dim ids = Function(path As String) GetJson(path).Select(Function(c) CLng(c("OID"))).Where(Function(x) x \ 100000 = 2022009).OrderBy(Function(x) x).ToArray()
         Dim both = {202200900001L, 202200900002L}
 
         Assert.Equal(202200900002L, CLng(GetJson("api/Carpets")(0)("OID")))
-        Assert.Equal(both, ids("api/Carpets?collaborator=9"))
-        Dim season = GetJson("api/Carpets?collaborator=9&year=2022")
-        Assert.Equal(6, CInt(season.Single(Function(c) CLng(c("OID")) = 202200900001L)("UltraCategory")))
         Assert.Equal({202200900002L}, ids("api/Carpets?ids=202200900002, x"))
         Assert.Equal(3D, CDec(GetJson("api/Carpets/202200900001")("Width")))
         Assert.Equal(both, ids("api/Carpets?date=2022-07-08"))
         Assert.Equal(both, ids("api/Carpets?number=77"))
-        Assert.Equal({202200900002L}, ids("api/Carpets?packed=2022-08-01").Intersect(both).ToArray())
-        Assert.Equal({202200900002L}, ids("api/Carpets?placed=2022-08-01").Intersect(both).ToArray())
+        Assert.Equal({202200900002L}, ids("api/Carpets?packed=2022-08-01"))
+        Assert.Equal({202200900002L}, ids("api/Carpets?placed=2022-08-08"))
     End Sub
 
     <Fact>

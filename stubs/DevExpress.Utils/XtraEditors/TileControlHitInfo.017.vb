@@ -5,13 +5,13 @@ Namespace DevExpress.XtraEditors
         ''' <summary>The stand-in scrolls with scroll bars and draws no scroll arrows, so no point lies in one.</summary>
         Public ReadOnly Property InBackArrow As Boolean
             Get
-                Return HitTest = TileControlHitTest.BackArrow
+                Return False
             End Get
         End Property
 
         Public ReadOnly Property InForwardArrow As Boolean
             Get
-                Return HitTest = TileControlHitTest.ForwardArrow
+                Return False
             End Get
         End Property
     End Class

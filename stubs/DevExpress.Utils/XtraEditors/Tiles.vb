@@ -73,6 +73,8 @@ Namespace DevExpress.XtraEditors
 
     Public Enum TileControlHitTest
         None
+        ''' <summary>On an item; CalcHitInfo gives it for a point on a tile.</summary>
+        Item
         Tile
         ItemText
         Label
@@ -721,7 +723,7 @@ Namespace DevExpress.XtraEditors
         Private Function HitInfoOf(item As TileItem, tilePoint As Point) As TileControlHitInfo
             Dim info = ItemInfoOf(item)
             Dim gi = GroupInfos().FirstOrDefault(Function(g) g.Group Is item.Group)
-            Return New TileControlHitInfo() With {.ItemInfo = info, .GroupInfo = gi, .HitTest = TileControlHitTest.Tile,
+            Return New TileControlHitInfo() With {.ItemInfo = info, .GroupInfo = gi, .HitTest = TileControlHitTest.Item,
                                                   .HitPoint = If(info Is Nothing, tilePoint, New Point(info.Bounds.Left + tilePoint.X, info.Bounds.Top + tilePoint.Y))}
         End Function
 
@@ -729,7 +731,7 @@ Namespace DevExpress.XtraEditors
             For Each p In _tiles
                 Dim info = ItemInfoOf(p.Key)
                 If info IsNot Nothing AndAlso info.Bounds.Contains(pt) Then
-                    Return New TileControlHitInfo() With {.ItemInfo = info, .HitPoint = pt, .HitTest = TileControlHitTest.Tile,
+                    Return New TileControlHitInfo() With {.ItemInfo = info, .HitPoint = pt, .HitTest = TileControlHitTest.Item,
                                                           .GroupInfo = GroupInfos().FirstOrDefault(Function(g) g.Group Is p.Key.Group)}
                 End If
             Next
