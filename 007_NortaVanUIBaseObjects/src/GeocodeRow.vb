@@ -9,6 +9,21 @@ Public Class GeocodeRow
         Public Property lng As String
 
         ''' <summary>
+        ''' The latitude and longitude as the records store them, with a decimal comma (see
+        ''' oGeocoding).
+        ''' </summary>
+        Public ReadOnly Property ilat As String
+            Get
+                Return lat?.Replace(".", ",")
+            End Get
+        End Property
+        Public ReadOnly Property ilng As String
+            Get
+                Return lng?.Replace(".", ",")
+            End Get
+        End Property
+
+        ''' <summary>
         ''' "lat,lng", as Google.StringToGeoPoint reads it.
         ''' </summary>
         Public Overrides Function ToString() As String

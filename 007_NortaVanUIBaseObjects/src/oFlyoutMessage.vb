@@ -10,6 +10,7 @@ Partial Public Class oFlyoutMessage
         ProgressBar
         ProgressPanel
         Localized
+        Progress
     End Enum
     Private Opacity As Double = 1.0
     ''' <summary>
@@ -95,7 +96,7 @@ Partial Public Class oFlyoutMessage
                 ProgressBarControl.Visible = False
                 ProgressPanel.Visible = False
                 Tip.Visible = True
-            Case Kind.ProgressBar
+            Case Kind.ProgressBar, Kind.Progress
                 Title.Visible = True
                 Message.Visible = False
                 ProgressBarControl.Visible = True

@@ -234,4 +234,12 @@ Public Class oMapControl
         _RegionsLayer = New RegionsLayer(Me)
     End Sub
 
+    ''' <summary>
+    ''' What lies on the map at a geographic point (the point's place on screen).
+    ''' </summary>
+    Public Overloads Function CalcHitInfo(Location As GeoPoint) As MapHitInfo
+        Dim screen = CoordPointToScreenPoint(Location)
+        Return CalcHitInfo(New Point(CInt(Math.Round(screen.X)), CInt(Math.Round(screen.Y))))
+    End Function
+
 End Class

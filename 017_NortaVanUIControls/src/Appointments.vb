@@ -67,7 +67,7 @@ Public Class Appointments
         Dim btnT = CType(btn.Tag, Buttons)
 
         Select Case btnT
-            Case Buttons.Save
+            Case Core.General.Buttons.Save
                 ' Date.MinValue means no appointment date was picked, so the save is skipped and
                 ' the warning is shown.
                 If Object.Equals(Datasource.DoDate, Date.MinValue) Then

@@ -106,11 +106,11 @@ Partial Public Class CallCenter
         Dim Args = CType(e, MapItemsLoadedEventArgs)
         For Each Polygon As MapShape In Args.Items
             ' The plan polygon's "Tag" attribute holds the region. It is matched against each
-            ' RoutePlanDetail's Auxiliary for the day selected in AppSums.
+            ' RoutePlanDetail's Polygon for the day selected in AppSums.
             Dim Region = CType(Polygon.Attributes.Where(Function(a) a.Name = "Tag").Select(Function(a) a.Value).FirstOrDefault, NortaVan.Data.PersistentObjects.Model.Polygon)
             Dim SelectedDay = CType(CType(Document.Control, uc_CallCenter).AppSums.SelectedItem, AppSum).Day
             Dim rp = PlansLayer.GetRoutePlan(SelectedDay)
-            Dim hg = rp.RoutePlanDetails.Where(Function(m) Object.Equals(m.Auxiliary, Region)).FirstOrDefault
+            Dim hg = rp.RoutePlanDetails.Where(Function(m) Object.Equals(m.Polygon, Region)).FirstOrDefault
             Dim attr = Polygon.Attributes.Where(Function(a) a.Name = "Title").FirstOrDefault
             If Not Object.Equals(hg, Nothing) Then
                 ' The plan's Transparency becomes the alpha channel over the hour group's stored

@@ -128,7 +128,7 @@ Public Class FleetLayer
                     Case Navixy.movement_status.stopped
                         __item.Image = Core.Resources.Images.MapIcons.van_black
 
-                    Case Navixy.movement_status.parking
+                    Case Navixy.movement_status.parked
                         __item.Image = Core.Resources.Images.MapIcons.van_orange
 
                     ' Statuses other than moving or parking get the same black icon as stopped.
@@ -207,7 +207,7 @@ Public Class FleetLayer
                 Select Case Status
                     Case Navixy.movement_status.moving
                         Return Core.Resources.Images.MapIcons.van_green
-                    Case Navixy.movement_status.parking
+                    Case Navixy.movement_status.parked
                         Return Core.Resources.Images.MapIcons.van_green
                     Case Navixy.movement_status.stopped
                         Return Core.Resources.Images.MapIcons.van_green

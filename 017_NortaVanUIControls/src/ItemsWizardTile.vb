@@ -511,8 +511,8 @@ Public Class ItemsWizardTile
                         ' 2024 gives 202400000000. It stays in use only when FreeNums returns
                         ' nothing. Otherwise the smallest number FreeNums returns replaces it.
                         Dim nid As Long = CLng($"{Date.Today.Year}00000000")
-                        Dim freenums As List(Of Long) = dbHelper.Tools.FreeNums(NewCategoryCollaborator, CarpetIDs)
-                        If freenums.Count > 0 Then nid = dbHelper.Tools.FreeNums(NewCategoryCollaborator, CarpetIDs).Min
+                        Dim freenums As List(Of Long) = Data.PersistentObjects.dbHelper.Tools.FreeNums(NewCategoryCollaborator, CarpetIDs)
+                        If freenums.Count > 0 Then nid = Data.PersistentObjects.dbHelper.Tools.FreeNums(NewCategoryCollaborator, CarpetIDs).Min
 
                         ' For a year such as 2024 the code has twelve digits, and characters 7
                         ' to 11 are its last five. "00000" there means nid is still the bare

@@ -81,7 +81,7 @@ Partial Public Class UiHelper
                                         If Not Object.Equals(_Dialog.GridView.GetFocusedRow, Nothing) Then
                                             If _Dialog.DialogResult = Windows.Forms.DialogResult.OK Then
                                                 With DirectCast(DirectCast(_CarpetPlacement.Document, DevExpress.XtraBars.Docking2010.Views.BaseDocument).Control, uc_Placement)
-                                                    .CurrentShelf = DirectCast(_Dialog.GridView.GetFocusedRow, Shelf)
+                                                    .CurrentShelf = DirectCast(_Dialog.GridView.GetFocusedRow, Data.PersistentObjects.Model.Shelf)
                                                     ' The subtitle shows the CODE of the chosen shelf,
                                                     ' so the page always names the shelf being filled.
                                                     _CarpetPlacement.Subtitle = String.Format("Τοποθέτηση ειδών : Θέση {0}", .CurrentShelf.CODE)
@@ -115,13 +115,13 @@ Partial Public Class UiHelper
                                                 ' key Guid.Empty. If no Shelf has that key, no
                                                 ' carpet is moved and the current shelf is left as
                                                 ' it is.
-                                                Dim SearchUnShelf As Shelf = .uow.GetObjectByKey(GetType(Shelf), Guid.Empty)
+                                                Dim SearchUnShelf As Data.PersistentObjects.Model.Shelf = .uow.GetObjectByKey(GetType(Data.PersistentObjects.Model.Shelf), Guid.Empty)
                                                 If Not Object.Equals(SearchUnShelf, Nothing) Then
                                                     ' Each carpet is committed on its own inside the
                                                     ' loop. If a commit throws partway through, the
                                                     ' carpets already moved stay saved and the rest keep
                                                     ' their shelf.
-                                                    For Each _Carpet As Carpet In DirectCast(.dx_GridControl.DataSource, IEnumerable)
+                                                    For Each _Carpet As Data.PersistentObjects.Model.Carpet In DirectCast(.dx_GridControl.DataSource, IEnumerable)
                                                         _Carpet.Shelf = SearchUnShelf
                                                         .uow.CommitChanges()
                                                     Next

@@ -44,7 +44,7 @@ Partial Public Class pg_UltraMobile
             End With
             ' Only rows with ENABLED = True are read. A fresh unit of work is opened for this
             ' query.
-            Dim _Plcs = (From x In dbHelper.NewUnitOfWork.Query(Of PLC)
+            Dim _Plcs = (From x In dbHelper.NewUnitOfWork.Query(Of NortaVan.Data.PersistentObjects.Model.PLC)
                          Where x.ENABLED = True
                          Select x).ToList
 

@@ -158,6 +158,7 @@ Partial Public Class pg_UltraMobile
 
 
         Dim _Control As New uc_UpdateUltraMobile(_SelectedCarpets) With {.Width = 800, .Height = 555}
+        AddHandler _Control.UpdateConfirmed, AddressOf UpdateFromUltraMobile
         ' The first open form owns the dialog, so at least one form must be open.
         Dim _Dialog As New DevExpress.XtraBars.Docking2010.Customization.FlyoutDialog(Application.OpenForms(0), _FlyoutAction, _Control)
 

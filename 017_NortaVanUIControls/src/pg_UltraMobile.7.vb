@@ -167,55 +167,33 @@ Partial Public Class pg_UltraMobile
             ' The archived flag is passed to the table function as 0 or 1.
             Dim sql = $"Select * from dbo.PrdCalcs({CInt(Archived)})"
             Dim sd = uow.ExecuteQuery(sql)
-            ' Fields are read by column position, so the column order of PrdCalcs must stay in
-            ' step with these indexes. PayType is read from index 16, after HasCarpet at 15.
+            ' Fields are read by column position, so the columns of PrdCalcs must come in the
+            ' order of the PrdCalcs class: the carpet's OID, then its flags and check results.
             prOrders = sd.ResultSet(0).Rows.Select(Function(x) New PrdCalcs() With {
                     .Oid = x.Values(0),
-                        .Typos = x.Values(1),
-                        .Productid = x.Values(2),
-                        .Barcode = x.Values(3),
-                        .ScanDate = x.Values(4),
-                        .AddInfo = x.Values(5),
-                        .CheckIn = x.Values(6),
-                        .ContactInfo = x.Values(7),
-                        .Created = x.Values(8),
-                        .CustomerName = x.Values(9),
-                        .DocumentId = x.Values(10),
-                        .ErpErased = x.Values(11),
-                        .ErpRejected = x.Values(12),
-                        .PayType = x.Values(16),
-                        .Flor = x.Values(13),
-                        .ErpCreated = x.Values(14),
-                        .HasCarpet = x.Values(15)
+                        .Valid = x.Values(1),
+                        .Finalized = x.Values(2),
+                        .Timo = x.Values(3),
+                        .Scheduled = x.Values(4),
+                        .Category = x.Values(5),
+                        .Quality = x.Values(6),
+                        .Size = x.Values(7),
+                        .Dims = x.Values(8),
+                        .Shelf = x.Values(9),
+                        .Ums = x.Values(10),
+                        .Uos = x.Values(11),
+                        .Ubs = x.Values(12)
                         }).ToList()
-            ' Each Group Join followed by From over the group works as an inner join. A scan
-            ' appears once for every open carpet of its order and once more for every matching
+            ' Each Group Join followed by From over the group works as an inner join. A carpet and
+            ' its scan share the same OID, so a scan appears once with its open carpet and its
             ' calculation row. Scans without both are dropped.
             Dim result = (
                 From sc In scanedCarpets
-                Group Join cp In carpets On sc.OrderID Equals cp.OrderID.Oid Into InCarpets = Group
+                Group Join cp In carpets On sc.OID Equals cp.Oid Into InCarpets = Group
                 From cp In InCarpets
-                Group Join t In prOrders On cp.Oid Equals t.CarpetId Into CarpetData = Group
+                Group Join t In prOrders On cp.Oid Equals t.OID Into CarpetData = Group
                 From cr In CarpetData
-                Select New CheckUltraCarpet() With
-            {.ScanID = sc.Oid,
-            .Barcode = If(cp Is Nothing, Nothing, cp.Barcode),
-            .CarpetType = If(cr Is Nothing, Nothing, cr.Typos),
-            .Product = If(cr Is Nothing, Nothing, cr.Productid),
-            .Scan_Date = If(cr Is Nothing, Date.MinValue, cr.ScanDate),
-            .AddInfo = If(cr Is Nothing, Nothing, cr.AddInfo),
-            .CheckIn = If(cr Is Nothing, If(sc.CheckIn = Nothing, sc.Updated, sc.CheckIn), cr.CheckIn),
-            .CheckOut = If(cr Is Nothing, If(sc.CheckOut = Nothing, sc.Updated, sc.CheckOut), cr.CheckIn),
-            .ContactInfo = If(cr Is Nothing, Nothing, cr.ContactInfo),
-            .Created = If(cr Is Nothing, Date.MinValue, cr.Created),
-            .CustomerName = If(cr Is Nothing, sc.BarCode, cr.CustomerName),
-            .DocumentId = If(cr Is Nothing, Nothing, cr.DocumentId),
-            .ErpErased = If(cr Is Nothing, Date.MinValue, cr.ErpErased),
-            .ErpRejected = If(cr Is Nothing, Date.MinValue, cr.ErpRejected),
-            .PayType = If(cr Is Nothing, Nothing, cr.PayType),
-            .Flor = If(cr Is Nothing, If(cp Is Nothing, Nothing, cp.Floor), cr.Flor),
-            .ErpCreated = If(cr Is Nothing, Date.MinValue, cr.ErpCreated),
-            .HasCarpet = If(cr Is Nothing, Nothing, cr.HasCarpet)}).ToList()
+                Select New CheckUltraCarpet(sc, cp, cr)).ToList()
             ' The grid is reached through the "UltraMobile" container rather than this instance. A
             ' document control other than uc_UltraMobile throws here, and the error ends up in the
             ' Catch block.

@@ -71,7 +71,7 @@ Partial Public Class pg_UltraMobile
         ' Only rows that have reached at least the Located state are written back; rows below
         ' that are left untouched.
         Dim res = (From c As CheckUltraCarpet In selected
-                   Where c.State >= CarpetState.Located
+                   Where c.State >= NortaVan.Core.General.CarpetStates.Located
                    Select c).ToList
         Try
             UiHelper.View.Manager.ContainerControl.Cursor = Cursors.WaitCursor
@@ -161,7 +161,7 @@ Partial Public Class pg_UltraMobile
         ' Only rows at Returned or later whose scanner shelf is set and differs from the
         ' carpet's current shelf are processed.
         Dim res = (From c As CheckUltraCarpet In selected
-                   Where c.State >= CarpetState.Returned AndAlso c.UltraCarpet.Shelf.OID <> Guid.Empty AndAlso c.UltraCarpet.Shelf.OID <> c.Carpet.Shelf.OID
+                   Where c.State >= NortaVan.Core.General.CarpetStates.Returned AndAlso c.UltraCarpet.Shelf.OID <> Guid.Empty AndAlso c.UltraCarpet.Shelf.OID <> c.Carpet.Shelf.OID
                    Select c).ToList
         Try
             UiHelper.View.Manager.ContainerControl.Cursor = Cursors.WaitCursor

@@ -798,4 +798,69 @@ Carpet_Track.RightBorderService), Service)
 
 
 
+  ''' <summary>
+  ''' Imports the rows of a Siore CSV file into ScannedCarpets the way the data1 layout is imported:
+  ''' the carpet is found by the row's OID, the category by PLC_CODE = eidos (else the Guid.Empty
+  ''' category, else the default one) and the borders take the Guid.Empty service. Runs on a worker
+  ''' thread with its own unit of work, reports the percentage to the overlay and stops at the
+  ''' overlay's cancel button. Each row is committed on its own. Returns the counts.
+  ''' </summary>
+  Private Async Function ImportSiore(records As List(Of UltraRecord)) As System.Threading.Tasks.Task(Of String)
+    taskHelper = New TaskHelperClass
+    Dim token As System.Threading.CancellationToken = taskHelper.Cancellation.Token
+    Dim progress As IProgress(Of Integer) = New Progress(Of Integer)(AddressOf OnProgressChanged)
+    Return Await System.Threading.Tasks.Task.Run(Function()
+                            Dim wuow As NortaVan.Data.BaseObjects.oUnitOfWork = NortaVan.Data.Controler.dbHelper.NewUnitOfWork
+                            Dim myCategory As Categorie = CType(Defaults.GetDefaultValue(wuow, "Categorie"), Categorie)
+                            Dim myQuality As Quality = CType(Defaults.GetDefaultValue(wuow, "Quality"), Quality)
+                            Dim mySize As Size = CType(Defaults.GetDefaultValue(wuow, "Size"), Size)
+                            Dim myService As Service = CType(Defaults.GetDefaultValue(wuow, "Service"), Service)
+                            Dim mainService As Service = CType(wuow.GetObjectByKey(GetType(Service), Guid.Empty), Service)
+                            Dim countInserts, countUpdates, countErrors As Integer
+                            For i As Integer = 0 To records.Count - 1
+                              If token.IsCancellationRequested Then Exit For
+                              Dim record As UltraRecord = records(i)
+                              Try
+                                Dim eidos As Integer = CInt(record.eidos)
+                                Dim lookcategory As Categorie = (From x As Categorie In wuow.Query(Of Categorie)()
+                                                                 Where CInt(x.PLC_CODE) = eidos).FirstOrDefault()
+                                If Equals(lookcategory, Nothing) Then lookcategory = CType(wuow.GetObjectByKey(GetType(Categorie), Guid.Empty), Categorie)
+                                If Equals(lookcategory, Nothing) Then lookcategory = myCategory
+                                Dim carpet As ScannedCarpet = CType(wuow.GetObjectByKey(GetType(ScannedCarpet), record.OID), ScannedCarpet)
+                                If Equals(carpet, Nothing) Then
+                                  carpet = New ScannedCarpet(wuow) With {.OID = record.OID, .Categorie = lookcategory, .Created = record.TimeStamp,
+                                                                         .UltraCategory = CShort(eidos)}
+                                  countInserts += 1
+                                Else
+                                  If Equals(carpet.Categorie, Nothing) OrElse Equals(carpet.Categorie.OID, Guid.Empty) Then carpet.Categorie = lookcategory
+                                  If carpet.UltraCategory = 0 Then carpet.UltraCategory = CShort(eidos)
+                                  countUpdates += 1
+                                End If
+                                With carpet
+                                  .Quality = myQuality
+                                  .Size = mySize
+                                  .Length = CDec(record.mhkos)
+                                  .Width = CDec(record.platos)
+                                  .InputMethod = InputMethod.siore
+                                  .InputUnit = InputUnit.Millimeters
+                                  .Packed = record.TimeStamp
+                                  .MainService = myService
+                                  .TopBorderService = mainService
+                                  .BottomBorderService = mainService
+                                  .LeftBorderService = mainService
+                                  .RightBorderService = mainService
+                                  .OtherServices = mainService
+                                  .Remark = record.sxolio
+                                End With
+                                wuow.CommitChanges()
+                              Catch ex As Exception
+                                wuow.DropChanges()
+                                countErrors += 1
+                              End Try
+                              progress.Report(CInt((i + 1) * 100 / records.Count))
+                            Next
+                            Return $"Πραγματοποιήθηκε εισαγωγή {countInserts} εγγραφών και ενημέρωση {countUpdates} εγγραφών, {countErrors} σφάλματα"
+                          End Function, token)
+  End Function
+
 End Class

@@ -22,7 +22,7 @@ Imports System.Resources
 Public Class sg_Receipts
     Inherits SlideGroup
 
-    Public Btns() As Buttons = {Buttons.Save, Buttons.Print, Buttons.PrintPreview}
+    Public Btns() As Buttons = {Core.General.Buttons.Save, Core.General.Buttons.Print, Core.General.Buttons.PrintPreview}
 
 #Region " Controls "
     Protected _Grid As DevExpress.XtraGrid.GridControl
@@ -259,7 +259,7 @@ Public Class sg_Receipts
 
     Private Sub sg_Invoicing_ButtonClick(sender As Object, e As ButtonEventArgs) Handles MyBase.ButtonClick
         Select Case CType(CType(e.Button, WindowsUIButton).Tag, Buttons)
-            Case Buttons.Save
+            Case Core.General.Buttons.Save
 
                 If Not Equals(Editor.Datasource, Nothing) Then
                     Try
@@ -274,7 +274,7 @@ Public Class sg_Receipts
                     UiHelper.ShowMessageBox("Αποθήκευση παραστατικού", "Επιλέξτε πρώτα παραστατικό", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
                 End If
 
-            Case Buttons.Print
+            Case Core.General.Buttons.Print
 
                 If Not Equals(Editor.Datasource, Nothing) Then
                     ' Printing is refused while the nested unit of work still holds unsaved
@@ -291,7 +291,7 @@ Public Class sg_Receipts
                 Else
                     UiHelper.ShowMessageBox("Εκτύπωση παραστατικού", "Επιλέξτε πρώτα παραστατικό", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
                 End If
-            Case Buttons.PrintPreview
+            Case Core.General.Buttons.PrintPreview
                 If Not Equals(Editor.Datasource, Nothing) Then
                     With CType(Editor.Datasource, Receipt)
                         If Equals(InvoiceHelper.Matching.ReportFile(.ClassInfo.FullName, .TYPE), Nothing) Then
@@ -441,12 +441,12 @@ Public Class sg_Receipts
                         "Δεν έχει γίνει αντιστοίχιση παραστατικού",
                         MessageBoxButtons.OK,
                         MessageBoxIcon.Warning)
-                    ElseIf Equals(Doc.TYPE.ReportFile, Nothing) Then
+                    ElseIf Equals(InvoiceHelper.Matching.ReportFile(Doc.ClassInfo.FullName, Doc.TYPE), Nothing) Then
                         UiHelper.ShowMessageBox("Εκτύπωση παραστατικού",
                         "Δεν έχετε ορίσει αρχείο εκτύπωσης",
                         MessageBoxButtons.OK,
                         MessageBoxIcon.Exclamation)
-                    ElseIf Not New FileInfo(Doc.TYPE.ReportFile).Exists Then
+                    ElseIf Not New FileInfo(InvoiceHelper.Matching.ReportFile(Doc.ClassInfo.FullName, Doc.TYPE)).Exists Then
                         UiHelper.ShowMessageBox("Εκτύπωση παραστατικού",
                         "Δεν βρέθηκε το αρχείο εκτύπωσης",
                         MessageBoxButtons.OK,
@@ -457,7 +457,7 @@ Public Class sg_Receipts
                         MessageBoxButtons.OK,
                         MessageBoxIcon.Error)
                     Else
-                        Dim file As New FileInfo(Doc.TYPE.ReportFile)
+                        Dim file As New FileInfo(InvoiceHelper.Matching.ReportFile(Doc.ClassInfo.FullName, Doc.TYPE))
                         Dim Row As New List(Of Receipt)
                         Row.Add(CType(Editor.Datasource, Receipt))
                         Dim Report As New XtraReport
@@ -486,18 +486,18 @@ Public Class sg_Receipts
                 "Δεν έχει γίνει αντιστοίχιση παραστατικού",
                 MessageBoxButtons.OK,
                 MessageBoxIcon.Warning)
-            ElseIf Equals(Doc.TYPE.ReportFile, Nothing) Then
+            ElseIf Equals(InvoiceHelper.Matching.ReportFile(Doc.ClassInfo.FullName, Doc.TYPE), Nothing) Then
                 UiHelper.ShowMessageBox(Text,
                 "Δεν έχετε ορίσει αρχείο εκτύπωσης",
                 MessageBoxButtons.OK,
                 MessageBoxIcon.Exclamation)
-            ElseIf Not New FileInfo(Doc.TYPE.ReportFile).Exists Then
+            ElseIf Not New FileInfo(InvoiceHelper.Matching.ReportFile(Doc.ClassInfo.FullName, Doc.TYPE)).Exists Then
                 UiHelper.ShowMessageBox(Text,
                 "Δεν βρέθηκε το αρχείο εκτύπωσης",
                 MessageBoxButtons.OK,
                 MessageBoxIcon.Exclamation)
             ElseIf Doc.TYPE.FiscalCode <> DocumentFiscalCodes.Unknown _
-            AndAlso CType(Data.PersistentObjects.dbHelper.Defaults.CurrentDevice, Model.Device).FiscalPrinter.FiscalPrinterType = FiscalPrinter.NoFiscalPrinter Then
+            AndAlso NortaVan.Utils.MyData.Tools.GetFiscalPrinter(Doc).FiscalPrinterType = NortaVan.Core.General.FiscalPrinter.No Then
                 UiHelper.ShowMessageBox(Text,
                 "Δεν έχει οριστεί φορολογικός μηχανισμός",
                 MessageBoxButtons.OK,
@@ -536,7 +536,7 @@ Public Class sg_Receipts
 
                 Editor.SaveRecord(Sub() Me.View.RefreshRow(Me.View.FocusedRowHandle))
 
-                Dim file As New FileInfo(Doc.TYPE.ReportFile)
+                Dim file As New FileInfo(InvoiceHelper.Matching.ReportFile(Doc.ClassInfo.FullName, Doc.TYPE))
                 ' Fiscal document types print a single original copy. Other types print one copy
                 ' per entry in DocumentCopies.
                 If Not Doc.TYPE.FiscalCode <= 0 Then
@@ -544,11 +544,11 @@ Public Class sg_Receipts
 
                 Else
                     Dim tmpCopies() As String = New String() {}
-                    If Not Equals(Doc.TYPE.DocumentCopies, Nothing) Then
+                    If Not String.IsNullOrEmpty(InvoiceHelper.Matching.Copies(Doc.ClassInfo.FullName, Doc.TYPE)) Then
                         ' DocumentCopies is a comma-separated list of DocumentCopies enum values,
                         ' for example "1,2" prints two copies. Each entry is converted to Short,
                         ' so a non-numeric entry fails only that copy.
-                        tmpCopies = Doc.TYPE.DocumentCopies.Split(","c)
+                        tmpCopies = InvoiceHelper.Matching.Copies(Doc.ClassInfo.FullName, Doc.TYPE).Split(","c)
                     End If
                     Dim loops As Integer = tmpCopies.Count
                     ' With no copy list configured, one original copy is printed.
@@ -602,7 +602,7 @@ Public Class sg_Receipts
             ' If the resource manager cannot be created, CopyValue keeps whatever default the
             ' layout holds.
             Try
-                rmngr = New ResourceManager(resource, UiHelper.Resources)
+                rmngr = New ResourceManager(resource, UiHelper.Resources.ResourceAssembly)
             Catch ex As Exception
 
             End Try

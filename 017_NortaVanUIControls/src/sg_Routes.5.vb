@@ -171,7 +171,7 @@ Partial Public Class sg_Routes
                         .Orientation = Orientation.Vertical
                         }
                 Dim msgq = New XPQuery(Of MessageTemplate)(Routes.uow)
-                For Each msg In (From t As MessageTemplate In msgq Where t.Query.QueryTarget = QueryTargets.Visual.Route AndAlso t.Query.Table = "NortaVan.Data.PersistentObjects.Model.Appointment" Select t).OrderBy(Function(f) f.Sort).ToList
+                For Each msg In (From t As MessageTemplate In msgq Where t.Query.QueryTarget = Core.General.QueryTarget.RouteMessage AndAlso t.Query.Table = "NortaVan.Data.PersistentObjects.Model.Appointment" Select t).OrderBy(Function(f) f.Sort).ToList
                     Dim msgAction As New DelegateAction(
                         Function() True,
                         Sub()

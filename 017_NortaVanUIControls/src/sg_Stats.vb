@@ -359,6 +359,30 @@ Partial Public Class sg_Stats
     End Sub
 
 
+    ''' <summary>
+    ''' Binds the pivot to the current query's rows and shows them in the current view's layout.
+    ''' </summary>
+    Private Sub InitializeData()
+        Pivot.DataSource = GetData()
+        ApplyLayout(Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Restores the saved pivot layout of Layout, or of View when Layout is Nothing. Without a saved
+    ''' layout the pivot shows every field of the data source. The subtitle follows the view.
+    ''' </summary>
+    Private Sub ApplyLayout(ByVal Layout As Model.PivotLayout)
+        Dim crntLayout As Model.PivotLayout = If(Layout, View)
+        If Not Equals(crntLayout, Nothing) AndAlso Not Equals(crntLayout.Data, Nothing) Then
+            Using crntStream As New MemoryStream(crntLayout.Data)
+                Pivot.RestoreLayoutFromStream(crntStream, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+            End Using
+        Else
+            Pivot.RetrieveFields()
+        End If
+        ApplySubTitle()
+    End Sub
+
     Protected Function GetData() As Object
         ' Each call runs the query text against the session again, so every refresh reflects the
         ' current database.

@@ -503,6 +503,7 @@ Public Enum CarpetStates As Short
     ΕπισκευάστηκεΕνωρίς
     ΕτοιμοΠαράδοσης
     Καθαρίζεται
+    Located
 End Enum
 <System.Flags>
 Public Enum iCarpetState As Short
@@ -1879,4 +1880,10 @@ Public Enum oTileType As Short
     Empty
     Item
     More
+End Enum
+''' <summary>
+''' The part of a table's caption (Tables resource: "editor caption;list caption") a page shows.
+''' </summary>
+Public Enum IndexPageOptions As Short
+    List = 1
 End Enum

@@ -82,9 +82,23 @@ Public Class RoutesTests
         Send(HttpMethod.Get, $"api/Categories/{id}")
         Using uow = NewUnitOfWork()
             Dim logged = New XPQuery(Of HttpRequest)(uow).ToList().Single(Function(r) r.Request.EndsWith(id.ToString()))
-            Assert.Equal({"GET", "NotFound"}, {logged.Method, logged.StatusCode})
+            Assert.Equal({"GET", "404"}, {logged.Method, logged.StatusCode})
             Assert.Equal("Not Found", logged.Result)
         End Using
+    End Sub
+
+End Class
+
+Public Class StopTests
+
+    <Fact>
+    Public Sub Stop_ClosesTheServiceAndStartOpensItAgain()
+        Assert.Equal(HttpStatusCode.OK, Send(HttpMethod.Get, "api/Ip").StatusCode)
+        Dim port = Helper.Config.BaseAddress.Port
+        Assert.True(Helper.Uninitialize())
+        Assert.Throws(Of AggregateException)(Function() Send(HttpMethod.Get, "api/Ip"))
+        Helper.Initialize(port)
+        Assert.Equal(HttpStatusCode.OK, Send(HttpMethod.Get, "api/Ip").StatusCode)
     End Sub
 
 End Class

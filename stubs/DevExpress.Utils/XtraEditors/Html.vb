@@ -88,7 +88,10 @@ Namespace DevExpress.Utils.Html
                 editor.Name = name
                 editor.Width = 300
                 Dim textItem = TryCast(item, XtraEditors.Repository.RepositoryItemTextEdit), textEditor = TryCast(editor, XtraEditors.TextEdit)
-                If textItem IsNot Nothing AndAlso textEditor IsNot Nothing Then textEditor.Properties.UseSystemPasswordChar = textItem.UseSystemPasswordChar
+                If textItem IsNot Nothing AndAlso textEditor IsNot Nothing Then
+                    textEditor.Properties.UseSystemPasswordChar = textItem.UseSystemPasswordChar
+                    textEditor.OnPropertiesChanged()
+                End If
                 Dim row = If(TryCast(dataContext, BindingSource)?.Current, dataContext)
                 If field <> "" Then editor.EditValue = XtraEditors.Repository.DataSourceReaderAccess.GetValue(row, field)
                 AddHandler editor.EditValueChanged, Sub()

@@ -362,7 +362,22 @@ Namespace DevExpress.XtraBars.Docking2010.Views
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
+        Private _Caption As String
+
+        ''' <summary>The view's caption; a WindowsUIView shows it in its header when the active container has none.</summary>
         Public Property Caption As String
+            Get
+                Return _Caption
+            End Get
+            Set(value As String)
+                _Caption = value
+                OnCaptionChanged()
+            End Set
+        End Property
+
+        Friend Overridable Sub OnCaptionChanged()
+        End Sub
+
         Public Property Style As DockingViewStyle
 
         Public ReadOnly Property Manager As DocumentManager

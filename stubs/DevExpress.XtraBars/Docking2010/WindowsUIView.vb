@@ -542,6 +542,10 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             ShowContent()
         End Sub
 
+        Friend Overrides Sub OnCaptionChanged()
+            RefreshHeader()
+        End Sub
+
         Friend Sub RefreshHeader()
             If _Header Is Nothing Then Return
             Dim bc = TryCast(_Active, BaseContentContainer)
