@@ -33,4 +33,28 @@ Public Class Icons
         Return bmp
     End Function
 
+    ''' <summary>
+    ''' The pin of an appointment on the plan map: a mark of the given size in its route's colour
+    ''' (its hour group's while it has no route), in the shape of its group as above; Hollow draws
+    ''' the ring only, Selected adds a dark border.
+    ''' </summary>
+    Public Shared Function GetIcon(Appointment As NortaVan.Data.PersistentObjects.Model.Appointment, Shape As ShapeGroup, Selected As Boolean, Hollow As Boolean, Size As System.Drawing.Size) As Bitmap
+        Dim argb As String = If(Appointment.Route IsNot Nothing, Appointment.Route.COLOR, Appointment.HourGroup?.COLOR)
+        Dim color As System.Drawing.Color = If(String.IsNullOrEmpty(argb), System.Drawing.Color.Gray, System.Drawing.Color.FromArgb(CInt(argb)))
+        Dim bmp As New Bitmap(Math.Max(4, Size.Width), Math.Max(4, Size.Height))
+        Dim bounds As New Rectangle(1, 1, bmp.Width - 3, bmp.Height - 3)
+        Using g As Graphics = Graphics.FromImage(bmp), brush As New SolidBrush(color), pen As New Pen(color, 2), border As New Pen(System.Drawing.Color.Black, 1)
+            g.SmoothingMode = SmoothingMode.AntiAlias
+            If Hollow OrElse Shape = ShapeGroup.Empty Then
+                g.DrawEllipse(pen, bounds)
+            ElseIf Shape = ShapeGroup.Rectangle Then
+                g.FillRectangle(brush, bounds)
+            Else
+                g.FillEllipse(brush, bounds)
+            End If
+            If Selected Then g.DrawRectangle(border, bounds)
+        End Using
+        Return bmp
+    End Function
+
 End Class

@@ -278,7 +278,7 @@ Public Class FrmMain
                             With LstCarpet
                                 .OID = carpetId
                                 .InputUnit = NortaVan.Core.General.InputUnit.Packed
-                                .InputMethod = NortaVan.Core.General.InputMethod.Sorter
+                                .InputMethod = NortaVan.Core.General.InputMethod.PLC
                                 .Length = server.getitem(Station, rgWidth)
                                 .Width = server.getitem(Station, rgLength)
                                 .Ergasia = server.getitem(Station, rgEPEXER)
@@ -373,7 +373,7 @@ Public Class FrmMain
                                     .MetraKrosi = server.getitem(Station, rgMAN_KROYSIS)
                                     .EidosReli = server.getitem(Station, rgPROEK)
                                     .MetraReli = server.getitem(Station, rgMAN_PROEK)
-                                    .InputMethod = NortaVan.Core.General.InputMethod.Sorter
+                                    .InputMethod = NortaVan.Core.General.InputMethod.PLC
                                     .InputUnit = NortaVan.Core.General.InputUnit.Packed
                                     .OtherServices = CType(Helper.Session.GetObjectByKey(GetType(Data.PersistentObjects.Model.Service), Guid.Empty), Data.PersistentObjects.Model.Service)
                                     .TopBorderService = CType(Helper.Session.GetObjectByKey(GetType(Data.PersistentObjects.Model.Service), Guid.Empty), Data.PersistentObjects.Model.Service)

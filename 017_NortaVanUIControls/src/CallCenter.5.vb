@@ -65,7 +65,7 @@ Partial Public Class CallCenter
 
             Select Case Tag
                 Case "Receipt"
-                    Dim iReceipt = New Receipt(CType(.Session, DevExpress.Xpo.Session))
+                    Dim iReceipt = New Receipt(iCustomer.Session)
                     With iReceipt
                         .ACCEPTER = iCustomer
                         .PUBLISHED = Date.Today
@@ -84,13 +84,13 @@ Partial Public Class CallCenter
                     ' Items past Arrived, or NotImplemented, only need confirmation. Answering
                     ' No exits before any delivery is created.
                     If ((From s In Basket
-                         Where s.State > ItemStates.Arrived Or s.State = ItemStates.NotImplemented).Count <> 0) Then
+                         Where s.State > Core.General.ItemStates.Arrived Or s.State = Core.General.ItemStates.NotImplemented).Count <> 0) Then
                         If UiHelper.ShowMessageBox("Ελεγχος κατάσταση ειδών", "Υπάρχουν στο καλάθι είδη με μη επιτρεπτές καταστάσεις . Θέλετε να συνεχίσετε ?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                             Exit Sub
                         End If
                     End If
 
-                    Dim iDelivery As New Delivery(CType(.Session, DevExpress.Xpo.Session))
+                    Dim iDelivery As New Delivery(iCustomer.Session)
                     With iDelivery
                         .ACCEPTER = iCustomer
                         .PUBLISHED = Date.Today
@@ -158,7 +158,7 @@ Partial Public Class CallCenter
                         .iPayments.Add(oPayment)
                     End With
                 Case "Sale"
-                    Dim iSale As New Sale(CType(.Session, DevExpress.Xpo.Session))
+                    Dim iSale As New Sale(iCustomer.Session)
                     With iSale
                         .ACCEPTER = iCustomer
                         .PUBLISHED = Date.Today
@@ -168,7 +168,7 @@ Partial Public Class CallCenter
                     End With
                     iEditor = iSale
                 Case "InterTrans"
-                    Dim iInterTrans As New InterTrans(CType(.Session, DevExpress.Xpo.Session))
+                    Dim iInterTrans As New InterTrans(iCustomer.Session)
                     With iInterTrans
                         .Source = .Session.GetObjectByKey(Of Warehouse)(Guid.Empty)
                         .Target = .Session.GetObjectByKey(Of Warehouse)(Guid.Empty)
@@ -178,7 +178,7 @@ Partial Public Class CallCenter
                     End With
                     iEditor = iInterTrans
                 Case "Payment"
-                    Dim iPayment As New Payment(CType(.Session, DevExpress.Xpo.Session))
+                    Dim iPayment As New Payment(iCustomer.Session)
                     With iPayment
                         .ACCEPTER = iCustomer
                         .PUBLISHED = Date.Today
@@ -276,8 +276,9 @@ Partial Public Class CallCenter
 
         If Not Equals(Target.CurrentCustomer, Nothing) Then
             With dbHelper.NewUnitOfWork
-                Dim iAddress As New NortaVan.Data.PersistentObjects.Model.Address(.Session)
-                iAddress.Customer = .GetObjectByKey(Of Customer)(Target.CurrentCustomer.OID)
+                Dim iCustomer = .GetObjectByKey(Of Customer)(Target.CurrentCustomer.OID)
+                Dim iAddress As New NortaVan.Data.PersistentObjects.Model.Address(iCustomer.Session)
+                iAddress.Customer = iCustomer
                 UiHelper.Editors.ShowEditor(Me, iAddress, AddressOf AfterSave, Nothing, True, False, True, False)
             End With
         Else

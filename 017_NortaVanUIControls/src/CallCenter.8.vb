@@ -31,7 +31,7 @@ Partial Public Class CallCenter
                         Dim CustID = DirectCast(DirectCast(Document.Control, uc_CallCenter).CurrentCustomer, GuidBase).OID
                         ' Once the basket holds any item of the current customer, further customer
                         ' scans are ignored.
-                        If basket.Where(Function(x) x.Customer.OID = CustID).Count > 0 Then Exit Select
+                        If basket.Where(Function(x) x.Customer = CustID).Count > 0 Then Exit Select
 
                         ' This joins receipts to their incoming records by receipt OID. It keeps
                         ' only those accepted by the current customer and returns the incoming
@@ -43,7 +43,7 @@ Partial Public Class CallCenter
 
                         ' The scanned number must match one of this customer's incoming records,
                         ' otherwise a warning is shown and nothing is added.
-                        Dim test = rs.Where(Function(x) x.CustomerNumber = CustomerNum).FirstOrDefault
+                        Dim test = rs.Where(Function(x) x.Carpet.OID = CustomerNum).FirstOrDefault
 
                         If Object.Equals(test, Nothing) Then
                             If Document.Control.InvokeRequired Then
@@ -52,7 +52,7 @@ Partial Public Class CallCenter
                             Exit Select
                         End If
 
-                        Dim newinfo = dbHelper.GetXtraInfos(CustomerNum)
+                        Dim newinfo = Data.PersistentObjects.dbHelper.GetXtraInfos(CustomerNum)
                         basket.Add(newinfo)
                         If Document.Control.InvokeRequired Then
 
@@ -102,6 +102,18 @@ Partial Public Class CallCenter
                         End If
                 End Select
         End Select
+    End Sub
+    ''' <summary>
+    ''' A CustomerConfirm scan does what the page's Refresh button does.
+    ''' </summary>
+    Private Sub RefreshButton_Click()
+        CallCenter_ButtonClick(Me, New DevExpress.XtraBars.Docking2010.ButtonEventArgs(RefreshButton))
+    End Sub
+    ''' <summary>
+    ''' A Confirmation scan turns the scanned basket into a delivery for the current customer.
+    ''' </summary>
+    Private Sub ConfirmButton_Click()
+        Customer_Invoice("Delivery")
     End Sub
 #Region "Timer"
 

@@ -214,7 +214,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
             ' keep the same order in every list and the Title, Pieces and Items columns line up.
             ' COLOR and ForeColor are read as 32-bit ARGB: -16776961 is opaque blue, while 255 has
             ' alpha 0 and draws transparent. A value outside the Int32 range makes CInt throw.
-            RouteTitles = _routes.OrderBy(Function(o) o.SORT).Select(Function(o) New RouteTitle(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 11, FontStyle.Bold), Color.FromArgb(CInt(o.COLOR)), Color.FromArgb(CInt(o.ForeColor)))).ToList
+            RouteTitles = _routes.OrderBy(Function(o) o.SORT).Select(Function(o) New RouteTitle(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 11, FontStyle.Bold), System.Drawing.Color.FromArgb(CInt(o.COLOR)), System.Drawing.Color.FromArgb(CInt(o.ForeColor)))).ToList
         End If
         Return RouteTitles
     End Function
@@ -222,7 +222,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
     Public Function GetRoutePieces() As List(Of RoutePiecesSum)
         If Object.Equals(RoutePieces, Nothing) Then
             ' Same route order as GetRouteTitles so each pieces sum sits under its route title.
-            RoutePieces = _routes.OrderBy(Function(o) o.SORT).Select(Function(o) New RoutePiecesSum(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 10, FontStyle.Bold), Color.FromArgb(CInt(o.COLOR)), Color.FromArgb(CInt(o.ForeColor)))).ToList
+            RoutePieces = _routes.OrderBy(Function(o) o.SORT).Select(Function(o) New RoutePiecesSum(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 10, FontStyle.Bold), System.Drawing.Color.FromArgb(CInt(o.COLOR)), System.Drawing.Color.FromArgb(CInt(o.ForeColor)))).ToList
         End If
         Return RoutePieces
     End Function
@@ -230,7 +230,7 @@ Public Class HoursPerRouteOverlay : Inherits OverlayManagerBase
     Public Function GetRouteItems() As List(Of RouteItemsSum)
         If Object.Equals(RouteItems, Nothing) Then
             ' Same route order as GetRouteTitles so each items sum sits under its route title.
-            RouteItems = _routes.OrderBy(Function(o) o.SORT).Select(Function(o) New RouteItemsSum(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 10, FontStyle.Bold), Color.FromArgb(CInt(o.COLOR)), Color.FromArgb(CInt(o.ForeColor)))).ToList
+            RouteItems = _routes.OrderBy(Function(o) o.SORT).Select(Function(o) New RouteItemsSum(o.OID, New System.Drawing.Size(24, 24), New Padding(2), New Padding(2), ContentAlignment.MiddleCenter, System.Windows.Forms.Orientation.Horizontal, New Font(AppearanceObject.DefaultFont.FontFamily, 10, FontStyle.Bold), System.Drawing.Color.FromArgb(CInt(o.COLOR)), System.Drawing.Color.FromArgb(CInt(o.ForeColor)))).ToList
         End If
         Return RouteItems
     End Function

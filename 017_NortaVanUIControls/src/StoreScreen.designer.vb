@@ -404,7 +404,7 @@ Public Class StoreScreen
 	End Sub
 
 	Public Sub Customer_Note()
-		UiHelper.HideNavigationBar()
+		UiHelper.Navigation.HideNavigationBar()
 
 		If Not Equals(Target.CurrentCustomer, Nothing) Then
 
@@ -543,7 +543,7 @@ Public Class StoreScreen
 
 			Dim Grid = TryCast(e.Document.Control, DevExpress.XtraGrid.GridControl)
 			With Grid
-				.DataSource = dbHelper.Session.GetObjectsByKeyFromQuery(dbHelper.ClassInfos("Carpet"), True, SQL) _
+				.DataSource = dbHelper.Session.GetObjectsByKeyFromQuery(dbHelper.ClassInfos("Carpet"), True, SQL).Cast(Of Object)() _
 		 .Select(Function(o) CType(o, Data.PersistentObjects.Model.Carpet)) _
 		 .OrderByDescending(Function(x) x.Imported) _
 		 .ToList

@@ -161,6 +161,13 @@ Partial Public Class uc_Store
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Loads the customer of the key (a search result's OID) and makes it current as above.
+    ''' </summary>
+    Public Sub SetCurrentCustomer(ByVal CustomerID As Guid, Optional AdjustMap As Boolean = True, Optional SuggestDay As Boolean = False)
+        SetCurrentCustomer(dbHelper.Session.GetObjectByKey(Of Customer)(CustomerID), AdjustMap, SuggestDay)
+    End Sub
+
 #End Region
     Private Sub WindowsUIView_QueryControl(sender As Object, e As DevExpress.XtraBars.Docking2010.Views.QueryControlEventArgs) Handles WindowsUIView.QueryControl
         e.Control = New GridControl

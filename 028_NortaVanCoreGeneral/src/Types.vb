@@ -460,6 +460,15 @@ Public Enum ServiceTypes As Short
     Wash
     XtraCharges
 End Enum
+''' <summary>
+''' The basket's item states that a delivery checks, as points on the carpet states' scale: past Ready a carpet is
+''' already planned, invoiced or locked; NotSet is a state that was never given.
+''' </summary>
+Public Enum ItemStates As Short
+    Arrived = CarpetStates.Ready
+    NotImplemented = CarpetStates.NotSet
+End Enum
+
 Public Enum CarpetStates As Short
     ''' <summary>
     ''' Errors is -1, so an unset CarpetStates is Orphan (0), not Errors.
@@ -1871,7 +1880,6 @@ Public Enum InputMethod As Short
     Delivery
     CSV
     File
-    Sorter
     UltraMobile
     siore
 End Enum

@@ -806,7 +806,7 @@ Namespace DevExpress.XtraReports.ReportGeneration
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
-        Public Function GenerateReport(view As Object) As DevExpress.XtraReports.UI.XtraReport
+        Public Shared Function GenerateReport(view As Object) As DevExpress.XtraReports.UI.XtraReport
             Dim report As New DevExpress.XtraReports.UI.XtraReport()
             Dim header = report.GetOrAddBand(Of DevExpress.XtraReports.UI.PageHeaderBand)()
             Dim detail = report.GetOrAddBand(Of DevExpress.XtraReports.UI.DetailBand)()

@@ -95,9 +95,11 @@ Public Class StopTests
     Public Sub Stop_ClosesTheServiceAndStartOpensItAgain()
         Assert.Equal(HttpStatusCode.OK, Send(HttpMethod.Get, "api/Ip").StatusCode)
         Dim port = Helper.Config.BaseAddress.Port
-        Assert.True(Helper.Uninitialize())
-        Assert.Throws(Of AggregateException)(Function() Send(HttpMethod.Get, "api/Ip"))
-        Helper.Initialize(port)
+        ' Off the test thread, as the window's buttons run them.
+        Assert.True(Threading.Tasks.Task.Run(Function() Helper.Uninitialize()).Result)
+        Dim refused = Assert.Throws(Of AggregateException)(Function() Send(HttpMethod.Get, "api/Ip"))
+        Assert.IsType(Of HttpRequestException)(refused.InnerException)
+        Threading.Tasks.Task.Run(Sub() Helper.Initialize(port)).Wait()
         Assert.Equal(HttpStatusCode.OK, Send(HttpMethod.Get, "api/Ip").StatusCode)
     End Sub
 

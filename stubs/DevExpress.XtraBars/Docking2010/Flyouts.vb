@@ -184,6 +184,16 @@ Namespace DevExpress.XtraBars.Docking2010.Customization
             Return MyBase.ShowDialog(owner)
         End Function
 
+        ''' <summary>Hides the dialog; a dialog shown modally also ends its ShowDialog, as code that hides it from inside expects.</summary>
+        Public Shadows Sub Hide()
+            If Modal Then
+                If DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
+                Close()
+            Else
+                MyBase.Hide()
+            End If
+        End Sub
+
         Private Shared ReadOnly _Open As New List(Of FlyoutDialog)
 
         ''' <summary>The flyout dialog shown last that is still open.</summary>

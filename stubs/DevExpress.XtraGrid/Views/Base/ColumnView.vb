@@ -61,14 +61,14 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property DisplayText As String
     End Class
 
+    ''' The focused row's handle and object; read as a RowObjectEventArgs too.
     Public Class FocusedRowObjectChangedEventArgs
-        Inherits EventArgs
+        Inherits RowObjectEventArgs
         Public Sub New(focusedRowHandle As Integer, row As Object)
+            MyBase.New(focusedRowHandle, row)
             Me.FocusedRowHandle = focusedRowHandle
-            Me.Row = row
         End Sub
         Public ReadOnly Property FocusedRowHandle As Integer
-        Public ReadOnly Property Row As Object
     End Class
 
     Public Class RowObjectEventArgs
