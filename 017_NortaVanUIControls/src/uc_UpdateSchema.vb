@@ -33,7 +33,7 @@ Public Class uc_UpdateSchema
         Select Case Reason
 
             Case UpdateReason.Create
-                '_CreateOption = AutoCreateOption.DatabaseAndSchema
+                _CreateOption = AutoCreateOption.DatabaseAndSchema
                 dx_lbl_Auxiliary_Caption.Enabled = True
                 dx_lbl_DemoData_Caption.Enabled = True
                 dx_rg_Cities.Enabled = True
@@ -59,7 +59,7 @@ Public Class uc_UpdateSchema
         Select Case Reason
 
             Case UpdateReason.Create
-                '_CreateOption = AutoCreateOption.DatabaseAndSchema
+                _CreateOption = AutoCreateOption.DatabaseAndSchema
                 dx_lbl_Auxiliary_Caption.Enabled = True
                 dx_lbl_DemoData_Caption.Enabled = True
                 dx_rg_Cities.Enabled = True

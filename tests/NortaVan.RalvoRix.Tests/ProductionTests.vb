@@ -67,7 +67,7 @@ Public Class ProductionTests
         Assert.Equal(200D, CDec(carpet.Length))
         Assert.Equal(300D, CDec(carpet.Width))
         Assert.Equal("7", carpet.UltraCustomer)
-        Assert.Equal(NortaVan.Core.General.InputMethod.Sorter, carpet.InputMethod)
+        Assert.Equal(NortaVan.Core.General.InputMethod.PLC, carpet.InputMethod)
         Assert.Equal(1, CInt(carpet.Channel))
         ' Handshake: done (M1021) and no longer busy (M1020).
         Assert.Equal(1, Plc.getitem(Station, "M1021"))
