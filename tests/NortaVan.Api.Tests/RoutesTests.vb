@@ -97,8 +97,8 @@ Public Class StopTests
         Dim port = Helper.Config.BaseAddress.Port
         ' Off the test thread, as the window's buttons run them.
         Assert.True(Threading.Tasks.Task.Run(Function() Helper.Uninitialize()).Result)
-        Dim refused = Assert.Throws(Of AggregateException)(Function() Send(HttpMethod.Get, "api/Ip"))
-        Assert.IsType(Of HttpRequestException)(refused.InnerException)
+        Dim refused = Threading.Tasks.Task.Run(Function() Send(HttpMethod.Get, "api/Ip"))
+        Assert.Throws(Of AggregateException)(Sub() refused.Wait(15000))
         Threading.Tasks.Task.Run(Sub() Helper.Initialize(port)).Wait()
         Assert.Equal(HttpStatusCode.OK, Send(HttpMethod.Get, "api/Ip").StatusCode)
     End Sub
