@@ -181,8 +181,6 @@ Public Class frmMain
     End Sub
     Private Sub View_QueryControl(sender As Object, e As QueryControlEventArgs) Handles View.QueryControl
         ' Every query gets a new dashboard, whichever document asked for it.
-#If UI_CONTROLS Then
         e.Control = New Win_Dashboards.MainDashboard()
-#End If
     End Sub
 End Class
