@@ -849,6 +849,8 @@ Namespace DevExpress.Xpo.DB.Helpers
             result = Text.RegularExpressions.Regex.Replace(result, "(?<![A-Za-z0-9_'])N'", "'")
             ' isnull is an operator word in SQLite, so the function is written ifnull there
             result = Text.RegularExpressions.Regex.Replace(result, "\bisnull\s*\(", "ifnull(", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            ' VARCHAR(MAX) and NVARCHAR(MAX) are plain text
+            result = Text.RegularExpressions.Regex.Replace(result, "\bN?VARCHAR\s*\(\s*MAX\s*\)", "TEXT", Text.RegularExpressions.RegexOptions.IgnoreCase)
             ' CONVERT(Date, x, style) keeps the day of x
             result = Text.RegularExpressions.Regex.Replace(result, "\bCONVERT\s*\(\s*Date\s*,\s*('[^']*'|[^,()]+?)\s*,\s*\d+\s*\)", "date($1)", Text.RegularExpressions.RegexOptions.IgnoreCase)
             ' a date written in the current culture, as SQL Server reads it against a date column, in the stored form

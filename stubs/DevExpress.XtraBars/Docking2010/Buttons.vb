@@ -217,12 +217,15 @@ Namespace DevExpress.XtraBars.Docking2010
         ''' <summary>Runs a user's press: check buttons toggle (a button of a group checks alone), then Click fires.</summary>
         Friend Sub Press(siblings As IEnumerable)
             If Style = ButtonStyle.CheckButton Then
-                If GroupIndex >= 0 AndAlso siblings IsNot Nothing Then
-                    For Each other In siblings.OfType(Of WindowsUIButton)()
-                        If other IsNot Me AndAlso other.GroupIndex = GroupIndex AndAlso other.Style = ButtonStyle.CheckButton Then other.Checked = False
+                Dim group = If(siblings Is Nothing, Nothing, siblings.OfType(Of WindowsUIButton)().Where(Function(other) other IsNot Me AndAlso other.GroupIndex = GroupIndex AndAlso other.Style = ButtonStyle.CheckButton).ToList())
+                If GroupIndex >= 0 AndAlso group IsNot Nothing AndAlso group.Count > 0 Then
+                    ' One of a group: it is checked and the others are not.
+                    For Each other In group
+                        other.Checked = False
                     Next
                     Checked = True
                 Else
+                    ' Alone (in no group, or the only one of its group): each press turns it over.
                     Checked = Not Checked
                 End If
             End If
