@@ -49,6 +49,17 @@ Public Class ToolsScreen
             Return _uow
         End Get
     End Property
+    Public Sub New()
+        Subtitle = "Εργαλεία"
+        UiHelper.View.ContentContainers.Add(Me)
+        With Properties
+            .ItemSize = NortaVan.Data.Controler.dbHelper.Defaults.CurrentDevice.UI_TileSize
+            .Padding = New Padding(20)
+            .AllowDrag = DevExpress.Utils.DefaultBoolean.False
+            .ShowGroupText = DevExpress.Utils.DefaultBoolean.True
+        End With
+        InitializeTiles()
+    End Sub
 #Region " ====================== Tiles "
     ''' <summary>
     ''' Builds the tiles of this screen. Group sets which tile group each tile appears in.
@@ -266,7 +277,7 @@ Public Class ToolsScreen
     ''' properties must match a Case here. Some cases only set ActivationTarget to navigate, while
     ''' others open a modal flyout dialog.
     ''' </summary>
-    Private Sub Measurements_Click(sender As Object, e As TileClickEventArgs)
+    Private Sub Measurements_Click(sender As Object, e As TileClickEventArgs) Handles Me.Click
         Dim tile As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile = e.Tile
         Select Case e.Tile.Name
             Case "Oblications"

@@ -155,6 +155,12 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class SeriesLabelBase
+        Implements ISupportInitialize
+        ''' <summary>The designer's initialisation brackets; settings apply as they are set.</summary>
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property Font As Font
         Public Property DXFont As Object
         Public Property TextColor As Color
@@ -175,6 +181,12 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public MustInherit Class SeriesViewBase
+        Implements ISupportInitialize
+        ''' <summary>The designer's initialisation brackets; settings apply as they are set.</summary>
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property Color As Color = Color.Empty
     End Class
 
@@ -237,6 +249,12 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class SeriesBase
+        Implements ISupportInitialize
+        ''' <summary>The designer's initialisation brackets; settings apply as they are set.</summary>
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property ArgumentDataMember As String
         Public ReadOnly Property ValueDataMembers As New ValueDataMemberCollection()
         Public Property ArgumentScaleType As ScaleType = ScaleType.Auto
@@ -450,6 +468,12 @@ Namespace DevExpress.XtraCharts
     ''' <summary>A chart shown as a table: one row per argument, one column per series, the summed values in the cells.</summary>
     Public Class ChartControl
         Inherits UserControl
+        Implements ISupportInitialize
+        ''' <summary>The designer's initialisation brackets; settings apply as they are set.</summary>
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Private ReadOnly _grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.CellSelect}
         Private ReadOnly _title As New Label With {.Dock = DockStyle.Top, .Height = 22, .TextAlign = ContentAlignment.MiddleCenter}

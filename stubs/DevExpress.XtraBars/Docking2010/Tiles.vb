@@ -384,6 +384,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                                             End Sub
                     tiles.Controls.Add(btn)
                 Next
+                ' The group's size is fixed from the wrapped rows, so the column that holds it is tall enough for all of them.
+                tiles.Size = tiles.GetPreferredSize(New Size(tiles.MaximumSize.Width, 0))
+                tiles.AutoSize = False
                 column.Controls.Add(tiles)
                 outer.Controls.Add(column)
             Next
