@@ -95,10 +95,13 @@ Public Class IndexPage
         Subtitle = If(Info Is Nothing, "", UIHelper.LocalizedSubTitle(Info.TableName, 1))
         Document = UIHelper.View.AddDocument(New oIndex(Me, False, LoadData, ViewName) With {.Keep = Keep}, Subtitle)
         Document.Tag = Me
+        ' The bar and the file menu come before the helper, which rearranges them.
+        InitializeButtons()
+        Actions.Add(New DelegatePopupMenuAction(Function(c) True) With {.Caption = "Αρχείο"})
+        CType(Actions.Last, DelegatePopupMenuAction).Actions.Add(New DelegateAction(Function() True, AddressOf OnPrintButtonClick) With {.Caption = Captions.Buttons.ResourceManager.GetString(NortaVan.Core.General.Buttons.Print.ToString())})
         If Not Equals(HelperType, Nothing) Then
             IndexControl.IndexHelper = CType(Activator.CreateInstance(HelperType, IndexControl), IndexHelper)
         End If
-        InitializeButtons()
         UIHelper.View.ContentContainers.Add(Me)
     End Sub
 
@@ -183,7 +186,11 @@ Public Class IndexPage
     Private Sub InitializeButtons()
         Dim entry As oEntryMethod = If(Infos Is Nothing, Nothing, Infos.FindAttributeInfo(GetType(oEntryMethod)))
         Dim readOnlyClass As Boolean = entry IsNot Nothing AndAlso entry.Value = EntryMethod.ReadOnly
-        If Not readOnlyClass AndAlso SourceObject Is Nothing Then Buttons.Add(NewButton(NortaVan.Core.General.Buttons.Add))
+        If Not readOnlyClass AndAlso SourceObject Is Nothing Then
+            Buttons.Add(NewButton(NortaVan.Core.General.Buttons.Add))
+            Buttons.Add(NewButton(NortaVan.Core.General.Buttons.Edit))
+            Buttons.Add(NewButton(NortaVan.Core.General.Buttons.Delete))
+        End If
         Buttons.Add(NewButton(NortaVan.Core.General.Buttons.Refresh))
     End Sub
 
@@ -200,6 +207,10 @@ Public Class IndexPage
         Select Case CType(CType(e.Button, WindowsUIButton).Tag, NortaVan.Core.General.Buttons)
             Case NortaVan.Core.General.Buttons.Add
                 OnAddButtonClick()
+            Case NortaVan.Core.General.Buttons.Edit
+                OnEditButtonClick()
+            Case NortaVan.Core.General.Buttons.Delete
+                OnDeleteButtonClick()
             Case NortaVan.Core.General.Buttons.Refresh
                 If isCustomIndex Then AssignDatasource() Else IndexControl.InitCollection(Year)
         End Select
