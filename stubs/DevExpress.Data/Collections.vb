@@ -608,24 +608,96 @@ Namespace DevExpress.Xpo
             Public Sub New(root As XPQuery(Of T))
                 _root = root
             End Sub
-            Private Function Rewrite(expression As Expression) As Expression
-                Return New RootReplacer(_root, _root.Load().Expression).Visit(expression)
+            Private Function Rewrite(expression As Expression, data As IQueryable(Of T)) As Expression
+                Return New AliasComparer().Visit(New RootReplacer(_root, data.Expression).Visit(expression))
             End Function
             Public Function CreateQuery(expression As Expression) As IQueryable Implements IQueryProvider.CreateQuery
                 Dim data = _root.Load()
-                Return data.Provider.CreateQuery(New RootReplacer(_root, data.Expression).Visit(expression))
+                Return data.Provider.CreateQuery(Rewrite(expression, data))
             End Function
             Public Function CreateQuery(Of TElement)(expression As Expression) As IQueryable(Of TElement) Implements IQueryProvider.CreateQuery
+                Return New PendingQuery(Of TElement)(Me, expression)
+            End Function
+            Friend Function Run(Of TElement)(expression As Expression) As IEnumerable(Of TElement)
                 Dim data = _root.Load()
-                Return data.Provider.CreateQuery(Of TElement)(New RootReplacer(_root, data.Expression).Visit(expression))
+                Return data.Provider.CreateQuery(Of TElement)(Rewrite(expression, data))
             End Function
             Public Function Execute(expression As Expression) As Object Implements IQueryProvider.Execute
                 Dim data = _root.Load()
-                Return data.Provider.Execute(New RootReplacer(_root, data.Expression).Visit(expression))
+                Return data.Provider.Execute(Rewrite(expression, data))
             End Function
             Public Function Execute(Of TResult)(expression As Expression) As TResult Implements IQueryProvider.Execute
                 Dim data = _root.Load()
-                Return data.Provider.Execute(Of TResult)(New RootReplacer(_root, data.Expression).Visit(expression))
+                Return data.Provider.Execute(Of TResult)(Rewrite(expression, data))
+            End Function
+        End Class
+
+        ''' <summary>
+        ''' What the database does with a query that LINQ to Objects would not: text comparisons (VB's CompareString)
+        ''' of a PersistentAlias member compare the alias's own value, so an alias computed as a number matches the
+        ''' text "007" when it is 7; a member read through a missing reference is empty (an outer join), not an error.
+        ''' </summary>
+        Private Class AliasComparer
+            Inherits ExpressionVisitor
+            Protected Overrides Function VisitMember(node As MemberExpression) As Expression
+                Dim inner = Visit(node.Expression)
+                If inner Is Nothing OrElse TypeOf inner Is ParameterExpression OrElse Not GetType(PersistentBase).IsAssignableFrom(inner.Type) Then Return node.Update(inner)
+                Return Expression.Condition(Expression.Equal(inner, Expression.Constant(Nothing, inner.Type)), Expression.Default(node.Type), node.Update(inner))
+            End Function
+            Protected Overrides Function VisitMethodCall(node As MethodCallExpression) As Expression
+                If node.Method.Name = "CompareString" AndAlso node.Method.DeclaringType.Name = "Operators" AndAlso
+                   (AliasMember(node.Arguments(0)) IsNot Nothing OrElse AliasMember(node.Arguments(1)) IsNot Nothing) Then
+                    Return Expression.Call(GetType(AliasComparer).GetMethod("Compare"), ValueOf(Visit(node.Arguments(0))), ValueOf(Visit(node.Arguments(1))))
+                End If
+                Return MyBase.VisitMethodCall(node)
+            End Function
+            Private Shared Function AliasMember(e As Expression) As MemberExpression
+                Dim m = TryCast(e, MemberExpression)
+                If m Is Nothing OrElse m.Expression Is Nothing OrElse Not GetType(PersistentBase).IsAssignableFrom(m.Expression.Type) Then Return Nothing
+                Return If(m.Member.GetCustomAttributes(GetType(PersistentAliasAttribute), True).Length > 0, m, Nothing)
+            End Function
+            Private Shared Function ValueOf(e As Expression) As Expression
+                Dim m = AliasMember(e)
+                If m Is Nothing Then Return Expression.Convert(e, GetType(Object))
+                Return Expression.Call(GetType(AliasComparer).GetMethod("AliasValue"), Expression.Convert(m.Expression, GetType(PersistentBase)), Expression.Constant(m.Member.Name))
+            End Function
+            Public Shared Function AliasValue(obj As PersistentBase, name As String) As Object
+                Return If(obj Is Nothing, Nothing, obj.EvaluateAliasValue(obj.ClassInfo.GetMember(name)))
+            End Function
+            Public Shared Function Compare(a As Object, b As Object) As Integer
+                Return CriteriaEvaluator.CompareValues(a, b)
+            End Function
+        End Class
+
+        ''' <summary>A query built on XPQuery: the rest of the operators join it, and it runs when it is read.</summary>
+        Private Class PendingQuery(Of TElement)
+            Implements IOrderedQueryable(Of TElement)
+            Private ReadOnly _provider As XPQueryProvider
+            Private ReadOnly _expression As Expression
+            Public Sub New(provider As XPQueryProvider, expression As Expression)
+                _provider = provider
+                _expression = expression
+            End Sub
+            Public ReadOnly Property ElementType As Type Implements IQueryable.ElementType
+                Get
+                    Return GetType(TElement)
+                End Get
+            End Property
+            Public ReadOnly Property Expression As Expression Implements IQueryable.Expression
+                Get
+                    Return _expression
+                End Get
+            End Property
+            Public ReadOnly Property Provider As IQueryProvider Implements IQueryable.Provider
+                Get
+                    Return _provider
+                End Get
+            End Property
+            Public Function GetEnumerator() As IEnumerator(Of TElement) Implements IEnumerable(Of TElement).GetEnumerator
+                Return _provider.Run(Of TElement)(_expression).GetEnumerator()
+            End Function
+            Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+                Return GetEnumerator()
             End Function
         End Class
 

@@ -235,8 +235,12 @@ Namespace DevExpress.Xpo
             Dim m = ClassInfo.GetMember(memberName)
             Dim expression = m.AliasExpression
             If expression Is Nothing Then Throw New InvalidOperationException(memberName & " has no PersistentAlias.")
-            Dim result = New DevExpress.Data.Filtering.Helpers.CriteriaEvaluator(_session).Evaluate(Me, _session.ParseCached(expression))
-            Return DevExpress.Xpo.DB.Helpers.SqliteStore.ConvertTo(result, m.MemberType)
+            Return DevExpress.Xpo.DB.Helpers.SqliteStore.ConvertTo(EvaluateAliasValue(m), m.MemberType)
+        End Function
+
+        ''' <summary>The PersistentAlias value as its expression gives it, before the member's type is applied (what a query compares).</summary>
+        Friend Function EvaluateAliasValue(m As XPMemberInfo) As Object
+            Return New DevExpress.Data.Filtering.Helpers.CriteriaEvaluator(_session).Evaluate(Me, _session.ParseCached(m.AliasExpression))
         End Function
 
         Friend Function LoadedCollection(memberName As String) As XPBaseCollection

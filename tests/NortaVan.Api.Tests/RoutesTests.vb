@@ -72,6 +72,10 @@ Public Class RoutesTests
         Assert.Equal(both, ids("api/Carpets?number=77"))
         Assert.Equal({202200900002L}, ids("api/Carpets?packed=2022-08-01"))
         Assert.Equal({202200900002L}, ids("api/Carpets?placed=2022-08-08"))
+        ' The collaborator is digits 5 to 7 of the OID: 9 matches "009"; with a year, only carpets with an area.
+        Assert.Equal(both, ids("api/Carpets?collaborator=9"))
+        Assert.Equal(both, ids("api/Carpets?collaborator=9&year=2022"))
+        Assert.Empty(ids("api/Carpets?collaborator=9&year=2021"))
     End Sub
 
     <Fact>

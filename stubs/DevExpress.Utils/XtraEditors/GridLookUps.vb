@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress.XtraEditors.GridLookUpEdit and SearchLookUpEdit: lookups whose popup lists the DataSource rows (the grid
-' view of the popup, Properties.View/PopupView, is XtraGrid's and is not here yet).
+' view of the popup, Properties.View/PopupView, is XtraGrid's GridView in its own GridControl, both made by name).
 Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors.Repository
@@ -11,11 +11,15 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property PopupFilterMode As Integer
         Public Property ShowAddNewButton As Boolean
 
-        ''' The popup's grid view (XtraGrid's GridView, made by name since Utils cannot reference XtraGrid).
+        ''' The popup's grid view in the popup's grid control (XtraGrid's, made by name since Utils cannot reference XtraGrid).
         Private _View As Object
         Public Property View As Object
             Get
                 If _View Is Nothing Then _View = Activator.CreateInstance(Type.GetType("DevExpress.XtraGrid.Views.Grid.GridView, DevExpress.XtraGrid", True))
+                If _View.GridControl Is Nothing Then
+                    Dim popupGrid As Object = Activator.CreateInstance(Type.GetType("DevExpress.XtraGrid.GridControl, DevExpress.XtraGrid", True))
+                    popupGrid.MainView = _View
+                End If
                 Return _View
             End Get
             Set(value As Object)
