@@ -113,8 +113,8 @@ Public Class uc_SendSms
                 Dim _Receiver As String = Nothing
 
                 ' Demo accounts send to the demo phone instead of the message phone. AUEB takes
-                ' only the first comma-separated number. SEVEN and other providers leave the
-                ' receiver as Nothing.
+                ' only the first comma-separated number. SEVEN leaves the receiver as Nothing; the
+                ' other providers send to the campaign's mobile numbers of the customer.
                 If _Account.DemoMode = False Then
                     Select Case _Account.Provider
                         Case SmsProvider.BOSS
@@ -127,6 +127,7 @@ Public Class uc_SendSms
                             _Receiver = msg.Phone
                         Case SmsProvider.SEVEN
                         Case Else
+                            _Receiver = String.Join(",", _Receivers)
                     End Select
                 ElseIf _Account.DemoMode = DoUpdate Then
                     Select Case _Account.Provider
@@ -140,6 +141,7 @@ Public Class uc_SendSms
                             _Receiver = _Account.DemoPhone
                         Case SmsProvider.SEVEN
                         Case Else
+                            _Receiver = _Account.DemoPhone
                     End Select
                 End If
                 Dim ok = _Account.Send(msg.Session, _Sender, _Receiver, msg.Content, msg.vContent, False, dx_te_SendDateTime.EditValue)

@@ -10,7 +10,13 @@ Imports NortaVan.UI.Controls
 Public Class InvoiceHelperTests
 
     Public Sub New()
-        ' A fresh SQLite business database, chosen and connected as the profile screen does.
+        ConnectNewDatabase()
+    End Sub
+
+    ''' <summary>
+    ''' A fresh SQLite business database, chosen and connected as the profile screen does.
+    ''' </summary>
+    Friend Shared Sub ConnectNewDatabase()
         Dim folder = Path.Combine(Path.GetTempPath(), "NortaVanUIControlsTests", Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
         Dim profile As New NortaVan.Data.Controler.dbProfile(New Session()) With {.Description = "Test", .ServerName = "(local)", .Security = True, .CheckOnStartUp = True,
