@@ -609,7 +609,7 @@ Namespace DevExpress.Xpo
                 _root = root
             End Sub
             Private Function Rewrite(expression As Expression, data As IQueryable(Of T)) As Expression
-                Return New AliasComparer().Visit(New RootReplacer(_root, data.Expression).Visit(expression))
+                Return New DatabaseRules().Visit(New RootReplacer(_root, data.Expression).Visit(expression))
             End Function
             Public Function CreateQuery(expression As Expression) As IQueryable Implements IQueryProvider.CreateQuery
                 Dim data = _root.Load()
@@ -637,7 +637,7 @@ Namespace DevExpress.Xpo
         ''' of a PersistentAlias member compare the alias's own value, so an alias computed as a number matches the
         ''' text "007" when it is 7; a member read through a missing reference is empty (an outer join), not an error.
         ''' </summary>
-        Private Class AliasComparer
+        Private Class DatabaseRules
             Inherits ExpressionVisitor
             Protected Overrides Function VisitMember(node As MemberExpression) As Expression
                 Dim inner = Visit(node.Expression)
@@ -647,7 +647,7 @@ Namespace DevExpress.Xpo
             Protected Overrides Function VisitMethodCall(node As MethodCallExpression) As Expression
                 If node.Method.Name = "CompareString" AndAlso node.Method.DeclaringType.Name = "Operators" AndAlso
                    (AliasMember(node.Arguments(0)) IsNot Nothing OrElse AliasMember(node.Arguments(1)) IsNot Nothing) Then
-                    Return Expression.Call(GetType(AliasComparer).GetMethod("Compare"), ValueOf(Visit(node.Arguments(0))), ValueOf(Visit(node.Arguments(1))))
+                    Return Expression.Call(GetType(DatabaseRules).GetMethod("Compare"), ValueOf(Visit(node.Arguments(0))), ValueOf(Visit(node.Arguments(1))))
                 End If
                 Return MyBase.VisitMethodCall(node)
             End Function
@@ -659,7 +659,7 @@ Namespace DevExpress.Xpo
             Private Shared Function ValueOf(e As Expression) As Expression
                 Dim m = AliasMember(e)
                 If m Is Nothing Then Return Expression.Convert(e, GetType(Object))
-                Return Expression.Call(GetType(AliasComparer).GetMethod("AliasValue"), Expression.Convert(m.Expression, GetType(PersistentBase)), Expression.Constant(m.Member.Name))
+                Return Expression.Call(GetType(DatabaseRules).GetMethod("AliasValue"), Expression.Convert(m.Expression, GetType(PersistentBase)), Expression.Constant(m.Member.Name))
             End Function
             Public Shared Function AliasValue(obj As PersistentBase, name As String) As Object
                 Return If(obj Is Nothing, Nothing, obj.EvaluateAliasValue(obj.ClassInfo.GetMember(name)))
